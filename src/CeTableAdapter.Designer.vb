@@ -1,0 +1,309 @@
+'''<summary>
+'''Represents the connection and commands used to retrieve and save data.
+'''</summary>
+<Global.System.ComponentModel.ToolboxItem(true),  _
+ Global.System.ComponentModel.DataObjectAttribute(true),  _
+ Global.System.ComponentModel.DesignerAttribute("Microsoft.VSDesigner.DataSource.Design.TableAdapterDesigner, Microsoft.VSDesigner"& _ 
+    ", Version=10.0.0.0, Culture=neutral, PublicKeyToken=b03f5f7f11d50a3a"),  _
+ Global.System.ComponentModel.Design.HelpKeywordAttribute("vs.data.TableAdapter")>  _
+Public NotInheritable Class CeTableAdapter
+    Inherits Global.System.ComponentModel.Component
+    
+    Private WithEvents _adapter As Global.System.Data.SqlServerCe.SqlCeDataAdapter
+    
+    Private _connection As Global.System.Data.SqlServerCe.SqlCeConnection
+    
+    Private _transaction As Global.System.Data.SqlServerCe.SqlCeTransaction
+    
+    Private _commandCollection() As Global.System.Data.SqlServerCe.SqlCeCommand
+    
+    Private _clearBeforeFill As Boolean
+    
+    <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+     Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+    Public Sub New()
+        MyBase.New
+        Me.ClearBeforeFill = true
+    End Sub
+    
+    Protected Friend ReadOnly Property GetAdapter() As Global.System.Data.SqlServerCe.SqlCeDataAdapter
+        Get
+            If (Me._adapter Is Nothing) Then
+                Me.InitAdapter
+            End If
+            Return Me._adapter
+        End Get
+    End Property
+    
+    Friend Property Connection() As Global.System.Data.SqlServerCe.SqlCeConnection
+        Get
+            If (Me._connection Is Nothing) Then
+                Me.InitConnection
+            End If
+            Return Me._connection
+        End Get
+        Set
+            Me._connection = value
+            If (Not (Me.GetAdapter.InsertCommand) Is Nothing) Then
+                Me.GetAdapter.InsertCommand.Connection = value
+            End If
+            If (Not (Me.GetAdapter.DeleteCommand) Is Nothing) Then
+                Me.GetAdapter.DeleteCommand.Connection = value
+            End If
+            If (Not (Me.GetAdapter.UpdateCommand) Is Nothing) Then
+                Me.GetAdapter.UpdateCommand.Connection = value
+            End If
+            Dim i As Integer = 0
+            Do While (i < Me.GetCommands.Length)
+                If (Not (Me.GetCommands(i)) Is Nothing) Then
+                    CType(Me.GetCommands(i),Global.System.Data.SqlServerCe.SqlCeCommand).Connection = value
+                End If
+                i = (i + 1)
+            Loop
+        End Set
+    End Property
+    
+    Friend Property Transaction() As Global.System.Data.SqlServerCe.SqlCeTransaction
+        Get
+            Return Me._transaction
+        End Get
+        Set
+            Me._transaction = value
+            Dim i As Integer = 0
+            Do While (i < Me.GetCommands.Length)
+                Me.GetCommands(i).Transaction = Me._transaction
+                i = (i + 1)
+            Loop
+            If ((Not (Me.GetAdapter) Is Nothing)  _
+                        AndAlso (Not (Me.GetAdapter.DeleteCommand) Is Nothing)) Then
+                Me.GetAdapter.DeleteCommand.Transaction = Me._transaction
+            End If
+            If ((Not (Me.GetAdapter) Is Nothing)  _
+                        AndAlso (Not (Me.GetAdapter.InsertCommand) Is Nothing)) Then
+                Me.GetAdapter.InsertCommand.Transaction = Me._transaction
+            End If
+            If ((Not (Me.GetAdapter) Is Nothing)  _
+                        AndAlso (Not (Me.GetAdapter.UpdateCommand) Is Nothing)) Then
+                Me.GetAdapter.UpdateCommand.Transaction = Me._transaction
+            End If
+        End Set
+    End Property
+    
+    Protected ReadOnly Property GetCommands() As Global.System.Data.SqlServerCe.SqlCeCommand()
+        Get
+            If (Me._commandCollection Is Nothing) Then
+                Me.InitCommandCollection
+            End If
+            Return Me._commandCollection
+        End Get
+    End Property
+    
+    Public Property ClearBeforeFill() As Boolean
+        Get
+            Return Me._clearBeforeFill
+        End Get
+        Set
+            Me._clearBeforeFill = value
+        End Set
+    End Property
+    
+    <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+     Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+    Private Sub InitAdapter()
+        Me._adapter = New Global.System.Data.SqlServerCe.SqlCeDataAdapter()
+        Dim tableMapping As Global.System.Data.Common.DataTableMapping = New Global.System.Data.Common.DataTableMapping()
+        tableMapping.SourceTable = ResourceStrings.DecodeString(-1084480156)
+        tableMapping.DataSetTable = ResourceStrings.DecodeString(-1084481637)
+        tableMapping.ColumnMappings.Add(ResourceStrings.DecodeString(-1084484508), ResourceStrings.DecodeString(-1084484508))
+        tableMapping.ColumnMappings.Add(ResourceStrings.DecodeString(-1084481650), ResourceStrings.DecodeString(-1084481650))
+        tableMapping.ColumnMappings.Add(ResourceStrings.DecodeString(-1084487204), ResourceStrings.DecodeString(-1084487204))
+        tableMapping.ColumnMappings.Add(ResourceStrings.DecodeString(-1084484653), ResourceStrings.DecodeString(-1084484653))
+        tableMapping.ColumnMappings.Add(ResourceStrings.DecodeString(-1084489611), ResourceStrings.DecodeString(-1084489611))
+        Me._adapter.TableMappings.Add(tableMapping)
+        Me._adapter.DeleteCommand = New Global.System.Data.SqlServerCe.SqlCeCommand()
+        Me._adapter.DeleteCommand.Connection = Me.Connection
+        Me._adapter.DeleteCommand.CommandText = ResourceStrings.DecodeString(-1084478032)
+        Me._adapter.DeleteCommand.CommandType = Global.System.Data.CommandType.Text
+        Me._adapter.DeleteCommand.Parameters.Add(New Global.System.Data.SqlServerCe.SqlCeParameter(ResourceStrings.DecodeString(-1084480225), Global.System.Data.SqlDbType.BigInt, 0, Global.System.Data.ParameterDirection.Input, true, CType(0,Byte), CType(0,Byte), ResourceStrings.DecodeString(-1084484508), Global.System.Data.DataRowVersion.Original, Nothing))
+        Me._adapter.InsertCommand = New Global.System.Data.SqlServerCe.SqlCeCommand()
+        Me._adapter.InsertCommand.Connection = Me.Connection
+        Me._adapter.InsertCommand.CommandText = ResourceStrings.DecodeString(-1084478093)
+        Me._adapter.InsertCommand.CommandType = Global.System.Data.CommandType.Text
+        Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlServerCe.SqlCeParameter(ResourceStrings.DecodeString(-1084478207), Global.System.Data.SqlDbType.NVarChar, 0, Global.System.Data.ParameterDirection.Input, true, CType(0,Byte), CType(0,Byte), ResourceStrings.DecodeString(-1084481650), Global.System.Data.DataRowVersion.Current, Nothing))
+        Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlServerCe.SqlCeParameter(ResourceStrings.DecodeString(-1084481383), Global.System.Data.SqlDbType.NVarChar, 0, Global.System.Data.ParameterDirection.Input, true, CType(0,Byte), CType(0,Byte), ResourceStrings.DecodeString(-1084487204), Global.System.Data.DataRowVersion.Current, Nothing))
+        Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlServerCe.SqlCeParameter(ResourceStrings.DecodeString(-1084480667), Global.System.Data.SqlDbType.Int, 0, Global.System.Data.ParameterDirection.Input, true, CType(0,Byte), CType(0,Byte), ResourceStrings.DecodeString(-1084484653), Global.System.Data.DataRowVersion.Current, Nothing))
+        Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlServerCe.SqlCeParameter(ResourceStrings.DecodeString(-1084478224), Global.System.Data.SqlDbType.NVarChar, 0, Global.System.Data.ParameterDirection.Input, true, CType(0,Byte), CType(0,Byte), ResourceStrings.DecodeString(-1084489611), Global.System.Data.DataRowVersion.Current, Nothing))
+        Me._adapter.UpdateCommand = New Global.System.Data.SqlServerCe.SqlCeCommand()
+        Me._adapter.UpdateCommand.Connection = Me.Connection
+        Me._adapter.UpdateCommand.CommandText = ResourceStrings.DecodeString(-1084478238)
+        Me._adapter.UpdateCommand.CommandType = Global.System.Data.CommandType.Text
+        Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlServerCe.SqlCeParameter(ResourceStrings.DecodeString(-1084478207), Global.System.Data.SqlDbType.NVarChar, 0, Global.System.Data.ParameterDirection.Input, true, CType(0,Byte), CType(0,Byte), ResourceStrings.DecodeString(-1084481650), Global.System.Data.DataRowVersion.Current, Nothing))
+        Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlServerCe.SqlCeParameter(ResourceStrings.DecodeString(-1084481383), Global.System.Data.SqlDbType.NVarChar, 0, Global.System.Data.ParameterDirection.Input, true, CType(0,Byte), CType(0,Byte), ResourceStrings.DecodeString(-1084487204), Global.System.Data.DataRowVersion.Current, Nothing))
+        Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlServerCe.SqlCeParameter(ResourceStrings.DecodeString(-1084480667), Global.System.Data.SqlDbType.Int, 0, Global.System.Data.ParameterDirection.Input, true, CType(0,Byte), CType(0,Byte), ResourceStrings.DecodeString(-1084484653), Global.System.Data.DataRowVersion.Current, Nothing))
+        Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlServerCe.SqlCeParameter(ResourceStrings.DecodeString(-1084478224), Global.System.Data.SqlDbType.NVarChar, 0, Global.System.Data.ParameterDirection.Input, true, CType(0,Byte), CType(0,Byte), ResourceStrings.DecodeString(-1084489611), Global.System.Data.DataRowVersion.Current, Nothing))
+        Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlServerCe.SqlCeParameter(ResourceStrings.DecodeString(-1084480225), Global.System.Data.SqlDbType.BigInt, 0, Global.System.Data.ParameterDirection.Input, true, CType(0,Byte), CType(0,Byte), ResourceStrings.DecodeString(-1084484508), Global.System.Data.DataRowVersion.Original, Nothing))
+    End Sub
+    
+    <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+     Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+    Private Sub InitConnection()
+        Me._connection = New Global.System.Data.SqlServerCe.SqlCeConnection()
+        Me._connection.ConnectionString = Global.WpfApplication1.MySettings.Default.DbConnectionString
+    End Sub
+    
+    <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+     Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+    Private Sub InitCommandCollection()
+        Me._commandCollection = New Global.System.Data.SqlServerCe.SqlCeCommand(0) {}
+        Me._commandCollection(0) = New Global.System.Data.SqlServerCe.SqlCeCommand()
+        Me._commandCollection(0).Connection = Me.Connection
+        Me._commandCollection(0).CommandText = ResourceStrings.DecodeString(-1084478373)
+        Me._commandCollection(0).CommandType = Global.System.Data.CommandType.Text
+    End Sub
+    
+    <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+     Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0"),  _
+     Global.System.ComponentModel.Design.HelpKeywordAttribute("vs.data.TableAdapter"),  _
+     Global.System.ComponentModel.DataObjectMethodAttribute(Global.System.ComponentModel.DataObjectMethodType.Fill, true)>  _
+    Public Function Fill3(ByVal dataTable As Global.WpfApplication1.DbDataSet.MyCollectionDataTable) As Integer
+        Me.GetAdapter.SelectCommand = Me.GetCommands(0)
+        If (Me.ClearBeforeFill = true) Then
+            dataTable.Clear
+        End If
+        Dim returnValue As Integer = Me.GetAdapter.Fill(dataTable)
+        Return returnValue
+    End Function
+    
+    <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+     Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0"),  _
+     Global.System.ComponentModel.Design.HelpKeywordAttribute("vs.data.TableAdapter"),  _
+     Global.System.ComponentModel.DataObjectMethodAttribute(Global.System.ComponentModel.DataObjectMethodType.[Select], true)>  _
+    Public Function GetData() As Global.WpfApplication1.DbDataSet.MyCollectionDataTable
+        Me.GetAdapter.SelectCommand = Me.GetCommands(0)
+        Dim dataTable As Global.WpfApplication1.DbDataSet.MyCollectionDataTable = New Global.WpfApplication1.DbDataSet.MyCollectionDataTable()
+        Me.GetAdapter.Fill(dataTable)
+        Return dataTable
+    End Function
+    
+    <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+     Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0"),  _
+     Global.System.ComponentModel.Design.HelpKeywordAttribute("vs.data.TableAdapter")>  _
+    Public Function UpdateTable(ByVal dataTable As Global.WpfApplication1.DbDataSet.MyCollectionDataTable) As Integer
+        Return Me.GetAdapter.Update(dataTable)
+    End Function
+    
+    <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+     Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0"),  _
+     Global.System.ComponentModel.Design.HelpKeywordAttribute("vs.data.TableAdapter")>  _
+    Public Function UpdateDataSet(ByVal dataSet As Global.WpfApplication1.DbDataSet) As Integer
+        Return Me.GetAdapter.Update(dataSet, ResourceStrings.DecodeString(-1084481637))
+    End Function
+    
+    <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+     Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0"),  _
+     Global.System.ComponentModel.Design.HelpKeywordAttribute("vs.data.TableAdapter")>  _
+    Public Function UpdateRow(ByVal dataRow As Global.System.Data.DataRow) As Integer
+        Return Me.GetAdapter.Update(New Global.System.Data.DataRow() {dataRow})
+    End Function
+    
+    <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+     Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0"),  _
+     Global.System.ComponentModel.Design.HelpKeywordAttribute("vs.data.TableAdapter")>  _
+    Public Function UpdateRows(ByVal dataRows() As Global.System.Data.DataRow) As Integer
+        Return Me.GetAdapter.Update(dataRows)
+    End Function
+    
+    <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+     Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0"),  _
+     Global.System.ComponentModel.Design.HelpKeywordAttribute("vs.data.TableAdapter"),  _
+     Global.System.ComponentModel.DataObjectMethodAttribute(Global.System.ComponentModel.DataObjectMethodType.Delete, true)>  _
+    Public Function Delete(ByVal Original_id As Long) As Integer
+        Me.GetAdapter.DeleteCommand.Parameters(0).Value = CType(Original_id,Long)
+        Dim previousConnectionState As Global.System.Data.ConnectionState = Me.GetAdapter.DeleteCommand.Connection.State
+        If ((Me.GetAdapter.DeleteCommand.Connection.State And Global.System.Data.ConnectionState.Open)  _
+                    <> Global.System.Data.ConnectionState.Open) Then
+            Me.GetAdapter.DeleteCommand.Connection.Open
+        End If
+        Try 
+            Dim returnValue As Integer = Me.GetAdapter.DeleteCommand.ExecuteNonQuery
+            Return returnValue
+        Finally
+            If (previousConnectionState = Global.System.Data.ConnectionState.Closed) Then
+                Me.GetAdapter.DeleteCommand.Connection.Close
+            End If
+        End Try
+    End Function
+    
+    <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+     Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0"),  _
+     Global.System.ComponentModel.Design.HelpKeywordAttribute("vs.data.TableAdapter"),  _
+     Global.System.ComponentModel.DataObjectMethodAttribute(Global.System.ComponentModel.DataObjectMethodType.Insert, true)>  _
+    Public Function Insert(ByVal nick As String, ByVal image As String, ByVal as_row As Integer, ByVal tweet_text As String) As Integer
+        If (nick Is Nothing) Then
+            Throw New Global.System.ArgumentNullException(ResourceStrings.DecodeString(-1084481650))
+        Else
+            Me.GetAdapter.InsertCommand.Parameters(0).Value = CType(nick,String)
+        End If
+        If (image Is Nothing) Then
+            Throw New Global.System.ArgumentNullException(ResourceStrings.DecodeString(-1084487204))
+        Else
+            Me.GetAdapter.InsertCommand.Parameters(1).Value = CType(image,String)
+        End If
+        Me.GetAdapter.InsertCommand.Parameters(2).Value = CType(as_row,Integer)
+        If (tweet_text Is Nothing) Then
+            Me.GetAdapter.InsertCommand.Parameters(3).Value = Global.System.DBNull.Value
+        Else
+            Me.GetAdapter.InsertCommand.Parameters(3).Value = CType(tweet_text,String)
+        End If
+        Dim previousConnectionState As Global.System.Data.ConnectionState = Me.GetAdapter.InsertCommand.Connection.State
+        If ((Me.GetAdapter.InsertCommand.Connection.State And Global.System.Data.ConnectionState.Open)  _
+                    <> Global.System.Data.ConnectionState.Open) Then
+            Me.GetAdapter.InsertCommand.Connection.Open
+        End If
+        Try 
+            Dim returnValue As Integer = Me.GetAdapter.InsertCommand.ExecuteNonQuery
+            Return returnValue
+        Finally
+            If (previousConnectionState = Global.System.Data.ConnectionState.Closed) Then
+                Me.GetAdapter.InsertCommand.Connection.Close
+            End If
+        End Try
+    End Function
+    
+    <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+     Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0"),  _
+     Global.System.ComponentModel.Design.HelpKeywordAttribute("vs.data.TableAdapter"),  _
+     Global.System.ComponentModel.DataObjectMethodAttribute(Global.System.ComponentModel.DataObjectMethodType.Update, true)>  _
+    Public Function UpdateRecord(ByVal nick As String, ByVal image As String, ByVal as_row As Integer, ByVal tweet_text As String, ByVal Original_id As Long) As Integer
+        If (nick Is Nothing) Then
+            Throw New Global.System.ArgumentNullException(ResourceStrings.DecodeString(-1084481650))
+        Else
+            Me.GetAdapter.UpdateCommand.Parameters(0).Value = CType(nick,String)
+        End If
+        If (image Is Nothing) Then
+            Throw New Global.System.ArgumentNullException(ResourceStrings.DecodeString(-1084487204))
+        Else
+            Me.GetAdapter.UpdateCommand.Parameters(1).Value = CType(image,String)
+        End If
+        Me.GetAdapter.UpdateCommand.Parameters(2).Value = CType(as_row,Integer)
+        If (tweet_text Is Nothing) Then
+            Me.GetAdapter.UpdateCommand.Parameters(3).Value = Global.System.DBNull.Value
+        Else
+            Me.GetAdapter.UpdateCommand.Parameters(3).Value = CType(tweet_text,String)
+        End If
+        Me.GetAdapter.UpdateCommand.Parameters(4).Value = CType(Original_id,Long)
+        Dim previousConnectionState As Global.System.Data.ConnectionState = Me.GetAdapter.UpdateCommand.Connection.State
+        If ((Me.GetAdapter.UpdateCommand.Connection.State And Global.System.Data.ConnectionState.Open)  _
+                    <> Global.System.Data.ConnectionState.Open) Then
+            Me.GetAdapter.UpdateCommand.Connection.Open
+        End If
+        Try 
+            Dim returnValue As Integer = Me.GetAdapter.UpdateCommand.ExecuteNonQuery
+            Return returnValue
+        Finally
+            If (previousConnectionState = Global.System.Data.ConnectionState.Closed) Then
+                Me.GetAdapter.UpdateCommand.Connection.Close
+            End If
+        End Try
+    End Function
+End Class

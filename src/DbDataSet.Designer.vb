@@ -1,0 +1,776 @@
+Option Strict Off
+Option Explicit On
+
+'''<summary>
+'''Represents a strongly typed in-memory cache of data.
+'''</summary>
+<Global.System.Serializable(),  _
+ Global.System.ComponentModel.ToolboxItem(true),  _
+ Global.System.Xml.Serialization.XmlSchemaProviderAttribute("GetTypedDataSetSchema"),  _
+ Global.System.Xml.Serialization.XmlRootAttribute("DbDataSet"),  _
+ Global.System.ComponentModel.Design.HelpKeywordAttribute("vs.data.DataSet")>  _
+Partial Public NotInheritable Class DbDataSet
+    Inherits Global.System.Data.DataSet
+    
+    Private _accounts As AccountsDataTable
+    
+    Private _downloadList As DownloadListTable
+    
+    Private _settings As FoldersDataTable
+    
+    Private _history As LicencesDataTable
+    
+    Private _proxies As MyCollectionDataTable
+    
+    Private _schedules As NewPicsDataTable
+    
+    Private _logs As LogTable
+    
+    Private _files As FileTable
+    
+    Private _sessions As SessionTable
+    
+    Private _statuses As StatusTable
+    
+    Private _schemaMode As Global.System.Data.SchemaSerializationMode = Global.System.Data.SchemaSerializationMode.IncludeSchema
+    
+    <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+     Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+    Public Sub New()
+        MyBase.New
+        Me.BeginInit
+        Me.InitializeSchema
+        Dim schemaChangedHandler As Global.System.ComponentModel.CollectionChangeEventHandler = AddressOf Me.OnTablesChanged
+        AddHandler MyBase.Tables.CollectionChanged, schemaChangedHandler
+        AddHandler MyBase.Relations.CollectionChanged, schemaChangedHandler
+        Me.EndInit
+    End Sub
+    
+    <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+     Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+    Protected Sub New(ByVal info As Global.System.Runtime.Serialization.SerializationInfo, ByVal context As Global.System.Runtime.Serialization.StreamingContext)
+        MyBase.New(info, context, false)
+        If (Me.IsBinarySerialized(info, context) = true) Then
+            Me.BindTables(false)
+            Dim schemaChangedHandler1 As Global.System.ComponentModel.CollectionChangeEventHandler = AddressOf Me.OnTablesChanged
+            AddHandler Me.GetTables.CollectionChanged, schemaChangedHandler1
+            AddHandler Me.GetRelations.CollectionChanged, schemaChangedHandler1
+            Return
+        End If
+        Dim strSchema As String = CStr(info.GetValue("XmlSchema", GetType(String)))
+        If (Me.DetermineSchemaSerializationMode(info, context) = Global.System.Data.SchemaSerializationMode.IncludeSchema) Then
+            Dim ds As Global.System.Data.DataSet = New Global.System.Data.DataSet()
+            ds.ReadXmlSchema(New Global.System.Xml.XmlTextReader(New Global.System.IO.StringReader(strSchema)))
+            If (Not (ds.Tables("accounts")) Is Nothing) Then
+                MyBase.Tables.Add(New AccountsDataTable(ds.Tables("accounts")))
+            End If
+            If (Not (ds.Tables("downloadList")) Is Nothing) Then
+                MyBase.Tables.Add(New DownloadListTable(ds.Tables("downloadList")))
+            End If
+            If (Not (ds.Tables("reviewsText")) Is Nothing) Then
+                MyBase.Tables.Add(New FoldersDataTable(ds.Tables("reviewsText")))
+            End If
+            If (Not (ds.Tables("twitterAccounts")) Is Nothing) Then
+                MyBase.Tables.Add(New LicencesDataTable(ds.Tables("twitterAccounts")))
+            End If
+            If (Not (ds.Tables("usersList")) Is Nothing) Then
+                MyBase.Tables.Add(New MyCollectionDataTable(ds.Tables("usersList")))
+            End If
+            If (Not (ds.Tables("pagesList")) Is Nothing) Then
+                MyBase.Tables.Add(New NewPicsDataTable(ds.Tables("pagesList")))
+            End If
+            If (Not (ds.Tables("profilesList")) Is Nothing) Then
+                MyBase.Tables.Add(New LogTable(ds.Tables("profilesList")))
+            End If
+            If (Not (ds.Tables("userpicAdjust")) Is Nothing) Then
+                MyBase.Tables.Add(New FileTable(ds.Tables("userpicAdjust")))
+            End If
+            If (Not (ds.Tables("reviewsDownloaded")) Is Nothing) Then
+                MyBase.Tables.Add(New SessionTable(ds.Tables("reviewsDownloaded")))
+            End If
+            If (Not (ds.Tables("reviewsOn")) Is Nothing) Then
+                MyBase.Tables.Add(New StatusTable(ds.Tables("reviewsOn")))
+            End If
+            Me.DataSetName = ds.DataSetName
+            Me.Prefix = ds.Prefix
+            Me.Namespace = ds.Namespace
+            Me.Locale = ds.Locale
+            Me.CaseSensitive = ds.CaseSensitive
+            Me.EnforceConstraints = ds.EnforceConstraints
+            Me.Merge(ds, false, Global.System.Data.MissingSchemaAction.Add)
+            Me.ResetTableBindings
+        Else
+            Me.ReadXmlSchema(New Global.System.Xml.XmlTextReader(New Global.System.IO.StringReader(strSchema)))
+        End If
+        Me.GetSerializationData(info, context)
+        Dim schemaChangedHandler As Global.System.ComponentModel.CollectionChangeEventHandler = AddressOf Me.OnTablesChanged
+        AddHandler MyBase.Tables.CollectionChanged, schemaChangedHandler
+        AddHandler Me.GetRelations.CollectionChanged, schemaChangedHandler
+    End Sub
+    
+    Public Function GetAccounts() As AccountsDataTable
+        Return Me._accounts
+    End Function
+    
+    Public Function GetDownloadList() As DownloadListTable
+        Return Me._downloadList
+    End Function
+    
+    Public Function GetSettings() As FoldersDataTable
+        Return Me._settings
+    End Function
+    
+    Public Function GetHistory() As LicencesDataTable
+        Return Me._history
+    End Function
+    
+    Public Function GetProxies() As MyCollectionDataTable
+        Return Me._proxies
+    End Function
+    
+    Public Function GetSchedules() As NewPicsDataTable
+        Return Me._schedules
+    End Function
+    
+    Public Function GetLogs() As LogTable
+        Return Me._logs
+    End Function
+    
+    Public Function GetFiles() As FileTable
+        Return Me._files
+    End Function
+    
+    Public Function GetSessions() As SessionTable
+        Return Me._sessions
+    End Function
+    
+    Public Function GetStatuses() As StatusTable
+        Return Me._statuses
+    End Function
+    
+    <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+     Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0"),  _
+     Global.System.ComponentModel.BrowsableAttribute(true),  _
+     Global.System.ComponentModel.DesignerSerializationVisibilityAttribute(Global.System.ComponentModel.DesignerSerializationVisibility.Visible)>  _
+    Public Overrides Property SchemaSerializationMode() As Global.System.Data.SchemaSerializationMode
+        Get
+            Return Me._schemaMode
+        End Get
+        Set
+            Me._schemaMode = value
+        End Set
+    End Property
+    
+    Public Function GetTables() As Global.System.Data.DataTableCollection
+        Return MyBase.Tables
+    End Function
+    
+    Public Function GetRelations() As Global.System.Data.DataRelationCollection
+        Return MyBase.Relations
+    End Function
+    
+    <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+     Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+    Protected Overrides Sub InitializeDerivedDataSet()
+        Me.BeginInit
+        Me.InitializeSchema
+        Me.EndInit
+    End Sub
+    
+    <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+     Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+    Public Overrides Function Clone() As Global.System.Data.DataSet
+        Dim cln As DbDataSet = CType(MyBase.Clone,DbDataSet)
+        cln.ResetTableBindings
+        cln.SchemaSerializationMode = Me.SchemaSerializationMode
+        Return cln
+    End Function
+    
+    <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+     Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+    Protected Overrides Function ShouldSerializeTables() As Boolean
+        Return false
+    End Function
+    
+    <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+     Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+    Protected Overrides Function ShouldSerializeRelations() As Boolean
+        Return false
+    End Function
+    
+    <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+     Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+    Protected Overrides Sub ReadXmlSerializable(ByVal reader As Global.System.Xml.XmlReader)
+        If (Me.DetermineSchemaSerializationMode(reader) = Global.System.Data.SchemaSerializationMode.IncludeSchema) Then
+            Me.Reset
+            Dim ds As Global.System.Data.DataSet = New Global.System.Data.DataSet()
+            ds.ReadXml(reader)
+            If (Not (ds.Tables("accounts")) Is Nothing) Then
+                MyBase.Tables.Add(New AccountsDataTable(ds.Tables("accounts")))
+            End If
+            If (Not (ds.Tables("downloadList")) Is Nothing) Then
+                MyBase.Tables.Add(New DownloadListTable(ds.Tables("downloadList")))
+            End If
+            If (Not (ds.Tables("reviewsText")) Is Nothing) Then
+                MyBase.Tables.Add(New FoldersDataTable(ds.Tables("reviewsText")))
+            End If
+            If (Not (ds.Tables("twitterAccounts")) Is Nothing) Then
+                MyBase.Tables.Add(New LicencesDataTable(ds.Tables("twitterAccounts")))
+            End If
+            If (Not (ds.Tables("usersList")) Is Nothing) Then
+                MyBase.Tables.Add(New MyCollectionDataTable(ds.Tables("usersList")))
+            End If
+            If (Not (ds.Tables("pagesList")) Is Nothing) Then
+                MyBase.Tables.Add(New NewPicsDataTable(ds.Tables("pagesList")))
+            End If
+            If (Not (ds.Tables("profilesList")) Is Nothing) Then
+                MyBase.Tables.Add(New LogTable(ds.Tables("profilesList")))
+            End If
+            If (Not (ds.Tables("userpicAdjust")) Is Nothing) Then
+                MyBase.Tables.Add(New FileTable(ds.Tables("userpicAdjust")))
+            End If
+            If (Not (ds.Tables("reviewsDownloaded")) Is Nothing) Then
+                MyBase.Tables.Add(New SessionTable(ds.Tables("reviewsDownloaded")))
+            End If
+            If (Not (ds.Tables("reviewsOn")) Is Nothing) Then
+                MyBase.Tables.Add(New StatusTable(ds.Tables("reviewsOn")))
+            End If
+            Me.DataSetName = ds.DataSetName
+            Me.Prefix = ds.Prefix
+            Me.Namespace = ds.Namespace
+            Me.Locale = ds.Locale
+            Me.CaseSensitive = ds.CaseSensitive
+            Me.EnforceConstraints = ds.EnforceConstraints
+            Me.Merge(ds, false, Global.System.Data.MissingSchemaAction.Add)
+            Me.ResetTableBindings
+        Else
+            Me.ReadXml(reader)
+            Me.ResetTableBindings
+        End If
+    End Sub
+    
+    <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+     Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+    Protected Overrides Function GetSchemaSerializable() As Global.System.Xml.Schema.XmlSchema
+        Dim stream As Global.System.IO.MemoryStream = New Global.System.IO.MemoryStream()
+        Me.WriteXmlSchema(New Global.System.Xml.XmlTextWriter(stream, Nothing))
+        stream.Position = 0
+        Return Global.System.Xml.Schema.XmlSchema.Read(New Global.System.Xml.XmlTextReader(stream), Nothing)
+    End Function
+    
+    <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+     Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+    Friend Sub ResetTableBindings()
+        Me.BindTables(true)
+    End Sub
+    
+    <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+     Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+    Friend Sub BindTables(ByVal initTable As Boolean)
+        Me._accounts = CType(MyBase.Tables("accounts"),AccountsDataTable)
+        If (initTable = true) Then
+            If (Not (Me._accounts) Is Nothing) Then
+                Me._accounts.InitVars
+            End If
+        End If
+        Me._downloadList = CType(MyBase.Tables("downloadList"),DownloadListTable)
+        If (initTable = true) Then
+            If (Not (Me._downloadList) Is Nothing) Then
+                Me._downloadList.InitVars
+            End If
+        End If
+        Me._settings = CType(MyBase.Tables("reviewsText"),FoldersDataTable)
+        If (initTable = true) Then
+            If (Not (Me._settings) Is Nothing) Then
+                Me._settings.InitVars
+            End If
+        End If
+        Me._history = CType(MyBase.Tables("twitterAccounts"),LicencesDataTable)
+        If (initTable = true) Then
+            If (Not (Me._history) Is Nothing) Then
+                Me._history.InitColumns
+            End If
+        End If
+        Me._proxies = CType(MyBase.Tables("usersList"),MyCollectionDataTable)
+        If (initTable = true) Then
+            If (Not (Me._proxies) Is Nothing) Then
+                Me._proxies.InitVars
+            End If
+        End If
+        Me._schedules = CType(MyBase.Tables("pagesList"),NewPicsDataTable)
+        If (initTable = true) Then
+            If (Not (Me._schedules) Is Nothing) Then
+                Me._schedules.InitVars
+            End If
+        End If
+        Me._logs = CType(MyBase.Tables("profilesList"),LogTable)
+        If (initTable = true) Then
+            If (Not (Me._logs) Is Nothing) Then
+                Me._logs.BindColumns
+            End If
+        End If
+        Me._files = CType(MyBase.Tables("userpicAdjust"),FileTable)
+        If (initTable = true) Then
+            If (Not (Me._files) Is Nothing) Then
+                Me._files.InitColumns
+            End If
+        End If
+        Me._sessions = CType(MyBase.Tables("reviewsDownloaded"),SessionTable)
+        If (initTable = true) Then
+            If (Not (Me._sessions) Is Nothing) Then
+                Me._sessions.InitVars
+            End If
+        End If
+        Me._statuses = CType(MyBase.Tables("reviewsOn"),StatusTable)
+        If (initTable = true) Then
+            If (Not (Me._statuses) Is Nothing) Then
+                Me._statuses.InitVars
+            End If
+        End If
+    End Sub
+    
+    <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+     Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+    Private Sub InitializeSchema()
+        Me.DataSetName = "DbDataSet"
+        Me.Prefix = ""
+        Me.Namespace = "http://tempuri.org/DbDataSet.xsd"
+        Me.EnforceConstraints = true
+        Me.SchemaSerializationMode = Global.System.Data.SchemaSerializationMode.IncludeSchema
+        Me._accounts = New AccountsDataTable()
+        MyBase.Tables.Add(Me._accounts)
+        Me._downloadList = New DownloadListTable()
+        MyBase.Tables.Add(Me._downloadList)
+        Me._settings = New FoldersDataTable()
+        MyBase.Tables.Add(Me._settings)
+        Me._history = New LicencesDataTable()
+        MyBase.Tables.Add(Me._history)
+        Me._proxies = New MyCollectionDataTable()
+        MyBase.Tables.Add(Me._proxies)
+        Me._schedules = New NewPicsDataTable()
+        MyBase.Tables.Add(Me._schedules)
+        Me._logs = New LogTable()
+        MyBase.Tables.Add(Me._logs)
+        Me._files = New FileTable()
+        MyBase.Tables.Add(Me._files)
+        Me._sessions = New SessionTable()
+        MyBase.Tables.Add(Me._sessions)
+        Me._statuses = New StatusTable()
+        MyBase.Tables.Add(Me._statuses)
+    End Sub
+    
+    <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+     Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+    Private Function IsAccountsLocked() As Boolean
+        Return false
+    End Function
+    
+    <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+     Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+    Private Function IsDownloadListLocked() As Boolean
+        Return false
+    End Function
+    
+    <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+     Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+    Private Function IsSettingsLocked() As Boolean
+        Return false
+    End Function
+    
+    <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+     Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+    Private Function IsHistoryLocked() As Boolean
+        Return false
+    End Function
+    
+    <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+     Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+    Private Function IsProxiesLocked() As Boolean
+        Return false
+    End Function
+    
+    <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+     Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+    Private Function IsSchedulesLocked() As Boolean
+        Return false
+    End Function
+    
+    <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+     Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+    Private Function IsLogsLocked() As Boolean
+        Return false
+    End Function
+    
+    <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+     Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+    Private Function IsFilesLocked() As Boolean
+        Return false
+    End Function
+    
+    <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+     Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+    Private Function IsSessionsLocked() As Boolean
+        Return false
+    End Function
+    
+    <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+     Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+    Private Function IsStatusesLocked() As Boolean
+        Return false
+    End Function
+    
+    <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+     Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+    Private Sub OnTablesChanged(ByVal sender As Object, ByVal e As Global.System.ComponentModel.CollectionChangeEventArgs)
+        If (e.Action = Global.System.ComponentModel.CollectionChangeAction.Remove) Then
+            Me.ResetTableBindings
+        End If
+    End Sub
+    
+    <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+     Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+    Public Shared Function GetTypedDataSetSchema(ByVal xs As Global.System.Xml.Schema.XmlSchemaSet) As Global.System.Xml.Schema.XmlSchemaComplexType
+        Dim ds As DbDataSet = New DbDataSet()
+        Dim type As Global.System.Xml.Schema.XmlSchemaComplexType = New Global.System.Xml.Schema.XmlSchemaComplexType()
+        Dim sequence As Global.System.Xml.Schema.XmlSchemaSequence = New Global.System.Xml.Schema.XmlSchemaSequence()
+        Dim any As Global.System.Xml.Schema.XmlSchemaAny = New Global.System.Xml.Schema.XmlSchemaAny()
+        any.Namespace = ds.Namespace
+        sequence.Items.Add(any)
+        type.Particle = sequence
+        Dim dsSchema As Global.System.Xml.Schema.XmlSchema = ds.GetSchemaSerializable
+        If xs.Contains(dsSchema.TargetNamespace) Then
+            Dim s1 As Global.System.IO.MemoryStream = New Global.System.IO.MemoryStream()
+            Dim s2 As Global.System.IO.MemoryStream = New Global.System.IO.MemoryStream()
+            Try 
+                Dim schema As Global.System.Xml.Schema.XmlSchema = Nothing
+                dsSchema.Write(s1)
+                Dim schemas As Global.System.Collections.IEnumerator = xs.Schemas(dsSchema.TargetNamespace).GetEnumerator
+                Do While schemas.MoveNext
+                    schema = CType(schemas.Current,Global.System.Xml.Schema.XmlSchema)
+                    s2.SetLength(0)
+                    schema.Write(s2)
+                    If (s1.Length = s2.Length) Then
+                        s1.Position = 0
+                        s2.Position = 0
+                        
+                        Do While ((s1.Position <> s1.Length)  _
+                                    AndAlso (s1.ReadByte = s2.ReadByte))
+                            
+                            
+                        Loop
+                        If (s1.Position = s1.Length) Then
+                            Return type
+                        End If
+                    End If
+                    
+                Loop
+            Finally
+                If (Not (s1) Is Nothing) Then
+                    s1.Close
+                End If
+                If (Not (s2) Is Nothing) Then
+                    s2.Close
+                End If
+            End Try
+        End If
+        xs.Add(dsSchema)
+        Return type
+    End Function
+    
+    '''<summary>
+    '''Represents the strongly named DataTable class.
+    '''</summary>
+    <Global.System.Serializable(),  _
+     Global.System.Xml.Serialization.XmlSchemaProviderAttribute("GetTypedTableSchema")>  _
+    Partial Public NotInheritable Class AccountsDataTable
+        Inherits Global.System.Data.TypedTableBase(Of accountsRow)
+        
+        Private _accountId As Global.System.Data.DataColumn
+        
+        Private _accountName As Global.System.Data.DataColumn
+        
+        Private _accountType As Global.System.Data.DataColumn
+        
+        Private _accountStatus As Global.System.Data.DataColumn
+        
+        Private _accountBalance As Global.System.Data.DataColumn
+        
+        Private _accountCreated As Global.System.Data.DataColumn
+        
+        Private _accountUpdated As Global.System.Data.DataColumn
+        
+        Private _accountNotes As Global.System.Data.DataColumn
+        
+        Private _accountOwner As Global.System.Data.DataColumn
+        
+        Private _rowChangingHandler As AccountsRowChangeEventHandler
+        
+        Private _rowChangedHandler As AccountsRowChangeEventHandler
+        
+        Private _rowDeletingHandler As AccountsRowChangeEventHandler
+        
+        Private _rowDeletedHandler As AccountsRowChangeEventHandler
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Sub New()
+            MyBase.New
+            Me.TableName = "accounts"
+            Me.BeginInit
+            Me.InitClass
+            Me.EndInit
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Friend Sub New(ByVal table As Global.System.Data.DataTable)
+            MyBase.New
+            Me.TableName = table.TableName
+            If (table.CaseSensitive <> table.DataSet.CaseSensitive) Then
+                Me.CaseSensitive = table.CaseSensitive
+            End If
+            If (table.Locale.ToString <> table.DataSet.Locale.ToString) Then
+                Me.Locale = table.Locale
+            End If
+            If (table.Namespace <> table.DataSet.Namespace) Then
+                Me.Namespace = table.Namespace
+            End If
+            Me.Prefix = table.Prefix
+            Me.MinimumCapacity = table.MinimumCapacity
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Protected Sub New(ByVal info As Global.System.Runtime.Serialization.SerializationInfo, ByVal context As Global.System.Runtime.Serialization.StreamingContext)
+            MyBase.New(info, context)
+            Me.InitVars
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Overrides Function Clone() As Global.System.Data.DataTable
+            Dim cln As AccountsDataTable = CType(MyBase.Clone,AccountsDataTable)
+            cln.InitVars
+            Return cln
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Protected Overrides Function CreateInstance() As Global.System.Data.DataTable
+            Return New AccountsDataTable()
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Protected Overrides Function NewRowFromBuilder(ByVal builder As Global.System.Data.DataRowBuilder) As Global.System.Data.DataRow
+            Return New accountsRow(builder)
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Protected Overrides Function GetRowType() As Global.System.Type
+            Return GetType(accountsRow)
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Protected Overrides Sub OnRowChanged(ByVal e As Global.System.Data.DataRowChangeEventArgs)
+            MyBase.OnRowChanged(e)
+            If (Not (Me._rowChangedHandler) Is Nothing) Then
+                Me._rowChangedHandler.Invoke(Me, New AccountsRowChangeEvent(CType(e.Row,accountsRow), e.Action))
+            End If
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Protected Overrides Sub OnRowChanging(ByVal e As Global.System.Data.DataRowChangeEventArgs)
+            MyBase.OnRowChanging(e)
+            If (Not (Me._rowChangingHandler) Is Nothing) Then
+                Me._rowChangingHandler.Invoke(Me, New AccountsRowChangeEvent(CType(e.Row,accountsRow), e.Action))
+            End If
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Protected Overrides Sub OnRowDeleted(ByVal e As Global.System.Data.DataRowChangeEventArgs)
+            MyBase.OnRowDeleted(e)
+            If (Not (Me._rowDeletedHandler) Is Nothing) Then
+                Me._rowDeletedHandler.Invoke(Me, New AccountsRowChangeEvent(CType(e.Row,accountsRow), e.Action))
+            End If
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Protected Overrides Sub OnRowDeleting(ByVal e As Global.System.Data.DataRowChangeEventArgs)
+            MyBase.OnRowDeleting(e)
+            If (Not (Me._rowDeletingHandler) Is Nothing) Then
+                Me._rowDeletingHandler.Invoke(Me, New AccountsRowChangeEvent(CType(e.Row,accountsRow), e.Action))
+            End If
+        End Sub
+        
+    End Class
+    
+    '''<summary>
+    '''Row event argument class
+    '''</summary>
+    <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+    Public NotInheritable Class AccountsRowChangeEvent
+        Inherits Global.System.EventArgs
+        
+        Private _row As accountsRow
+        
+        Private _action As Global.System.Data.DataRowAction
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Sub New(ByVal row As accountsRow, ByVal action As Global.System.Data.DataRowAction)
+            MyBase.New
+            Me._row = row
+            Me._action = action
+        End Sub
+        
+    End Class
+    
+    '''<summary>
+    '''Row event argument class
+    '''</summary>
+    <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+    Public NotInheritable Class DownloadListRowChangeEvent
+        Inherits Global.System.EventArgs
+        
+        Private _row As downloadListRow
+        
+        Private _action As Global.System.Data.DataRowAction
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Sub New(ByVal row As downloadListRow, ByVal action As Global.System.Data.DataRowAction)
+            MyBase.New
+            Me._row = row
+            Me._action = action
+        End Sub
+        
+    End Class
+    
+    '''<summary>
+    '''Represents the strongly named DataTable class.
+    '''</summary>
+    <Global.System.Serializable(),  _
+     Global.System.Xml.Serialization.XmlSchemaProviderAttribute("GetTypedTableSchema")>  _
+    Partial Public NotInheritable Class DownloadListTable
+        Inherits Global.System.Data.TypedTableBase(Of downloadListRow)
+        
+        Private _downloadId As Global.System.Data.DataColumn
+        
+        Private _downloadUrl As Global.System.Data.DataColumn
+        
+        Private _downloadState As Global.System.Data.DataColumn
+        
+        Private _rowChangingHandler As DownloadListRowChangeEventHandler
+        
+        Private _rowChangedHandler As DownloadListRowChangeEventHandler
+        
+        Private _rowDeletingHandler As DownloadListRowChangeEventHandler
+        
+        Private _rowDeletedHandler As DownloadListRowChangeEventHandler
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Sub New()
+            MyBase.New
+            Me.TableName = "downloadList"
+            Me.BeginInit
+            Me.InitClass
+            Me.EndInit
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Friend Sub New(ByVal table As Global.System.Data.DataTable)
+            MyBase.New
+            Me.TableName = table.TableName
+            If (table.CaseSensitive <> table.DataSet.CaseSensitive) Then
+                Me.CaseSensitive = table.CaseSensitive
+            End If
+            If (table.Locale.ToString <> table.DataSet.Locale.ToString) Then
+                Me.Locale = table.Locale
+            End If
+            If (table.Namespace <> table.DataSet.Namespace) Then
+                Me.Namespace = table.Namespace
+            End If
+            Me.Prefix = table.Prefix
+            Me.MinimumCapacity = table.MinimumCapacity
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Protected Sub New(ByVal info As Global.System.Runtime.Serialization.SerializationInfo, ByVal context As Global.System.Runtime.Serialization.StreamingContext)
+            MyBase.New(info, context)
+            Me.InitVars
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Overrides Function Clone() As Global.System.Data.DataTable
+            Dim cln As DownloadListTable = CType(MyBase.Clone,DownloadListTable)
+            cln.InitVars
+            Return cln
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Protected Overrides Function CreateInstance() As Global.System.Data.DataTable
+            Return New DownloadListTable()
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Protected Overrides Function NewRowFromBuilder(ByVal builder As Global.System.Data.DataRowBuilder) As Global.System.Data.DataRow
+            Return New downloadListRow(builder)
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Protected Overrides Function GetRowType() As Global.System.Type
+            Return GetType(downloadListRow)
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Protected Overrides Sub OnRowChanged(ByVal e As Global.System.Data.DataRowChangeEventArgs)
+            MyBase.OnRowChanged(e)
+            If (Not (Me._rowChangedHandler) Is Nothing) Then
+                Me._rowChangedHandler.Invoke(Me, New DownloadListRowChangeEvent(CType(e.Row,downloadListRow), e.Action))
+            End If
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Protected Overrides Sub OnRowChanging(ByVal e As Global.System.Data.DataRowChangeEventArgs)
+            MyBase.OnRowChanging(e)
+            If (Not (Me._rowChangingHandler) Is Nothing) Then
+                Me._rowChangingHandler.Invoke(Me, New DownloadListRowChangeEvent(CType(e.Row,downloadListRow), e.Action))
+            End If
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Protected Overrides Sub OnRowDeleted(ByVal e As Global.System.Data.DataRowChangeEventArgs)
+            MyBase.OnRowDeleted(e)
+            If (Not (Me._rowDeletedHandler) Is Nothing) Then
+                Me._rowDeletedHandler.Invoke(Me, New DownloadListRowChangeEvent(CType(e.Row,downloadListRow), e.Action))
+            End If
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Protected Overrides Sub OnRowDeleting(ByVal e As Global.System.Data.DataRowChangeEventArgs)
+            MyBase.OnRowDeleting(e)
+            If (Not (Me._rowDeletingHandler) Is Nothing) Then
+                Me._rowDeletingHandler.Invoke(Me, New DownloadListRowChangeEvent(CType(e.Row,downloadListRow), e.Action))
+            End If
+        End Sub
+        
+    End Class
+    
+End Class

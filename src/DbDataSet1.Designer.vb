@@ -1,0 +1,782 @@
+Option Strict Off
+Option Explicit On
+
+'''<summary>
+'''Represents a strongly typed in-memory cache of data.
+'''</summary>
+<Global.System.Serializable(),  _
+ Global.System.ComponentModel.DesignerCategoryAttribute("code"),  _
+ Global.System.ComponentModel.ToolboxItem(true),  _
+ Global.System.Xml.Serialization.XmlSchemaProviderAttribute("GetTypedDataSetSchema"),  _
+ Global.System.Xml.Serialization.XmlRootAttribute("DbDataSet1"),  _
+ Global.System.ComponentModel.Design.HelpKeywordAttribute("vs.data.DataSet")>  _
+Partial Public NotInheritable Class DbDataSet1
+    Inherits Global.System.Data.DataSet
+    
+    Private _accountsTable As AccountsDataTable
+    
+    Private _downloadListTable As DownloadListDataTable
+    
+    Private _itemTable1 As FoldersTable
+    
+    Private _itemTable3 As LicencesTable
+    
+    Private _itemTable4 As MyCollectionTable
+    
+    Private _itemTable5 As ItemTable5
+    
+    Private _itemTable6 As ItemTable6
+    
+    Private _itemTable2 As ItemTable2
+    
+    Private _itemTable7 As ItemTable7
+    
+    Private _itemTable8 As ItemTable8
+    
+    Private _itemTable9 As ItemTable9
+    
+    Private _schemaSerializationMode As Global.System.Data.SchemaSerializationMode = Global.System.Data.SchemaSerializationMode.IncludeSchema
+    
+    <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+     Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+    Public Sub New()
+        MyBase.New
+        Me.BeginInit
+        Me.InitializeSchema
+        Dim schemaChangedHandler As Global.System.ComponentModel.CollectionChangeEventHandler = AddressOf Me.OnTablesCollectionChanged
+        AddHandler MyBase.Tables.CollectionChanged, schemaChangedHandler
+        AddHandler MyBase.Relations.CollectionChanged, schemaChangedHandler
+        Me.EndInit
+    End Sub
+    
+    <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+     Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+    Protected Sub New(ByVal info As Global.System.Runtime.Serialization.SerializationInfo, ByVal context As Global.System.Runtime.Serialization.StreamingContext)
+        MyBase.New(info, context, false)
+        If (Me.IsBinarySerialized(info, context) = true) Then
+            Me.BindTables(false)
+            Dim schemaChangedHandler1 As Global.System.ComponentModel.CollectionChangeEventHandler = AddressOf Me.OnTablesCollectionChanged
+            AddHandler Me.GetTables().CollectionChanged, schemaChangedHandler1
+            AddHandler Me.GetRelations().CollectionChanged, schemaChangedHandler1
+            Return
+        End If
+        Dim strSchema As String = CType(info.GetValue(ResourceStrings.DecodeString(-1084483303), GetType(String)),String)
+        If (Me.DetermineSchemaSerializationMode(info, context) = Global.System.Data.SchemaSerializationMode.IncludeSchema) Then
+            Dim ds As Global.System.Data.DataSet = New Global.System.Data.DataSet()
+            ds.ReadXmlSchema(New Global.System.Xml.XmlTextReader(New Global.System.IO.StringReader(strSchema)))
+            If (Not (ds.Tables(ResourceStrings.DecodeString(-1084487814))) Is Nothing) Then
+                MyBase.Tables.Add(New AccountsDataTable(ds.Tables(ResourceStrings.DecodeString(-1084487814))))
+            End If
+            If (Not (ds.Tables(ResourceStrings.DecodeString(-1084487022))) Is Nothing) Then
+                MyBase.Tables.Add(New DownloadListDataTable(ds.Tables(ResourceStrings.DecodeString(-1084487022))))
+            End If
+            If (Not (ds.Tables(ResourceStrings.DecodeString(-1084489355))) Is Nothing) Then
+                MyBase.Tables.Add(New FoldersTable(ds.Tables(ResourceStrings.DecodeString(-1084489355))))
+            End If
+            If (Not (ds.Tables(ResourceStrings.DecodeString(-1084485623))) Is Nothing) Then
+                MyBase.Tables.Add(New LicencesTable(ds.Tables(ResourceStrings.DecodeString(-1084485623))))
+            End If
+            If (Not (ds.Tables(ResourceStrings.DecodeString(-1084481637))) Is Nothing) Then
+                MyBase.Tables.Add(New MyCollectionTable(ds.Tables(ResourceStrings.DecodeString(-1084481637))))
+            End If
+            If (Not (ds.Tables(ResourceStrings.DecodeString(-1084481761))) Is Nothing) Then
+                MyBase.Tables.Add(New ItemTable5(ds.Tables(ResourceStrings.DecodeString(-1084481761))))
+            End If
+            If (Not (ds.Tables(ResourceStrings.DecodeString(-1084479591))) Is Nothing) Then
+                MyBase.Tables.Add(New ItemTable6(ds.Tables(ResourceStrings.DecodeString(-1084479591))))
+            End If
+            If (Not (ds.Tables(ResourceStrings.DecodeString(-1084482231))) Is Nothing) Then
+                MyBase.Tables.Add(New ItemTable2(ds.Tables(ResourceStrings.DecodeString(-1084482231))))
+            End If
+            If (Not (ds.Tables(ResourceStrings.DecodeString(-1084488674))) Is Nothing) Then
+                MyBase.Tables.Add(New ItemTable7(ds.Tables(ResourceStrings.DecodeString(-1084488674))))
+            End If
+            If (Not (ds.Tables(ResourceStrings.DecodeString(-1084483717))) Is Nothing) Then
+                MyBase.Tables.Add(New ItemTable8(ds.Tables(ResourceStrings.DecodeString(-1084483717))))
+            End If
+            If (Not (ds.Tables(ResourceStrings.DecodeString(-1084482934))) Is Nothing) Then
+                MyBase.Tables.Add(New ItemTable9(ds.Tables(ResourceStrings.DecodeString(-1084482934))))
+            End If
+            Me.DataSetName = ds.DataSetName
+            Me.Prefix = ds.Prefix
+            Me.Namespace = ds.Namespace
+            Me.Locale = ds.Locale
+            Me.CaseSensitive = ds.CaseSensitive
+            Me.EnforceConstraints = ds.EnforceConstraints
+            Me.Merge(ds, false, Global.System.Data.MissingSchemaAction.Add)
+            Me.RefreshTableBindings
+        Else
+            Me.ReadXmlSchema(New Global.System.Xml.XmlTextReader(New Global.System.IO.StringReader(strSchema)))
+        End If
+        Me.GetSerializationData(info, context)
+        Dim schemaChangedHandler As Global.System.ComponentModel.CollectionChangeEventHandler = AddressOf Me.OnTablesCollectionChanged
+        AddHandler MyBase.Tables.CollectionChanged, schemaChangedHandler
+        AddHandler Me.GetRelations().CollectionChanged, schemaChangedHandler
+    End Sub
+    
+    Public Function GetAccountsTable() As AccountsDataTable
+        Return Me._accountsTable
+    End Function
+    
+    Public Function GetDownloadListTable() As DownloadListDataTable
+        Return Me._downloadListTable
+    End Function
+    
+    Public Function GetItemTable1() As FoldersTable
+        Return Me._itemTable1
+    End Function
+    
+    Public Function GetItemTable3() As LicencesTable
+        Return Me._itemTable3
+    End Function
+    
+    Public Function GetItemTable4() As MyCollectionTable
+        Return Me._itemTable4
+    End Function
+    
+    Public Function GetItemTable5() As ItemTable5
+        Return Me._itemTable5
+    End Function
+    
+    Public Function GetItemTable6() As ItemTable6
+        Return Me._itemTable6
+    End Function
+    
+    Public Function GetItemTable2() As ItemTable2
+        Return Me._itemTable2
+    End Function
+    
+    Public Function GetItemTable7() As ItemTable7
+        Return Me._itemTable7
+    End Function
+    
+    Public Function GetItemTable8() As ItemTable8
+        Return Me._itemTable8
+    End Function
+    
+    Public Function GetItemTable9() As ItemTable9
+        Return Me._itemTable9
+    End Function
+    
+    <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+     Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0"),  _
+     Global.System.ComponentModel.BrowsableAttribute(true),  _
+     Global.System.ComponentModel.DesignerSerializationVisibilityAttribute(Global.System.ComponentModel.DesignerSerializationVisibility.Visible)>  _
+    Public Overrides Property SchemaSerializationMode() As Global.System.Data.SchemaSerializationMode
+        Get
+            Return Me._schemaSerializationMode
+        End Get
+        Set
+            Me._schemaSerializationMode = value
+        End Set
+    End Property
+    
+    Public Function GetTables() As Global.System.Data.DataTableCollection
+        Return MyBase.Tables
+    End Function
+    
+    Public Function GetRelations() As Global.System.Data.DataRelationCollection
+        Return MyBase.Relations
+    End Function
+    
+    <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+     Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+    Protected Overrides Sub InitializeDerivedDataSet()
+        Me.BeginInit
+        Me.InitializeSchema
+        Me.EndInit
+    End Sub
+    
+    <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+     Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+    Public Overrides Function Clone() As Global.System.Data.DataSet
+        Dim cln As DbDataSet1 = CType(MyBase.Clone,DbDataSet1)
+        cln.RefreshTableBindings
+        cln.SchemaSerializationMode = Me.SchemaSerializationMode
+        Return cln
+    End Function
+    
+    <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+     Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+    Protected Overrides Function ShouldSerializeTables() As Boolean
+        Return false
+    End Function
+    
+    <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+     Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+    Protected Overrides Function ShouldSerializeRelations() As Boolean
+        Return false
+    End Function
+    
+    <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+     Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+    Protected Overrides Sub ReadXmlSerializable(ByVal reader As Global.System.Xml.XmlReader)
+        If (Me.DetermineSchemaSerializationMode(reader) = Global.System.Data.SchemaSerializationMode.IncludeSchema) Then
+            Me.Reset
+            Dim ds As Global.System.Data.DataSet = New Global.System.Data.DataSet()
+            ds.ReadXml(reader)
+            If (Not (ds.Tables(ResourceStrings.DecodeString(-1084487814))) Is Nothing) Then
+                MyBase.Tables.Add(New AccountsDataTable(ds.Tables(ResourceStrings.DecodeString(-1084487814))))
+            End If
+            If (Not (ds.Tables(ResourceStrings.DecodeString(-1084487022))) Is Nothing) Then
+                MyBase.Tables.Add(New DownloadListDataTable(ds.Tables(ResourceStrings.DecodeString(-1084487022))))
+            End If
+            If (Not (ds.Tables(ResourceStrings.DecodeString(-1084489355))) Is Nothing) Then
+                MyBase.Tables.Add(New FoldersTable(ds.Tables(ResourceStrings.DecodeString(-1084489355))))
+            End If
+            If (Not (ds.Tables(ResourceStrings.DecodeString(-1084485623))) Is Nothing) Then
+                MyBase.Tables.Add(New LicencesTable(ds.Tables(ResourceStrings.DecodeString(-1084485623))))
+            End If
+            If (Not (ds.Tables(ResourceStrings.DecodeString(-1084481637))) Is Nothing) Then
+                MyBase.Tables.Add(New MyCollectionTable(ds.Tables(ResourceStrings.DecodeString(-1084481637))))
+            End If
+            If (Not (ds.Tables(ResourceStrings.DecodeString(-1084481761))) Is Nothing) Then
+                MyBase.Tables.Add(New ItemTable5(ds.Tables(ResourceStrings.DecodeString(-1084481761))))
+            End If
+            If (Not (ds.Tables(ResourceStrings.DecodeString(-1084479591))) Is Nothing) Then
+                MyBase.Tables.Add(New ItemTable6(ds.Tables(ResourceStrings.DecodeString(-1084479591))))
+            End If
+            If (Not (ds.Tables(ResourceStrings.DecodeString(-1084482231))) Is Nothing) Then
+                MyBase.Tables.Add(New ItemTable2(ds.Tables(ResourceStrings.DecodeString(-1084482231))))
+            End If
+            If (Not (ds.Tables(ResourceStrings.DecodeString(-1084488674))) Is Nothing) Then
+                MyBase.Tables.Add(New ItemTable7(ds.Tables(ResourceStrings.DecodeString(-1084488674))))
+            End If
+            If (Not (ds.Tables(ResourceStrings.DecodeString(-1084483717))) Is Nothing) Then
+                MyBase.Tables.Add(New ItemTable8(ds.Tables(ResourceStrings.DecodeString(-1084483717))))
+            End If
+            If (Not (ds.Tables(ResourceStrings.DecodeString(-1084482934))) Is Nothing) Then
+                MyBase.Tables.Add(New ItemTable9(ds.Tables(ResourceStrings.DecodeString(-1084482934))))
+            End If
+            Me.DataSetName = ds.DataSetName
+            Me.Prefix = ds.Prefix
+            Me.Namespace = ds.Namespace
+            Me.Locale = ds.Locale
+            Me.CaseSensitive = ds.CaseSensitive
+            Me.EnforceConstraints = ds.EnforceConstraints
+            Me.Merge(ds, false, Global.System.Data.MissingSchemaAction.Add)
+            Me.RefreshTableBindings
+        Else
+            Me.ReadXml(reader)
+            Me.RefreshTableBindings
+        End If
+    End Sub
+    
+    <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+     Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+    Protected Overrides Function GetSchemaSerializable() As Global.System.Xml.Schema.XmlSchema
+        Dim stream As Global.System.IO.MemoryStream = New Global.System.IO.MemoryStream()
+        Me.WriteXmlSchema(New Global.System.Xml.XmlTextWriter(stream, Nothing))
+        stream.Position = 0
+        Return Global.System.Xml.Schema.XmlSchema.Read(New Global.System.Xml.XmlTextReader(stream), Nothing)
+    End Function
+    
+    <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+     Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+    Friend Sub RefreshTableBindings()
+        Me.BindTables(true)
+    End Sub
+    
+    <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+     Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+    Friend Sub BindTables(ByVal initTable As Boolean)
+        Me._accountsTable = CType(MyBase.Tables(ResourceStrings.DecodeString(-1084487814)),AccountsDataTable)
+        If (initTable = true) Then
+            If (Not (Me._accountsTable) Is Nothing) Then
+                Me._accountsTable.InitVars
+            End If
+        End If
+        Me._downloadListTable = CType(MyBase.Tables(ResourceStrings.DecodeString(-1084487022)),DownloadListDataTable)
+        If (initTable = true) Then
+            If (Not (Me._downloadListTable) Is Nothing) Then
+                Me._downloadListTable.InitVars
+            End If
+        End If
+        Me._itemTable1 = CType(MyBase.Tables(ResourceStrings.DecodeString(-1084489355)),FoldersTable)
+        If (initTable = true) Then
+            If (Not (Me._itemTable1) Is Nothing) Then
+                Me._itemTable1.InitVars
+            End If
+        End If
+        Me._itemTable3 = CType(MyBase.Tables(ResourceStrings.DecodeString(-1084485623)),LicencesTable)
+        If (initTable = true) Then
+            If (Not (Me._itemTable3) Is Nothing) Then
+                Me._itemTable3.InitVars
+            End If
+        End If
+        Me._itemTable4 = CType(MyBase.Tables(ResourceStrings.DecodeString(-1084481637)),MyCollectionTable)
+        If (initTable = true) Then
+            If (Not (Me._itemTable4) Is Nothing) Then
+                Me._itemTable4.InitColumns
+            End If
+        End If
+        Me._itemTable5 = CType(MyBase.Tables(ResourceStrings.DecodeString(-1084481761)),ItemTable5)
+        If (initTable = true) Then
+            If (Not (Me._itemTable5) Is Nothing) Then
+                Me._itemTable5.BindColumns
+            End If
+        End If
+        Me._itemTable6 = CType(MyBase.Tables(ResourceStrings.DecodeString(-1084479591)),ItemTable6)
+        If (initTable = true) Then
+            If (Not (Me._itemTable6) Is Nothing) Then
+                Me._itemTable6.InitVars
+            End If
+        End If
+        Me._itemTable2 = CType(MyBase.Tables(ResourceStrings.DecodeString(-1084482231)),ItemTable2)
+        If (initTable = true) Then
+            If (Not (Me._itemTable2) Is Nothing) Then
+                Me._itemTable2.InitVars
+            End If
+        End If
+        Me._itemTable7 = CType(MyBase.Tables(ResourceStrings.DecodeString(-1084488674)),ItemTable7)
+        If (initTable = true) Then
+            If (Not (Me._itemTable7) Is Nothing) Then
+                Me._itemTable7.InitVars
+            End If
+        End If
+        Me._itemTable8 = CType(MyBase.Tables(ResourceStrings.DecodeString(-1084483717)),ItemTable8)
+        If (initTable = true) Then
+            If (Not (Me._itemTable8) Is Nothing) Then
+                Me._itemTable8.InitColumns
+            End If
+        End If
+        Me._itemTable9 = CType(MyBase.Tables(ResourceStrings.DecodeString(-1084482934)),ItemTable9)
+        If (initTable = true) Then
+            If (Not (Me._itemTable9) Is Nothing) Then
+                Me._itemTable9.BindColumns
+            End If
+        End If
+    End Sub
+    
+    <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+     Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+    Private Sub InitializeSchema()
+        Me.DataSetName = ResourceStrings.DecodeString(-1084480097)
+        Me.Prefix = String.Empty
+        Me.Namespace = ResourceStrings.DecodeString(-1084480116)
+        Me.EnforceConstraints = true
+        Me.SchemaSerializationMode = Global.System.Data.SchemaSerializationMode.IncludeSchema
+        Me._accountsTable = New AccountsDataTable()
+        MyBase.Tables.Add(Me._accountsTable)
+        Me._downloadListTable = New DownloadListDataTable()
+        MyBase.Tables.Add(Me._downloadListTable)
+        Me._itemTable1 = New FoldersTable()
+        MyBase.Tables.Add(Me._itemTable1)
+        Me._itemTable3 = New LicencesTable()
+        MyBase.Tables.Add(Me._itemTable3)
+        Me._itemTable4 = New MyCollectionTable()
+        MyBase.Tables.Add(Me._itemTable4)
+        Me._itemTable5 = New ItemTable5()
+        MyBase.Tables.Add(Me._itemTable5)
+        Me._itemTable6 = New ItemTable6()
+        MyBase.Tables.Add(Me._itemTable6)
+        Me._itemTable2 = New ItemTable2()
+        MyBase.Tables.Add(Me._itemTable2)
+        Me._itemTable7 = New ItemTable7()
+        MyBase.Tables.Add(Me._itemTable7)
+        Me._itemTable8 = New ItemTable8()
+        MyBase.Tables.Add(Me._itemTable8)
+        Me._itemTable9 = New ItemTable9()
+        MyBase.Tables.Add(Me._itemTable9)
+    End Sub
+    
+    <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+     Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+    Private Function IsUnusedFlag1() As Boolean
+        Return false
+    End Function
+    
+    <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+     Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+    Private Function IsUnusedFlag2() As Boolean
+        Return false
+    End Function
+    
+    <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+     Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+    Private Function IsUnusedFlag3() As Boolean
+        Return false
+    End Function
+    
+    <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+     Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+    Private Function IsUnusedFlag4() As Boolean
+        Return false
+    End Function
+    
+    <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+     Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+    Private Function IsUnusedFlag5() As Boolean
+        Return false
+    End Function
+    
+    <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+     Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+    Private Function IsUnusedFlag6() As Boolean
+        Return false
+    End Function
+    
+    <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+     Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+    Private Function IsUnusedFlag7() As Boolean
+        Return false
+    End Function
+    
+    <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+     Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+    Private Function IsUnusedFlag8() As Boolean
+        Return false
+    End Function
+    
+    <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+     Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+    Private Function IsUnusedFlag9() As Boolean
+        Return false
+    End Function
+    
+    <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+     Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+    Private Function IsUnusedFlag10() As Boolean
+        Return false
+    End Function
+    
+    <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+     Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+    Private Function IsUnusedFlag11() As Boolean
+        Return false
+    End Function
+    
+    <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+     Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+    Private Sub OnTablesCollectionChanged(ByVal sender As Object, ByVal e As Global.System.ComponentModel.CollectionChangeEventArgs)
+        If (e.Action = Global.System.ComponentModel.CollectionChangeAction.Remove) Then
+            Me.RefreshTableBindings
+        End If
+    End Sub
+    
+    <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+     Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+    Public Shared Function GetTypedDataSetSchema(ByVal xs As Global.System.Xml.Schema.XmlSchemaSet) As Global.System.Xml.Schema.XmlSchemaComplexType
+        Dim ds As DbDataSet1 = New DbDataSet1()
+        Dim type As Global.System.Xml.Schema.XmlSchemaComplexType = New Global.System.Xml.Schema.XmlSchemaComplexType()
+        Dim sequence As Global.System.Xml.Schema.XmlSchemaSequence = New Global.System.Xml.Schema.XmlSchemaSequence()
+        Dim any As Global.System.Xml.Schema.XmlSchemaAny = New Global.System.Xml.Schema.XmlSchemaAny()
+        any.Namespace = ds.Namespace
+        sequence.Items.Add(any)
+        type.Particle = sequence
+        Dim dsSchema As Global.System.Xml.Schema.XmlSchema = ds.GetSchemaSerializable
+        If xs.Contains(dsSchema.TargetNamespace) Then
+            Dim s1 As Global.System.IO.MemoryStream = New Global.System.IO.MemoryStream()
+            Dim s2 As Global.System.IO.MemoryStream = New Global.System.IO.MemoryStream()
+            Try 
+                Dim schema As Global.System.Xml.Schema.XmlSchema = Nothing
+                dsSchema.Write(s1)
+                Dim schemas As Global.System.Collections.IEnumerator = xs.Schemas(dsSchema.TargetNamespace).GetEnumerator
+                Do While schemas.MoveNext
+                    schema = CType(schemas.Current,Global.System.Xml.Schema.XmlSchema)
+                    s2.SetLength(0)
+                    schema.Write(s2)
+                    If (s1.Length = s2.Length) Then
+                        s1.Position = 0
+                        s2.Position = 0
+                        
+                        Do While ((s1.Position <> s1.Length)  _
+                                    AndAlso (s1.ReadByte = s2.ReadByte))
+                            
+                            
+                        Loop
+                        If (s1.Position = s1.Length) Then
+                            Return type
+                        End If
+                    End If
+                    
+                Loop
+            Finally
+                If (Not (s1) Is Nothing) Then
+                    s1.Close
+                End If
+                If (Not (s2) Is Nothing) Then
+                    s2.Close
+                End If
+            End Try
+        End If
+        xs.Add(dsSchema)
+        Return type
+    End Function
+    
+    '''<summary>
+    '''Represents the strongly named DataTable class.
+    '''</summary>
+    <Global.System.Serializable(),  _
+     Global.System.Xml.Serialization.XmlSchemaProviderAttribute("GetTypedTableSchema")>  _
+    Partial Public NotInheritable Class AccountsDataTable
+        Inherits Global.System.Data.TypedTableBase(Of accountsRow)
+        
+        Private _accountsColumn1 As Global.System.Data.DataColumn
+        
+        Private _accountsColumn2 As Global.System.Data.DataColumn
+        
+        Private _accountsColumn3 As Global.System.Data.DataColumn
+        
+        Private _accountsColumn4 As Global.System.Data.DataColumn
+        
+        Private _accountsColumn5 As Global.System.Data.DataColumn
+        
+        Private _accountsColumn6 As Global.System.Data.DataColumn
+        
+        Private _accountsColumn7 As Global.System.Data.DataColumn
+        
+        Private _accountsColumn8 As Global.System.Data.DataColumn
+        
+        Private _accountsColumn9 As Global.System.Data.DataColumn
+        
+        Private _accountsColumn10 As Global.System.Data.DataColumn
+        
+        Private _accountsColumn11 As Global.System.Data.DataColumn
+        
+        Private _accountsColumn12 As Global.System.Data.DataColumn
+        
+        Private _rowChanging As AccountsRowChangeEventHandler
+        
+        Private _rowChanged As AccountsRowChangeEventHandler
+        
+        Private _rowDeleting As AccountsRowChangeEventHandler
+        
+        Private _rowDeleted As AccountsRowChangeEventHandler
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Sub New()
+            MyBase.New
+            Me.TableName = ResourceStrings.DecodeString(-1084487814)
+            Me.BeginInit
+            Me.InitClass
+            Me.EndInit
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Friend Sub New(ByVal table As Global.System.Data.DataTable)
+            MyBase.New
+            Me.TableName = table.TableName
+            If (table.CaseSensitive <> table.DataSet.CaseSensitive) Then
+                Me.CaseSensitive = table.CaseSensitive
+            End If
+            If (table.Locale.ToString <> table.DataSet.Locale.ToString) Then
+                Me.Locale = table.Locale
+            End If
+            If (table.Namespace <> table.DataSet.Namespace) Then
+                Me.Namespace = table.Namespace
+            End If
+            Me.Prefix = table.Prefix
+            Me.MinimumCapacity = table.MinimumCapacity
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Protected Sub New(ByVal info As Global.System.Runtime.Serialization.SerializationInfo, ByVal context As Global.System.Runtime.Serialization.StreamingContext)
+            MyBase.New(info, context)
+            Me.InitVars
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Overrides Function Clone() As Global.System.Data.DataTable
+            Dim cln As AccountsDataTable = CType(MyBase.Clone,AccountsDataTable)
+            cln.InitVars
+            Return cln
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Protected Overrides Function CreateInstance() As Global.System.Data.DataTable
+            Return New AccountsDataTable()
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Protected Overrides Function NewRowFromBuilder(ByVal builder As Global.System.Data.DataRowBuilder) As Global.System.Data.DataRow
+            Return New accountsRow(builder)
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Protected Overrides Function GetRowType() As Global.System.Type
+            Return GetType(accountsRow)
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Protected Overrides Sub OnRowChanged(ByVal e As Global.System.Data.DataRowChangeEventArgs)
+            MyBase.OnRowChanged(e)
+            If (Not (Me._rowChanged) Is Nothing) Then
+                Me._rowChanged.Invoke(Me, New AccountsRowChangeEvent(CType(e.Row,accountsRow), e.Action))
+            End If
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Protected Overrides Sub OnRowChanging(ByVal e As Global.System.Data.DataRowChangeEventArgs)
+            MyBase.OnRowChanging(e)
+            If (Not (Me._rowChanging) Is Nothing) Then
+                Me._rowChanging.Invoke(Me, New AccountsRowChangeEvent(CType(e.Row,accountsRow), e.Action))
+            End If
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Protected Overrides Sub OnRowDeleted(ByVal e As Global.System.Data.DataRowChangeEventArgs)
+            MyBase.OnRowDeleted(e)
+            If (Not (Me._rowDeleted) Is Nothing) Then
+                Me._rowDeleted.Invoke(Me, New AccountsRowChangeEvent(CType(e.Row,accountsRow), e.Action))
+            End If
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Protected Overrides Sub OnRowDeleting(ByVal e As Global.System.Data.DataRowChangeEventArgs)
+            MyBase.OnRowDeleting(e)
+            If (Not (Me._rowDeleting) Is Nothing) Then
+                Me._rowDeleting.Invoke(Me, New AccountsRowChangeEvent(CType(e.Row,accountsRow), e.Action))
+            End If
+        End Sub
+        
+    End Class
+    
+    '''<summary>
+    '''Row event argument class
+    '''</summary>
+    <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+    Public NotInheritable Class AccountsRowChangeEvent
+        Inherits Global.System.EventArgs
+        
+        Private _row As accountsRow
+        
+        Private _action As Global.System.Data.DataRowAction
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Sub New(ByVal row As accountsRow, ByVal action As Global.System.Data.DataRowAction)
+            MyBase.New
+            Me._row = row
+            Me._action = action
+        End Sub
+        
+    End Class
+    
+    '''<summary>
+    '''Row event argument class
+    '''</summary>
+    <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+    Public NotInheritable Class DownloadListRowChangeEvent
+        Inherits Global.System.EventArgs
+        
+        Private _row As downloadListRow
+        
+        Private _action As Global.System.Data.DataRowAction
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Sub New(ByVal row As downloadListRow, ByVal action As Global.System.Data.DataRowAction)
+            MyBase.New
+            Me._row = row
+            Me._action = action
+        End Sub
+        
+    End Class
+    
+    '''<summary>
+    '''Represents the strongly named DataTable class.
+    '''</summary>
+    <Global.System.Serializable(),  _
+     Global.System.Xml.Serialization.XmlSchemaProviderAttribute("GetTypedTableSchema")>  _
+    Partial Public NotInheritable Class DownloadListDataTable
+        Inherits Global.System.Data.TypedTableBase(Of downloadListRow)
+        
+        Private _downloadListColumn1 As Global.System.Data.DataColumn
+        
+        Private _downloadListColumn2 As Global.System.Data.DataColumn
+        
+        Private _downloadListColumn3 As Global.System.Data.DataColumn
+        
+        Private _rowChanging As DownloadListRowChangeEventHandler
+        
+        Private _rowChanged As DownloadListRowChangeEventHandler
+        
+        Private _rowDeleting As DownloadListRowChangeEventHandler
+        
+        Private _rowDeleted As DownloadListRowChangeEventHandler
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Sub New()
+            MyBase.New
+            Me.TableName = ResourceStrings.DecodeString(-1084487022)
+            Me.BeginInit
+            Me.InitClass
+            Me.EndInit
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Friend Sub New(ByVal table As Global.System.Data.DataTable)
+            MyBase.New
+            Me.TableName = table.TableName
+            If (table.CaseSensitive <> table.DataSet.CaseSensitive) Then
+                Me.CaseSensitive = table.CaseSensitive
+            End If
+            If (table.Locale.ToString <> table.DataSet.Locale.ToString) Then
+                Me.Locale = table.Locale
+            End If
+            If (table.Namespace <> table.DataSet.Namespace) Then
+                Me.Namespace = table.Namespace
+            End If
+            Me.Prefix = table.Prefix
+            Me.MinimumCapacity = table.MinimumCapacity
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Protected Sub New(ByVal info As Global.System.Runtime.Serialization.SerializationInfo, ByVal context As Global.System.Runtime.Serialization.StreamingContext)
+            MyBase.New(info, context)
+            Me.InitVars
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Overrides Function Clone() As Global.System.Data.DataTable
+            Dim cln As DownloadListDataTable = CType(MyBase.Clone,DownloadListDataTable)
+            cln.InitVars
+            Return cln
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Protected Overrides Function CreateInstance() As Global.System.Data.DataTable
+            Return New DownloadListDataTable()
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Protected Overrides Function NewRowFromBuilder(ByVal builder As Global.System.Data.DataRowBuilder) As Global.System.Data.DataRow
+            Return New downloadListRow(builder)
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Protected Overrides Function GetRowType() As Global.System.Type
+            Return GetType(downloadListRow)
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Protected Overrides Sub OnRowChanged(ByVal e As Global.System.Data.DataRowChangeEventArgs)
+            MyBase.OnRowChanged(e)
+            If (Not (Me._rowChanged) Is Nothing) Then
+                Me._rowChanged.Invoke(Me, New DownloadListRowChangeEvent(CType(e.Row,downloadListRow), e.Action))
+            End If
+        End Sub
+        
+    End Class
+    
+End Class

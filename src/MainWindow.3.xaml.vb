@@ -1,0 +1,491 @@
+Imports System.IO
+Imports System.IO.Compression
+Imports System.Management
+Imports System.Media
+Imports System.Resources
+Imports System.Windows
+Imports System.Windows.Controls
+Imports System.Windows.Controls.Primitives
+Imports System.Windows.Input
+Imports System.Windows.Media.Animation
+Imports LinqToTwitter
+Imports LinqToTwitter.OAuth
+Imports Microsoft.Win32
+
+
+Partial Public Class MainWindow
+    Inherits Window
+
+#Region "getta gallery image gridders"
+    ''' <summary>
+    ''' Every tile handler takes the tile as a late-bound Object, so FindName, IsSelected and Tag
+    ''' resolve at run time, and a sender without them throws MissingMemberException.
+    ''' </summary>
+    Private Sub OnTileMouseDown(ByVal e As Object, ByVal [as] As RoutedEventArgs)
+        ' A right-button press toggles selection. Any other press on an unselected tile only shows
+        ' the faint 0.1 overlay and the detail grid.
+        If Mouse.RightButton = MouseButtonState.Pressed Then
+            ToggleTileSelection(e)
+        ElseIf e.IsSelected = False Then
+            Dim _t As New Object
+            _t = e.FindName("grdGal_Item")
+            If TypeOf (_t) Is Grid Then
+                Dim _g As Grid = TryCast(_t, Grid)
+                _g.Opacity = 0.1
+            End If
+            _t = e.FindName("grdGal_ItemSelectedDetail")
+            If TypeOf (_t) Is Grid Then
+                Dim _g As Grid = TryCast(_t, Grid)
+                _g.Visibility = Visibility.Visible
+            End If
+        End If
+    End Sub
+
+    Private Sub OnTileMouseLeave(ByVal e As Object, ByVal [as] As RoutedEventArgs)
+        If e.IsSelected = False Then
+            Dim _t As New Object
+            _t = e.FindName("grdGal_Item")
+            If TypeOf (_t) Is Grid Then
+                Dim _g As Grid = TryCast(_t, Grid)
+                _g.Opacity = 0
+            End If
+            ' The detail grid stays visible while the pointer is still over the tile, so it is not
+            ' hidden on a leave event raised by a child element.
+            If e.IsMouseOver = False Then
+                _t = e.FindName("grdGal_ItemSelectedDetail")
+                If TypeOf (_t) Is Grid Then
+                    Dim _g As Grid = TryCast(_t, Grid)
+                    _g.Visibility = Visibility.Hidden
+                End If
+            End If
+        End If
+    End Sub
+
+    Private Sub OnTileClickWhenEnabled(ByVal e As Object, ByVal [as] As RoutedEventArgs)
+        ' A plain click selects nothing. It toggles only while the Ctrl flag is set.
+        If _ctrlDown Then
+            ToggleTileSelection(e)
+        End If
+    End Sub
+
+    Private Sub OnClearPreviewClick(e As Object, [as] As RoutedEventArgs)
+
+        Dim vl As List(Of String) = New List(Of String)
+        vl = GetCachedNames()
+
+        If vl.Count > 0 Then
+            ' The preview and selection view change only when the removal reports success. On
+            ' False, the preview and the list stay as they were.
+            If _dataGateway.RemoveListOfFiles(vl, _appSettings.GetTitle()) Then
+
+                imUnMg.Source = Nothing
+                RefreshSelectionView()
+
+            End If
+        End If
+    End Sub
+
+    Private Sub OnRebuildClick(sender As Object, e As RoutedEventArgs)
+        ConfirmAndRebuildGallery()
+    End Sub
+
+    Private Sub ConfirmAndRebuildGallery()
+
+        Dim ms As MsgBoxResult
+
+        Dim vl As List(Of String) = New List(Of String)
+        vl = GetCachedNames()
+
+        ' The prompt appears even for an empty list, but Yes with zero names does nothing.
+        ms = MsgBox("Size of list to delete is " & vl.Count & ".. Is this correct?", MsgBoxStyle.YesNo, "Sure you want to proceed???")
+
+        If ms = MsgBoxResult.Yes AndAlso vl.Count > 0 Then
+
+            ' The counter is reset and recounted, and the gallery refilled, only after the
+            ' deletion reports success.
+            If _dataGateway.DeleteFiles(vl) Then
+
+                resetGalleryCounter()
+                updateGalleryCounter()
+
+                fillGallery()
+
+            End If
+        End If
+
+    End Sub
+
+    Private Sub HighlightTile(e As Object)
+
+        Dim _t As New Object
+        _t = e.FindName("grdGal_Item")
+        If TypeOf (_t) Is Grid Then
+            Dim _g As Grid = TryCast(_t, Grid)
+            ' Uses 0.5 to mark the previewed tile, against 0.1 for hover and 0 for idle.
+            _g.Opacity = 0.5
+        End If
+
+    End Sub
+
+    Private Sub DimAllTiles()
+
+        For Each e In galImgGrd.Children
+            If e.IsSelected = False Then
+                ' Selected tiles keep "S". Every other unselected tile is forced to "C" so the
+                ' toggle sees it as unselected.
+                If e.Tag <> "S" Then
+                    e.Tag = "C"
+                End If
+                Dim _t As New Object
+                _t = e.FindName("grdGal_Item")
+                If TypeOf (_t) Is Grid Then
+                    Dim _g As Grid = TryCast(_t, Grid)
+                    _g.Opacity = 0
+                End If
+                _t = New Object
+                _t = e.FindName("grdGal_ItemSelectedDetail")
+                If TypeOf (_t) Is Grid Then
+                    Dim _g As Grid = TryCast(_t, Grid)
+                    _g.Visibility = Visibility.Hidden
+                End If
+            End If
+        Next
+
+    End Sub
+
+    Private Sub OnShowPreviewClick(e As Object, ByVal [as] As RoutedEventArgs)
+        ' All tiles are dimmed first, so only one tile shows the preview highlight.
+        DimAllTiles()
+        HighlightTile(e)
+        Dim _t As New Object
+        _t = e.FindName("aicCam_Image")
+        If TypeOf (_t) Is Image Then
+            Dim _i As Image = TryCast(_t, Image)
+            imUnMg.Source = _i.Source
+        End If
+    End Sub
+
+    Private Sub OnTileClick(e As Object, ByVal [as] As RoutedEventArgs)
+        ToggleTileSelection(e)
+    End Sub
+#End Region
+
+
+#Region "check buttons"
+
+    Private Sub OnTileInvoke(ByVal e As Object, ByVal [as] As RoutedEventArgs)
+        e.Focus()
+    End Sub
+
+    ''' <summary>
+    ''' Tag holds the selection state: "C" or "False" means unselected and "S" means selected. Any
+    ''' other value leaves the tile unchanged, though the count is still refreshed.
+    ''' </summary>
+    Private Sub ToggleTileSelection(ByVal e As Object)
+
+        Dim _t As New Object
+        _t = e.FindName("grdGal_ItemSelectedDetail")
+        If TypeOf (_t) Is Grid Then
+            Dim _g As Grid = TryCast(_t, Grid)
+            If e.Tag = "C" Or e.Tag = "False" Then
+                HighlightThumbnail(e)
+                e.Tag = "S"
+                ' The detail grid's Tag is the name kept in _cachedNames. The Contains check stops
+                ' a name from being added twice.
+                If _cachedNames.Contains(_g.Tag) Then
+                Else
+                    _cachedNames.Add(_g.Tag)
+                End If
+            ElseIf e.Tag = "S" Then
+                ResetTileStyle(e)
+                _cachedNames.Remove(_g.Tag)
+                e.Effect = Nothing
+                e.Tag = "C"
+            End If
+            ' _selectedCount always mirrors _cachedNames.Count after a change, so the counter
+            ' never drifts from the list.
+            _selectedCount = _cachedNames.Count
+            updateGalleryCounter()
+        End If
+
+    End Sub
+
+    Private Sub RebuildSelectionList()
+
+        ' Marks every tile as selected. Names already in the list are not added again.
+        For Each e In galImgGrd.Children
+            Dim _t As New Object
+            _t = e.FindName("grdGal_ItemSelectedDetail")
+            If TypeOf (_t) Is Grid Then
+                Dim _g As Grid = TryCast(_t, Grid)
+                HighlightThumbnail(e)
+                e.Tag = "S"
+                If _cachedNames.Contains(_g.Tag) Then
+                Else
+                    _cachedNames.Add(_g.Tag)
+                End If
+            End If
+        Next
+
+        _selectedCount = _cachedNames.Count
+        updateGalleryCounter()
+
+    End Sub
+
+    Private Sub FadeOutTiles()
+        For Each e In galImgGrd.Children
+            If e.IsSelected = False Then
+                Dim _t As New Object
+                _t = e.FindName("grdGal_Item")
+                If TypeOf (_t) Is Grid Then
+                    Dim _g As Grid = TryCast(_t, Grid)
+                    _g.Opacity = 0
+                End If
+            End If
+
+        Next
+    End Sub
+
+    Private Sub ClearSelectionList()
+
+        For Each e In galImgGrd.Children
+            Dim _t As New Object
+            _t = e.FindName("grdGal_ItemSelectedDetail")
+            If TypeOf (_t) Is Grid Then
+                Dim _g As Grid = TryCast(_t, Grid)
+                UnhighlightThumbnail(e)
+                ' Remove does nothing for a name that is not in the list. Names that belong to no
+                ' current tile stay cached.
+                _cachedNames.Remove(_g.Tag)
+                e.Effect = Nothing
+                e.Tag = "C"
+            End If
+        Next
+
+        _selectedCount = _cachedNames.Count
+        updateGalleryCounter()
+
+    End Sub
+
+#End Region
+
+#Region "Populate gallery with media Files"
+    Private Sub ResetTileStyle(ByVal e As Object)
+
+        Dim _t As New Object
+
+        Dim _b As Border
+        Dim ig As Image
+
+        _t = e.FindName("grdGal_Item")
+        ' Only Border elements are reset. If a named element is another type, its style is left
+        ' untouched.
+        If TypeOf (_t) Is Border Then
+            _b = TryCast(_t, Border)
+            _b.Effect = Nothing
+            _b.BorderBrush = Nothing
+        End If
+
+        _t = e.FindName("grdGal_ItemSelectedDetail")
+        If TypeOf (_t) Is Border Then
+            _b = TryCast(_t, Border)
+            _b.BorderBrush = Nothing
+        End If
+
+        _t = e.FindName("aicCam_Image")
+        If TypeOf (_t) Is Image Then
+            ig = TryCast(_t, Image)
+        End If
+
+
+    End Sub
+
+#End Region
+
+#Region "Populate GridListSelectedItems"
+    Private Sub BindAccountCombo()
+        Dim dsTwitterAccnts As DataSet = _dataGateway.GetAllTwitterAccounts()
+        ItemListView.DataContext = dsTwitterAccnts.Tables(0).DefaultView
+
+        PopulateNameList()
+
+    End Sub
+
+    Private Sub PopulateNameList()
+        CategoryComboBox.Items.Clear()
+
+        Dim dsTwitterAccnts As DataSet = _dataGateway.GetAllTwitterAccounts()
+
+        ' "All" sits at index 0, so account rows start at index 1.
+        CategoryComboBox.Items.Add("All")
+        CategoryComboBox.SelectedIndex = 0
+        Dim dr As DataRow
+
+        For Each dr In dsTwitterAccnts.Tables(0).Rows
+
+            ' Column 1 of each account row supplies the displayed name.
+            CategoryComboBox.Items.Add(dr.Item(1))
+
+        Next
+    End Sub
+
+    Public Sub fillCollectionComboBoxAccountsList()
+
+        LanguageComboBox.Items.Clear()
+
+        Dim _dst As DataSet = _accounts.LoadAccounts()
+
+        LanguageComboBox.Items.Add("All")
+        LanguageComboBox.SelectedIndex = 0
+        Dim cbi As ComboBoxItem
+        Dim _r As DataRow
+        For Each _r In _dst.Tables(0).Rows
+            cbi = New ComboBoxItem
+            cbi.Content = _r.Item(1)
+            ' Column 1 is shown and column 2 is kept in Tag for lookups.
+            cbi.Tag = _r.Item(2)
+            LanguageComboBox.Items.Add(cbi)
+        Next
+
+        ' The second combo is refilled here as well, so both lists hold the same accounts.
+        fillRetweeterComboBoxAccountsList()
+
+    End Sub
+
+    Public Sub fillRetweeterComboBoxAccountsList()
+
+        PageSizeComboBox.Items.Clear()
+
+        Dim _cdset As DataSet = _accounts.LoadAccounts()
+
+        PageSizeComboBox.Items.Add("All")
+        PageSizeComboBox.SelectedIndex = 0
+        Dim cbi As ComboBoxItem
+        Dim _r As DataRow
+        For Each _r In _cdset.Tables(0).Rows
+            cbi = New ComboBoxItem
+            cbi.Content = _r.Item(1)
+            cbi.Tag = _r.Item(2)
+            PageSizeComboBox.Items.Add(cbi)
+        Next
+
+    End Sub
+#End Region
+
+#Region "search twitter accounts"
+
+    Private Sub OnSearchCleared(sender As Object, e As RoutedEventArgs)
+        ' The search box and lists are reset only when the typed name exists in the collection
+        ' list.
+        If _dataGateway.DoesUserScreenNameExistCollectionList(SearchTextBox.Text) Then
+
+            SearchTextBox.Text = String.Empty
+
+            Dim ds As DataSet = _dataGateway.GetAllTwitterAccounts()
+            ItemListView.DataContext = ds.Tables(0).DefaultView
+
+            PopulateNameList()
+
+        End If
+    End Sub
+#End Region
+
+#Region "delete selected twitter account and media with account"
+
+    Private Sub OnDeleteClick(sender As Object, e As RoutedEventArgs)
+        DeleteCollectionFiles()
+    End Sub
+
+    Private Sub ClearPreviews()
+        For Each e In galImgGrd.Children
+
+            Dim _t As New Object
+            _t = e.FindName("aicCam_Image")
+            If TypeOf (_t) Is Image Then
+                Dim _i As Image = TryCast(_t, Image)
+                _i.Source = Nothing
+            End If
+
+        Next
+    End Sub
+
+    Private Sub DeleteCollectionFiles()
+        Dim _us As Object = ItemListView.SelectedItem
+        ' This needs a selected row. Indexing a Nothing selection throws.
+        Dim _uname As String = _us(1).ToString
+
+        Dim _ms As MsgBoxResult = MsgBox("Tweets Count: ", MsgBoxStyle.YesNo, "Are you Sure you want to proceed???")
+
+        If _ms = MsgBoxResult.Yes Then
+
+            ' Loads media for all accounts, not only the selected one.
+            Dim tms As DataSet = _dataGateway.GetTweetsMediaSource("All", -1, 0)
+
+            TagPanel.Children.Clear()
+            ThumbnailImage2.Source = Nothing
+
+            Dim _r As DataRow
+            For Each _r In tms.Tables(3).Rows()
+                ' The prefix is joined to the name by plain concatenation, so it must end with a
+                ' path separator. A media row is deleted only when its file still exists.
+                If File.Exists(_appSettings.GetNote() & _r.Item(1)) Then
+                    File.Delete(_appSettings.GetNote() & _r.Item(1))
+                    _dataGateway.DeleteMedia(_r.Item(1))
+                End If
+            Next
+
+            ' The account list, gallery and name list are refreshed only when the bulk delete
+            ' succeeds.
+            If _dataGateway.DeleteAllMedia() = True Then
+
+                Dim _d As DataSet = _dataGateway.GetAllTwitterAccounts()
+                ItemListView.DataContext = _d.Tables(0).DefaultView
+
+                RefreshGallery()
+                PopulateNameList()
+
+            End If
+        End If
+    End Sub
+
+    Private Sub OnDeleteCollectionClick(e As Object, [as] As RoutedEventArgs)
+
+        Dim _us As Object = ItemListView.SelectedItem
+        Dim _uname As String = _us(1).ToString
+
+        Dim _ms As MsgBoxResult = MsgBox("Name: " & _uname & ". Delete " & _uname & " and all of its media?", MsgBoxStyle.YesNo, "Delete Account?????")
+
+        If _ms = MsgBoxResult.Yes Then
+
+            ' Column 1 of the selected row is the screen name that limits the media query and the
+            ' final delete.
+            Dim tms As DataSet = _dataGateway.GetTweetsMediaSource(_uname, -1, 0)
+
+            TagPanel.Children.Clear()
+            ThumbnailImage2.Source = Nothing
+
+            Dim _r As DataRow
+            For Each _r In tms.Tables(3).Rows()
+                If File.Exists(_appSettings.GetNote() & _r.Item(1)) Then
+                    File.Delete(_appSettings.GetNote() & _r.Item(1))
+                    _dataGateway.DeleteMedia(_r.Item(1))
+                End If
+            Next
+
+            ' Files removed above stay deleted even if this returns False. In that case the lists
+            ' are not refreshed.
+            If _dataGateway.DeleteUserScreenNameMedia(_uname) Then
+                Dim _dset As DataSet = _dataGateway.GetAllTwitterAccounts()
+                ItemListView.DataContext = _dset.Tables(0).DefaultView
+
+                PopulateNameList()
+            End If
+
+        End If
+
+    End Sub
+
+
+#End Region
+
+End Class

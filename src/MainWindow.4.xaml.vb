@@ -1,0 +1,510 @@
+Imports System.IO
+Imports System.ComponentModel
+Imports System.Windows.Threading
+Imports Microsoft.Win32
+Imports System.Management
+Imports System.Data
+Imports System.Windows
+Imports System.Windows.Controls
+Imports System.Windows.Input
+Imports System.Windows.Media
+Imports System.Windows.Media.Imaging
+
+Partial Public Class MainWindow
+    Inherits Window
+
+    Private _totalGalleryItems As Integer
+
+    Private Sub OnSelectionChanged2(e As Object, ByVal as1 As System.Windows.Controls.SelectionChangedEventArgs)
+        Dim galleryPageList As ListView = e
+        If galleryPageList.SelectedItems.Count > 0 Then
+            _appSettings.SetKeyword(e.SelectedItems(1).ToString)
+            If _appSettings.GetKeyword() = ResourceStrings.DecodeString(-1084489577) Then
+                GetDownloadSkippedLabel1.Visibility = System.Windows.Visibility.Visible
+            Else
+
+                GetDownloadSkippedLabel1.Visibility = System.Windows.Visibility.Hidden
+            End If
+            ' A new folder starts clean: the queue and counter are cleared, cards deselected, and
+            ' paging reset to the first page before the reload.
+            resetCollectionCounter()
+            DeselectAll()
+            _currentPage = 0
+
+            DetailScrollViewer.ScrollToHome()
+
+            ThumbnailImage2.Source = Nothing
+
+            RefreshGallery()
+        End If
+    End Sub
+    Private Sub OnDeleteClick2(e As Object, as1 As System.Windows.RoutedEventArgs)
+        Dim getSelection As New List(Of String)
+
+        ' The action is skipped when the selected page entry equals one fixed value.
+        If PageListView.SelectedItem.ToString <> ResourceStrings.DecodeString(-1084473249) Then
+            getSelection = GetSelectedNames()
+            ' The selection is cleared and the page reloaded only when the gateway call returns
+            ' True; on False the cards and queue stay as they are.
+            If _dataGateway.insertCollectionToFile(getSelection, PageListView.SelectedItem.ToString) Then
+                DeselectAll()
+                RefreshGallery()
+            End If
+        End If
+
+
+    End Sub
+
+    Private Function GetSelectedNames() As Object
+        ' This is the queue instance itself, not a copy, so later changes to the queue show
+        ' through it.
+        Return _queueItems 'returns list of string 
+    End Function
+    Public ReadOnly Property collectionCounterTxt As String
+        Get
+            ' Format is selected/total followed directly by the keyword.
+            Return _queueOffset & "/" & _queueCount & "" & _appSettings.GetKeyword()
+        End Get
+
+    End Property
+    ''' <summary>
+    ''' Updates the collection counter. The counter shows total number of items selected and total number of items for the gallery filters
+    ''' </summary>
+
+    Public Sub updateCollectionCounter()
+        ' The selected count always comes from the queue itself, so it cannot drift from
+        ' _queueItems.
+        _queueOffset = _queueItems.Count
+        CountLabel.Content = collectionCounterTxt
+
+        ' Browse needs at least one queued item and an entry other than the first in
+        ' LanguageComboBox.
+        If _queueOffset > 0 And LanguageComboBox.SelectedIndex > 0 Then
+            BrowseButton.IsEnabled = True
+        Else
+            BrowseButton.IsEnabled = False
+        End If
+    End Sub
+
+
+    ''' <summary>
+    ''' Resets the collection counter. Used when user close or clear collection.
+    ''' </summary>
+    Public Sub resetCollectionCounter()
+        _queueItems.Clear()
+        _queueCount = 0
+        _queueOffset = 0
+        CountLabel.Content = galleryCounterTxt
+    End Sub
+    Private Sub OnRefreshClick(e As Object, as1 As System.Windows.RoutedEventArgs)
+        RefreshGallery()
+    End Sub
+    Private Sub OnFilterToggled(e As Object, as1 As System.Windows.RoutedEventArgs)
+
+        RefreshGallery()
+
+    End Sub
+    Private Sub RefreshGallery()
+        ' Old cards are removed first; every card is rebuilt and its handlers attached again on
+        ' each refresh.
+        If TagPanel.Children.Count > 0 Then
+            TagPanel.Children.Clear()
+        End If
+        Dim tempDataset As New DataSet
+
+        Dim tempTable As DataTable
+
+        ' Row offset for the query: page index times page size, e.g. page 2 with 20 per page
+        ' starts at row 40.
+        Dim currentPage As Integer = _currentPage * _appSettings.GetCounter()
+
+        If LanguageComboBox.SelectedIndex > 0 Then
+            If EnableCheckBox.IsChecked Then
+                tempDataset = _dataGateway.getSearchData(_appSettings.GetKeyword(), _searchFilter, _appSettings.GetCounter(), currentPage)
+
+            Else
+                tempDataset = _dataGateway.getSearchData(_appSettings.GetKeyword(), _appSettings.GetCounter(), currentPage)
+            End If
+        Else
+            tempDataset = _dataGateway.getSearchData(_appSettings.GetKeyword(), _appSettings.GetCounter(), currentPage)
+        End If
+
+        tempTable = New DataTable
+
+        tempTable = tempDataset.Tables(ResourceStrings.DecodeString(-1084485804))
+
+        _totalGalleryItems = 0
+
+        ' With no keyword the total stays zero, which shows the empty-folder message instead of
+        ' cards.
+        If _appSettings.GetKeyword() <> Nothing Then
+            _totalGalleryItems = _dataGateway.totalImageMember(_appSettings.GetKeyword())
+        End If
+
+        ' The total is stored before updateCollectionCounter so the label reads selected/total for
+        ' the current folder.
+        _queueCount = _totalGalleryItems
+        updateCollectionCounter()
+        If _totalGalleryItems > 0 Then
+            Dim count As Integer = 1
+            For Each dr As DataRow In tempDataset.Tables(ResourceStrings.DecodeString(-1084485804)).Rows
+                Dim imagePath As String
+
+                ' A null file column falls back to a fixed file name under the same folder for the
+                ' existence check.
+                If Not IsDBNull(dr(1)) Then
+                    imagePath = _appSettings.GetNote() & dr(1)
+                Else
+                    imagePath = _appSettings.GetNote() & ResourceStrings.DecodeString(-1084469411)
+                End If
+
+                Dim fileExists As Boolean
+                fileExists = File.Exists(imagePath)
+
+                ' Rows whose file is missing on disk are skipped without advancing count, so card
+                ' numbers stay consecutive among the cards actually shown.
+                If fileExists Then
+                    Dim collectionGrid As Grid = CType(_itemFactory.BuildImageCardWithPath(dr(1), count), Grid)
+
+                    ' Names queued on other pages are marked again when this page is rebuilt, so a
+                    ' selection survives paging. SelectThumbnail checks Contains, so it adds no
+                    ' duplicate.
+                    If _queueItems.Contains(dr(1)) Then
+                        collectionGrid.Tag = ResourceStrings.DecodeString(-1084473213)
+                        SelectThumbnail(collectionGrid)
+                    End If
+                    TagPanel.Children.Add(collectionGrid)
+                    AddHandler collectionGrid.MouseEnter, AddressOf OnThumbnailMouseEnter
+                    AddHandler collectionGrid.MouseLeave, AddressOf OnThumbnailMouseLeave
+
+                    AddHandler collectionGrid.MouseLeftButtonDown, AddressOf OnThumbnailLeftButtonDown
+                    AddHandler collectionGrid.MouseRightButtonDown, AddressOf OnThumbnailRightButtonDown
+                    AddHandler collectionGrid.MouseDown, AddressOf OnThumbnailMouseDown
+                    AddHandler collectionGrid.GotFocus, AddressOf OnThumbnailGotFocus
+                    count += 1
+                End If
+            Next
+        Else
+            Dim emptyResultTxt As New Label
+            emptyResultTxt.Content = "Ops, it seem we cannot find any files under the folder : " & _appSettings.GetKeyword() & ". Please check back again."
+            emptyResultTxt.FontSize = 25
+            emptyResultTxt.Foreground = New SolidColorBrush(Colors.Tan)
+            TagPanel.Children.Add(emptyResultTxt)
+
+
+        End If
+
+        Dim forwardAvailable As Boolean = False
+        Dim BackwardAvailable As Boolean = False
+
+        Dim temppage As Integer = _currentPage
+
+        If temppage = 0 Then
+            temppage = 1
+        End If
+        ' Integer operands with / give a Double, so a partial last page still counts. For example,
+        ' 45 items at 20 per page is 2.25, shown as 3 pages. The page size must be positive or
+        ' this total is not finite.
+        Dim pageTotal As Double = _totalGalleryItems / _appSettings.GetCounter()
+        NoteLabel.Content = (_currentPage + 1) & "/" & Math.Ceiling(pageTotal)
+
+        ' Forward is offered only while a later page exists. With 3 pages it is enabled on pages 1
+        ' and 2 (_currentPage 0 and 1) and disabled on page 3.
+        If Math.Ceiling(pageTotal) > 1 And _currentPage + 1 < Math.Ceiling(pageTotal) Then
+            forwardAvailable = True
+        End If
+
+        If _currentPage > 0 Then
+            BackwardAvailable = True
+        End If
+
+        tempDataset.Dispose()
+        GC.Collect()
+
+        updateGalleryNavControl(BackwardAvailable, forwardAvailable)
+
+
+    End Sub
+    Private Sub OnThumbnailMouseEnter(e As Object, as1 As System.Windows.RoutedEventArgs)
+        ' The hover overlay is dimmed only when the named property differs from the given value.
+        ' MouseLeave applies the same test, so enter and leave stay paired.
+        If CallByName(e, ResourceStrings.DecodeString(-1084487204), CallType.Get) <> ResourceStrings.DecodeString(-1084482778) Then
+            Dim currentGridItem = New Object()
+            currentGridItem = e.FindName(ResourceStrings.DecodeString(-1084474686))
+            If TypeOf currentGridItem Is Grid Then
+                Dim hoverGrid As Grid = TryCast(currentGridItem, Grid)
+                hoverGrid.Opacity = 0.1
+            End If
+        End If
+        ' Holding the right button while the pointer enters a card toggles it, so dragging across
+        ' cards selects or deselects each one in turn.
+        If Mouse.RightButton = MouseButtonState.Pressed Then
+            If e.Tag = ResourceStrings.DecodeString(-1084474620) Or e.Tag = ResourceStrings.DecodeString(-1084482778) Then
+                handlerightclickGridHandler()
+                SelectThumbnail(e)
+                e.Tag = ResourceStrings.DecodeString(-1084473213)
+            Else
+                If e.Tag = ResourceStrings.DecodeString(-1084473213) Then
+                    CallByName(e, ResourceStrings.DecodeString(-1084473230), CallType.Set, New Object() {Nothing})
+                    handlerightclickGridHandler()
+                    DeselectThumbnail(e)
+                    e.Tag = ResourceStrings.DecodeString(-1084474620)
+                End If
+            End If
+        End If
+    End Sub
+    Private Sub OnThumbnailMouseLeave(e As Object, as1 As System.Windows.RoutedEventArgs)
+        Dim currentGridItem = New Object()
+        If CallByName(e, ResourceStrings.DecodeString(-1084487204), CallType.Get) <> ResourceStrings.DecodeString(-1084482778) Then
+            currentGridItem = e.FindName(ResourceStrings.DecodeString(-1084474686))
+            If TypeOf currentGridItem Is Grid Then
+                Dim hoverGrid As Grid = TryCast(currentGridItem, Grid)
+                hoverGrid.Opacity = 0
+            End If
+        End If
+    End Sub
+    Private Sub OnThumbnailGotFocus(e As Object, as1 As System.Windows.RoutedEventArgs)
+
+
+        Dim currentGridItem = New Object()
+        currentGridItem = New Object()
+
+        ' The inner grid's Tag holds the file name relative to the folder from GetNote. It is used
+        ' both for the preview path and as the key in _queueItems.
+        currentGridItem = e.FindName(ResourceStrings.DecodeString(-1084474689))
+
+        If TypeOf currentGridItem Is Grid Then
+            Dim currentGrid As Grid = TryCast(currentGridItem, Grid)
+            Dim displayPath As String = _appSettings.GetNote() & currentGrid.Tag
+            Dim higherRes As New BitmapImage
+            higherRes.BeginInit()
+            higherRes.UriSource = New Uri(displayPath)
+            higherRes.EndInit()
+            ThumbnailImage2.Source = higherRes
+        End If
+
+        currentGridItem = New Object()
+        currentGridItem = e.FindName(ResourceStrings.DecodeString(-1084474686))
+
+
+        If TypeOf currentGridItem Is Grid Then
+            Dim currentGrid As Grid = TryCast(currentGridItem, Grid)
+
+            currentGrid.Opacity = 0.5
+        End If
+
+
+        currentGridItem = New Object()
+        currentGridItem = e.FindName(ResourceStrings.DecodeString(-1084474717))
+
+        If TypeOf currentGridItem Is Grid Then
+            Dim currentGrid As Grid = TryCast(currentGridItem, Grid)
+
+            _lastTagIndex = currentGrid.Tag
+        End If
+
+
+        ' With Ctrl held, focusing a card toggles it. Otherwise the Tag is set to the focus value,
+        ' but only when it does not already hold the value written after SelectThumbnail, so a
+        ' selected card stays selected.
+        If _ctrlDown Then
+            ToggleThumbnail(e)
+        Else
+            handlerightclickGridHandler()
+
+
+            If e.Tag <> ResourceStrings.DecodeString(-1084473213) Then
+                e.Tag = ResourceStrings.DecodeString(-1084482778)
+            End If
+        End If
+
+    End Sub
+    ''' <summary>
+    ''' Taking focus raises GotFocus, which loads the preview and applies the Ctrl toggle.
+    ''' </summary>
+    Private Sub OnThumbnailMouseDown(e As Object, as1 As System.Windows.RoutedEventArgs)
+        e.Focus()
+    End Sub
+    Private Sub OnThumbnailLeftButtonDown(e As Object, as1 As System.Windows.RoutedEventArgs)
+    End Sub
+
+    Private Sub OnThumbnailRightButtonDown(e As Object, as1 As System.Windows.RoutedEventArgs)
+        ToggleThumbnail(e)
+    End Sub
+    ''' <summary>
+    ''' The outer Tag records the card state. The value written after SelectThumbnail flips back to
+    ''' the value written after DeselectThumbnail, and the other two values flip forward.
+    ''' </summary>
+    Private Sub ToggleThumbnail(ByVal e As Object)
+
+        If e.Tag = ResourceStrings.DecodeString(-1084474620) Or e.Tag = ResourceStrings.DecodeString(-1084482778) Then
+
+            SelectThumbnail(e)
+            e.Tag = ResourceStrings.DecodeString(-1084473213)
+
+        Else
+
+            If e.Tag = ResourceStrings.DecodeString(-1084473213) Then
+                CallByName(e, ResourceStrings.DecodeString(-1084473230), CallType.Set, New Object() {Nothing})
+                DeselectThumbnail(e)
+                e.Tag = ResourceStrings.DecodeString(-1084474620)
+
+            End If
+        End If
+    End Sub
+    Private Sub SelectAll()
+        For Each collectionGriditem As Object In TagPanel.Children
+
+            SelectThumbnail(collectionGriditem)
+            ' The Tag is written after SelectThumbnail so a later toggle on this card deselects
+            ' it.
+            collectionGriditem.Tag = ResourceStrings.DecodeString(-1084473213)
+
+        Next
+    End Sub
+    Private Sub DeselectAll()
+        For Each collectionGriditem As Object In TagPanel.Children
+
+            DeselectThumbnail(collectionGriditem)
+            collectionGriditem.Tag = ResourceStrings.DecodeString(-1084474620)
+
+
+        Next
+    End Sub
+    ''' <summary>
+    ''' Adds the card's file name to the queue only if absent, so repeated selection does not
+    ''' inflate the counter.
+    ''' </summary>
+    Private Sub SelectThumbnail(e As Object)
+        Dim currentGridItem = New Object()
+        currentGridItem = e.FindName(ResourceStrings.DecodeString(-1084474602))
+
+        If TypeOf currentGridItem Is Border Then
+            Dim borderItem As Border = TryCast(currentGridItem, Border)
+            borderItem.BorderBrush = New SolidColorBrush(Colors.WhiteSmoke)
+        End If
+
+
+        currentGridItem = e.FindName(ResourceStrings.DecodeString(-1084474689))
+
+        If TypeOf currentGridItem Is Grid Then
+            Dim currentGrid As Grid = TryCast(currentGridItem, Grid)
+
+            If _queueItems.Contains(currentGrid.Tag) = False Then
+                _queueItems.Add(currentGrid.Tag)
+                updateCollectionCounter()
+            End If
+        End If
+
+        currentGridItem = e.FindName(ResourceStrings.DecodeString(-1084474592))
+
+        If TypeOf currentGridItem Is Border Then
+            Dim borderItem As Border = TryCast(currentGridItem, Border)
+            borderItem.BorderBrush = New SolidColorBrush(Colors.Black)
+        End If
+
+        currentGridItem = e.FindName(ResourceStrings.DecodeString(-1084474573))
+
+        If TypeOf currentGridItem Is Image Then
+            Dim thumbImage As Image = TryCast(currentGridItem, Image)
+
+        End If
+    End Sub
+    Private Sub DeselectThumbnail(e As Object)
+        Dim currentGridItem = New Object()
+        currentGridItem = e.FindName(ResourceStrings.DecodeString(-1084474602))
+
+        If TypeOf currentGridItem Is Border Then
+            Dim borderItem As Border = TryCast(currentGridItem, Border)
+            borderItem.Effect = Nothing
+            borderItem.BorderBrush = Nothing
+        End If
+
+        currentGridItem = e.FindName(ResourceStrings.DecodeString(-1084474689))
+
+        If TypeOf currentGridItem Is Grid Then
+            Dim currentGrid As Grid = TryCast(currentGridItem, Grid)
+            ' Removing a name that is not queued leaves the list unchanged, so deselecting an
+            ' unselected card is harmless.
+            _queueItems.Remove(currentGrid.Tag)
+            updateCollectionCounter()
+        End If
+
+        currentGridItem = e.FindName(ResourceStrings.DecodeString(-1084474592))
+
+        If TypeOf currentGridItem Is Border Then
+            Dim borderItem As Border = TryCast(currentGridItem, Border)
+            borderItem.BorderBrush = Nothing
+        End If
+
+        currentGridItem = e.FindName(ResourceStrings.DecodeString(-1084474573))
+
+        If TypeOf currentGridItem Is Image Then
+            Dim thumbImage As Image = TryCast(currentGridItem, Image)
+
+
+        End If
+    End Sub
+    ''' <summary>
+    ''' Changes only the borders and the Tag; the queue and counter are not touched, unlike
+    ''' SelectThumbnail.
+    ''' </summary>
+    Private Sub HighlightThumbnail(e As Object)
+        Dim currentGridItem = New Object()
+        currentGridItem = e.FindName(ResourceStrings.DecodeString(-1084474602))
+
+        If TypeOf currentGridItem Is Border Then
+            Dim borderItem As Border = TryCast(currentGridItem, Border)
+            borderItem.BorderBrush = New SolidColorBrush(Colors.WhiteSmoke)
+            e.Tag = ResourceStrings.DecodeString(-1084473213)
+        End If
+
+        currentGridItem = e.FindName(ResourceStrings.DecodeString(-1084474592))
+
+        If TypeOf currentGridItem Is Border Then
+            Dim borderItem As Border = TryCast(currentGridItem, Border)
+            borderItem.BorderBrush = New SolidColorBrush(Colors.Black)
+        End If
+
+        currentGridItem = e.FindName(ResourceStrings.DecodeString(-1084474573))
+
+        If TypeOf currentGridItem Is Image Then
+            Dim thumbImage As Image = TryCast(currentGridItem, Image)
+
+        End If
+    End Sub
+    ''' <summary>
+    ''' Mirrors HighlightThumbnail and likewise leaves the queue and counter unchanged.
+    ''' </summary>
+    Private Sub UnhighlightThumbnail(e As Object)
+        Dim currentGridItem = New Object()
+        currentGridItem = e.FindName(ResourceStrings.DecodeString(-1084474602))
+
+        If TypeOf currentGridItem Is Border Then
+            Dim borderItem As Border = TryCast(currentGridItem, Border)
+            borderItem.Effect = Nothing
+            borderItem.BorderBrush = Nothing
+            e.Tag = ResourceStrings.DecodeString(-1084474620)
+        End If
+
+        currentGridItem = e.FindName(ResourceStrings.DecodeString(-1084474592))
+
+        If TypeOf currentGridItem Is Border Then
+            Dim borderItem As Border = TryCast(currentGridItem, Border)
+            borderItem.BorderBrush = Nothing
+        End If
+
+        currentGridItem = e.FindName(ResourceStrings.DecodeString(-1084474573))
+
+        If TypeOf currentGridItem Is Image Then
+            Dim thumbImage As Image = TryCast(currentGridItem, Image)
+
+        End If
+    End Sub
+    Private Function GetCachedNames() As Object
+        Return _cachedNames
+    End Function
+    Private Sub ReadVisibility()
+        Dim isShown As Boolean = TagPanel.IsVisible
+    End Sub
+End Class

@@ -1,0 +1,13 @@
+Partial Public Class MainWindow
+    Inherits System.Windows.Window
+
+#Region "Declarations"
+
+#Region "Controls"
+
+#End Region
+
+
+#End Region
+
+End Class

@@ -1,0 +1,115 @@
+Imports System.IO
+Imports LinqToTwitter
+Imports System.Configuration.ConfigurationSettings
+Imports System.Management
+Imports System.Windows
+Imports System.Windows.Controls
+Imports System.Windows.Input
+
+
+Partial Public Class MainWindow
+    Inherits Window
+
+#Region "TaskbarIconhandling"
+
+    ''' <summary>
+    ''' Both tray handlers restore the window: this one takes the Windows Forms mouse event, the
+    ''' next one a plain event.
+    ''' </summary>
+    Private Sub OnPanelMouseRefresh(ByVal sender As Object, ByVal e As Forms.MouseEventArgs)
+        RestoreWindow()
+    End Sub
+
+    Private Sub OnPanelRefresh(ByVal sender As Object, ByVal e As EventArgs)
+        RestoreWindow()
+    End Sub
+
+    Private Sub OnPanelAction(ByVal sender As Object, ByVal e As EventArgs)
+        bcc()
+    End Sub
+
+    ''' <summary>
+    ''' Despite its name, this handler exits the application.
+    ''' </summary>
+    Private Sub OnPanelUpdate(ByVal sender As Object, ByVal e As EventArgs)
+        ShutdownApp()
+    End Sub
+#End Region
+
+#Region "Grid mouse handling"
+
+    ''' <summary>
+    ''' Every grid handler casts sender to Grid, so wiring one to any other element type throws
+    ''' InvalidCastException.
+    ''' </summary>
+    Private Sub OnGridMouseSelectPrimary(ByVal sender As Object, ByVal e As MouseEventArgs)
+        OnDefaultButtonClick(CType(sender, Grid), e)
+    End Sub
+
+    Private Sub OnGridMouseSelectSecondary(ByVal sender As Object, ByVal e As MouseEventArgs)
+        OnRetryClick(CType(sender, Grid), e)
+    End Sub
+
+    ''' <summary>
+    ''' MouseButtonEventArgs derives from MouseEventArgs, so the button handlers can forward to the
+    ''' same targets as the mouse handlers.
+    ''' </summary>
+    Private Sub OnGridButtonSelectPrimary(ByVal sender As Object, ByVal e As MouseButtonEventArgs)
+        OnDefaultButtonClick(CType(sender, Grid), e)
+    End Sub
+
+    Private Sub OnGridMouseSelectTertiary(ByVal sender As Object, ByVal e As MouseEventArgs)
+        OnDefaultButtonClick(CType(sender, Grid), e)
+    End Sub
+
+    Private Sub OnGridMouseSelectQuaternary(ByVal sender As Object, ByVal e As MouseEventArgs)
+        OnRetryClick(CType(sender, Grid), e)
+    End Sub
+
+    Private Sub OnGridButtonSelectSecondary(ByVal sender As Object, ByVal e As MouseButtonEventArgs)
+        OnDefaultButtonClick(CType(sender, Grid), e)
+    End Sub
+
+    Private Sub OnGridMouseActionPrimary(ByVal sender As Object, ByVal e As MouseEventArgs)
+        OnTileMouseDown(CType(sender, Grid), e)
+    End Sub
+
+    Private Sub OnGridMouseUpdatePrimary(ByVal sender As Object, ByVal e As MouseEventArgs)
+        OnTileMouseLeave(CType(sender, Grid), e)
+    End Sub
+
+    Private Sub OnGridButtonSelectTertiary(ByVal sender As Object, ByVal e As MouseButtonEventArgs)
+        OnRetryClick(CType(sender, Grid), e)
+    End Sub
+
+    Private Sub OnGridMouseActionSecondary(ByVal sender As Object, ByVal e As MouseEventArgs)
+        OnTileMouseDown(CType(sender, Grid), e)
+    End Sub
+
+    Private Sub OnGridMouseUpdateSecondary(ByVal sender As Object, ByVal e As MouseEventArgs)
+        OnTileMouseLeave(CType(sender, Grid), e)
+    End Sub
+
+    Private Sub OnGridButtonSelectQuaternary(ByVal sender As Object, ByVal e As MouseButtonEventArgs)
+        OnRetryClick(CType(sender, Grid), e)
+    End Sub
+#End Region
+
+    ''' <summary>
+    ''' FileInfo.Length throws FileNotFoundException when the file does not exist or the path is a
+    ''' directory.
+    ''' </summary>
+    Private Shared Function GetFileSize(ByVal file As FileInfo) As Long
+        Return file.Length
+    End Function
+
+    Private Sub OnPanelLoaded(ByVal sender As Object, ByVal e As RoutedEventArgs)
+        bcy()
+    End Sub
+
+#Region "context menu/Labels"
+    Private Delegate Sub ReloadHandler(ByVal p0 As Integer)
+
+    Private Delegate Sub RefreshHandler(ByVal p0 As String, ByVal p1 As String)
+#End Region
+End Class

@@ -1,0 +1,295 @@
+Imports System.ComponentModel
+Imports System.ComponentModel.BackgroundWorker
+Imports System.Windows
+Imports System.Windows.Controls
+Imports System.Windows.Input
+
+Partial Public Class MainWindow
+    Inherits Window
+
+    Friend WithEvents RetweeterHostGrid As Grid
+    Friend WithEvents FooterGrid As Grid
+    Friend WithEvents ToolbarGrid As Grid
+    Friend WithEvents ContentGrid As Grid
+    Friend WithEvents ImageGrid As Grid
+    Friend WithEvents RetweeterHostButton As Button
+    Friend WithEvents SaveButton3 As Button
+    Friend WithEvents LoadButton As Button
+    Friend WithEvents ExportButton2 As Button
+    Friend WithEvents PreviewButton As Button
+    Friend WithEvents AddButton As Button
+    Friend WithEvents SourceButton As Button
+    Friend WithEvents RemoveButton As Button
+    Friend WithEvents ConfirmButton2 As Button
+    Friend WithEvents SelectionGrid As Grid
+    Friend WithEvents SourceGrid As Grid
+    Friend WithEvents CountGrid As Grid
+    Friend WithEvents RetweeterListView As ListView
+    Friend WithEvents RetweeterContextMenu As ContextMenu
+    Friend WithEvents RetweeterMenuItem As MenuItem
+    Friend WithEvents ActionGrid As Button
+    Friend WithEvents RetweeterSearchTextBox As TextBox
+    Friend WithEvents NextButton2 As Button
+    Friend WithEvents DetailGrid2 As Grid
+    Friend WithEvents RetweeterLabel As Label
+    Friend WithEvents RetweetCountButton As Button
+    Friend WithEvents TotalLabel2 As Label
+    Friend WithEvents RetweeterCheckBox As CheckBox
+    Friend WithEvents NameTextBox2 As TextBox
+    Friend WithEvents CounterLabel As Label
+    Friend WithEvents RootGrid As Grid
+
+    Private Sub OnImageClicked(sender As Object, e As System.Windows.RoutedEventArgs)
+        ' Shades and markers on unchecked tiles are cleared before the clicked tile is dimmed. In
+        ' the other order, the reset could wipe the clicked tile's 0.5 opacity.
+        ApplyThumbnailStates()
+        ShowImageDimmed(sender)
+
+        Dim imageContent As New Object
+        Dim btn_addRetweeter As Object = sender
+
+        ' The parts are looked up on the late-bound content. The TypeOf checks skip any tile whose
+        ' part is missing or of another type.
+        imageContent = btn_addRetweeter.Content("retweeterImage")
+        If TypeOf imageContent Is Image Then
+            Dim ImageControl As Image = TryCast(imageContent, Image)
+            SignatureImage.Source = ImageControl.Source
+            ' The source is stored as text so OnAddRetweeterClicked can pass it on with
+            ' CStr(SignatureImage.Tag).
+            SignatureImage.Tag = ImageControl.Source.ToString
+            SetPopupDownload3.Visibility = Windows.Visibility.Visible
+        End If
+
+    End Sub
+
+
+    Private Sub ShowImageDimmed(sender As Object)
+        Dim err_msg As Object = New Object
+        Dim btn_addRetweeter As Object = sender
+
+        err_msg = btn_addRetweeter.Content("retweeterShade")
+        If TypeOf err_msg Is Grid Then
+            Dim errMsgLocal As Grid = TryCast(err_msg, Grid)
+            errMsgLocal.Opacity = 0.5
+        End If
+
+    End Sub
+
+    Private Sub ApplyThumbnailStates()
+        For Each retweet As Object In TagPanel2.Children
+            If retweet.IsChecked = False Then
+                If retweet.Content <> "" Then
+                    retweet.Content = ""
+                End If
+                Dim err_msg As Object = New Object
+                err_msg = retweet.content("retweeterShade")
+                If TypeOf err_msg Is Grid Then
+                    Dim errMsgLocal As Grid = TryCast(err_msg, Grid)
+                    errMsgLocal.Opacity = 0
+                End If
+                Dim err_msg1 As New Object
+                err_msg1 = retweet.content("retweeterMarker")
+                If TypeOf err_msg1 Is Grid Then
+                    Dim errMsgLocal As Grid = TryCast(err_msg1, Grid)
+                    errMsgLocal.Visibility = Windows.Visibility.Hidden
+                End If
+            End If
+        Next
+    End Sub
+
+
+    Private Sub ToggleRetweeter(sender As Object)
+
+        Dim err_msg As Object = New Object
+        Dim err_msg_g As Grid
+        err_msg = sender.Content("retweeterMarker")
+
+        If TypeOf err_msg Is Grid Then
+            err_msg_g = TryCast(err_msg, Grid)
+            ' A tile whose IsChecked is True becomes selected: it is highlighted, set to False,
+            ' and its marker tag is added. A tile at False reverses all three.
+            If sender.IsChecked = "True" Or sender.isChecked = "True" Then
+                HighlightThumbnail(sender)
+                sender.IsChecked = "False"
+                ' The Contains check keeps each tag at most once, so the count equals the number
+                ' of distinct selected tiles.
+                If Not _searchKeywords.Contains(err_msg_g.Tag) Then
+                    _searchKeywords.Add(err_msg_g.Tag)
+                End If
+            ElseIf sender.Ischecked = "False" Then
+                ResetTileStyle(sender)
+                _searchKeywords.Remove(err_msg_g.Tag)
+                sender.IsChecked = Nothing
+                sender.IsChecked = "True"
+            End If
+            ' The cursor always mirrors the list size after a change, and the Confirm button
+            ' depends on it.
+            _searchCursor = _searchKeywords.Count
+            updateRetweeterCounter()
+        End If
+    End Sub
+
+    Public Sub updateRetweeterCounter()
+        TimestampLabel.Content = Me.retweeterCounterTxt
+        ' Confirm is enabled only when at least one retweeter is selected.
+        If _searchCursor > 0 Then
+            ConfirmButton.IsEnabled = True
+        Else
+            ConfirmButton.IsEnabled = False
+        End If
+
+    End Sub
+
+    Private Sub SyncSelectedRetweeters()
+        For Each retweet As Object In TagPanel2.Children
+            Dim err_msg As New Object
+            Dim err_msg_g As Grid
+            err_msg = retweet.content("retweeterMarker")
+
+            If TypeOf err_msg Is Grid Then
+                err_msg_g = TryCast(err_msg, Grid)
+                HighlightThumbnail(retweet)
+                retweet.IsChecked = "False"
+                If _searchKeywords.Contains(err_msg_g.Tag) Then
+                    Continue For
+                End If
+                _searchKeywords.Add(err_msg_g.Tag)
+            End If
+        Next
+        _searchCursor = _searchKeywords.Count
+        updateRetweeterCounter()
+    End Sub
+
+    Private Sub RemoveDeselectedRetweeters()
+        For Each retweet As Object In TagPanel2.Children
+            Dim err_msg As New Object
+            Dim err_msg_g As Grid
+            err_msg = retweet.content("retweeterMarker")
+
+            If TypeOf err_msg Is Grid Then
+                err_msg_g = TryCast(err_msg, Grid)
+                UnhighlightThumbnail(retweet)
+                ' Removing a tag that is not in the list does nothing, so tiles that were never
+                ' selected are safe to pass through.
+                _searchKeywords.Remove(err_msg_g.Tag)
+                retweet.IsChecked = Nothing
+                retweet.IsChecked = "True"
+            End If
+        Next
+        _searchCursor = _searchKeywords.Count
+        updateRetweeterCounter()
+    End Sub
+
+    Public ReadOnly Property retweeterCounterTxt As String
+        Get
+            ' For example, a cursor of 3 and an index of 10 give "3 from 10 selected".
+            Return _searchCursor & " from " & _searchIndex & " selected"
+        End Get
+    End Property
+
+    Private Sub ConfirmReset()
+        Dim resp As MsgBoxResult
+        Dim templist As New List(Of String)
+
+
+        ' This copies the reference, not the list, so templist is _searchKeywords itself.
+        ' resetRetweeterCounter clears it, which is why that call waits until after
+        ' deleteAllRetweeters has used it.
+        templist = _searchKeywords
+        resp = MsgBox("Are you sure you want to delete " & templist.Count & " branch(es)", MsgBoxStyle.YesNo, "Delete retweeter")
+
+
+        If resp = MsgBoxResult.Yes Then
+            ' The prompt shows even with nothing selected, but answering Yes with a count of zero
+            ' deletes nothing.
+            If templist.Count > 0 Then
+                ' The selection is reset and the tiles refilled only when the delete reports
+                ' success. On failure the same accounts stay selected for another try.
+                If _scheduler.deleteAllRetweeters(templist) Then
+                    resetRetweeterCounter()
+                    updateRetweeterCounter()
+                    fillRetweeter()
+                End If
+            End If
+        End If
+    End Sub
+
+    Public Sub resetRetweeterCounter()
+        _searchKeywords.Clear()
+        ' Both numbers are zeroed, so the label reads "0 from 0 selected" until they are set
+        ' again.
+        _searchIndex = 0
+        _searchCursor = 0
+        updateRetweeterCounter()
+    End Sub
+
+    Private Sub OnResetClicked(sender As Object, e As System.Windows.RoutedEventArgs)
+        ConfirmReset()
+    End Sub
+
+    Private Sub OnSourceSelectionChanged(sender As Object, e As System.Windows.Controls.SelectionChangedEventArgs)
+
+        ' Index 0 counts as no account chosen. Only a later entry enables adding and the count
+        ' box, and filters by that screen name.
+        If PageSizeComboBox.SelectedIndex > 0 Then
+            AddButton.IsEnabled = True
+            nbr_rtwToSearch.IsEnabled = True
+            Dim retu_screenName As String = PageSizeComboBox.SelectedItem.Screenname.ToString
+            _scheduler.dbQ_filterListItemsByRetweeterName(retu_screenName)
+        Else
+            AddButton.IsEnabled = False
+            nbr_rtwToSearch.Text = String.Empty
+            nbr_rtwToSearch.IsEnabled = False
+        End If
+        ' The list is refilled on both paths, so it also refreshes when the account choice is
+        ' cleared.
+        fillRetweeter()
+
+    End Sub
+
+    Private Sub OnAddRetweeterClicked(sender As Object, e As System.Windows.RoutedEventArgs)
+        If PageSizeComboBox.SelectedIndex > 0 Then
+            Dim retu_screenName As String = PageSizeComboBox.SelectedItem.Screenname.ToString
+            _scheduler.selectRetweeterTweets(CStr(SignatureImage.Tag), retu_screenName)
+        End If
+    End Sub
+
+    Private Sub OnIncrementClicked(sender As Object, e As System.Windows.RoutedEventArgs)
+        Dim retu_screenName As String = PageSizeComboBox.SelectedItem.Screenname.ToString
+        _scheduler.setRetweeterSelection(1, retu_screenName)
+        _scheduler.moveSearchedListIntoListTemp()
+    End Sub
+
+    Private Sub OnDecrementClicked(sender As Object, e As System.Windows.RoutedEventArgs)
+        Dim retu_screenName As String = PageSizeComboBox.SelectedItem.Screenname.ToString
+        _scheduler.setRetweeterSelection(0, retu_screenName)
+        _scheduler.moveSearchedListIntoListTemp()
+    End Sub
+
+    Private Sub OnCountKeyDown(sender As Object, e As System.Windows.Input.KeyEventArgs)
+        If e.Key = Key.Enter Then
+            Dim retu_screenName As String = PageSizeComboBox.SelectedItem.Screenname.ToString
+            Dim tweetCount As Integer
+            ' Text that is not a number skips the call because of AndAlso. The parameterless move
+            ' and the focus change happen only when the counted move returns True.
+            If Integer.TryParse(nbr_rtwToSearch.Text, tweetCount) AndAlso _scheduler.moveSearchedListIntoListTemp(tweetCount, retu_screenName) Then
+                _scheduler.moveSearchedListIntoListTemp()
+                AddButton.Focus()
+            End If
+
+        End If
+    End Sub
+
+
+    Private Sub OnNextPageClicked(sender As Object, e As System.Windows.RoutedEventArgs)
+        ' The argument is 1 here and 0 for the previous page. The search text is read again on
+        ' every click.
+        _dataGateway.search_FollowerMessenger(1, _appSettings.GetSearchText())
+    End Sub
+
+    Private Sub OnPreviousPageClicked(sender As Object, e As System.Windows.RoutedEventArgs)
+        _dataGateway.search_FollowerMessenger(0, _appSettings.GetSearchText())
+    End Sub
+
+
+End Class

@@ -1,0 +1,291 @@
+Option Strict Off
+Option Explicit On
+
+'''<summary>
+'''Represents the connection and commands used to retrieve and save data.
+'''</summary>
+<Global.System.ComponentModel.ToolboxItem(true),  _
+ Global.System.ComponentModel.DataObjectAttribute(true),  _
+ Global.System.ComponentModel.Design.HelpKeywordAttribute("vs.data.TableAdapter"),  _
+ Global.System.ComponentModel.DesignerAttribute("Microsoft.VSDesigner.DataSource.Design.TableAdapterDesigner, Microsoft.VSDesigner"& _ 
+    ", Version=10.0.0.0, Culture=neutral, PublicKeyToken=b03f5f7f11d50a3a")>  _
+Public NotInheritable Class NinthTableAdapter2
+    Inherits Global.System.ComponentModel.Component
+    
+    Private WithEvents _adapter As Global.System.Data.SqlServerCe.SqlCeDataAdapter
+    
+    Private _connection As Global.System.Data.SqlServerCe.SqlCeConnection
+    
+    Private _transaction As Global.System.Data.SqlServerCe.SqlCeTransaction
+    
+    Private _commandCollection() As Global.System.Data.SqlServerCe.SqlCeCommand
+    
+    Private _clearBeforeFill As Boolean
+    
+    <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+     Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+    Public Sub New()
+        MyBase.New
+        Me.SetClearBeforeFill(true)
+    End Sub
+    
+    Protected Friend Function DataAdapter() As Global.System.Data.SqlServerCe.SqlCeDataAdapter
+        If (Me._adapter Is Nothing) Then
+            Me.InitAdapter
+        End If
+        Return Me._adapter
+    End Function
+    
+    Friend Function GetConnection() As Global.System.Data.SqlServerCe.SqlCeConnection
+        If (Me._connection Is Nothing) Then
+            Me.InitConnection
+        End If
+        Return Me._connection
+    End Function
+    
+    Friend Sub SetConnection(ByVal value As Global.System.Data.SqlServerCe.SqlCeConnection)
+        Me._connection = value
+        If (Not (Me.DataAdapter().InsertCommand) Is Nothing) Then
+            Me.DataAdapter().InsertCommand.Connection = value
+        End If
+        If (Not (Me.DataAdapter().DeleteCommand) Is Nothing) Then
+            Me.DataAdapter().DeleteCommand.Connection = value
+        End If
+        If (Not (Me.DataAdapter().UpdateCommand) Is Nothing) Then
+            Me.DataAdapter().UpdateCommand.Connection = value
+        End If
+        Dim i As Integer = 0
+        Do While (i < Me.GetCommands().Length)
+            If (Not (Me.GetCommands()(i)) Is Nothing) Then
+                CType(Me.GetCommands()(i),Global.System.Data.SqlServerCe.SqlCeCommand).Connection = value
+            End If
+            i = (i + 1)
+        Loop
+    End Sub
+    
+    Friend Function GetTransaction() As Global.System.Data.SqlServerCe.SqlCeTransaction
+        Return Me._transaction
+    End Function
+    
+    Friend Sub SetTransaction(ByVal value As Global.System.Data.SqlServerCe.SqlCeTransaction)
+        Me._transaction = value
+        Dim i As Integer = 0
+        Do While (i < Me.GetCommands().Length)
+            Me.GetCommands()(i).Transaction = Me._transaction
+            i = (i + 1)
+        Loop
+        If ((Not (Me.DataAdapter()) Is Nothing)  _
+                    AndAlso (Not (Me.DataAdapter().DeleteCommand) Is Nothing)) Then
+            Me.DataAdapter().DeleteCommand.Transaction = Me._transaction
+        End If
+        If ((Not (Me.DataAdapter()) Is Nothing)  _
+                    AndAlso (Not (Me.DataAdapter().InsertCommand) Is Nothing)) Then
+            Me.DataAdapter().InsertCommand.Transaction = Me._transaction
+        End If
+        If ((Not (Me.DataAdapter()) Is Nothing)  _
+                    AndAlso (Not (Me.DataAdapter().UpdateCommand) Is Nothing)) Then
+            Me.DataAdapter().UpdateCommand.Transaction = Me._transaction
+        End If
+    End Sub
+    
+    Protected Function GetCommands() As Global.System.Data.SqlServerCe.SqlCeCommand()
+        If (Me._commandCollection Is Nothing) Then
+            Me.InitCommandCollection
+        End If
+        Return Me._commandCollection
+    End Function
+    
+    Public Function GetClearBeforeFill() As Boolean
+        Return Me._clearBeforeFill
+    End Function
+    
+    Public Sub SetClearBeforeFill(ByVal value As Boolean)
+        Me._clearBeforeFill = value
+    End Sub
+    
+    <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+     Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+    Private Sub InitAdapter()
+        Me._adapter = New Global.System.Data.SqlServerCe.SqlCeDataAdapter()
+        Dim tableMapping As Global.System.Data.Common.DataTableMapping = New Global.System.Data.Common.DataTableMapping()
+        tableMapping.SourceTable = ResourceStrings.DecodeString(-1084480156)
+        tableMapping.DataSetTable = ResourceStrings.DecodeString(-1084488674)
+        tableMapping.ColumnMappings.Add(ResourceStrings.DecodeString(-1084484508), ResourceStrings.DecodeString(-1084484508))
+        tableMapping.ColumnMappings.Add(ResourceStrings.DecodeString(-1084487204), ResourceStrings.DecodeString(-1084487204))
+        tableMapping.ColumnMappings.Add(ResourceStrings.DecodeString(-1084482778), ResourceStrings.DecodeString(-1084482778))
+        Me._adapter.TableMappings.Add(tableMapping)
+        Me._adapter.DeleteCommand = New Global.System.Data.SqlServerCe.SqlCeCommand()
+        Me._adapter.DeleteCommand.Connection = Me.GetConnection()
+        Me._adapter.DeleteCommand.CommandText = ResourceStrings.DecodeString(-1084476559)
+        Me._adapter.DeleteCommand.CommandType = Global.System.Data.CommandType.Text
+        Me._adapter.DeleteCommand.Parameters.Add(New Global.System.Data.SqlServerCe.SqlCeParameter(ResourceStrings.DecodeString(-1084480225), Global.System.Data.SqlDbType.BigInt, 0, Global.System.Data.ParameterDirection.Input, true, CType(0,Byte), CType(0,Byte), ResourceStrings.DecodeString(-1084484508), Global.System.Data.DataRowVersion.Original, Nothing))
+        Me._adapter.DeleteCommand.Parameters.Add(New Global.System.Data.SqlServerCe.SqlCeParameter(ResourceStrings.DecodeString(-1084476636), Global.System.Data.SqlDbType.NVarChar, 0, Global.System.Data.ParameterDirection.Input, true, CType(0,Byte), CType(0,Byte), ResourceStrings.DecodeString(-1084487204), Global.System.Data.DataRowVersion.Original, Nothing))
+        Me._adapter.InsertCommand = New Global.System.Data.SqlServerCe.SqlCeCommand()
+        Me._adapter.InsertCommand.Connection = Me.GetConnection()
+        Me._adapter.InsertCommand.CommandText = ResourceStrings.DecodeString(-1084476664)
+        Me._adapter.InsertCommand.CommandType = Global.System.Data.CommandType.Text
+        Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlServerCe.SqlCeParameter(ResourceStrings.DecodeString(-1084481383), Global.System.Data.SqlDbType.NVarChar, 0, Global.System.Data.ParameterDirection.Input, true, CType(0,Byte), CType(0,Byte), ResourceStrings.DecodeString(-1084487204), Global.System.Data.DataRowVersion.Current, Nothing))
+        Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlServerCe.SqlCeParameter(ResourceStrings.DecodeString(-1084476722), Global.System.Data.SqlDbType.Bit, 0, Global.System.Data.ParameterDirection.Input, true, CType(0,Byte), CType(0,Byte), ResourceStrings.DecodeString(-1084482778), Global.System.Data.DataRowVersion.Current, Nothing))
+        Me._adapter.UpdateCommand = New Global.System.Data.SqlServerCe.SqlCeCommand()
+        Me._adapter.UpdateCommand.Connection = Me.GetConnection()
+        Me._adapter.UpdateCommand.CommandText = ResourceStrings.DecodeString(-1084476744)
+        Me._adapter.UpdateCommand.CommandType = Global.System.Data.CommandType.Text
+        Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlServerCe.SqlCeParameter(ResourceStrings.DecodeString(-1084481383), Global.System.Data.SqlDbType.NVarChar, 0, Global.System.Data.ParameterDirection.Input, true, CType(0,Byte), CType(0,Byte), ResourceStrings.DecodeString(-1084487204), Global.System.Data.DataRowVersion.Current, Nothing))
+        Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlServerCe.SqlCeParameter(ResourceStrings.DecodeString(-1084476722), Global.System.Data.SqlDbType.Bit, 0, Global.System.Data.ParameterDirection.Input, true, CType(0,Byte), CType(0,Byte), ResourceStrings.DecodeString(-1084482778), Global.System.Data.DataRowVersion.Current, Nothing))
+        Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlServerCe.SqlCeParameter(ResourceStrings.DecodeString(-1084480225), Global.System.Data.SqlDbType.BigInt, 0, Global.System.Data.ParameterDirection.Input, true, CType(0,Byte), CType(0,Byte), ResourceStrings.DecodeString(-1084484508), Global.System.Data.DataRowVersion.Original, Nothing))
+        Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlServerCe.SqlCeParameter(ResourceStrings.DecodeString(-1084476636), Global.System.Data.SqlDbType.NVarChar, 0, Global.System.Data.ParameterDirection.Input, true, CType(0,Byte), CType(0,Byte), ResourceStrings.DecodeString(-1084487204), Global.System.Data.DataRowVersion.Original, Nothing))
+    End Sub
+    
+    <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+     Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+    Private Sub InitConnection()
+        Me._connection = New Global.System.Data.SqlServerCe.SqlCeConnection()
+        Me._connection.ConnectionString = Global.WpfApplication1.MySettings.Default.DbConnectionDebug
+    End Sub
+    
+    <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+     Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+    Private Sub InitCommandCollection()
+        Me._commandCollection = New Global.System.Data.SqlServerCe.SqlCeCommand(0) {}
+        Me._commandCollection(0) = New Global.System.Data.SqlServerCe.SqlCeCommand()
+        Me._commandCollection(0).Connection = Me.GetConnection()
+        Me._commandCollection(0).CommandText = ResourceStrings.DecodeString(-1084476849)
+        Me._commandCollection(0).CommandType = Global.System.Data.CommandType.Text
+    End Sub
+    
+    <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+     Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0"),  _
+     Global.System.ComponentModel.Design.HelpKeywordAttribute("vs.data.TableAdapter"),  _
+     Global.System.ComponentModel.DataObjectMethodAttribute(Global.System.ComponentModel.DataObjectMethodType.Fill, true)>  _
+    Public Function Fill(ByVal dataTable As Global.WpfApplication1.DbDataSet1.ItemTable7) As Integer
+        Me.DataAdapter().SelectCommand = Me.GetCommands()(0)
+        If (Me.GetClearBeforeFill() = true) Then
+            dataTable.Clear
+        End If
+        Dim returnValue As Integer = Me.DataAdapter().Fill(dataTable)
+        Return returnValue
+    End Function
+    
+    <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+     Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0"),  _
+     Global.System.ComponentModel.Design.HelpKeywordAttribute("vs.data.TableAdapter"),  _
+     Global.System.ComponentModel.DataObjectMethodAttribute(Global.System.ComponentModel.DataObjectMethodType.[Select], true)>  _
+    Public Function SelectData() As Global.WpfApplication1.DbDataSet1.ItemTable7
+        Me.DataAdapter().SelectCommand = Me.GetCommands()(0)
+        Dim dataTable As Global.WpfApplication1.DbDataSet1.ItemTable7 = New Global.WpfApplication1.DbDataSet1.ItemTable7()
+        Me.DataAdapter().Fill(dataTable)
+        Return dataTable
+    End Function
+    
+    <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+     Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0"),  _
+     Global.System.ComponentModel.Design.HelpKeywordAttribute("vs.data.TableAdapter")>  _
+    Public Function UpdateTable(ByVal dataTable As Global.WpfApplication1.DbDataSet1.ItemTable7) As Integer
+        Return Me.DataAdapter().Update(dataTable)
+    End Function
+    
+    <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+     Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0"),  _
+     Global.System.ComponentModel.Design.HelpKeywordAttribute("vs.data.TableAdapter")>  _
+    Public Function UpdateDataSet(ByVal dataSet As Global.WpfApplication1.DbDataSet1) As Integer
+        Return Me.DataAdapter().Update(dataSet, ResourceStrings.DecodeString(-1084488674))
+    End Function
+    
+    <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+     Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0"),  _
+     Global.System.ComponentModel.Design.HelpKeywordAttribute("vs.data.TableAdapter")>  _
+    Public Function UpdateRow(ByVal dataRow As Global.System.Data.DataRow) As Integer
+        Return Me.DataAdapter().Update(New Global.System.Data.DataRow() {dataRow})
+    End Function
+    
+    <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+     Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0"),  _
+     Global.System.ComponentModel.Design.HelpKeywordAttribute("vs.data.TableAdapter")>  _
+    Public Function UpdateRows(ByVal dataRows() As Global.System.Data.DataRow) As Integer
+        Return Me.DataAdapter().Update(dataRows)
+    End Function
+    
+    <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+     Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0"),  _
+     Global.System.ComponentModel.Design.HelpKeywordAttribute("vs.data.TableAdapter"),  _
+     Global.System.ComponentModel.DataObjectMethodAttribute(Global.System.ComponentModel.DataObjectMethodType.Delete, true)>  _
+    Public Function Delete(ByVal Original_id As Long, ByVal Original_file_path As String) As Integer
+        Me.DataAdapter().DeleteCommand.Parameters(0).Value = CType(Original_id,Long)
+        If (Original_file_path Is Nothing) Then
+            Throw New Global.System.ArgumentNullException(ResourceStrings.DecodeString(-1084476898))
+        Else
+            Me.DataAdapter().DeleteCommand.Parameters(1).Value = CType(Original_file_path,String)
+        End If
+        Dim previousConnectionState As Global.System.Data.ConnectionState = Me.DataAdapter().DeleteCommand.Connection.State
+        If ((Me.DataAdapter().DeleteCommand.Connection.State And Global.System.Data.ConnectionState.Open)  _
+                    <> Global.System.Data.ConnectionState.Open) Then
+            Me.DataAdapter().DeleteCommand.Connection.Open
+        End If
+        Try 
+            Dim returnValue As Integer = Me.DataAdapter().DeleteCommand.ExecuteNonQuery
+            Return returnValue
+        Finally
+            If (previousConnectionState = Global.System.Data.ConnectionState.Closed) Then
+                Me.DataAdapter().DeleteCommand.Connection.Close
+            End If
+        End Try
+    End Function
+    
+    <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+     Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0"),  _
+     Global.System.ComponentModel.Design.HelpKeywordAttribute("vs.data.TableAdapter"),  _
+     Global.System.ComponentModel.DataObjectMethodAttribute(Global.System.ComponentModel.DataObjectMethodType.Insert, true)>  _
+    Public Function Insert(ByVal file_path As String, ByVal entry_date As Boolean) As Integer
+        If (file_path Is Nothing) Then
+            Throw New Global.System.ArgumentNullException(ResourceStrings.DecodeString(-1084487204))
+        Else
+            Me.DataAdapter().InsertCommand.Parameters(0).Value = CType(file_path,String)
+        End If
+        Me.DataAdapter().InsertCommand.Parameters(1).Value = CType(entry_date,Boolean)
+        Dim previousConnectionState As Global.System.Data.ConnectionState = Me.DataAdapter().InsertCommand.Connection.State
+        If ((Me.DataAdapter().InsertCommand.Connection.State And Global.System.Data.ConnectionState.Open)  _
+                    <> Global.System.Data.ConnectionState.Open) Then
+            Me.DataAdapter().InsertCommand.Connection.Open
+        End If
+        Try 
+            Dim returnValue As Integer = Me.DataAdapter().InsertCommand.ExecuteNonQuery
+            Return returnValue
+        Finally
+            If (previousConnectionState = Global.System.Data.ConnectionState.Closed) Then
+                Me.DataAdapter().InsertCommand.Connection.Close
+            End If
+        End Try
+    End Function
+    
+    <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+     Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0"),  _
+     Global.System.ComponentModel.Design.HelpKeywordAttribute("vs.data.TableAdapter"),  _
+     Global.System.ComponentModel.DataObjectMethodAttribute(Global.System.ComponentModel.DataObjectMethodType.Update, true)>  _
+    Public Function UpdateRecord(ByVal file_path As String, ByVal entry_date As Boolean, ByVal Original_id As Long, ByVal Original_file_path As String) As Integer
+        If (file_path Is Nothing) Then
+            Throw New Global.System.ArgumentNullException(ResourceStrings.DecodeString(-1084487204))
+        Else
+            Me.DataAdapter().UpdateCommand.Parameters(0).Value = CType(file_path,String)
+        End If
+        Me.DataAdapter().UpdateCommand.Parameters(1).Value = CType(entry_date,Boolean)
+        Me.DataAdapter().UpdateCommand.Parameters(2).Value = CType(Original_id,Long)
+        If (Original_file_path Is Nothing) Then
+            Throw New Global.System.ArgumentNullException(ResourceStrings.DecodeString(-1084476898))
+        Else
+            Me.DataAdapter().UpdateCommand.Parameters(3).Value = CType(Original_file_path,String)
+        End If
+        Dim previousConnectionState As Global.System.Data.ConnectionState = Me.DataAdapter().UpdateCommand.Connection.State
+        If ((Me.DataAdapter().UpdateCommand.Connection.State And Global.System.Data.ConnectionState.Open)  _
+                    <> Global.System.Data.ConnectionState.Open) Then
+            Me.DataAdapter().UpdateCommand.Connection.Open
+        End If
+        Try 
+            Dim returnValue As Integer = Me.DataAdapter().UpdateCommand.ExecuteNonQuery
+            Return returnValue
+        Finally
+            If (previousConnectionState = Global.System.Data.ConnectionState.Closed) Then
+                Me.DataAdapter().UpdateCommand.Connection.Close
+            End If
+        End Try
+    End Function
+End Class

@@ -1,0 +1,430 @@
+Imports System.ComponentModel
+Imports LinqToTwitter
+Imports System.Windows.Forms
+Imports System.IO
+
+''' <summary>
+''' Sends one queued message per run on one of two background workers: the send-now path, which
+''' checks the trial limit and updates the selected queue list, and the scheduled path, which shows
+''' the gallery grid. Both count each finished run toward the trial total.
+''' </summary>
+Public NotInheritable Class TweetSender
+
+    ''' <summary>
+    ''' These default instances are replaced through SetKeys and SetMediaFolder; the media folder
+    ''' stays Nothing until it is set.
+    ''' </summary>
+    Dim tCr As TwitterAccount = New TwitterAccount
+    Dim tBs As PinAuthFlow = New PinAuthFlow
+    Dim vc As RecordViewModel = New RecordViewModel
+    Dim main As WpfApplication1.MainWindow
+    Dim workImagePath As String
+
+    WithEvents sendNowBW As New BackgroundWorker()
+    WithEvents sendTweet As New BackgroundWorker()
+
+    Dim workingOnTweet As String
+    Dim workingOnTweetScheduled As String
+
+    Sub New()
+
+        sendNowBW.WorkerReportsProgress = True
+        AddHandler sendNowBW.ProgressChanged, AddressOf sendNowBW_ProgressChanged
+        AddHandler sendNowBW.DoWork, AddressOf SendNowWork
+
+        sendTweet.WorkerReportsProgress = True
+        AddHandler sendTweet.ProgressChanged, AddressOf sendTweet_ProgressChanged
+        AddHandler sendTweet.DoWork, AddressOf SendTweetWork
+        AddHandler sendTweet.RunWorkerCompleted, AddressOf sendTweet_RunWorkerCompleted
+    End Sub
+
+    Public Sub StartSendNow(workingOnTweetId As String)
+
+        ' Sending is refused only once sendedTweets exceeds maxTrialTweets. The count is raised in
+        ' the completion handlers, after the run ends.
+        If main.trial AndAlso main.sendedTweets > main.maxTrialTweets Then
+            MsgBox("Trial limit reached.")
+            main.CloseButton.Visibility = Windows.Visibility.Hidden
+            main.ListGrid.Visibility = Windows.Visibility.Hidden
+            Return
+        End If
+
+        ' The array has two slots; the worker reads only index 0.
+        Dim info As Object() = New Object(1) {}
+        info(0) = workingOnTweetId
+        ' Kept on the field so the completion handler knows which id to remove from
+        ' queueSelectedList.
+        workingOnTweet = workingOnTweetId
+
+        ' While a send is running, a new request is not started.
+        If Not sendNowBW.IsBusy Then
+            sendNowBW.RunWorkerAsync(info)
+            GetMainWindow().UploadProgressBar.Visibility = Windows.Visibility.Visible
+            Cursor.Current = Cursors.WaitCursor
+        End If
+
+    End Sub
+
+    ''' <summary>
+    ''' This handler is wired by the Handles clause, not by the constructor. It counts every
+    ''' finished run, whether or not the post succeeded.
+    ''' </summary>
+    Private Sub sendNowBW_RunWorkerCompleted(sender As Object, e As RunWorkerCompletedEventArgs) Handles sendNowBW.RunWorkerCompleted
+
+        main.sendedTweets = main.sendedTweets + 1
+        GetMainWindow().queueSelectedList.Remove(workingOnTweet)
+        GetMainWindow().fillQueue()
+
+        GetMainWindow().UploadProgressBar.Visibility = Windows.Visibility.Hidden
+        GetMainWindow().PhotoImage.Source = Nothing
+        GetMainWindow().NameTextBox.Text = Nothing
+        GetMainWindow().UploadProgressBar.Visibility = Windows.Visibility.Hidden
+        GetMainWindow().CloseButton.Visibility = Windows.Visibility.Hidden
+        GetMainWindow().CloseButton.Visibility = Windows.Visibility.Hidden
+        Cursor.Current = Cursors.Arrow
+        GetMainWindow().ListGrid.Visibility = Windows.Visibility.Hidden
+
+    End Sub
+
+
+    Private Sub sendNowBW_ProgressChanged(sender As Object, e As ProgressChangedEventArgs)
+        GetMainWindow().UploadProgressBar.Value = e.ProgressPercentage
+    End Sub
+
+    ''' <summary>
+    ''' Runs on the worker thread. The UI is touched only through ReportProgress and the completion
+    ''' handler. Progress steps run 5, 20, 30, 40, 45, then 50 or 80, then 100.
+    ''' </summary>
+    Public Function SendNowWork(sender As Object, e As DoWorkEventArgs)
+        Dim accessToken As String
+        Dim accessTokenSecret As String
+
+        Dim credentials = New InMemoryCredentials()
+        Dim auth = New PinAuthorizer()
+
+
+        sendNowBW.ReportProgress(5)
+
+        Dim resultDS As DataSet
+        ' The "result" table holds: column 0 is the content id, 1 is the image file name, 2 is the
+        ' text, and 3 is the account search key.
+        resultDS = tBs.ajaxSetPublished(e.Argument(0))
+
+
+        If resultDS.Tables("result").Rows.Count > 0 Then
+            Dim contentId As Integer = resultDS.Tables("result").Rows(0).Item(0)
+
+            Dim tweetId As String
+
+            If Not IsDBNull(resultDS.Tables("result").Rows(0).Item(1)) Then
+                tweetId = resultDS.Tables("result").Rows(0).Item(1)
+            Else
+                tweetId = Nothing
+            End If
+
+            sendNowBW.ReportProgress(20)
+
+            Dim tweetText As String
+            If Not IsDBNull(resultDS.Tables("result").Rows(0).Item(2)) Then
+                tweetText = resultDS.Tables("result").Rows(0).Item(2)
+            Else
+                ' Fixed fallback text used when the stored message is null.
+                tweetText = "semmi üzi"
+            End If
+
+            ' In trial mode the trial text is appended to every message.
+            If main.trial = True Then
+                tweetText = tweetText & main.trialTweetText
+            End If
+
+
+            sendNowBW.ReportProgress(30)
+
+
+            ' Unlike columns 1 and 2, column 3 is not checked for DBNull.
+            Dim searchWord As String = resultDS.Tables("result").Rows(0).Item(3)
+
+            Dim tokenDS As DataSet = tCr.LoadAccountsByKey(searchWord)
+            sendNowBW.ReportProgress(40)
+
+            If tokenDS.Tables("result").Rows.Count > 0 Then
+
+                ' Columns 3 and 4 of the account row hold the stored token pair.
+                accessToken = tokenDS.Tables("result").Rows(0).Item(3)
+                accessTokenSecret = tokenDS.Tables("result").Rows(0).Item(4)
+
+
+                credentials.ConsumerKey = vc.GetPrefix()
+                credentials.ConsumerSecret = vc.GetSuffix()
+                credentials.AccessToken = accessToken
+                credentials.OAuthToken = accessTokenSecret
+
+                auth.Credentials = credentials
+
+                Dim twitterCtx = New TwitterContext(auth)
+
+                ''''''' LINQ TO TWITTER PART '''''''
+
+                sendNowBW.ReportProgress(45)
+                ' True means the send did not fail. Each Finally block marks the content published
+                ' only while this flag is still True.
+                Dim tweetErro As Boolean = True
+
+
+                ' When the client is not authorized, nothing is posted, yet progress still reaches
+                ' 100 and the function returns True.
+                If (twitterCtx.AuthorizedClient.IsAuthorized) Then
+
+                    If IsNothing(tweetId) Then
+
+                        ' tweetId nem kell kép
+                        Console.WriteLine("csak szöveg")
+
+                        ' tweet send
+                        Console.WriteLine("feltölteni:" & tweetText)
+
+                        Dim status As Status
+
+                        Try
+                            status = twitterCtx.UpdateStatus(tweetText)
+
+                            Console.WriteLine("Sent tweet: " & status.ToString())
+
+                        Catch tE As TwitterQueryException
+                            MsgBox(tE.Message)
+                            tweetErro = False
+                        Finally
+                            If tweetErro = True Then
+                                tBs.setPublished(contentId)
+                            End If
+                        End Try
+
+                        sendNowBW.ReportProgress(50)
+
+                    Else
+
+                        Try
+                            Dim mediaOne = New Media()
+
+                            ' Using GetFileBytes is optional. You can load your the image as a stream however you want.
+                            mediaOne.Data = Utilities.GetFileBytes(workImagePath & tweetId)
+                            ' The upload name is fixed; the bytes come from the stored file name.
+                            mediaOne.FileName = "two.jpg"
+                            Dim mediaItems = New List(Of Media)()
+                            mediaItems.Add(mediaOne)
+
+                            sendNowBW.ReportProgress(80)
+
+                            Dim tweet = twitterCtx.TweetWithMedia(tweetText, True, mediaItems)
+
+                        Catch tE As TwitterQueryException
+                            Console.WriteLine("Error posting tweet: " + tE.Message)
+                            Console.WriteLine("Deeper: " + tE.InnerException.ToString())
+                            MsgBox(tE.Message)
+                        Finally
+                            If tweetErro = True Then
+                                tBs.setPublished(contentId)
+                            End If
+                        End Try
+
+                    End If
+
+                End If
+
+                sendNowBW.ReportProgress(100)
+                twitterCtx = Nothing
+
+            End If
+
+            ' When no queued row is found, this line is skipped and no value is set.
+            Return True
+        End If
+
+    End Function
+
+    ''' <summary>
+    ''' Unlike StartSendNow, this path has no trial-limit check before starting.
+    ''' </summary>
+    Public Sub StartSendTweet(workingOnTweetId As String)
+
+        Dim info As Object() = New Object(1) {}
+        info(0) = workingOnTweetId
+        workingOnTweetScheduled = workingOnTweetId
+
+        If sendTweet.IsBusy = False Then
+            GetMainWindow().GalleryGrid.Visibility = Windows.Visibility.Visible
+
+            sendTweet.RunWorkerAsync(info)
+        End If
+
+    End Sub
+
+    ''' <summary>
+    ''' Wired in the constructor rather than by a Handles clause.
+    ''' </summary>
+    Private Sub sendTweet_RunWorkerCompleted(sender As Object, e As RunWorkerCompletedEventArgs)
+        sendTweet.Dispose()
+
+        main.sendedTweets = main.sendedTweets + 1
+        GetMainWindow().fillQueue()
+        GetMainWindow().GalleryGrid.Visibility = Windows.Visibility.Hidden
+    End Sub
+
+    Private Sub sendTweet_ProgressChanged(ByVal sender As Object, ByVal e As ProgressChangedEventArgs)
+        GetMainWindow().ProgressTW.Value = e.ProgressPercentage
+    End Sub
+
+    Public Function SendTweetWork(ByVal sender As Object, ByVal e As DoWorkEventArgs)
+        Dim accessToken As String
+        Dim accessTokenSecret As String
+
+        Dim credentials = New InMemoryCredentials()
+        Dim auth = New PinAuthorizer()
+
+        sendTweet.ReportProgress(5)
+
+        Dim resultDS As DataSet
+        resultDS = tBs.ajaxSetPublished(e.Argument(0))
+
+        If resultDS.Tables("result").Rows.Count > 0 Then
+            Dim contentId As Integer = resultDS.Tables("result").Rows(0).Item(0)
+
+            Dim tweetId As String
+
+            If Not IsDBNull(resultDS.Tables("result").Rows(0).Item(1)) Then
+                tweetId = resultDS.Tables("result").Rows(0).Item(1)
+            Else
+                tweetId = Nothing
+            End If
+
+            sendTweet.ReportProgress(20)
+
+            Dim tweetText As String
+            If Not IsDBNull(resultDS.Tables("result").Rows(0).Item(2)) Then
+                tweetText = resultDS.Tables("result").Rows(0).Item(2)
+            Else
+                tweetText = "semmi üzi"
+            End If
+
+            If main.trial = True Then
+                tweetText = tweetText & main.trialTweetText
+            End If
+
+            sendTweet.ReportProgress(30)
+
+            Dim searchWord As String = resultDS.Tables("result").Rows(0).Item(3)
+
+            Dim tokenDS As DataSet = tCr.LoadAccountsByKey(searchWord)
+            sendTweet.ReportProgress(40)
+
+            If tokenDS.Tables("result").Rows.Count > 0 Then
+
+                accessToken = tokenDS.Tables("result").Rows(0).Item(3)
+                accessTokenSecret = tokenDS.Tables("result").Rows(0).Item(4)
+
+
+                credentials.ConsumerKey = vc.GetPrefix()
+                credentials.ConsumerSecret = vc.GetSuffix()
+                credentials.AccessToken = accessToken
+                credentials.OAuthToken = accessTokenSecret
+
+                auth.Credentials = credentials
+
+                Dim twitterCtx = New TwitterContext(auth)
+
+                ''''''' LINQ TO TWITTER PART '''''''
+
+                sendTweet.ReportProgress(45)
+                Dim tweetErro As Boolean = True
+                If (twitterCtx.AuthorizedClient.IsAuthorized) Then
+
+                    ' Comparing a String with "= Nothing" in VB is also true for an empty string,
+                    ' so an empty file name goes text-only here. The IsNothing test in SendNowWork
+                    ' sends an empty name down the image branch.
+                    If tweetId = Nothing Then
+
+                        ' tweetId nem kell kép
+                        ' tweet send
+                        Dim status As Status
+
+                        Try
+                            status = twitterCtx.UpdateStatus(tweetText)
+                        Catch tE As TwitterQueryException
+                            Console.WriteLine("Error posting tweet: " + tE.Message)
+                            Console.WriteLine("Deeper: " + tE.InnerException.ToString())
+                            MsgBox(tE.Message)
+                            tweetErro = False
+                        Finally
+                            If tweetErro = True Then
+                                tBs.setPublished(contentId)
+                            End If
+                        End Try
+
+                        sendTweet.ReportProgress(50)
+
+                    Else
+
+                        Dim mediaOne = New Media()
+
+
+                        ' Using GetFileBytes is optional. You can load your the image as a stream however you want.
+                        mediaOne.Data = Utilities.GetFileBytes(workImagePath & tweetId)
+                        mediaOne.FileName = "two.jpg"
+                        Dim mediaItems = New List(Of Media)()
+                        mediaItems.Add(mediaOne)
+
+                        sendTweet.ReportProgress(80)
+                        Try
+                            Dim tweet = twitterCtx.TweetWithMedia(tweetText, True, mediaItems)
+                        Catch tE As TwitterQueryException
+                            MsgBox(tE.Message)
+
+                        Finally
+                            If tweetErro = True Then
+                                tBs.setPublished(contentId)
+                            End If
+                        End Try
+
+                    End If
+
+                End If
+
+                sendTweet.ReportProgress(100)
+                twitterCtx = Nothing
+
+            End If
+
+            Return True
+        End If
+
+    End Function
+
+    ''' <summary>
+    ''' SetMainWindow must be called before any send starts; both start methods and all handlers
+    ''' dereference main.
+    ''' </summary>
+    Public Function GetMainWindow() As WpfApplication1.MainWindow
+        Return main
+    End Function
+
+    Public Sub SetMainWindow(ByVal value As WpfApplication1.MainWindow)
+        main = value
+    End Sub
+
+    Public Function GetMediaFolder() As String
+        Return workImagePath
+    End Function
+
+    Public Sub SetMediaFolder(ByVal value As String)
+        workImagePath = value
+    End Sub
+
+    Public Function GetKeys() As RecordViewModel
+        Return vc
+    End Function
+
+    Public Sub SetKeys(ByVal value As RecordViewModel)
+        vc = value
+    End Sub
+
+End Class

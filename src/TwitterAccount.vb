@@ -1,0 +1,369 @@
+Imports System.ComponentModel
+Imports System.Threading
+Imports LinqToTwitter
+Imports System.Data.SqlServerCe
+
+''' <summary>
+''' Keeps one connection and one adapter for all queries, so the methods expect to run one at a time
+''' and each opens and closes the connection itself.
+''' </summary>
+Public NotInheritable Class TwitterAccount
+
+    Dim auth As New RecordViewModel
+
+    ''' <summary>
+    ''' Field initializers run in declaration order, so auth must stay declared above this line.
+    ''' </summary>
+    Dim connectionString As String = auth.GetDescription()
+
+    Dim selectSQL As String
+    Dim adapter As New SqlCeDataAdapter
+    Dim connection As New SqlCeConnection(connectionString)
+    Dim licence As New LicenceChecker
+    Dim pinAuth As New PinAuthorizer
+
+    Dim credentials As IOAuthCredentials = New InMemoryCredentials()
+    Private workerThreadDb As Thread
+
+    Dim customAccountsynclock As Object = New ManualResetEvent(False)
+
+    Private WithEvents bw As BackgroundWorker = New BackgroundWorker
+
+    Dim monitorPoll As Boolean = False
+    Dim customString As String
+    Dim thisWindow As WpfApplication1.MainWindow
+
+    ''' <summary>
+    ''' Without WorkerSupportsCancellation, the CancelAsync call in StartAuthorization would throw
+    ''' InvalidOperationException.
+    ''' </summary>
+    Public Sub New()
+
+        bw.WorkerSupportsCancellation = True
+
+    End Sub
+
+    Public Function LoadAccounts() As Object
+
+        selectSQL = "Select CollectionId,CollectionType from Collections"
+        ' Open sits outside the Try, so a failure to open escapes to the caller.
+        connection.Open()
+        Dim ds As New DataSet
+
+
+        Try
+            adapter.SelectCommand = New SqlCeCommand(selectSQL, connection)
+            adapter.Fill(ds, "collections")
+        Catch ex As Exception
+            System.Console.WriteLine("Error accessing datasource: " + ex.ToString())
+        Finally
+            connection.Close()
+        End Try
+
+        ' SetMainWindow must have been called first, or thisWindow is Nothing here.
+        thisWindow.FilterComboBox.DataContext = ds.Tables("collections").DefaultView
+
+        Return ds
+
+    End Function
+
+
+    Public Function CountAccounts() As Object
+
+        selectSQL = "Select CollectionId,CollectionType from Collections"
+        connection.Open()
+        Dim ds As New DataSet
+        Dim tableCount As Integer
+
+        Try
+            adapter.SelectCommand = New SqlCeCommand(selectSQL, connection)
+            adapter.Fill(ds, "collections")
+        Catch ex As Exception
+            System.Console.WriteLine("Error accessing datasource: " + ex.ToString())
+        Finally
+            connection.Close()
+        End Try
+
+        tableCount = ds.Tables("collections").Rows.Count()
+
+        Return tableCount
+
+    End Function
+
+    Public Function LoadAccountsByKey(ByVal customString As String) As Object
+
+        selectSQL = "Select * from Collections where CollectionType like @pattern"
+        connection.Open()
+        Dim ds As New DataSet
+
+        Try
+            adapter.SelectCommand = New SqlCeCommand(selectSQL, connection)
+            ' The term is wrapped on both sides: "abc" becomes "%abc%". An empty term matches
+            ' every row, and % or _ typed by the user act as wildcards.
+            adapter.SelectCommand.Parameters.AddWithValue("@pattern", "%" & customString & "%")
+            adapter.Fill(ds, "collections")
+        Catch ex As Exception
+            System.Console.WriteLine("Error accessing datasource: " + ex.ToString())
+        Finally
+            connection.Close()
+        End Try
+
+        Return ds
+
+    End Function
+
+    ''' <summary>
+    ''' Clearing the PIN flag and text means the next authorization waits for a freshly entered PIN.
+    ''' </summary>
+    Private Sub monitorPollCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles bw.RunWorkerCompleted
+
+        monitorPoll = False
+        customString = String.Empty
+        thisWindow.TitleTextBox2.Text = String.Empty
+        LoadAccounts()
+        thisWindow.fillCollectionComboBoxAccountsList()
+        thisWindow.fillTaskComboBoxAccountsList()
+        thisWindow.loadDefaultFromPopup()
+
+
+    End Sub
+
+    Private Sub monitorPollCancelCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles bw.Disposed
+
+        monitorPoll = False
+        customString = String.Empty
+        thisWindow.TitleTextBox2.Text = String.Empty
+        LoadAccounts()
+        thisWindow.fillCollectionComboBoxAccountsList()
+        thisWindow.fillTaskComboBoxAccountsList()
+
+
+    End Sub
+
+    Private Sub monitorPollCancel(ByVal sender As Object, ByVal e As System.ComponentModel.ProgressChangedEventArgs) Handles bw.ProgressChanged
+
+        'Nothing just required for procedure
+
+
+    End Sub
+
+    Public Sub StartAuthorization()
+
+        If thisWindow.HistoryListView.SelectedItems.Count > 0 Then
+
+            ' Licence credits are checked before the browser opens; a count of zero or less blocks
+            ' authorization.
+            Dim resultCheck As Integer = CInt(licence.CountUsedLicences(thisWindow.SelectedLicenceKey))
+
+            If resultCheck > 0 Then
+
+                ' Removing before adding keeps exactly one DoWork handler however often this runs,
+                ' and removing an absent handler does nothing.
+                RemoveHandler bw.DoWork, AddressOf AuthorizeAccount
+                AddHandler bw.DoWork, AddressOf AuthorizeAccount
+
+                If Not bw.IsBusy = True Then
+
+                    ' Start the asynchronous operation.
+                    bw.RunWorkerAsync(thisWindow)
+
+                Else
+
+                    ' CancelAsync only requests cancellation, and IsBusy stays true until the
+                    ' worker returns, so the restart below runs only if it has already finished.
+                    bw.CancelAsync()
+
+                    If Not bw.IsBusy = True Then
+                        ' Start the asynchronous operation to check if cancel has completed.
+                        bw.RunWorkerAsync(thisWindow)
+                    End If
+
+                End If
+
+            Else
+
+
+                MsgBox("This account has no credits, please select another to monitor")
+
+
+            End If
+
+        Else
+
+
+            MsgBox("Please select an account to monitor")
+
+        End If
+
+
+    End Sub
+
+    ''' <summary>
+    ''' Runs on the worker thread. Authorize blocks inside the GetPin callback until the UI supplies
+    ''' the PIN.
+    ''' </summary>
+    Public Sub AuthorizeAccount(ByVal sender As System.Object, ByVal e As System.ComponentModel.DoWorkEventArgs)
+
+        Dim isValid As Boolean
+
+        Dim thisAuth As PinAuthorizer
+        Dim thisCreds As IOAuthCredentials = New InMemoryCredentials()
+
+        thisCreds.ConsumerKey = auth.GetPrefix
+        thisCreds.ConsumerSecret = auth.GetSuffix
+        thisAuth = New PinAuthorizer
+
+        With thisAuth
+
+            .UseCompression = True
+            .Credentials = thisCreds
+
+
+            ' The callback's return value is the PIN passed to Twitter.
+            .GetPin = AddressOf monitorPollWaitProgress
+
+            .GoToTwitterAuthorization =
+                Sub(pageLink)
+                    Process.Start(pageLink)
+
+                End Sub
+
+        End With
+
+        ' Errors from Authorize are swallowed; IsAuthorized alone decides which path follows.
+        Try
+            thisAuth.Authorize()
+        Catch ex As Exception
+        End Try
+
+        If thisAuth.IsAuthorized Then
+            selectSQL = "select * from collections where collectionId = @collectionId"
+
+            Dim checkCommand As SqlCeCommand
+            checkCommand = New SqlCeCommand(selectSQL, connection)
+            ' Coalescing to an empty string keeps the parameter value non-null.
+            checkCommand.Parameters.AddWithValue("@collectionId", If(thisAuth.Credentials.UserId, String.Empty))
+            Dim newreader As SqlCeDataReader
+
+
+            ' Open and ExecuteReader sit outside the Try, so their exceptions end DoWork and reach
+            ' RunWorkerCompleted as e.Error.
+            connection.Open()
+            newreader = checkCommand.ExecuteReader()
+
+            Try
+                isValid = newreader.Read()
+            Catch ex As Exception
+                System.Console.WriteLine("Error accessing datasource: " + ex.ToString())
+            Finally
+                newreader.Close()
+                connection.Close()
+            End Try
+
+            ' A row with this user id means the account is already stored.
+            If isValid Then
+
+                MsgBox("This account has already been added", MsgBoxStyle.OkOnly)
+
+            Else
+
+                selectSQL = "Insert into Collections (CollectionType,CollectionId,collectionAccessToken,collectionOauthToken,mapId) VALUES (@collectionType,@collectionId,@accessToken,@oauthToken,@mapId)"
+
+                Try
+                    connection.Open()
+                    adapter.InsertCommand = New SqlCeCommand(selectSQL, connection)
+                    ' The screen name is stored with an "@" prefix, e.g. "@name", and is the
+                    ' column LoadAccountsByKey searches.
+                    adapter.InsertCommand.Parameters.AddWithValue("@collectionType", "@" & thisAuth.Credentials.ScreenName)
+                    adapter.InsertCommand.Parameters.AddWithValue("@collectionId", If(thisAuth.Credentials.UserId, String.Empty))
+                    adapter.InsertCommand.Parameters.AddWithValue("@accessToken", If(thisAuth.Credentials.AccessToken, String.Empty))
+                    adapter.InsertCommand.Parameters.AddWithValue("@oauthToken", If(thisAuth.Credentials.OAuthToken, String.Empty))
+                    ' mapId ties the stored account to the licence key that was checked.
+                    adapter.InsertCommand.Parameters.AddWithValue("@mapId", If(thisWindow.SelectedLicenceKey, String.Empty))
+                    adapter.InsertCommand.ExecuteNonQuery()
+                    System.Console.WriteLine("account parameters inserted successfully.")
+                Catch ex As Exception
+                    MsgBox("Sorry there was a probem adding this account, please contact us quoting error id 2334", MsgBoxStyle.OkOnly)
+                Finally
+                    connection.Close()
+                End Try
+
+            End If
+
+        Else
+            MsgBox("Sorry there was a probem adding this account, please contact us quoting error id 1211", MsgBoxStyle.OkOnly)
+        End If
+
+        e.Result = "End"
+
+    End Sub
+
+
+    ''' <summary>
+    ''' Polls every 300 ms: while the flag is False the counter is reset to 1, so the loop only
+    ''' exits once SetPinEntered(True) is seen, with no time limit.
+    ''' </summary>
+    Private Function monitorPollWaitProgress() As String
+
+        Dim monitorPollWaitTimeout As Integer = 1
+
+
+        For monitorPollWaitTimeout = 1 To 2
+
+            Thread.Sleep(300)
+
+            If monitorPoll = True Then
+                monitorPollWaitTimeout = monitorPollWaitTimeout + 1
+
+            Else
+                monitorPollWaitTimeout = 1
+
+
+            End If
+
+        Next
+
+        Return customString
+
+    End Function
+
+    Public Function GetLicences() As LicenceChecker
+        GetLicences = licence
+    End Function
+    Public Sub SetLicences(ByVal value As LicenceChecker)
+        licence = value
+    End Sub
+
+
+
+    Public Function GetPinEntered() As Boolean
+        GetPinEntered = monitorPoll
+    End Function
+    Public Sub SetPinEntered(ByVal value As Boolean)
+        monitorPoll = value
+    End Sub
+
+
+    Public Function GetPinCode() As String
+
+        GetPinCode = customString
+
+    End Function
+
+    ''' <summary>
+    ''' Set the PIN before SetPinEntered(True), or the polling loop can return the previous value.
+    ''' </summary>
+    Public Sub SetPinCode(ByVal value As String)
+        customString = value
+    End Sub
+
+
+    Public Function GetMainWindow() As WpfApplication1.MainWindow
+        GetMainWindow = thisWindow
+    End Function
+
+    Public Sub SetMainWindow(ByVal value As WpfApplication1.MainWindow)
+        thisWindow = value
+    End Sub
+
+End Class

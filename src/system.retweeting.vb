@@ -1,0 +1,576 @@
+Imports LinqToTwitter
+Imports System.ComponentModel
+Imports System.Data.SqlServerCe
+
+Public NotInheritable Class RetweetScheduler
+
+    Dim xml As New RecordViewModel
+    Private mWindow As MainWindow
+    Dim MyTwitterCred As IOAuthCredentials = New InMemoryCredentials()
+    Dim twitterCtx As TwitterContext
+    Dim auth As New PinAuthorizer()
+    Dim globCS As String = xml.GetDescription()
+    Dim queryStr As String
+    Dim md As New TwitterAccount
+    Dim taskList As New Dictionary(Of String, System.Windows.Threading.DispatcherTimer)
+
+    Public Sub New()
+        retweetNowBW.WorkerReportsProgress = True
+        AddHandler retweetNowBW.ProgressChanged, AddressOf retweetNowBW_ProgressChanged
+        AddHandler retweetNowBW.DoWork, AddressOf DoRetweetNow
+        AddHandler retweetNowBW.RunWorkerCompleted, AddressOf retweetNowBWWorkerCompleted
+        AddHandler RetweetFromTaskBW.DoWork, AddressOf DoRetweetFromTask
+        AddHandler RetweetFromTaskBW.RunWorkerCompleted, AddressOf retweetFromTaskBWWorkerCompleted
+    End Sub
+
+    Sub ShowRetweetSettings(callingTaskID As String)
+
+        Dim ds_task As DataSet
+        ds_task = md.LoadAccountsByKey(callingTaskID)
+        Dim dr_task As DataRow = ds_task.Tables("RetweetingTasks").Rows(0)
+
+        mWindow.tweetBox.Text = dr_task(10)
+        If dr_task(9) = 1 Then
+            mWindow.PinnedCheckBox.IsChecked = True
+        Else
+            mWindow.PinnedCheckBox.IsChecked = False
+        End If
+
+
+    End Sub
+
+    Sub ReloadTimers()
+
+
+        stopRetweeting()
+
+        ' cleaning list of running tasks!
+        taskList.Clear()
+
+        Dim data_set As DataSet
+        Dim oAdapt As SqlCeDataAdapter = New SqlCeDataAdapter
+        Dim oConn As SqlCeConnection = New SqlCeConnection(globCS)
+        queryStr = "SELECT * FROM [RetweetingTasks]"
+        oConn.Open()
+        data_set = New DataSet
+
+        Try
+            oAdapt.SelectCommand = New SqlCeCommand(queryStr, oConn)
+            oAdapt.Fill(data_set, "RetweetingTasks")
+
+        Catch ex As Exception
+            Console.WriteLine("[myex]: " + ex.ToString)
+        Finally
+
+        End Try
+        oConn.Close()
+
+
+        '<<finished getting the table of retweeting tasks from the db
+
+        '<<now looping and starting  periodically retweeting for each service:
+
+        Dim dr_task As DataRow
+        For Each dr_task In data_set.Tables("RetweetingTasks").Rows
+            Dim timer As System.Windows.Threading.DispatcherTimer
+            Dim taskID As String
+            If dr_task(9) = 1 Then
+                taskID = dr_task(2)
+                timer = New System.Windows.Threading.DispatcherTimer
+                ' storing the taskID in the .TAG , because we could handle n correspondent timers
+                timer.Tag = taskID
+                timer.Interval = New TimeSpan(0, dr_task(10), 0)
+                taskList.Add(taskID, timer)
+            End If
+        Next
+
+        Dim keyValuePair As KeyValuePair(Of String, System.Windows.Threading.DispatcherTimer)
+
+        For Each keyValuePair In taskList
+            AddHandler keyValuePair.Value.Tick, AddressOf backgroundRetweetNowBW_DoWork
+
+            keyValuePair.Value.Start()
+        Next
+    End Sub
+
+    Sub stopRetweeting()
+
+        Dim keyValuePair As KeyValuePair(Of String, System.Windows.Threading.DispatcherTimer)
+
+        For Each keyValuePair In taskList
+            keyValuePair.Value.Stop()
+
+        Next
+
+
+    End Sub
+
+
+    Sub restartRetweeting(callingTaskID As String)
+
+        Dim data_task As DataSet
+        data_task = md.LoadAccountsByKey(callingTaskID)
+
+        Dim dr_task As DataRow = data_task.Tables("RetweetingTasks").Rows(0)
+
+        'if exists timerJob that handles "callingTaskID"-"task" ... stop it 
+        If taskList.ContainsKey(callingTaskID) Then
+
+            taskList(callingTaskID).Stop()
+            ' review "times" the timer fire:
+
+            taskList(callingTaskID).Interval = New TimeSpan(0, dr_task(10), 0)
+
+            'still a step further; wether the task is/not autoRetweet set...
+            If dr_task(9) = 1 Then
+                'now check if... restart it
+                taskList(callingTaskID).Start()
+            Else
+                taskList(callingTaskID).Stop()
+            End If
+
+        End If
+
+    End Sub
+
+
+    Private Sub backgroundRetweetNowBW_DoWork(sender As Object, e As EventArgs)
+        QueueRetweetFromTask(sender.tag)
+    End Sub
+
+    Public Function UpdateEntry(fCode As Integer, fText As String)
+
+
+        Dim da As New SqlCeDataAdapter
+        Dim myConnection As New SqlCeConnection(globCS)
+
+        queryStr = "UPDATE [RetweetingTasks] SET [textToRetweet] = " & fCode & "  , flag=" & fText & "  ; "
+
+        myConnection.Open()
+
+        Try
+
+            da.UpdateCommand = New SqlCeCommand(queryStr, myConnection)
+            da.UpdateCommand.ExecuteNonQuery()
+            Console.WriteLine("[Query_executed]...")
+        Catch myex As Exception
+            Console.WriteLine("[myex]: " + myex.ToString)
+            MsgBox("[db_error]")
+
+        Finally
+
+        End Try
+
+        myConnection.Close()
+
+    End Function
+    Public Function TryUpdateEntry(fCode As Integer, fText As String)
+
+
+        Dim da As New SqlCeDataAdapter
+        Dim myConnection As New SqlCeConnection(globCS)
+
+        queryStr = "UPDATE [RetweetingTasks] SET [autoRetweet] = " & fCode & "  , flag=" & fText & "  ; "
+
+        myConnection.Open()
+
+        Try
+
+            da.UpdateCommand = New SqlCeCommand(queryStr, myConnection)
+            da.UpdateCommand.ExecuteNonQuery()
+            Console.WriteLine("[Query_executed]...")
+        Catch myex As Exception
+            Console.WriteLine("[myex]: " + myex.ToString)
+            MsgBox("[db_error]")
+
+        Finally
+
+        End Try
+
+        myConnection.Close()
+
+        Return True
+    End Function
+
+    Public Function SyncEntries(toTweet As List(Of String), fText As String)
+
+
+        Dim da As New SqlCeDataAdapter
+        Dim myConnection As New SqlCeConnection(globCS)
+        Dim iRowsUpdated As Integer = 0
+
+        For Each item As String In toTweet
+
+            queryStr = ResourceStrings.DecodeString(-1084468159) & item & ResourceStrings.DecodeString(-1084468193) & fText & "  ; "
+
+            myConnection.Open()
+            Dim ds As New DataSet
+
+            Try
+                da.SelectCommand = New SqlCeCommand(queryStr, myConnection)
+                da.Fill(ds, ResourceStrings.DecodeString(-1084468217))
+            Catch myex As Exception
+                Console.WriteLine("[myex]: " + myex.ToString)
+
+            Finally
+                myConnection.Close()
+            End Try
+
+            If ds.Tables(ResourceStrings.DecodeString(-1084468217)).Rows.Count = 0 Then
+                iRowsUpdated += 1
+                queryStr = ResourceStrings.DecodeString(-1084468240) & item & "  ; "
+                Console.WriteLine(queryStr)
+
+                myConnection.Open()
+
+                Try
+
+                    da.InsertCommand = New SqlCeCommand(queryStr, myConnection)
+                    da.InsertCommand.ExecuteNonQuery()
+                Catch myex As Exception
+                    Console.WriteLine("[myex]: " + myex.ToString)
+
+                Finally
+
+                End Try
+
+                queryStr = ResourceStrings.DecodeString(-1084468374) & fText & ResourceStrings.DecodeString(-1084468401) & item & "  ; "
+
+                Try
+
+                    da.UpdateCommand = New SqlCeCommand(queryStr, myConnection)
+                    da.UpdateCommand.ExecuteNonQuery()
+                    Console.WriteLine("[Query_executed]...")
+                Catch myex As Exception
+                    Console.WriteLine("[myex]: " + myex.ToString)
+                    MsgBox("[db_error]")
+
+                Finally
+
+                End Try
+
+                myConnection.Close()
+            End If
+
+        Next
+
+        Return iRowsUpdated
+    End Function
+    Public Function FetchEntries(fText As String, fStart As Integer, fCount As Integer)
+
+        Dim da As New SqlCeDataAdapter
+        Dim myConnection As New SqlCeConnection(globCS)
+
+        queryStr = ResourceStrings.DecodeString(-1084468431) & fText & ResourceStrings.DecodeString(-1084483855) & fStart & ResourceStrings.DecodeString(-1084485762) & fCount & ResourceStrings.DecodeString(-1084485786)
+
+        myConnection.Open()
+        Dim ds As New DataSet
+
+        Try
+            da.SelectCommand = New SqlCeCommand(queryStr, myConnection)
+            da.Fill(ds, "RetweetingTasks")
+        Catch myex As Exception
+            Console.WriteLine("[myex]: " + myex.ToString)
+
+        Finally
+            myConnection.Close()
+        End Try
+
+        Return ds
+    End Function
+
+    Public Function FetchSingleValue(fText As String)
+
+        Dim da As New SqlCeDataAdapter
+        Dim myConnection As New SqlCeConnection(globCS)
+
+        queryStr = ResourceStrings.DecodeString(-1084468477) & fText & ResourceStrings.DecodeString(-1084483903)
+
+        myConnection.Open()
+        Dim ds As New DataSet
+
+        Try
+            da.SelectCommand = New SqlCeCommand(queryStr, myConnection)
+            da.Fill(ds, ResourceStrings.DecodeString(-1084486039))
+        Catch myex As Exception
+            Console.WriteLine("[myex]: " + myex.ToString)
+
+        Finally
+            myConnection.Close()
+        End Try
+
+        Return ds.Tables(ResourceStrings.DecodeString(-1084486039)).Rows(0)(0)
+    End Function
+
+    Public Function DeleteEntries(toDelete As List(Of String))
+
+        Dim da As New SqlCeDataAdapter
+        Dim myConnection As New SqlCeConnection(globCS)
+
+        myConnection.Open()
+
+        For Each item As String In toDelete
+
+            queryStr = ResourceStrings.DecodeString(-1084468534) & item & "';"
+
+            Try
+
+                da.DeleteCommand = New SqlCeCommand(queryStr, myConnection)
+                da.DeleteCommand.ExecuteNonQuery()
+                Console.WriteLine(ResourceStrings.DecodeString(-1084489282))
+            Catch myex As Exception
+                Console.WriteLine("[myex]: " + myex.ToString)
+                MsgBox("[db_error]")
+
+            Finally
+
+            End Try
+
+        Next
+
+        myConnection.Close()
+
+        Return True
+    End Function
+
+    Public Function BeginRetweetNow(columnName As String, retweetMsgSource As String) As Object
+        If retweetMsgSource <> String.Empty Then
+
+            Dim data_ As DataSet
+            Dim da As New SqlCeDataAdapter
+            Dim myConnection As New SqlCeConnection(globCS)
+
+            queryStr = ResourceStrings.DecodeString(-1084468574) & columnName & ResourceStrings.DecodeString(-1084468621) & retweetMsgSource & "  ; "
+            myConnection.Open()
+            data_ = New DataSet
+            Try
+                da.SelectCommand = New SqlCeCommand(queryStr, myConnection)
+                da.Fill(data_, "RetweetingTasks")
+            Catch myex As Exception
+                Console.WriteLine("[myex]: " + myex.ToString)
+            Finally
+                myConnection.Close()
+            End Try
+
+            Dim transferStatus As String = data_.Tables("RetweetingTasks").Rows(0)(0)
+
+            Dim params(2) As Object
+            params(0) = transferStatus
+            params(1) = retweetMsgSource
+            If Not retweetNowBW.IsBusy Then
+                mWindow.SetRetweetNowProgressBar.Visibility = System.Windows.Visibility.Visible
+                mWindow.SetRetweetNowBtn.Visibility = System.Windows.Visibility.Hidden
+                retweetNowBW.RunWorkerAsync(params)
+                mWindow.FooterGrid.Visibility = System.Windows.Visibility.Visible
+                System.Windows.Forms.Cursor.Current = System.Windows.Forms.Cursors.WaitCursor
+            End If
+
+
+        End If
+    End Function
+
+    Private Sub retweetNowBWWorkerCompleted(sender As Object, e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles retweetNowBW.RunWorkerCompleted
+        mWindow.fillRetweeter()
+        mWindow.SignatureImage.Source = Nothing
+        mWindow.SetRetweetNowProgressBar.Visibility = System.Windows.Visibility.Hidden
+        mWindow.SetRetweetNowBtn.Visibility = System.Windows.Visibility.Hidden
+    End Sub
+
+    Private Sub retweetNowBW_ProgressChanged(sender As Object, e As System.ComponentModel.ProgressChangedEventArgs)
+        mWindow.SetRetweetNowProgressBar.Value = e.ProgressPercentage
+    End Sub
+
+    Public Function DoRetweetNow(ByVal sender As Object, ByVal e As System.ComponentModel.DoWorkEventArgs) As Object
+        'need to call retweet function on the retweetMsgID with the heaviest part of the following:
+        Dim MyTwitterCred As IOAuthCredentials = New InMemoryCredentials()
+
+        Dim auth As New PinAuthorizer()
+        Dim retweetMsgId As String = CStr(e.Argument(0))
+        Dim retweetMsgSource As String = CStr(e.Argument(1))
+        retweetNowBW.ReportProgress(5)
+        Dim queryError As Boolean = False
+        Dim taskSubData As DataSet = md.LoadAccountsByKey(retweetMsgSource)
+        retweetNowBW.ReportProgress(40)
+
+
+        '###############here we get just the first account available. 
+        If taskSubData.Tables("RetweetingTasks").Rows.Count > 0 Then
+
+            Dim Access_token As String
+            Dim Access_Secret As String
+            Access_token = taskSubData.Tables("RetweetingTasks").Rows(0)(3)
+            Access_Secret = taskSubData.Tables("RetweetingTasks").Rows(0)(4)
+
+            MyTwitterCred.ConsumerKey = xml.GetPrefix()
+            MyTwitterCred.ConsumerSecret = xml.GetSuffix()
+            MyTwitterCred.AccessToken = Access_token
+            MyTwitterCred.OAuthToken = Access_Secret
+            auth.Credentials = MyTwitterCred
+            Dim twitterCtx As New TwitterContext(auth)
+
+            retweetNowBW.ReportProgress(55)
+
+            If twitterCtx.AuthorizedClient.IsAuthorized = True Then
+                Try
+                    Dim respTweet = twitterCtx.Retweet(retweetMsgId)
+                Catch ex As Exception
+                    queryError = True
+                End Try
+
+            End If
+
+
+        End If
+
+        Dim da As New SqlCeDataAdapter
+        Dim myConnection As New SqlCeConnection(globCS)
+        retweetNowBW.ReportProgress(75)
+        myConnection.Open()
+
+
+
+        queryStr = "DELETE FROM [toReplyTweets] WHERE [id] = @id AND [flag] = @flag;"
+
+        Try
+
+            da.DeleteCommand = New SqlCeCommand(queryStr, myConnection)
+            da.DeleteCommand.Parameters.AddWithValue("@id", retweetMsgId)
+            da.DeleteCommand.Parameters.AddWithValue("@flag", retweetMsgSource)
+            da.DeleteCommand.ExecuteNonQuery()
+
+        Catch myex As Exception
+            Console.WriteLine("[myex]: " + myex.ToString)
+
+
+        Finally
+
+        End Try
+
+
+        myConnection.Close()
+        retweetNowBW.ReportProgress(100)
+        e.Result = queryError
+
+
+    End Function
+
+
+    Private WithEvents retweetNowBW As New BackgroundWorker
+
+    Public Function QueueRetweetFromTask(retweetMsgType As String) As Object
+        If retweetMsgType <> String.Empty Then
+
+            Dim data_ As DataSet
+            Dim da As New SqlCeDataAdapter
+            Dim myConnection As New SqlCeConnection(globCS)
+
+            queryStr = "SELECT [transferStatus] FROM [RetweetingTasks] WHERE [flag] = @flag;"
+            myConnection.Open()
+            data_ = New DataSet
+            Try
+                da.SelectCommand = New SqlCeCommand(queryStr, myConnection)
+                da.SelectCommand.Parameters.AddWithValue("@flag", retweetMsgType)
+                da.Fill(data_, "RetweetingTasks")
+            Catch myex As Exception
+                Console.WriteLine("[myex]: " + myex.ToString)
+            Finally
+                myConnection.Close()
+            End Try
+
+            If data_.Tables("RetweetingTasks").Rows.Count > 0 Then
+                Dim transferStatus As String = data_.Tables("RetweetingTasks").Rows(0)(0)
+
+                Dim params(2) As Object
+                params(0) = transferStatus
+                params(1) = retweetMsgType
+                If Not RetweetFromTaskBW.IsBusy Then
+                    RetweetFromTaskBW.RunWorkerAsync(params)
+                End If
+            End If
+        End If
+    End Function
+
+    Private Sub retweetFromTaskBWWorkerCompleted(sender As Object, e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles RetweetFromTaskBW.RunWorkerCompleted
+        mWindow.fillRetweeter()
+
+    End Sub
+    Public Function DoRetweetFromTask(ByVal sender As Object, ByVal e As System.ComponentModel.DoWorkEventArgs) As Object
+        'need to call retweet function on the retweetMsgID with the heaviest part of the following:
+        Dim MyTwitterCred As IOAuthCredentials = New InMemoryCredentials()
+
+        Dim auth As New PinAuthorizer()
+        Dim retweetMsgId As String = CStr(e.Argument(0))
+        Dim retweetMsgSource As String = CStr(e.Argument(1))
+
+
+        Dim queryError As Boolean = False
+        Dim taskSubData As DataSet = md.LoadAccountsByKey(retweetMsgSource)
+
+
+        '###############here we get just the first account available. 
+        If taskSubData.Tables("RetweetingTasks").Rows.Count > 0 Then
+
+            Dim Access_token As String
+            Dim Access_Secret As String
+            Access_token = taskSubData.Tables("RetweetingTasks").Rows(0)(3)
+            Access_Secret = taskSubData.Tables("RetweetingTasks").Rows(0)(4)
+
+            MyTwitterCred.ConsumerKey = xml.GetPrefix()
+            MyTwitterCred.ConsumerSecret = xml.GetSuffix()
+            MyTwitterCred.AccessToken = Access_token
+            MyTwitterCred.OAuthToken = Access_Secret
+            auth.Credentials = MyTwitterCred
+            Dim twitterCtx As New TwitterContext(auth)
+
+            If twitterCtx.AuthorizedClient.IsAuthorized = True Then
+                Try
+                    Dim respTweet = twitterCtx.Retweet(retweetMsgId)
+                Catch ex As Exception
+                    Console.WriteLine(ex.Message)
+                    queryError = True
+                End Try
+            End If
+
+
+        End If
+
+        Dim da As New SqlCeDataAdapter
+        Dim myConnection As New SqlCeConnection(globCS)
+
+
+        myConnection.Open()
+
+        queryStr = "DELETE FROM [toReplyTweets] WHERE [id] = @id AND [flag] = @flag;"
+
+        Try
+
+            da.DeleteCommand = New SqlCeCommand(queryStr, myConnection)
+            da.DeleteCommand.Parameters.AddWithValue("@id", retweetMsgId)
+            da.DeleteCommand.Parameters.AddWithValue("@flag", retweetMsgSource)
+            da.DeleteCommand.ExecuteNonQuery()
+
+        Catch myex As Exception
+            Console.WriteLine("[myex]: " + myex.ToString)
+
+
+        Finally
+
+        End Try
+
+
+        myConnection.Close()
+
+
+    End Function
+
+    Private WithEvents RetweetFromTaskBW As New BackgroundWorker
+
+    Public Function GetMainWindow() As MainWindow
+        Return mWindow
+    End Function
+
+    Public Sub SetMainWindow(value As MainWindow)
+        mWindow = value
+    End Sub
+
+End Class
