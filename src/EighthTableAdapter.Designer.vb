@@ -139,7 +139,7 @@ Public NotInheritable Class EighthTableAdapter
      Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
     Private Sub InitConnection()
         Me._connection = New Global.System.Data.SqlServerCe.SqlCeConnection()
-        Me._connection.ConnectionString = Global.WpfApplication1.MySettings.Default.DbConnectionString
+        Me._connection.ConnectionString = Global.WpfApplication1.My.MySettings.Default.DbConnectionString
     End Sub
     
     <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _

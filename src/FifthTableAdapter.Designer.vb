@@ -146,7 +146,7 @@ Public NotInheritable Class FifthTableAdapter
      Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
     Private Sub InitConnection()
         Me._connection = New Global.System.Data.SqlServerCe.SqlCeConnection()
-        Me._connection.ConnectionString = Global.WpfApplication1.MySettings.Default.DbConnectionDebug
+        Me._connection.ConnectionString = Global.WpfApplication1.My.MySettings.Default.DbConnectionDebug
     End Sub
     
     <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _

@@ -5,7 +5,7 @@ Friend Module SettingsAccess
     ''' <summary>
     ''' Returns the shared instance whose DbConnectionString opens the adapter's connection.
     ''' </summary>
-    Friend Function GetSettings() As Global.WpfApplication1.MySettings
-        Return Global.WpfApplication1.MySettings.Default
+    Friend Function GetSettings() As Global.WpfApplication1.My.MySettings
+        Return Global.WpfApplication1.My.MySettings.Default
     End Function
 End Module

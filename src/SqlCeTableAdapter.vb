@@ -163,7 +163,7 @@ Public NotInheritable Class SqlCeTableAdapter
      DebuggerNonUserCode()>
     Private Sub InitConnection()
         Me._connection = New SqlCeConnection()
-        Me._connection.ConnectionString = Global.WpfApplication1.MySettings.Default.DbConnectionString
+        Me._connection.ConnectionString = Global.WpfApplication1.My.MySettings.Default.DbConnectionString
     End Sub
 
     <GeneratedCode("System.Data.Design.TypedDataSetGenerator", "4.0.0.0"),

@@ -6,16 +6,16 @@ Namespace My
     ''' </summary>
     ''' <remarks></remarks>
     <Global.Microsoft.VisualBasic.HideModuleName()> _
-    Module MyProject
+    Module MyWpfExtenstionModule
 
         ''' <summary>
         ''' These holders are read only through the accessors below, so each accessor returns a held
         ''' instance rather than building a new one per call.
         ''' </summary>
-        Private s_Computer As New InstanceHolder.ThreadLocalInstance(Of Global.Microsoft.VisualBasic.Devices.Computer)
-        Private s_User As New InstanceHolder.ThreadLocalInstance(Of Global.Microsoft.VisualBasic.ApplicationServices.User)
-        Private s_MyWpfWindows As New InstanceHolder.ThreadLocalInstance(Of MyWindows)
-        Private s_Log As New InstanceHolder.ThreadLocalInstance(Of Global.Microsoft.VisualBasic.Logging.Log)
+        Private s_Computer As New ThreadSafeObjectProvider(Of Global.Microsoft.VisualBasic.Devices.Computer)
+        Private s_User As New ThreadSafeObjectProvider(Of Global.Microsoft.VisualBasic.ApplicationServices.User)
+        Private s_MyWpfWindows As New ThreadSafeObjectProvider(Of MyWindows)
+        Private s_Log As New ThreadSafeObjectProvider(Of Global.Microsoft.VisualBasic.Logging.Log)
 
         ''' <summary>
         ''' Returns the current WPF Application Object
@@ -69,10 +69,10 @@ Namespace My
         Friend NotInheritable Class MyWindows
 
             ''' <summary>
-            ''' Each window is held in a public field, so one instance per window type is shared
+            ''' The compiler adds one member per window type (MainWindow among them) through the
+            ''' attribute above; other windows are held in a public field, so one instance is shared
             ''' through this object.
             ''' </summary>
-            Public MainWindow As Global.WpfApplication1.MainWindow
             Public UpdatePopup As Global.WpfApplication1.updatePopupWindow
 
             ''' <summary>
@@ -81,6 +81,26 @@ Namespace My
             ''' </summary>
             <Global.System.ThreadStatic()> _
             Private Shared windowsBeingCreated As Global.System.Collections.Hashtable
+
+            <Global.System.Diagnostics.DebuggerHidden()> _
+            Private Shared Function Create__Instance__(Of T As {New, Global.System.Windows.Window})(ByVal Instance As T) As T
+                If Instance Is Nothing Then
+                    If windowsBeingCreated Is Nothing Then windowsBeingCreated = New Global.System.Collections.Hashtable()
+                    If windowsBeingCreated.ContainsKey(GetType(T)) Then Throw New Global.System.InvalidOperationException("The window cannot be accessed via My.Windows from the Window constructor.")
+                    windowsBeingCreated.Add(GetType(T), Nothing)
+                    Try
+                        Return New T()
+                    Finally
+                        windowsBeingCreated.Remove(GetType(T))
+                    End Try
+                End If
+                Return Instance
+            End Function
+
+            <Global.System.Diagnostics.DebuggerHidden()> _
+            Private Sub Dispose__Instance__(Of T As Global.System.Windows.Window)(ByRef instance As T)
+                instance = Nothing
+            End Sub
 
             <Global.System.ComponentModel.EditorBrowsableAttribute(Global.System.ComponentModel.EditorBrowsableState.Never)> _
             <Global.System.Diagnostics.DebuggerHidden()> _
