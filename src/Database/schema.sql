@@ -31,3 +31,13 @@ CREATE TABLE deleted_tweets (
     id INTEGER PRIMARY KEY,
     tweetId NVARCHAR(100) COLLATE NOCASE
 );
+
+-- The tweet queue (TweetSender.vb, the queue panel): an image file name and/or a text, sent from the
+-- account whose search key is in account; published turns 1 once sent.
+CREATE TABLE tweetsToSendList (
+    id INTEGER PRIMARY KEY,
+    image NVARCHAR(255) COLLATE NOCASE,
+    text NVARCHAR(280) COLLATE NOCASE,
+    account NVARCHAR(100) COLLATE NOCASE,
+    published INT NOT NULL DEFAULT 0
+);
