@@ -2,7 +2,8 @@
 ' Its folder is the environment variable LINQTOTWITTER_STANDIN_DIR, or LinqToTwitter-standin in the
 ' system temp folder. Each post is a file <id>.txt there: "key: value" lines (id, kind, account,
 ' then possibly_sensitive / retweet_of / one "media:" line per item), a blank line, then the text
-' as sent. Media bytes are saved beside it as <id>-<n>-<file name>.
+' as sent. Media bytes are saved beside it as <id>-<n>-<file name>. Reading back gives every post
+' with its author and the addresses of its media files.
 Imports System.IO
 Imports System.Text
 
@@ -45,6 +46,34 @@ Namespace LinqToTwitter
                 File.WriteAllText(Path.Combine(dir, id & ".txt"), head.ToString() & Environment.NewLine & text)
 
                 Return New Status With {.StatusID = id.ToString(), .Text = text}
+            End SyncLock
+        End Function
+
+        ''' <summary>
+        ''' Every recorded post, oldest first. Its author is the account whose access token posted it: the
+        ''' token begins with the user id, and the sign-in names that user "user" &amp; id.
+        ''' </summary>
+        Friend Shared Function ReadAll() As List(Of Status)
+            SyncLock gate
+                Dim dir As String = Folder
+                Dim posts As New List(Of Status)
+                For Each f In Directory.GetFiles(dir, "*.txt")
+                    Dim n As Long
+                    If Not Long.TryParse(Path.GetFileNameWithoutExtension(f), n) Then Continue For
+                    Dim content As String = File.ReadAllText(f)
+                    Dim split As Integer = content.IndexOf(Environment.NewLine & Environment.NewLine)
+                    Dim post As New Status With {.StatusID = n.ToString(), .Text = content.Substring(split + 2 * Environment.NewLine.Length),
+                                                 .MediaUrls = New List(Of String)}
+                    For Each line In content.Substring(0, split).Split({Environment.NewLine}, StringSplitOptions.None)
+                        If line.StartsWith("account: ") Then post.ScreenName = "user" & line.Substring(9).Split("-"c)(0)
+                        If line.StartsWith("media: ") Then
+                            Dim name As String = line.Substring(7, line.LastIndexOf(" (") - 7)
+                            post.MediaUrls.Add(New Uri(Path.Combine(dir, name)).AbsoluteUri)
+                        End If
+                    Next
+                    posts.Add(post)
+                Next
+                Return posts.OrderBy(Function(p) CLng(p.StatusID)).ToList()
             End SyncLock
         End Function
 

@@ -1,7 +1,8 @@
 ' Stand-in for the LinqToTwitter client library and the Twitter service behind it, for this machine:
-' posting a status, a status with media and a retweet. Only the members the program calls, written
-' from its callers. Each post is refused unless the authorizer is authorized, and is otherwise
-' recorded by StandInService with a new id, where what the program sent can be read back.
+' posting a status, a status with media and a retweet, and reading the posts back with their media.
+' Only the members the program calls, written from its callers. Each post and each reading is refused
+' unless the authorizer is authorized; a post is otherwise recorded by StandInService with a new id,
+' where what the program sent can be read back.
 Imports System.IO
 
 Namespace LinqToTwitter
@@ -26,11 +27,23 @@ Namespace LinqToTwitter
             Return Post("retweet", "", "retweet_of: " & statusID, Nothing)
         End Function
 
-        Private Function Post(kind As String, text As String, extra As String, mediaItems As List(Of Media)) As Status
+        ''' <summary>Every post the service holds, oldest first, to be queried with LINQ.</summary>
+        Public ReadOnly Property Statuses As IQueryable(Of Status)
+            Get
+                RefuseUnauthorized()
+                Return StandInService.ReadAll().AsQueryable()
+            End Get
+        End Property
+
+        Private Sub RefuseUnauthorized()
             If Not AuthorizedClient.IsAuthorized Then
                 Throw New TwitterQueryException("Could not authenticate you.",
                     New UnauthorizedAccessException("The credentials carry no access token."))
             End If
+        End Sub
+
+        Private Function Post(kind As String, text As String, extra As String, mediaItems As List(Of Media)) As Status
+            RefuseUnauthorized()
             Return StandInService.Record(kind, AuthorizedClient.Credentials.AccessToken, text, extra, mediaItems)
         End Function
 
@@ -39,6 +52,8 @@ Namespace LinqToTwitter
     Public Class Status
         Public Property StatusID As String
         Public Property Text As String
+        Public Property ScreenName As String
+        Public Property MediaUrls As List(Of String)
 
         Public Overrides Function ToString() As String
             Return StatusID & ": " & Text
