@@ -41,3 +41,35 @@ CREATE TABLE tweetsToSendList (
     account NVARCHAR(100) COLLATE NOCASE,
     published INT NOT NULL DEFAULT 0
 );
+
+-- Settings (PinAuthFlow.GetSystemSettings, read by the window at start): the scanner's timer on/off
+-- and its minutes, thumbnails per page, and the download folder the grabber saves images in. One row.
+CREATE TABLE systemSettings (
+    id INTEGER PRIMARY KEY,
+    searchTimerEnable INT NOT NULL DEFAULT 0,
+    searchTimerInterval INT NOT NULL DEFAULT 60,
+    thumbsPerPage INT NOT NULL DEFAULT 20,
+    downloadFolder NVARCHAR(255) COLLATE NOCASE
+);
+
+INSERT INTO systemSettings (downloadFolder) VALUES ('Download\');
+
+-- The Twitter screen names and #tags whose images the grabber fetches (PinAuthFlow); each is also a
+-- folder of the collection and an entry of the gallery's list.
+CREATE TABLE collectionList (
+    id INTEGER PRIMARY KEY,
+    screenName NVARCHAR(100) COLLATE NOCASE
+);
+
+-- Images the grabber fetched (PinAuthFlow): url where it came from, author and text of its post,
+-- source the collectionList name it was fetched for, fileName its file in the download folder, and
+-- folder the collection folder it was moved to from the gallery (NULL while it is in the gallery).
+CREATE TABLE newPics (
+    id INTEGER PRIMARY KEY,
+    url NVARCHAR(255) COLLATE NOCASE,
+    author NVARCHAR(100) COLLATE NOCASE,
+    text NVARCHAR(280) COLLATE NOCASE,
+    source NVARCHAR(100) COLLATE NOCASE,
+    fileName NVARCHAR(255) COLLATE NOCASE,
+    folder NVARCHAR(100) COLLATE NOCASE
+);
