@@ -667,4 +667,121 @@ Partial Public NotInheritable Class DbDataSet
         
     End Class
     
+    Public Class downloadListRow
+        Inherits Global.System.Data.DataRow
+        
+        Private _downloadListTable As DownloadListTable
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Friend Sub New(ByVal rb As Global.System.Data.DataRowBuilder)
+            MyBase.New(rb)
+            Me._downloadListTable = CType(Me.Table,DownloadListTable)
+        End Sub
+    End Class
+    
+    Public Class foldersRow
+        Inherits Global.System.Data.DataRow
+        
+        Private _foldersTable As FoldersDataTable
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Friend Sub New(ByVal rb As Global.System.Data.DataRowBuilder)
+            MyBase.New(rb)
+            Me._foldersTable = CType(Me.Table,FoldersDataTable)
+        End Sub
+    End Class
+    
+    Public Class licencesRow
+        Inherits Global.System.Data.DataRow
+        
+        Private _licencesTable As LicencesDataTable
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Friend Sub New(ByVal rb As Global.System.Data.DataRowBuilder)
+            MyBase.New(rb)
+            Me._licencesTable = CType(Me.Table,LicencesDataTable)
+        End Sub
+    End Class
+    
+    Public Class myCollectionRow
+        Inherits Global.System.Data.DataRow
+        
+        Private _myCollectionTable As MyCollectionDataTable
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Friend Sub New(ByVal rb As Global.System.Data.DataRowBuilder)
+            MyBase.New(rb)
+            Me._myCollectionTable = CType(Me.Table,MyCollectionDataTable)
+        End Sub
+    End Class
+    
+    Public Class newPicsRow
+        Inherits Global.System.Data.DataRow
+        
+        Private _newPicsTable As NewPicsDataTable
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Friend Sub New(ByVal rb As Global.System.Data.DataRowBuilder)
+            MyBase.New(rb)
+            Me._newPicsTable = CType(Me.Table,NewPicsDataTable)
+        End Sub
+    End Class
+    
+    Public Class systemSettingsRow
+        Inherits Global.System.Data.DataRow
+        
+        Private _systemSettingsTable As LogTable
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Friend Sub New(ByVal rb As Global.System.Data.DataRowBuilder)
+            MyBase.New(rb)
+            Me._systemSettingsTable = CType(Me.Table,LogTable)
+        End Sub
+    End Class
+    
+    Public Class tagsRow
+        Inherits Global.System.Data.DataRow
+        
+        Private _tagsTable As FileTable
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Friend Sub New(ByVal rb As Global.System.Data.DataRowBuilder)
+            MyBase.New(rb)
+            Me._tagsTable = CType(Me.Table,FileTable)
+        End Sub
+    End Class
+    
+    Public Class textsRow
+        Inherits Global.System.Data.DataRow
+        
+        Private _textsTable As SessionTable
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Friend Sub New(ByVal rb As Global.System.Data.DataRowBuilder)
+            MyBase.New(rb)
+            Me._textsTable = CType(Me.Table,SessionTable)
+        End Sub
+    End Class
+    
+    Public Class tweetsToSendListRow
+        Inherits Global.System.Data.DataRow
+        
+        Private _tweetsToSendListTable As StatusTable
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Friend Sub New(ByVal rb As Global.System.Data.DataRowBuilder)
+            MyBase.New(rb)
+            Me._tweetsToSendListTable = CType(Me.Table,StatusTable)
+        End Sub
+    End Class
+    
 End Class

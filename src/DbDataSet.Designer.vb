@@ -477,6 +477,17 @@ Partial Public NotInheritable Class DbDataSet
         Return type
     End Function
     
+    Public Delegate Sub AccountsRowChangeEventHandler(ByVal sender As Object, ByVal e As AccountsRowChangeEvent)
+    Public Delegate Sub DownloadListRowChangeEventHandler(ByVal sender As Object, ByVal e As DownloadListRowChangeEvent)
+    Public Delegate Sub FoldersRowChangeEventHandler(ByVal sender As Object, ByVal e As FoldersRowChangeEvent)
+    Public Delegate Sub LicencesRowChangeEventHandler(ByVal sender As Object, ByVal e As LicencesRowChangeEvent)
+    Public Delegate Sub MyCollectionRowChangeEventHandler(ByVal sender As Object, ByVal e As MyCollectionRowChangeEvent)
+    Public Delegate Sub NewPicsRowChangeEventHandler(ByVal sender As Object, ByVal e As NewPicsRowChangeEvent)
+    Public Delegate Sub SystemSettingsRowChangeEventHandler(ByVal sender As Object, ByVal e As SystemSettingsRowChangeEvent)
+    Public Delegate Sub TagsRowChangeEventHandler(ByVal sender As Object, ByVal e As TagsRowChangeEvent)
+    Public Delegate Sub TextsRowChangeEventHandler(ByVal sender As Object, ByVal e As TextsRowChangeEvent)
+    Public Delegate Sub TweetsToSendListRowChangeEventHandler(ByVal sender As Object, ByVal e As TweetsToSendListRowChangeEvent)
+    
     '''<summary>
     '''Represents the strongly named DataTable class.
     '''</summary>
@@ -559,6 +570,86 @@ Partial Public NotInheritable Class DbDataSet
         Protected Overrides Function CreateInstance() As Global.System.Data.DataTable
             Return New AccountsDataTable()
         End Function
+        
+        Public ReadOnly Property idColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me._accountId
+            End Get
+        End Property
+        
+        Public ReadOnly Property ScreenNameColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me._accountName
+            End Get
+        End Property
+        
+        Public ReadOnly Property userIdColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me._accountType
+            End Get
+        End Property
+        
+        Public ReadOnly Property AccessTokenColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me._accountStatus
+            End Get
+        End Property
+        
+        Public ReadOnly Property OAuthTokenColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me._accountBalance
+            End Get
+        End Property
+        
+        Public ReadOnly Property licenceKeyColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me._accountCreated
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Friend Sub InitVars()
+            Me._accountId = MyBase.Columns("id")
+            Me._accountName = MyBase.Columns("screenName")
+            Me._accountType = MyBase.Columns("userId")
+            Me._accountStatus = MyBase.Columns("AccessToken")
+            Me._accountBalance = MyBase.Columns("OAuthToken")
+            Me._accountCreated = MyBase.Columns("licenceKey")
+            Me._accountUpdated = MyBase.Columns("queueTimerEnable")
+            Me._accountNotes = MyBase.Columns("queueTimerInterval")
+            Me._accountOwner = MyBase.Columns("status")
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Private Sub InitClass()
+            Me._accountId = New Global.System.Data.DataColumn("id", GetType(Long), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me._accountId)
+            Me._accountName = New Global.System.Data.DataColumn("screenName", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me._accountName)
+            Me._accountType = New Global.System.Data.DataColumn("userId", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me._accountType)
+            Me._accountStatus = New Global.System.Data.DataColumn("AccessToken", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me._accountStatus)
+            Me._accountBalance = New Global.System.Data.DataColumn("OAuthToken", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me._accountBalance)
+            Me._accountCreated = New Global.System.Data.DataColumn("licenceKey", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me._accountCreated)
+            Me._accountUpdated = New Global.System.Data.DataColumn("queueTimerEnable", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me._accountUpdated)
+            Me._accountNotes = New Global.System.Data.DataColumn("queueTimerInterval", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me._accountNotes)
+            Me._accountOwner = New Global.System.Data.DataColumn("status", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me._accountOwner)
+            Me.Constraints.Add(New Global.System.Data.UniqueConstraint("Constraint1", New Global.System.Data.DataColumn() {Me._accountId}, true))
+            Me._accountId.AutoIncrement = true
+            Me._accountId.AutoIncrementSeed = -1
+            Me._accountId.AutoIncrementStep = -1
+            Me._accountId.AllowDBNull = false
+            Me._accountId.ReadOnly = true
+            Me._accountId.Unique = true
+        End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
@@ -722,6 +813,34 @@ Partial Public NotInheritable Class DbDataSet
         Protected Overrides Function CreateInstance() As Global.System.Data.DataTable
             Return New DownloadListTable()
         End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Friend Sub InitVars()
+            Me._downloadId = MyBase.Columns("id")
+            Me._downloadUrl = MyBase.Columns("downloadUrl")
+            Me._downloadState = MyBase.Columns("downloadState")
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Private Sub InitClass()
+            Me._downloadId = New Global.System.Data.DataColumn("id", GetType(Long), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me._downloadId)
+            Me._downloadUrl = New Global.System.Data.DataColumn("downloadUrl", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me._downloadUrl)
+            Me._downloadState = New Global.System.Data.DataColumn("downloadState", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me._downloadState)
+            Me.Constraints.Add(New Global.System.Data.UniqueConstraint("Constraint1", New Global.System.Data.DataColumn() {Me._downloadId}, true))
+            Me._downloadId.AutoIncrement = true
+            Me._downloadId.AutoIncrementSeed = -1
+            Me._downloadId.AutoIncrementStep = -1
+            Me._downloadId.AllowDBNull = false
+            Me._downloadId.ReadOnly = true
+            Me._downloadId.Unique = true
+            Me._downloadUrl.AllowDBNull = false
+            Me._downloadState.AllowDBNull = false
+        End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _

@@ -109,6 +109,32 @@ Partial Public NotInheritable Class DbDataSet1
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Friend Sub InitVars()
+            Me._idColumn = MyBase.Columns(ResourceStrings.DecodeString(-1084484508))
+            Me._parentIdColumn = MyBase.Columns(ResourceStrings.DecodeString(-1084485428))
+            Me._nameColumn = MyBase.Columns(ResourceStrings.DecodeString(-1084485453))
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Private Sub InitClass()
+            Me._idColumn = New Global.System.Data.DataColumn(ResourceStrings.DecodeString(-1084484508), GetType(Long), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me._idColumn)
+            Me._parentIdColumn = New Global.System.Data.DataColumn(ResourceStrings.DecodeString(-1084485428), GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me._parentIdColumn)
+            Me._nameColumn = New Global.System.Data.DataColumn(ResourceStrings.DecodeString(-1084485453), GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me._nameColumn)
+            Me.Constraints.Add(New Global.System.Data.UniqueConstraint(ResourceStrings.DecodeString(-1084484660), New Global.System.Data.DataColumn() {Me._idColumn}, true))
+            Me._idColumn.AutoIncrement = true
+            Me._idColumn.AutoIncrementSeed = -1
+            Me._idColumn.AutoIncrementStep = -1
+            Me._idColumn.AllowDBNull = false
+            Me._idColumn.ReadOnly = true
+            Me._idColumn.Unique = true
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Protected Overrides Function NewRowFromBuilder(ByVal builder As Global.System.Data.DataRowBuilder) As Global.System.Data.DataRow
             Return New foldersRow(builder)
         End Function

@@ -664,4 +664,121 @@ Partial Public NotInheritable Class DbDataSet1
         
     End Class
     
+    Public Class foldersRow
+        Inherits Global.System.Data.DataRow
+        
+        Private _foldersTable As FoldersTable
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Friend Sub New(ByVal rb As Global.System.Data.DataRowBuilder)
+            MyBase.New(rb)
+            Me._foldersTable = CType(Me.Table,FoldersTable)
+        End Sub
+    End Class
+    
+    Public Class licencesRow
+        Inherits Global.System.Data.DataRow
+        
+        Private _licencesTable As LicencesTable
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Friend Sub New(ByVal rb As Global.System.Data.DataRowBuilder)
+            MyBase.New(rb)
+            Me._licencesTable = CType(Me.Table,LicencesTable)
+        End Sub
+    End Class
+    
+    Public Class myCollectionRow
+        Inherits Global.System.Data.DataRow
+        
+        Private _myCollectionTable As MyCollectionTable
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Friend Sub New(ByVal rb As Global.System.Data.DataRowBuilder)
+            MyBase.New(rb)
+            Me._myCollectionTable = CType(Me.Table,MyCollectionTable)
+        End Sub
+    End Class
+    
+    Public Class newPicsRow
+        Inherits Global.System.Data.DataRow
+        
+        Private _newPicsTable As ItemTable5
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Friend Sub New(ByVal rb As Global.System.Data.DataRowBuilder)
+            MyBase.New(rb)
+            Me._newPicsTable = CType(Me.Table,ItemTable5)
+        End Sub
+    End Class
+    
+    Public Class retweeterRow
+        Inherits Global.System.Data.DataRow
+        
+        Private _retweeterTable As ItemTable6
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Friend Sub New(ByVal rb As Global.System.Data.DataRowBuilder)
+            MyBase.New(rb)
+            Me._retweeterTable = CType(Me.Table,ItemTable6)
+        End Sub
+    End Class
+    
+    Public Class systemSettingsRow
+        Inherits Global.System.Data.DataRow
+        
+        Private _systemSettingsTable As ItemTable2
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Friend Sub New(ByVal rb As Global.System.Data.DataRowBuilder)
+            MyBase.New(rb)
+            Me._systemSettingsTable = CType(Me.Table,ItemTable2)
+        End Sub
+    End Class
+    
+    Public Class tagsRow
+        Inherits Global.System.Data.DataRow
+        
+        Private _tagsTable As ItemTable7
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Friend Sub New(ByVal rb As Global.System.Data.DataRowBuilder)
+            MyBase.New(rb)
+            Me._tagsTable = CType(Me.Table,ItemTable7)
+        End Sub
+    End Class
+    
+    Public Class textsRow
+        Inherits Global.System.Data.DataRow
+        
+        Private _textsTable As ItemTable8
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Friend Sub New(ByVal rb As Global.System.Data.DataRowBuilder)
+            MyBase.New(rb)
+            Me._textsTable = CType(Me.Table,ItemTable8)
+        End Sub
+    End Class
+    
+    Public Class tweetsToSendListRow
+        Inherits Global.System.Data.DataRow
+        
+        Private _tweetsToSendListTable As ItemTable9
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Friend Sub New(ByVal rb As Global.System.Data.DataRowBuilder)
+            MyBase.New(rb)
+            Me._tweetsToSendListTable = CType(Me.Table,ItemTable9)
+        End Sub
+    End Class
+    
 End Class

@@ -504,6 +504,18 @@ Partial Public NotInheritable Class DbDataSet1
         Return type
     End Function
     
+    Public Delegate Sub AccountsRowChangeEventHandler(ByVal sender As Object, ByVal e As AccountsRowChangeEvent)
+    Public Delegate Sub DownloadListRowChangeEventHandler(ByVal sender As Object, ByVal e As DownloadListRowChangeEvent)
+    Public Delegate Sub FoldersRowChangeEventHandler(ByVal sender As Object, ByVal e As FoldersRowChangeEvent)
+    Public Delegate Sub LicencesRowChangeEventHandler(ByVal sender As Object, ByVal e As LicencesRowChangeEvent)
+    Public Delegate Sub MyCollectionRowChangeEventHandler(ByVal sender As Object, ByVal e As MyCollectionRowChangeEvent)
+    Public Delegate Sub NewPicsRowChangeEventHandler(ByVal sender As Object, ByVal e As NewPicsRowChangeEvent)
+    Public Delegate Sub RetweeterRowChangeEventHandler(ByVal sender As Object, ByVal e As RetweeterRowChangeEvent)
+    Public Delegate Sub SystemSettingsRowChangeEventHandler(ByVal sender As Object, ByVal e As SystemSettingsRowChangeEvent)
+    Public Delegate Sub TagsRowChangeEventHandler(ByVal sender As Object, ByVal e As TagsRowChangeEvent)
+    Public Delegate Sub TextsRowChangeEventHandler(ByVal sender As Object, ByVal e As TextsRowChangeEvent)
+    Public Delegate Sub TweetsToSendListRowChangeHandler(ByVal sender As Object, ByVal e As TweetsToSendListRowChangeEvent)
+    
     '''<summary>
     '''Represents the strongly named DataTable class.
     '''</summary>
@@ -592,6 +604,108 @@ Partial Public NotInheritable Class DbDataSet1
         Protected Overrides Function CreateInstance() As Global.System.Data.DataTable
             Return New AccountsDataTable()
         End Function
+        
+        Public Function GetIdColumn() As Global.System.Data.DataColumn
+            Return Me._accountsColumn1
+        End Function
+        
+        Public Function GetScreenNameColumn() As Global.System.Data.DataColumn
+            Return Me._accountsColumn2
+        End Function
+        
+        Public Function GetUserIdColumn() As Global.System.Data.DataColumn
+            Return Me._accountsColumn3
+        End Function
+        
+        Public Function GetAccessTokenColumn() As Global.System.Data.DataColumn
+            Return Me._accountsColumn4
+        End Function
+        
+        Public Function GetOAuthTokenColumn() As Global.System.Data.DataColumn
+            Return Me._accountsColumn5
+        End Function
+        
+        Public Function GetLicenceKeyColumn() As Global.System.Data.DataColumn
+            Return Me._accountsColumn6
+        End Function
+        
+        Public Function GetQueueTimerEnableColumn() As Global.System.Data.DataColumn
+            Return Me._accountsColumn7
+        End Function
+        
+        Public Function GetQueueTimerIntervalColumn() As Global.System.Data.DataColumn
+            Return Me._accountsColumn8
+        End Function
+        
+        Public Function GetStatusColumn() As Global.System.Data.DataColumn
+            Return Me._accountsColumn9
+        End Function
+        
+        Public Function GetRetweetTimerEnableColumn() As Global.System.Data.DataColumn
+            Return Me._accountsColumn10
+        End Function
+        
+        Public Function GetRetweetTimerIntervalColumn() As Global.System.Data.DataColumn
+            Return Me._accountsColumn11
+        End Function
+        
+        Public Function GetRandomQueueColumn() As Global.System.Data.DataColumn
+            Return Me._accountsColumn12
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Friend Sub InitVars()
+            Me._accountsColumn1 = MyBase.Columns("id")
+            Me._accountsColumn2 = MyBase.Columns("screenName")
+            Me._accountsColumn3 = MyBase.Columns("userId")
+            Me._accountsColumn4 = MyBase.Columns("AccessToken")
+            Me._accountsColumn5 = MyBase.Columns("OAuthToken")
+            Me._accountsColumn6 = MyBase.Columns("licenceKey")
+            Me._accountsColumn7 = MyBase.Columns("queueTimerEnable")
+            Me._accountsColumn8 = MyBase.Columns("queueTimerInterval")
+            Me._accountsColumn9 = MyBase.Columns("status")
+            Me._accountsColumn10 = MyBase.Columns("retweetTimerEnable")
+            Me._accountsColumn11 = MyBase.Columns("retweetTimerInterval")
+            Me._accountsColumn12 = MyBase.Columns("randomQueue")
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Private Sub InitClass()
+            Me._accountsColumn1 = New Global.System.Data.DataColumn("id", GetType(Long), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me._accountsColumn1)
+            Me._accountsColumn2 = New Global.System.Data.DataColumn("screenName", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me._accountsColumn2)
+            Me._accountsColumn3 = New Global.System.Data.DataColumn("userId", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me._accountsColumn3)
+            Me._accountsColumn4 = New Global.System.Data.DataColumn("AccessToken", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me._accountsColumn4)
+            Me._accountsColumn5 = New Global.System.Data.DataColumn("OAuthToken", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me._accountsColumn5)
+            Me._accountsColumn6 = New Global.System.Data.DataColumn("licenceKey", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me._accountsColumn6)
+            Me._accountsColumn7 = New Global.System.Data.DataColumn("queueTimerEnable", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me._accountsColumn7)
+            Me._accountsColumn8 = New Global.System.Data.DataColumn("queueTimerInterval", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me._accountsColumn8)
+            Me._accountsColumn9 = New Global.System.Data.DataColumn("status", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me._accountsColumn9)
+            Me._accountsColumn10 = New Global.System.Data.DataColumn("retweetTimerEnable", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me._accountsColumn10)
+            Me._accountsColumn11 = New Global.System.Data.DataColumn("retweetTimerInterval", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me._accountsColumn11)
+            Me._accountsColumn12 = New Global.System.Data.DataColumn("randomQueue", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me._accountsColumn12)
+            Me.Constraints.Add(New Global.System.Data.UniqueConstraint("Constraint1", New Global.System.Data.DataColumn() {Me._accountsColumn1}, true))
+            Me._accountsColumn1.AutoIncrement = true
+            Me._accountsColumn1.AutoIncrementSeed = -1
+            Me._accountsColumn1.AutoIncrementStep = -1
+            Me._accountsColumn1.AllowDBNull = false
+            Me._accountsColumn1.ReadOnly = true
+            Me._accountsColumn1.Unique = true
+            Me._accountsColumn12.AllowDBNull = false
+        End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
@@ -755,6 +869,38 @@ Partial Public NotInheritable Class DbDataSet1
         Protected Overrides Function CreateInstance() As Global.System.Data.DataTable
             Return New DownloadListDataTable()
         End Function
+        
+        Public Function GetIdColumn() As Global.System.Data.DataColumn
+            Return Me._downloadListColumn1
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Friend Sub InitVars()
+            Me._downloadListColumn1 = MyBase.Columns("id")
+            Me._downloadListColumn2 = MyBase.Columns("downloadUrl")
+            Me._downloadListColumn3 = MyBase.Columns("downloadState")
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Private Sub InitClass()
+            Me._downloadListColumn1 = New Global.System.Data.DataColumn("id", GetType(Long), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me._downloadListColumn1)
+            Me._downloadListColumn2 = New Global.System.Data.DataColumn("downloadUrl", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me._downloadListColumn2)
+            Me._downloadListColumn3 = New Global.System.Data.DataColumn("downloadState", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me._downloadListColumn3)
+            Me.Constraints.Add(New Global.System.Data.UniqueConstraint("Constraint1", New Global.System.Data.DataColumn() {Me._downloadListColumn1}, true))
+            Me._downloadListColumn1.AutoIncrement = true
+            Me._downloadListColumn1.AutoIncrementSeed = -1
+            Me._downloadListColumn1.AutoIncrementStep = -1
+            Me._downloadListColumn1.AllowDBNull = false
+            Me._downloadListColumn1.ReadOnly = true
+            Me._downloadListColumn1.Unique = true
+            Me._downloadListColumn2.AllowDBNull = false
+            Me._downloadListColumn3.AllowDBNull = false
+        End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
