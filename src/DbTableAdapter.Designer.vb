@@ -36,6 +36,10 @@ Public NotInheritable Class DbTableAdapter
         Return Me._adapter
     End Function
     
+    Protected Friend Function GetAdapter() As Global.System.Data.SqlServerCe.SqlCeDataAdapter
+        Return Me.EnsureAdapter
+    End Function
+    
     Friend Function GetConnection() As Global.System.Data.SqlServerCe.SqlCeConnection
         If (Me._connection Is Nothing) Then
             Me.InitConnection

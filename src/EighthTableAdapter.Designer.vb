@@ -33,6 +33,10 @@ Public NotInheritable Class EighthTableAdapter
         Return Me._adapter
     End Function
     
+    Protected Friend Function GetAdapter() As Global.System.Data.SqlServerCe.SqlCeDataAdapter
+        Return Me.GetDataAdapter
+    End Function
+    
     Friend Function GetConnection() As Global.System.Data.SqlServerCe.SqlCeConnection
         If (Me._connection Is Nothing) Then
             Me.InitConnection

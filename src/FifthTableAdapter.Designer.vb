@@ -35,6 +35,10 @@ Public NotInheritable Class FifthTableAdapter
         End Get
     End Property
     
+    Protected Friend Function GetAdapter() As Global.System.Data.SqlServerCe.SqlCeDataAdapter
+        Return Me.Adapter
+    End Function
+    
     Friend Function GetConnection() As Global.System.Data.SqlServerCe.SqlCeConnection
         If (Me._connection Is Nothing) Then
             Me.InitConnection

@@ -35,6 +35,10 @@ Public NotInheritable Class NinthTableAdapter
         Return Me._adapter
     End Function
     
+    Protected Friend Function GetAdapter() As Global.System.Data.SqlServerCe.SqlCeDataAdapter
+        Return Me.GetDataAdapter
+    End Function
+    
     <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
      Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
     Friend Property Connection() As Global.System.Data.SqlServerCe.SqlCeConnection
@@ -64,6 +68,14 @@ Public NotInheritable Class NinthTableAdapter
             Loop
         End Set
     End Property
+    
+    Friend Function GetConnection() As Global.System.Data.SqlServerCe.SqlCeConnection
+        Return Me.Connection
+    End Function
+    
+    Friend Sub SetConnection(ByVal value As Global.System.Data.SqlServerCe.SqlCeConnection)
+        Me.Connection = value
+    End Sub
     
     <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
      Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
@@ -95,6 +107,10 @@ Public NotInheritable Class NinthTableAdapter
             End If
         End Set
     End Property
+    
+    Friend Sub SetTransaction(ByVal value As Global.System.Data.SqlServerCe.SqlCeTransaction)
+        Me.Transaction = value
+    End Sub
     
     <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
      Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
@@ -216,6 +232,10 @@ Public NotInheritable Class NinthTableAdapter
      Global.System.ComponentModel.Design.HelpKeywordAttribute("vs.data.TableAdapter")>  _
     Public Function Update6(ByVal dataRows() As Global.System.Data.DataRow) As Integer
         Return Me.GetDataAdapter().Update(dataRows)
+    End Function
+    
+    Public Function UpdateRows(ByVal dataRows() As Global.System.Data.DataRow) As Integer
+        Return Me.Update6(dataRows)
     End Function
     
     <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _

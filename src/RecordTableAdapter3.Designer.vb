@@ -40,6 +40,10 @@ Public NotInheritable Class RecordTableAdapter3
         End Get
     End Property
     
+    Protected Friend Function GetAdapter() As Global.System.Data.SqlServerCe.SqlCeDataAdapter
+        Return Me.Adapter
+    End Function
+    
     <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
      Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
     Friend Property Connection() As Global.System.Data.SqlServerCe.SqlCeConnection
@@ -70,6 +74,14 @@ Public NotInheritable Class RecordTableAdapter3
         End Set
     End Property
     
+    Friend Function GetConnection() As Global.System.Data.SqlServerCe.SqlCeConnection
+        Return Me.Connection
+    End Function
+    
+    Friend Sub SetConnection(ByVal value As Global.System.Data.SqlServerCe.SqlCeConnection)
+        Me.Connection = value
+    End Sub
+    
     <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
      Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
     Friend Property Transaction() As Global.System.Data.SqlServerCe.SqlCeTransaction
@@ -97,6 +109,10 @@ Public NotInheritable Class RecordTableAdapter3
             End If
         End Set
     End Property
+    
+    Friend Sub SetTransaction(ByVal value As Global.System.Data.SqlServerCe.SqlCeTransaction)
+        Me.Transaction = value
+    End Sub
     
     <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
      Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
@@ -233,6 +249,10 @@ Public NotInheritable Class RecordTableAdapter3
      Global.System.ComponentModel.Design.HelpKeywordAttribute("vs.data.TableAdapter")>  _
     Public Overloads Function Update(ByVal dataRows() As Global.System.Data.DataRow) As Integer
         Return Me.Adapter.Update(dataRows)
+    End Function
+    
+    Public Function UpdateRows(ByVal dataRows() As Global.System.Data.DataRow) As Integer
+        Return Me.Update(dataRows)
     End Function
     
     <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _

@@ -66,6 +66,14 @@ Public NotInheritable Class RecordTableAdapter4
         End Set
     End Property
     
+    Friend Function GetConnection() As Global.System.Data.SqlServerCe.SqlCeConnection
+        Return Me.Connection
+    End Function
+    
+    Friend Sub SetConnection(ByVal value As Global.System.Data.SqlServerCe.SqlCeConnection)
+        Me.Connection = value
+    End Sub
+    
     Friend Property Transaction() As Global.System.Data.SqlServerCe.SqlCeTransaction
         Get
             Return Me._transaction
@@ -91,6 +99,10 @@ Public NotInheritable Class RecordTableAdapter4
             End If
         End Set
     End Property
+    
+    Friend Sub SetTransaction(ByVal value As Global.System.Data.SqlServerCe.SqlCeTransaction)
+        Me.Transaction = value
+    End Sub
     
     Protected ReadOnly Property GetCommands() As Global.System.Data.SqlServerCe.SqlCeCommand()
         Get

@@ -883,5 +883,34 @@ Partial Public NotInheritable Class TableAdapterManager
             End If
             Return 1
         End Function
+        
+        '''<summary>
+        '''Walks up the parent rows through the relation, stopping at a row already seen.
+        '''</summary>
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Private Function GetRoot(ByVal row As Global.System.Data.DataRow, ByRef depth As Integer) As Global.System.Data.DataRow
+            Dim visited As Global.System.Collections.Generic.HashSet(Of Global.System.Data.DataRow) = New Global.System.Collections.Generic.HashSet(Of Global.System.Data.DataRow)()
+            Dim root As Global.System.Data.DataRow = row
+            depth = 0
+            visited.Add(root)
+            Do
+                Dim version As Global.System.Data.DataRowVersion = Global.System.Data.DataRowVersion.Default
+                If (root.RowState = Global.System.Data.DataRowState.Deleted) Then
+                    version = Global.System.Data.DataRowVersion.Original
+                End If
+                Dim parent As Global.System.Data.DataRow = root.GetParentRow(Me._relation, version)
+                If ((parent Is Nothing) OrElse (visited.Add(parent) = false)) Then
+                    Return root
+                End If
+                depth = (depth + 1)
+                root = parent
+            Loop
+        End Function
     End Class
 End Class
+
+Public Enum UpdateOrder
+    InsertUpdateDelete = 0
+    UpdateInsertDelete = 1
+End Enum

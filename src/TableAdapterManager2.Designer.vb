@@ -10,13 +10,13 @@ Partial Public NotInheritable Class TableAdapterManager2
     
     Private _updateOrder As UpdateOrder
     
-    Private _firstAdapter As FirstTableAdapter2
+    Private _firstAdapter As FirstTableAdapter
     
-    Private _secondAdapter As SecondTableAdapter
+    Private _secondAdapter As DbTableAdapter
     
-    Private _thirdAdapter As ThirdTableAdapter
+    Private _thirdAdapter As RecordTableAdapter
     
-    Private _fourthAdapter As FourthTableAdapter
+    Private _fourthAdapter As ItemTableAdapter
     
     Private _fifthAdapter As FifthTableAdapter
     
@@ -48,35 +48,35 @@ Partial Public NotInheritable Class TableAdapterManager2
         Me._updateOrder = value
     End Sub
     
-    Public Function GetFirstAdapter() As FirstTableAdapter2
+    Public Function GetFirstAdapter() As FirstTableAdapter
         Return Me._firstAdapter
     End Function
     
-    Public Sub SetFirstAdapter(ByVal value As FirstTableAdapter2)
+    Public Sub SetFirstAdapter(ByVal value As FirstTableAdapter)
         Me._firstAdapter = value
     End Sub
     
-    Public Function GetSecondAdapter() As SecondTableAdapter
+    Public Function GetSecondAdapter() As DbTableAdapter
         Return Me._secondAdapter
     End Function
     
-    Public Sub SetSecondAdapter(ByVal value As SecondTableAdapter)
+    Public Sub SetSecondAdapter(ByVal value As DbTableAdapter)
         Me._secondAdapter = value
     End Sub
     
-    Public Function GetThirdAdapter() As ThirdTableAdapter
+    Public Function GetThirdAdapter() As RecordTableAdapter
         Return Me._thirdAdapter
     End Function
     
-    Public Sub SetThirdAdapter(ByVal value As ThirdTableAdapter)
+    Public Sub SetThirdAdapter(ByVal value As RecordTableAdapter)
         Me._thirdAdapter = value
     End Sub
     
-    Public Function GetFourthAdapter() As FourthTableAdapter
+    Public Function GetFourthAdapter() As ItemTableAdapter
         Return Me._fourthAdapter
     End Function
     
-    Public Sub SetFourthAdapter(ByVal value As FourthTableAdapter)
+    Public Sub SetFourthAdapter(ByVal value As ItemTableAdapter)
         Me._fourthAdapter = value
     End Sub
     
@@ -928,6 +928,30 @@ Partial Public NotInheritable Class TableAdapterManager2
                 Return -1
             End If
             Return 1
+        End Function
+        
+        '''<summary>
+        '''Walks up the parent rows through the relation, stopping at a row already seen.
+        '''</summary>
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Private Function GetRoot(ByVal row As Global.System.Data.DataRow, ByRef depth As Integer) As Global.System.Data.DataRow
+            Dim visited As Global.System.Collections.Generic.HashSet(Of Global.System.Data.DataRow) = New Global.System.Collections.Generic.HashSet(Of Global.System.Data.DataRow)()
+            Dim root As Global.System.Data.DataRow = row
+            depth = 0
+            visited.Add(root)
+            Do
+                Dim version As Global.System.Data.DataRowVersion = Global.System.Data.DataRowVersion.Default
+                If (root.RowState = Global.System.Data.DataRowState.Deleted) Then
+                    version = Global.System.Data.DataRowVersion.Original
+                End If
+                Dim parent As Global.System.Data.DataRow = root.GetParentRow(Me._relation, version)
+                If ((parent Is Nothing) OrElse (visited.Add(parent) = false)) Then
+                    Return root
+                End If
+                depth = (depth + 1)
+                root = parent
+            Loop
         End Function
     End Class
 End Class
