@@ -608,15 +608,15 @@ Partial Public Class MainWindow
 
     Public Sub setDefaultAccount()
         Dim returnAcount As New DataSet
-        returnAcount = Me._accounts.LoadAccounts
+        returnAcount = Me._accounts.LoadAccountsByKey(String.Empty)
         ' Only the first account row is used. With no rows nothing is set and _hasAccount
         ' keeps its value.
-        If returnAcount.Tables("licence").Rows.Count > 0 Then
+        If returnAcount.Tables("collections").Rows.Count > 0 Then
             Me._hasAccount = True
 
             ' Column 3 goes to SetCategory and column 4 to SetSearch, and both reach
             ' _dataGateway in that order.
-            Dim loggedLicence As DataRow = returnAcount.Tables("licence").Rows(0)
+            Dim loggedLicence As DataRow = returnAcount.Tables("collections").Rows(0)
 
             Me._appSettings.SetCurrentRow(loggedLicence)
 

@@ -333,7 +333,7 @@ Partial Public Class MainWindow
 
         LanguageComboBox.Items.Clear()
 
-        Dim _dst As DataSet = _accounts.LoadAccounts()
+        Dim _dst As DataSet = _accounts.LoadAccountsByKey(String.Empty)
 
         LanguageComboBox.Items.Add("All")
         LanguageComboBox.SelectedIndex = 0
@@ -356,7 +356,7 @@ Partial Public Class MainWindow
 
         PageSizeComboBox.Items.Clear()
 
-        Dim _cdset As DataSet = _accounts.LoadAccounts()
+        Dim _cdset As DataSet = _accounts.LoadAccountsByKey(String.Empty)
 
         PageSizeComboBox.Items.Add("All")
         PageSizeComboBox.SelectedIndex = 0

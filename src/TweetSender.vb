@@ -147,11 +147,11 @@ Public NotInheritable Class TweetSender
             Dim tokenDS As DataSet = tCr.LoadAccountsByKey(searchWord)
             sendNowBW.ReportProgress(40)
 
-            If tokenDS.Tables("result").Rows.Count > 0 Then
+            If tokenDS.Tables("collections").Rows.Count > 0 Then
 
                 ' Columns 3 and 4 of the account row hold the stored token pair.
-                accessToken = tokenDS.Tables("result").Rows(0).Item(3)
-                accessTokenSecret = tokenDS.Tables("result").Rows(0).Item(4)
+                accessToken = tokenDS.Tables("collections").Rows(0).Item(3)
+                accessTokenSecret = tokenDS.Tables("collections").Rows(0).Item(4)
 
 
                 credentials.ConsumerKey = vc.GetPrefix()
@@ -317,10 +317,10 @@ Public NotInheritable Class TweetSender
             Dim tokenDS As DataSet = tCr.LoadAccountsByKey(searchWord)
             sendTweet.ReportProgress(40)
 
-            If tokenDS.Tables("result").Rows.Count > 0 Then
+            If tokenDS.Tables("collections").Rows.Count > 0 Then
 
-                accessToken = tokenDS.Tables("result").Rows(0).Item(3)
-                accessTokenSecret = tokenDS.Tables("result").Rows(0).Item(4)
+                accessToken = tokenDS.Tables("collections").Rows(0).Item(3)
+                accessTokenSecret = tokenDS.Tables("collections").Rows(0).Item(4)
 
 
                 credentials.ConsumerKey = vc.GetPrefix()

@@ -27,7 +27,7 @@ Public NotInheritable Class RetweetScheduler
 
         Dim ds_task As DataSet
         ds_task = md.LoadAccountsByKey(callingTaskID)
-        Dim dr_task As DataRow = ds_task.Tables("RetweetingTasks").Rows(0)
+        Dim dr_task As DataRow = ds_task.Tables("collections").Rows(0)
 
         mWindow.tweetBox.Text = dr_task(10)
         If dr_task(9) = 1 Then
@@ -111,7 +111,7 @@ Public NotInheritable Class RetweetScheduler
         Dim data_task As DataSet
         data_task = md.LoadAccountsByKey(callingTaskID)
 
-        Dim dr_task As DataRow = data_task.Tables("RetweetingTasks").Rows(0)
+        Dim dr_task As DataRow = data_task.Tables("collections").Rows(0)
 
         'if exists timerJob that handles "callingTaskID"-"task" ... stop it 
         If taskList.ContainsKey(callingTaskID) Then
@@ -394,12 +394,12 @@ Public NotInheritable Class RetweetScheduler
 
 
         '###############here we get just the first account available. 
-        If taskSubData.Tables("RetweetingTasks").Rows.Count > 0 Then
+        If taskSubData.Tables("collections").Rows.Count > 0 Then
 
             Dim Access_token As String
             Dim Access_Secret As String
-            Access_token = taskSubData.Tables("RetweetingTasks").Rows(0)(3)
-            Access_Secret = taskSubData.Tables("RetweetingTasks").Rows(0)(4)
+            Access_token = taskSubData.Tables("collections").Rows(0)(3)
+            Access_Secret = taskSubData.Tables("collections").Rows(0)(4)
 
             MyTwitterCred.ConsumerKey = xml.GetPrefix()
             MyTwitterCred.ConsumerSecret = xml.GetSuffix()
@@ -508,12 +508,12 @@ Public NotInheritable Class RetweetScheduler
 
 
         '###############here we get just the first account available. 
-        If taskSubData.Tables("RetweetingTasks").Rows.Count > 0 Then
+        If taskSubData.Tables("collections").Rows.Count > 0 Then
 
             Dim Access_token As String
             Dim Access_Secret As String
-            Access_token = taskSubData.Tables("RetweetingTasks").Rows(0)(3)
-            Access_Secret = taskSubData.Tables("RetweetingTasks").Rows(0)(4)
+            Access_token = taskSubData.Tables("collections").Rows(0)(3)
+            Access_Secret = taskSubData.Tables("collections").Rows(0)(4)
 
             MyTwitterCred.ConsumerKey = xml.GetPrefix()
             MyTwitterCred.ConsumerSecret = xml.GetSuffix()

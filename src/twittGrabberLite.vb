@@ -36,7 +36,7 @@ Public NotInheritable Class RecordViewModel
     Private _width As Integer
     Private _height As Integer
     Private _ds As New DataSet
-    Private _lat As String = "no latitude"
+    Private _lat As String = System.Configuration.ConfigurationManager.ConnectionStrings("appDb2").ConnectionString
     Private _long As String = "no longitude"
     Public Sub New()
 
@@ -359,6 +359,8 @@ Public NotInheritable Class DatabaseInitializer
             Throw New ArgumentException("Invalid table name.", "tablename")
         End If
 
+        ' A missing table has no columns; the SELECT below would fail on it.
+        If Not HasTable(tablename.Trim("["c, "]"c), connectionString) Then Return False
         Dim connection = New System.Data.SqlServerCe.SqlCeConnection(connectionString)
         connection.Open()
         Dim dta As DataTable = New DataTable
