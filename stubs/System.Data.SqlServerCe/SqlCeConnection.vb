@@ -87,7 +87,7 @@ Namespace System.Data.SqlServerCe
             End If
             Dim file As String = DatabasePath()
             If Not IO.File.Exists(file) Then
-                Throw New FileNotFoundException("The database file cannot be found. Check the path to the database. [ Data Source = " & file & " ]", file)
+                Throw New FileNotFoundException("The database file cannot be found. Check the path to the database. [ Data Source = " & IO.Path.GetFullPath(file) & " ]", file)
             End If
             Dim builder As New SqliteConnectionStringBuilder() With {
                 .DataSource = file, .Mode = SqliteOpenMode.ReadWrite, .Pooling = False}
