@@ -23,8 +23,8 @@ Public Class AccountsTests
         AddAccount("second", "2", "a2", "o2")
         Dim accounts As DataSet = New TwitterAccount().LoadAccountsByKey("SECOND")
         Dim row = accounts.Tables("collections").Rows.Cast(Of DataRow).Single()
-        Assert.Equal("a2", row(3))
-        Assert.Equal("o2", row(4))
+        Assert.Equal("a2", CStr(row(3)))
+        Assert.Equal("o2", CStr(row(4)))
         ' An empty term is how the window lists every account.
         Assert.Equal(2, New TwitterAccount().LoadAccountsByKey(String.Empty).Tables("collections").Rows.Count)
     End Sub
@@ -34,7 +34,7 @@ Public Class AccountsTests
         TestDatabase.Fresh()
         TestDatabase.Execute("INSERT INTO license (license) VALUES (@p0)", "trial")
         Dim rows = New LicenceChecker().LoadLicenceRows().Tables("licence").Rows
-        Assert.Equal("trial", rows(0)(1))
+        Assert.Equal("trial", CStr(rows(0)(1)))
     End Sub
 
 End Class
