@@ -90,7 +90,7 @@ Partial Public Class MainWindow
     Private _statusMessage As String = String.Empty
 
     'Search timer
-    Private _searchTimer As New DispatcherTimer
+    Private WithEvents _searchTimer As New DispatcherTimer
     Private _searchKeywords As New List(Of String)
     Private _searchIndex As Integer = 0
     Private _searchCursor As Integer = 0
@@ -546,6 +546,13 @@ Partial Public Class MainWindow
         If srchValue = 1 Then
             Me.cbox_srch_queueTimer.IsChecked = True
         End If
+    End Sub
+
+    ''' <summary>
+    ''' The scanner's start button and its timer start the image grabber, unless it is still running.
+    ''' </summary>
+    Private Sub StartScanning(ByVal sender As Object, ByVal e As EventArgs) Handles startScanningBtn.Click, _searchTimer.Tick
+        If Not Me._dataGateway.downloadBW.IsBusy Then Me._dataGateway.downloadBW.RunWorkerAsync()
     End Sub
 
     ''' <summary>

@@ -20,7 +20,7 @@ Partial Public NotInheritable Class PinAuthFlow
     Dim consumerKey As String = recordModel.GetDescription()
     Dim consumerSecret As String
 
-    Private WithEvents downloadBW As BackgroundWorker
+    Friend WithEvents downloadBW As BackgroundWorker
 
     Public Sub New()
         Me.downloadBW = New BackgroundWorker()
