@@ -268,7 +268,7 @@ Partial Public NotInheritable Class PinAuthFlow
     End Sub
 
     Private Sub downloadBW_ProgressChanged(ByVal sender As Object, ByVal e As ProgressChangedEventArgs)
-        mainWin.popupDownload.Visibility = Windows.Visibility.Visible
+        mainWin.downloadMainBorder.Visibility = Windows.Visibility.Visible
         mainWin.popupDownloadProgressBar.Value = e.ProgressPercentage
         mainWin.downloadSuccessLbl.Content = "Downloaded: " & e.UserState(0)
         mainWin.downloadSkippedLbl.Content = "Skipped: " & e.UserState(1)
@@ -281,7 +281,7 @@ Partial Public NotInheritable Class PinAuthFlow
         If e.Error IsNot Nothing Then
             Console.WriteLine("Error: " & e.Error.ToString())
         End If
-        mainWin.popupDownload.Visibility = Windows.Visibility.Hidden
+        mainWin.downloadMainBorder.Visibility = Windows.Visibility.Hidden
         mainWin.fillGallery()
     End Sub
 #End Region
