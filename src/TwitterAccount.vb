@@ -366,4 +366,97 @@ Public NotInheritable Class TwitterAccount
         thisWindow = value
     End Sub
 
+    ''' <summary>
+    ''' The queue: the tweets of tweetsToSendList not yet published (columns 0 id, 1 image, 2 text, 3 account), of
+    ''' the account with this key or, for an empty key, of every account, oldest first, in table "queue".
+    ''' </summary>
+    Public Function LoadQueue(ByVal account As String) As Object
+
+        selectSQL = "Select id, image, text, account from tweetsToSendList where published = 0"
+        connection.Open()
+        Dim ds As New DataSet
+
+        Try
+            adapter.SelectCommand = New SqlCeCommand(selectSQL & " order by id", connection)
+            If account <> String.Empty Then
+                adapter.SelectCommand.CommandText = selectSQL & " and account = @account order by id"
+                adapter.SelectCommand.Parameters.AddWithValue("@account", account)
+            End If
+            adapter.Fill(ds, "queue")
+        Catch ex As Exception
+            System.Console.WriteLine("Error accessing datasource: " + ex.ToString())
+        Finally
+            connection.Close()
+        End Try
+
+        Return ds
+
+    End Function
+
+    ''' <summary>
+    ''' The id of the queued tweet the account's queue timer sends next: its oldest, or any of them at random;
+    ''' Nothing when the account has none.
+    ''' </summary>
+    Public Function PickQueuedTweet(ByVal account As String, ByVal atRandom As Boolean) As Object
+
+        Dim queued As DataRowCollection = LoadQueue(account).Tables("queue").Rows
+        If queued.Count = 0 Then
+            Return Nothing
+        End If
+        If atRandom Then
+            Return queued(New Random().Next(queued.Count))(0)
+        End If
+        Return queued(0)(0)
+
+    End Function
+
+    ''' <summary>
+    ''' Deletes the queued tweets with these ids. False when the database could not be changed.
+    ''' </summary>
+    Public Function DeleteQueueItems(ByVal ids As List(Of Integer)) As Boolean
+
+        selectSQL = "Delete from tweetsToSendList where id = @id"
+
+        Try
+            connection.Open()
+            For Each id As Integer In ids
+                adapter.DeleteCommand = New SqlCeCommand(selectSQL, connection)
+                adapter.DeleteCommand.Parameters.AddWithValue("@id", id)
+                adapter.DeleteCommand.ExecuteNonQuery()
+            Next
+        Catch ex As Exception
+            System.Console.WriteLine("Error accessing datasource: " + ex.ToString())
+            Return False
+        Finally
+            connection.Close()
+        End Try
+
+        Return True
+
+    End Function
+
+    ''' <summary>
+    ''' Stores the queue timer of the account with this key: on (1) or off (0), its interval in minutes, and
+    ''' whether it sends the queued tweets in random order (1) or oldest first (0).
+    ''' </summary>
+    Public Sub SaveQueueTimer(ByVal account As String, ByVal enable As Integer, ByVal minutes As Integer, ByVal random As Integer)
+
+        selectSQL = "Update Collections set queueTimerEnable = @enable, queueTimerInterval = @interval, randomQueue = @random where CollectionType = @account"
+        connection.Open()
+
+        Try
+            adapter.UpdateCommand = New SqlCeCommand(selectSQL, connection)
+            adapter.UpdateCommand.Parameters.AddWithValue("@enable", enable)
+            adapter.UpdateCommand.Parameters.AddWithValue("@interval", minutes)
+            adapter.UpdateCommand.Parameters.AddWithValue("@random", random)
+            adapter.UpdateCommand.Parameters.AddWithValue("@account", account)
+            adapter.UpdateCommand.ExecuteNonQuery()
+        Catch ex As Exception
+            System.Console.WriteLine("Error accessing datasource: " + ex.ToString())
+        Finally
+            connection.Close()
+        End Try
+
+    End Sub
+
 End Class

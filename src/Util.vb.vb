@@ -625,6 +625,50 @@ Public NotInheritable Class CardFactory
 
     End Function
 
+    ''' <summary>
+    ''' A retweeter tile: the tweet's image (retweeterImage), a black shade over it (retweeterShade, opacity 0) and a
+    ''' marker (retweeterMarker, hidden) whose Tag is the tweet id.
+    ''' </summary>
+    Public Function BuildRetweeterTile(ByVal imageUrl As String, ByVal tweetId As String) As Object
+
+        Dim bi As New BitmapImage
+        bi.BeginInit()
+        bi.UriSource = New Uri(imageUrl)
+        bi.EndInit()
+
+        Dim img As New Image
+        img.Source = bi
+        img.Height = 150
+        img.Margin = New Thickness(0)
+
+        Dim shade As New Grid
+        shade.Background = New SolidColorBrush(Colors.Black)
+        shade.Opacity = 0
+
+        Dim marker As New Grid
+        marker.Background = New SolidColorBrush(Colors.WhiteSmoke)
+        marker.Height = 6
+        marker.VerticalAlignment = VerticalAlignment.Bottom
+        marker.Visibility = Visibility.Hidden
+        marker.Tag = tweetId
+
+        Dim tile As New RetweeterTile
+        tile.Margin = New Thickness(5)
+        tile.Cursor = Cursors.Hand
+        tile.Focusable = True
+        tile.Children.Add(img)
+        tile.Children.Add(shade)
+        tile.Children.Add(marker)
+
+        NameScope.SetNameScope(tile, New NameScope)
+        tile.RegisterName("retweeterImage", img)
+        tile.RegisterName("retweeterShade", shade)
+        tile.RegisterName("retweeterMarker", marker)
+
+        Return tile
+
+    End Function
+
     Public Function GetMainWindow() As WpfApplication1.MainWindow
         Return ownerWindow
     End Function
@@ -647,5 +691,26 @@ Public NotInheritable Class CardFactory
     Public Sub SetPathProvider(ByVal provider As RecordViewModel)
         pathProvider = provider
     End Sub
+
+End Class
+
+''' <summary>
+''' A retweeter tile, shaped as the window reads it: the keyboard walks the retweeter panel's tiles as Grids, the
+''' tile handlers read and set IsChecked (True until the tile is selected) and reach its parts as
+''' Content("retweeterImage"), Content("retweeterShade") and Content("retweeterMarker"). Content without a part
+''' name is a caption, which stays Nothing.
+''' </summary>
+Public NotInheritable Class RetweeterTile
+    Inherits Grid
+
+    Public Property IsChecked As Boolean = True
+
+    Public Overloads Property Content As Object
+
+    Public Overloads ReadOnly Property Content(ByVal partName As String) As Object
+        Get
+            Return FindName(partName)
+        End Get
+    End Property
 
 End Class

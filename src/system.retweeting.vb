@@ -573,4 +573,133 @@ Public NotInheritable Class RetweetScheduler
         mWindow = value
     End Sub
 
+    ''' <summary>
+    ''' Stops every automated retweet timer, as stopRetweeting does; ReloadTimers starts them again.
+    ''' </summary>
+    Public Sub StopTimers()
+        stopRetweeting()
+    End Sub
+
+    ''' <summary>
+    ''' Takes the tweets with these ids off the retweeter's list. Returns False when the database could not be
+    ''' changed, so the window keeps them selected.
+    ''' </summary>
+    Public Function deleteAllRetweeters(toDelete As List(Of String)) As Boolean
+
+        Dim da As New SqlCeDataAdapter
+        Dim myConnection As New SqlCeConnection(globCS)
+
+        queryStr = "DELETE FROM [toReplyTweets] WHERE [id] = @id;"
+
+        Try
+            myConnection.Open()
+            For Each item As String In toDelete
+                da.DeleteCommand = New SqlCeCommand(queryStr, myConnection)
+                da.DeleteCommand.Parameters.AddWithValue("@id", item)
+                da.DeleteCommand.ExecuteNonQuery()
+            Next
+        Catch myex As Exception
+            Console.WriteLine("[myex]: " + myex.ToString)
+            Return False
+        Finally
+            myConnection.Close()
+        End Try
+
+        Return True
+    End Function
+
+    ' The retweeter's list: the account whose tweets it shows (an empty name shows every account's), the page
+    ' shown, how many tweets a page holds (0: all of them on one page) and how many the account has.
+    Dim retweeterName As String
+    Dim retweeterPage As Integer
+    Dim retweeterPageSize As Integer
+    Dim retweeterTotal As Integer
+
+    ''' <summary>
+    ''' Reads the tweets of the account from toReplyTweets (columns 0 id, 1 image) and returns the page of them
+    ''' that the retweeter shows. Another account than the last one starts again with all of its tweets.
+    ''' </summary>
+    Public Function dbQ_filterListItemsByRetweeterName(screenName As String) As DataTable
+
+        If screenName <> retweeterName Then
+            retweeterName = screenName
+            retweeterPage = 0
+            retweeterPageSize = 0
+        End If
+
+        Dim da As New SqlCeDataAdapter
+        Dim myConnection As New SqlCeConnection(globCS)
+
+        queryStr = "SELECT [id], [image] FROM [toReplyTweets]"
+
+        myConnection.Open()
+        Dim ds As New DataSet
+
+        Try
+            da.SelectCommand = New SqlCeCommand(queryStr, myConnection)
+            If screenName <> String.Empty Then
+                da.SelectCommand.CommandText = queryStr & " WHERE [flag] = @flag;"
+                da.SelectCommand.Parameters.AddWithValue("@flag", screenName)
+            End If
+            da.Fill(ds, "toReplyTweets")
+        Catch myex As Exception
+            Console.WriteLine("[myex]: " + myex.ToString)
+        Finally
+            myConnection.Close()
+        End Try
+
+        Dim searchedList As DataTable = ds.Tables("toReplyTweets")
+        retweeterTotal = searchedList.Rows.Count
+        If retweeterPageSize = 0 Then
+            Return searchedList
+        End If
+
+        Dim listTemp As DataTable = searchedList.Clone()
+        For Each tweetRow As DataRow In searchedList.Rows.Cast(Of DataRow)().Skip(retweeterPage * retweeterPageSize).Take(retweeterPageSize)
+            listTemp.ImportRow(tweetRow)
+        Next
+        Return listTemp
+    End Function
+
+    ''' <summary>
+    ''' Retweets now, from the account, the tweet whose image the retweeter's preview shows.
+    ''' </summary>
+    Public Sub selectRetweeterTweets(tweetSource As String, screenName As String)
+        BeginRetweetNow(tweetSource, screenName)
+    End Sub
+
+    ''' <summary>
+    ''' 1 turns the retweeter to its next page and 0 to the previous one, while it shows that account's tweets a
+    ''' page at a time; there is no page after the last tweet or before the first.
+    ''' </summary>
+    Public Sub setRetweeterSelection(direction As Integer, screenName As String)
+        If screenName = retweeterName AndAlso retweeterPageSize > 0 Then
+            If direction = 1 AndAlso (retweeterPage + 1) * retweeterPageSize < retweeterTotal Then
+                retweeterPage += 1
+            ElseIf direction = 0 AndAlso retweeterPage > 0 Then
+                retweeterPage -= 1
+            End If
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' The retweeter shows the account's tweets count at a time, from the first page. False, with nothing
+    ''' changed, for a count below 1 or when the retweeter shows another account's tweets.
+    ''' </summary>
+    Public Function moveSearchedListIntoListTemp(count As Integer, screenName As String) As Boolean
+        If count < 1 OrElse screenName <> retweeterName Then
+            Return False
+        End If
+        retweeterPageSize = count
+        retweeterPage = 0
+        Return True
+    End Function
+
+    ''' <summary>
+    ''' Shows the page that setRetweeterSelection or the count chose.
+    ''' </summary>
+    Public Sub moveSearchedListIntoListTemp()
+        mWindow.fillRetweeter()
+    End Sub
+
 End Class

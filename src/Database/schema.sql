@@ -41,3 +41,28 @@ CREATE TABLE tweetsToSendList (
     account NVARCHAR(100) COLLATE NOCASE,
     published INT NOT NULL DEFAULT 0
 );
+
+-- The retweeter's tweets (RetweetScheduler, the retweeter tiles): the tweet id, waiting to be retweeted by the
+-- account whose key (its CollectionType) is in flag, and the address of the tweet's image that its tile shows.
+CREATE TABLE toReplyTweets (
+    id NVARCHAR(100) COLLATE NOCASE,
+    flag NVARCHAR(100) COLLATE NOCASE,
+    image NVARCHAR(255) COLLATE NOCASE
+);
+
+-- Each account's automated retweets (RetweetScheduler), seen through Collections: SELECT * readers take ordinal 2
+-- as the task key (the account's CollectionType, which LoadAccountsByKey finds), 9 autoRetweet and 10
+-- textToRetweet as the account's retweetTimerEnable and retweetTimerInterval (minutes); 3 and 4 are its tokens, as
+-- in Collections. While a tweet of the account waits in toReplyTweets, flag holds the key and transferStatus that
+-- tweet's id (the one added first); otherwise both are NULL.
+CREATE VIEW RetweetingTasks AS
+SELECT c.id, t.id AS transferStatus, c.CollectionType AS taskKey, c.collectionAccessToken, c.collectionOauthToken,
+    c.mapId, c.queueTimerEnable, c.queueTimerInterval, c.status, c.retweetTimerEnable AS autoRetweet,
+    c.retweetTimerInterval AS textToRetweet, t.flag
+FROM Collections c
+LEFT JOIN toReplyTweets t ON t.rowid = (SELECT MIN(rowid) FROM toReplyTweets WHERE flag = c.CollectionType);
+
+-- RetweetScheduler's UpdateEntry and TryUpdateEntry set flag to a task key on every row: the row whose key that is
+-- keeps the new autoRetweet and textToRetweet, in Collections.
+CREATE TRIGGER RetweetingTasksUpdate INSTEAD OF UPDATE ON RetweetingTasks WHEN NEW.flag = OLD.taskKey
+BEGIN UPDATE Collections SET retweetTimerEnable = NEW.autoRetweet, retweetTimerInterval = NEW.textToRetweet WHERE id = OLD.id; END;
