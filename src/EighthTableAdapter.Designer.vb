@@ -33,6 +33,10 @@ Public NotInheritable Class EighthTableAdapter
         Return Me._adapter
     End Function
     
+    Protected Friend Function GetAdapter() As Global.System.Data.SqlServerCe.SqlCeDataAdapter
+        Return Me.GetDataAdapter
+    End Function
+    
     Friend Function GetConnection() As Global.System.Data.SqlServerCe.SqlCeConnection
         If (Me._connection Is Nothing) Then
             Me.InitConnection
@@ -139,7 +143,7 @@ Public NotInheritable Class EighthTableAdapter
      Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
     Private Sub InitConnection()
         Me._connection = New Global.System.Data.SqlServerCe.SqlCeConnection()
-        Me._connection.ConnectionString = Global.WpfApplication1.MySettings.Default.DbConnectionString
+        Me._connection.ConnectionString = Global.WpfApplication1.My.MySettings.Default.DbConnectionString
     End Sub
     
     <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _

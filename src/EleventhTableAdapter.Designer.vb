@@ -36,6 +36,10 @@ Public NotInheritable Class EleventhTableAdapter
         Return Me._adapter
     End Function
     
+    Protected Friend Function GetAdapter() As Global.System.Data.SqlServerCe.SqlCeDataAdapter
+        Return Me.GetDataAdapter
+    End Function
+    
     Friend Function GetConnection() As Global.System.Data.SqlServerCe.SqlCeConnection
         If (Me._connection Is Nothing) Then
             Me.InitConnection
@@ -146,7 +150,7 @@ Public NotInheritable Class EleventhTableAdapter
      Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
     Private Sub InitConnection()
         Me._connection = New Global.System.Data.SqlServerCe.SqlCeConnection()
-        Me._connection.ConnectionString = Global.WpfApplication1.MySettings.Default.DbConnectionDebug
+        Me._connection.ConnectionString = Global.WpfApplication1.My.MySettings.Default.DbConnectionDebug
     End Sub
     
     <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _

@@ -35,6 +35,10 @@ Public NotInheritable Class FifthTableAdapter
         End Get
     End Property
     
+    Protected Friend Function GetAdapter() As Global.System.Data.SqlServerCe.SqlCeDataAdapter
+        Return Me.Adapter
+    End Function
+    
     Friend Function GetConnection() As Global.System.Data.SqlServerCe.SqlCeConnection
         If (Me._connection Is Nothing) Then
             Me.InitConnection
@@ -146,7 +150,7 @@ Public NotInheritable Class FifthTableAdapter
      Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
     Private Sub InitConnection()
         Me._connection = New Global.System.Data.SqlServerCe.SqlCeConnection()
-        Me._connection.ConnectionString = Global.WpfApplication1.MySettings.Default.DbConnectionDebug
+        Me._connection.ConnectionString = Global.WpfApplication1.My.MySettings.Default.DbConnectionDebug
     End Sub
     
     <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _

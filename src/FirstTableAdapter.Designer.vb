@@ -33,6 +33,10 @@ Public NotInheritable Class FirstTableAdapter
         Return Me._adapter
     End Function
     
+    Protected Friend Function GetAdapter() As Global.System.Data.SqlServerCe.SqlCeDataAdapter
+        Return Me.RequireAdapter
+    End Function
+    
     Friend Function GetConnection() As Global.System.Data.SqlServerCe.SqlCeConnection
         If (Me._connection Is Nothing) Then
             Me.InitConnection
@@ -159,7 +163,7 @@ Public NotInheritable Class FirstTableAdapter
      Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
     Private Sub InitConnection()
         Me._connection = New Global.System.Data.SqlServerCe.SqlCeConnection()
-        Me._connection.ConnectionString = Global.WpfApplication1.MySettings.Default.DbConnectionString
+        Me._connection.ConnectionString = Global.WpfApplication1.My.MySettings.Default.DbConnectionString
     End Sub
     
     <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
