@@ -220,7 +220,7 @@ Public NotInheritable Class LicenceChecker
             con.Close()
         End Try
 
-        GetMainWindow().RecentListView.DataContext = ds.Tables("lic").DefaultView
+        GetMainWindow().licencesLV.DataContext = ds.Tables("lic").DefaultView
 
     End Sub
 
@@ -582,7 +582,7 @@ Public NotInheritable Class LicenceChecker
             End Try
         End If
 
-        mainWnd.NameTextBox3.Text = String.Empty
+        mainWnd.addLiceceTbox.Text = String.Empty
 
         Return True
 

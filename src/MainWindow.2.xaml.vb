@@ -107,7 +107,7 @@ Partial Public Class MainWindow
             ' construction carries on.
             IO.File.WriteAllText("log-bd.txt", ex.ToString)
         End Try
-        Me.HintLabel.Content = "Verzija programa: " & Me._appSettings.GetHeader
+        Me.setupTGVesionLbl.Content = "Verzija programa: " & Me._appSettings.GetHeader
         ' Startup
         Me.WindowStartupLocation = 1
         ' Each helper receives the window before anything uses it. The licence checker is also
@@ -321,8 +321,8 @@ Partial Public Class MainWindow
 
     Private Sub OnDefaultButtonClick(ByVal sender As Object, ByVal e As RoutedEventArgs)
 
-        Me.SetNoConnectionPopup.Visibility = Windows.Visibility.Hidden
-        Me.progress_ban.Visibility = Windows.Visibility.Hidden
+        Me.noConnectionPopup.Visibility = Windows.Visibility.Hidden
+        Me.popupCont.Visibility = Windows.Visibility.Hidden
         Me.loadDefaultFromPopup()
 
     End Sub
@@ -374,8 +374,8 @@ Partial Public Class MainWindow
 
                 If Me._licenceStatus = -1 Then
 
-                    Me.SetNoLicenceServerConnectionPopup.Visibility = Windows.Visibility.Visible
-                    Me.progress_ban.Visibility = Windows.Visibility.Visible
+                    Me.noLicenceServerConnectionPopup.Visibility = Windows.Visibility.Visible
+                    Me.popupCont.Visibility = Windows.Visibility.Visible
 
 
                     Me.Cursor = Cursors.Arrow
@@ -394,18 +394,18 @@ Partial Public Class MainWindow
                         ' enables the close button; at 0 or below it stays disabled and reads
                         ' "Trial je istekao!".
                         If Me.trialDaysLeft > 0 Then
-                            Me.SetTrialDaysLeftLabel.Content = "Trial verzija programa. Još imate " & Me.trialDaysLeft & " dana besplatne upotrebe."
-                            Me.SetContinueTrialBtn.IsEnabled = True
-                            Me.SetContinueTrialBtn.Content = "Zatvori"
-                            Me.progress_ban.Visibility = Windows.Visibility.Visible
-                            Me.trialUserInfo.Visibility = Windows.Visibility.Visible
+                            Me.trialDaysLeftLbl.Content = "Trial verzija programa. Još imate " & Me.trialDaysLeft & " dana besplatne upotrebe."
+                            Me.ContinueTrialBtn.IsEnabled = True
+                            Me.ContinueTrialBtn.Content = "Zatvori"
+                            Me.popupCont.Visibility = Windows.Visibility.Visible
+                            Me.trialModeCont.Visibility = Windows.Visibility.Visible
 
                         Else
-                            Me.SetTrialDaysLeftLabel.Content = "Trial verzija programa. Još imate " & Me.trialDaysLeft & " dana besplatne upotrebe."
-                            Me.SetContinueTrialBtn.IsEnabled = False
-                            Me.SetContinueTrialBtn.Content = "Trial je istekao!"
-                            Me.progress_ban.Visibility = Windows.Visibility.Visible
-                            Me.trialUserInfo.Visibility = Windows.Visibility.Visible
+                            Me.trialDaysLeftLbl.Content = "Trial verzija programa. Još imate " & Me.trialDaysLeft & " dana besplatne upotrebe."
+                            Me.ContinueTrialBtn.IsEnabled = False
+                            Me.ContinueTrialBtn.Content = "Trial je istekao!"
+                            Me.popupCont.Visibility = Windows.Visibility.Visible
+                            Me.trialModeCont.Visibility = Windows.Visibility.Visible
                         End If
 
                         Me.Cursor = Cursors.Arrow
@@ -417,18 +417,18 @@ Partial Public Class MainWindow
 
 
                 Else
-                    Me.progress_ban.Visibility = Windows.Visibility.Visible
-                    Me.SetNoLicenceContainer.Visibility = Windows.Visibility.Visible
+                    Me.popupCont.Visibility = Windows.Visibility.Visible
+                    Me.noLicenceCont.Visibility = Windows.Visibility.Visible
 
                     Me.Cursor = Cursors.Arrow
 
                 End If
 
             ElseIf responseCheck.Trim = "obavezan" Then
-                ' Here UpdateType gets the reply untrimmed. progress_ban stays visible and
+                ' Here UpdateType gets the reply untrimmed. popupCont stays visible and
                 ' nothing else in this method loads.
                 Me._updateWindow.UpdateType = responseCheck
-                Me.progress_ban.Visibility = Windows.Visibility.Visible
+                Me.popupCont.Visibility = Windows.Visibility.Visible
                 Me._updateWindow.WindowStartupLocation = 1
                 Me._updateWindow.Show(Me)
             End If
@@ -437,8 +437,8 @@ Partial Public Class MainWindow
 
             ' Poziv prozora NEMA INTERNETA
 
-            Me.SetNoConnectionPopup.Visibility = Windows.Visibility.Visible
-            Me.progress_ban.Visibility = Windows.Visibility.Visible
+            Me.noConnectionPopup.Visibility = Windows.Visibility.Visible
+            Me.popupCont.Visibility = Windows.Visibility.Visible
 
             Me.Cursor = Cursors.Arrow
 
@@ -521,7 +521,7 @@ Partial Public Class MainWindow
     Public Sub fillLicenceLV()
 
         Dim data As DataSet = Me._licence.LoadLicenceRows()
-        Me.HistoryListView.DataContext = Me._licence.LoadLicenceRows().Tables("licence").DefaultView
+        Me.licencesLV.DataContext = Me._licence.LoadLicenceRows().Tables("licence").DefaultView
 
     End Sub
 
@@ -539,12 +539,12 @@ Partial Public Class MainWindow
         Me._appSettings.SetPageSize(srchValue)
         Me._appSettings.SetPage(srchUnits)
 
-        Me.NameTextBox2.Text = CStr(Me._appSettings.GetPage)
+        Me.automatedTaskMinutesTbox.Text = CStr(Me._appSettings.GetPage)
 
         ' A value of 1 checks the box; any other value leaves it as it was, since it is never
         ' unchecked here.
         If srchValue = 1 Then
-            Me.cbox_srch_queueTimer.IsChecked = True
+            Me.automatedTaskChBox.IsChecked = True
         End If
     End Sub
 
@@ -577,16 +577,16 @@ Partial Public Class MainWindow
         ' url
         Me._appSettings.SetNote(kUrl)
         ' The column 6 text goes to four places: the _appSettings note, the _binder media
-        ' folder, the _dataGateway query and DescriptionTextBox.
+        ' folder, the _dataGateway query and settingsDownloadFolderTbox.
         Me._binder.SetMediaFolder(kUrl)
 
         Me._dataGateway.SetQuery(kUrl)
-        Me.DescriptionTextBox.Text = kUrl
+        Me.settingsDownloadFolderTbox.Text = kUrl
 
-        Me.NameTextBox2.Text = CStr(Me._appSettings.GetPage)
+        Me.automatedTaskMinutesTbox.Text = CStr(Me._appSettings.GetPage)
 
         If kSessions = 1 Then
-            Me.cbox_srch_queueTimer.IsChecked = True
+            Me.automatedTaskChBox.IsChecked = True
         End If
     End Sub
     ''' <summary>
@@ -598,10 +598,10 @@ Partial Public Class MainWindow
         ' match wins, and with no match the selection stays unchanged. Every item must be a
         ' ComboBoxItem, or the loop throws.
         Dim setIndex As Integer = -1
-        For Each setItem As ComboBoxItem In Me.FilterComboBox.Items
+        For Each setItem As ComboBoxItem In Me.setupThumbsPerPageCombo.Items
             setIndex += 1
             If setItem.Content.ToString = Me._appSettings.GetCounter.ToString Then
-                Me.FilterComboBox.SelectedIndex = setIndex
+                Me.setupThumbsPerPageCombo.SelectedIndex = setIndex
             End If
         Next
     End Sub
@@ -636,7 +636,7 @@ Partial Public Class MainWindow
 
         ' Delete acts on every visible panel in turn, not only the focused one.
         If e.Key = Key.Delete Then
-            If Me.TagPanel.IsVisible = True Then
+            If Me.collectionWrapPanelCont.IsVisible = True Then
                 gallDelChk = MsgBox("Jeste li sigurni da želite obrisati kolekciju?", MsgBoxStyle.YesNo, "Obriši kolekciju")
 
                 If gallDelChk = MsgBoxResult.Yes Then
@@ -652,21 +652,21 @@ Partial Public Class MainWindow
 
                 End If
             End If
-            If Me.BottomGrid.IsVisible = True Then
+            If Me.taskContainer.IsVisible = True Then
                 Me.deleteQueueItems()
                 Me.hideQueueTimer()
             End If
 
-            If Me.FooterGrid2.IsVisible = True Then
+            If Me.queueContainer.IsVisible = True Then
                 Me.deleteTasksItems()
                 Me.hideSrchTimer()
             End If
 
-            If Me.galleryImageGrid.IsVisible = True Then
+            If Me.galleryWrapPanelCont.IsVisible = True Then
                 Me.ConfirmAndRebuildGallery()
             End If
 
-            If Me.TagPanel2.IsVisible = True Then
+            If Me.retweeterWrapPanelCont.IsVisible = True Then
                 Me.ConfirmReset()
             End If
         End If
@@ -678,43 +678,43 @@ Partial Public Class MainWindow
         End If
 
         If e.Key = Key.A And Me._ctrlDown = True Then
-            If Me.TagPanel.IsVisible = True Then
+            If Me.collectionWrapPanelCont.IsVisible = True Then
                 Me.SelectAll()
             End If
-            If Me.BottomGrid.IsVisible = True Then
+            If Me.taskContainer.IsVisible = True Then
                 Me.selectAllQueues()
             End If
 
-            If Me.galleryImageGrid.IsVisible = True Then
+            If Me.galleryWrapPanelCont.IsVisible = True Then
                 Me.RebuildSelectionList()
             End If
 
-            If Me.FooterPanel.IsVisible = True Then
+            If Me.queuePicturesWrapPanelCont.IsVisible = True Then
                 Me.selectAllTasks()
             End If
 
-            If Me.TagPanel2.IsVisible = True Then
+            If Me.retweeterWrapPanelCont.IsVisible = True Then
                 Me.SyncSelectedRetweeters()
             End If
         End If
 
         If e.Key = Key.D And Me._ctrlDown = True Then
-            If Me.TagPanel.IsVisible = True Then
+            If Me.collectionWrapPanelCont.IsVisible = True Then
                 Me.DeselectAll()
             End If
-            If Me.BottomGrid.IsVisible = True Then
+            If Me.taskContainer.IsVisible = True Then
                 Me.deSelectAllQueues()
             End If
 
-            If Me.galleryImageGrid.IsVisible = True Then
+            If Me.galleryWrapPanelCont.IsVisible = True Then
                 Me.ClearSelectionList()
             End If
 
-            If Me.FooterPanel.IsVisible = True Then
+            If Me.queuePicturesWrapPanelCont.IsVisible = True Then
                 Me.deselectAllTasks()
             End If
 
-            If Me.TagPanel2.IsVisible = True Then
+            If Me.retweeterWrapPanelCont.IsVisible = True Then
                 Me.RemoveDeselectedRetweeters()
             End If
         End If
@@ -723,41 +723,41 @@ Partial Public Class MainWindow
         If e.Key = Key.Space Then
             ' Skipped while the text box has focus, so typing a space does not toggle a queue
             ' item.
-            If Me.BottomGrid.IsVisible = True And Me.TitleTextBox.IsFocused = False Then
+            If Me.taskContainer.IsVisible = True And Me.taskPreviewTextBox.IsFocused = False Then
                 ' Each loop casts every child to Grid, so a child of any other type throws
                 ' InvalidCastException. Only the focused child is toggled.
-                For Each itemQ As Grid In Me.ActionPanel.Children
+                For Each itemQ As Grid In Me.tweetTaskPicturesWrapPanelCont.Children
                     If itemQ.IsFocused = True Then
                         Me.selectItemQueuePage(itemQ)
                     End If
                 Next
             End If
-            If Me.FooterGrid2.IsVisible = True And Me.NameTextBox.IsFocused = False Then
-                For Each itemTask As Grid In Me.FooterPanel.Children
+            If Me.queueContainer.IsVisible = True And Me.queuePreviewTextBox.IsFocused = False Then
+                For Each itemTask As Grid In Me.queuePicturesWrapPanelCont.Children
                     If itemTask.IsFocused = True Then
                         Me.selectItemTask(itemTask)
                     End If
                 Next
             End If
 
-            If Me.DetailGrid.IsVisible = True Then
-                For Each itemSrch As Grid In Me.TagPanel.Children
+            If Me.grabberShowCollectionCont.IsVisible = True Then
+                For Each itemSrch As Grid In Me.collectionWrapPanelCont.Children
                     If itemSrch.IsFocused = True Then
                         Me.ToggleThumbnail(itemSrch)
                     End If
                 Next
             End If
 
-            If Me.HeaderGrid.IsVisible = True Then
-                For Each itemGall As Grid In Me.galleryImageGrid.Children
+            If Me.grabberShowGalleryCont.IsVisible = True Then
+                For Each itemGall As Grid In Me.galleryWrapPanelCont.Children
                     If itemGall.IsFocused = True Then
                         Me.ToggleTileSelection(itemGall)
                     End If
                 Next
             End If
 
-            If Me.TagPanel2.IsVisible = True Then
-                For Each itemRt As Grid In Me.TagPanel2.Children
+            If Me.retweeterWrapPanelCont.IsVisible = True Then
+                For Each itemRt As Grid In Me.retweeterWrapPanelCont.Children
                     If itemRt.IsFocused = True Then
                         Me.ToggleRetweeter(itemRt)
                     End If
@@ -785,12 +785,12 @@ Partial Public Class MainWindow
         'Combo Box Define
         If srchDataTable.Rows.Count > 0 Then
             ' With no rows, the previous DataContext stays bound.
-            Me.PageListView.DataContext = dataSetGallery.Tables("collectionList").DefaultView
+            Me.galleryTagList.DataContext = dataSetGallery.Tables("collectionList").DefaultView
         End If
     End Sub
 
     Private Sub OnSelectionChanged(ByVal sender As Object, ByVal e As SelectionChangedEventArgs)
-        Me.animateGalleryImage_img.Source = Nothing
+        Me.galleryImagePrev.Source = Nothing
         Dim ComboList As ListView = CType(sender, ListView)
         If ComboList.SelectedItems.Count > 0 Then
             Me._appSettings.SetTitle(sender.SelectedItem(0).ToString)
@@ -801,7 +801,7 @@ Partial Public Class MainWindow
             Me._pageIndex = 0
             Me._cachedNames.Clear()
             Me.resetGalleryCounter()
-            Me.galleryScrollViewer.ScrollToHome()
+            Me.galleryScrollView.ScrollToHome()
             Me.fillGallery()
 
         End If
@@ -817,14 +817,14 @@ Partial Public Class MainWindow
     End Property
 
     Public Sub updateGalleryCounter()
-        Me.TitleLabel.Content = Me.galleryCounterTxt
+        Me.galleryCounterLbl.Content = Me.galleryCounterTxt
         ' Both buttons are enabled only while at least one image is selected.
         If Me._selectedCount > 0 Then
-            Me.RefreshButton.IsEnabled = True
-            Me.AddButton2.IsEnabled = True
+            Me.downloadToCollectionBtn.IsEnabled = True
+            Me.galleryTrashBtn.IsEnabled = True
         Else
-            Me.RefreshButton.IsEnabled = False
-            Me.AddButton2.IsEnabled = False
+            Me.downloadToCollectionBtn.IsEnabled = False
+            Me.galleryTrashBtn.IsEnabled = False
         End If
 
     End Sub
@@ -841,7 +841,7 @@ Partial Public Class MainWindow
 #Region "Load Gallery"
     Public Sub fillGallery()
 
-        Me.galleryImageGrid.Children.Clear()
+        Me.galleryWrapPanelCont.Children.Clear()
 
 
         ' The offset is the page index times the counter; page index 2 with a counter of 12
@@ -850,21 +850,21 @@ Partial Public Class MainWindow
 
         Dim pohranaPodatakaListview As DataSet
 
-        If Me.AutoSaveCheckBox.IsChecked = True Then
+        If Me.galleryFilterChkBox.IsChecked = True Then
 
             Dim reload_search As String = String.Empty
 
             ' Index 0 and -1 both mean no search term, and the filtered query then gets an
             ' empty string.
-            If Me.gallerySearch_cbox.SelectedIndex <> 0 Then
+            If Me.GalleryAccountsCombo.SelectedIndex <> 0 Then
 
-                If Me.gallerySearch_cbox.SelectedIndex > 0 Then
-                    reload_search = Me.gallerySearch_cbox.SelectedItem.Content.ToString
+                If Me.GalleryAccountsCombo.SelectedIndex > 0 Then
+                    reload_search = Me.GalleryAccountsCombo.SelectedItem.Content.ToString
                 End If
 
             End If
 
-            ' With AutoSaveCheckBox checked, the filtered overloads supply both the page and
+            ' With galleryFilterChkBox checked, the filtered overloads supply both the page and
             ' the total.
             pohranaPodatakaListview = Me._dataGateway.GetGalleryImages(Me._appSettings.GetTitle, reload_search, galeryLimitOffset, Me._appSettings.GetCounter)
             Me._totalItems = CInt(Me._dataGateway.GetGalleryTotalItems(Me._appSettings.GetTitle, reload_search))
@@ -895,7 +895,7 @@ Partial Public Class MainWindow
                     ToggleTileSelection(imageGrid)
                 End If
 
-                Me.galleryImageGrid.Children.Add(imageGrid)
+                Me.galleryWrapPanelCont.Children.Add(imageGrid)
 
                 ' Handlers go onto fresh grids on each rebuild; the old grids were dropped by
                 ' Children.Clear.
@@ -914,7 +914,7 @@ Partial Public Class MainWindow
             noTweets.Content = "Ne postoje slike iz profila: " & Me._appSettings.GetTitle & " - "
             noTweets.FontSize = 25
             noTweets.Foreground = New SolidColorBrush(System.Windows.Media.Colors.Tan)
-            Me.galleryImageGrid.Children.Add(noTweets)
+            Me.galleryWrapPanelCont.Children.Add(noTweets)
         End If
 
         Dim prev As Boolean = False
@@ -927,7 +927,7 @@ Partial Public Class MainWindow
         ' / on these values gives a Double. 25 items at 12 per page give 2.083, rounded up to
         ' 3 pages, so the label reads "1 od 3"; with 0 items it reads "1 od 0".
         Dim totalPages As Double = Me._totalItems / Me._appSettings.GetCounter
-        Me.StatusLabel.Content = Me._pageIndex + 1 & " od " & Math.Ceiling(totalPages)
+        Me.galleryPageInfoLbl.Content = Me._pageIndex + 1 & " od " & Math.Ceiling(totalPages)
 
         ' Next is offered only while a later page exists: at page index 1 of 3 pages, 2 < 3
         ' enables it.

@@ -78,7 +78,7 @@ Partial Public Class MainWindow
             ' False, the preview and the list stay as they were.
             If _dataGateway.RemoveListOfFiles(vl, _appSettings.GetTitle()) Then
 
-                imUnMg.Source = Nothing
+                galleryImagePrev.Source = Nothing
                 RefreshSelectionView()
 
             End If
@@ -129,7 +129,7 @@ Partial Public Class MainWindow
 
     Private Sub DimAllTiles()
 
-        For Each e In galImgGrd.Children
+        For Each e In galleryWrapPanelCont.Children
             If e.IsSelected = False Then
                 ' Selected tiles keep "S". Every other unselected tile is forced to "C" so the
                 ' toggle sees it as unselected.
@@ -161,7 +161,7 @@ Partial Public Class MainWindow
         _t = e.FindName("aicCam_Image")
         If TypeOf (_t) Is Image Then
             Dim _i As Image = TryCast(_t, Image)
-            imUnMg.Source = _i.Source
+            galleryImagePrev.Source = _i.Source
         End If
     End Sub
 
@@ -213,7 +213,7 @@ Partial Public Class MainWindow
     Private Sub RebuildSelectionList()
 
         ' Marks every tile as selected. Names already in the list are not added again.
-        For Each e In galImgGrd.Children
+        For Each e In galleryWrapPanelCont.Children
             Dim _t As New Object
             _t = e.FindName("grdGal_ItemSelectedDetail")
             If TypeOf (_t) Is Grid Then
@@ -233,7 +233,7 @@ Partial Public Class MainWindow
     End Sub
 
     Private Sub FadeOutTiles()
-        For Each e In galImgGrd.Children
+        For Each e In galleryWrapPanelCont.Children
             If e.IsSelected = False Then
                 Dim _t As New Object
                 _t = e.FindName("grdGal_Item")
@@ -248,7 +248,7 @@ Partial Public Class MainWindow
 
     Private Sub ClearSelectionList()
 
-        For Each e In galImgGrd.Children
+        For Each e In galleryWrapPanelCont.Children
             Dim _t As New Object
             _t = e.FindName("grdGal_ItemSelectedDetail")
             If TypeOf (_t) Is Grid Then
@@ -305,38 +305,38 @@ Partial Public Class MainWindow
 #Region "Populate GridListSelectedItems"
     Private Sub BindAccountCombo()
         Dim dsTwitterAccnts As DataSet = _dataGateway.GetAllTwitterAccounts()
-        ItemListView.DataContext = dsTwitterAccnts.Tables(0).DefaultView
+        myFoldersLV.DataContext = dsTwitterAccnts.Tables(0).DefaultView
 
         PopulateNameList()
 
     End Sub
 
     Private Sub PopulateNameList()
-        CategoryComboBox.Items.Clear()
+        foldersCombo.Items.Clear()
 
         Dim dsTwitterAccnts As DataSet = _dataGateway.GetAllTwitterAccounts()
 
         ' "All" sits at index 0, so account rows start at index 1.
-        CategoryComboBox.Items.Add("All")
-        CategoryComboBox.SelectedIndex = 0
+        foldersCombo.Items.Add("All")
+        foldersCombo.SelectedIndex = 0
         Dim dr As DataRow
 
         For Each dr In dsTwitterAccnts.Tables(0).Rows
 
             ' Column 1 of each account row supplies the displayed name.
-            CategoryComboBox.Items.Add(dr.Item(1))
+            foldersCombo.Items.Add(dr.Item(1))
 
         Next
     End Sub
 
     Public Sub fillCollectionComboBoxAccountsList()
 
-        LanguageComboBox.Items.Clear()
+        AccountsListCombo.Items.Clear()
 
         Dim _dst As DataSet = _accounts.LoadAccountsByKey(String.Empty)
 
-        LanguageComboBox.Items.Add("All")
-        LanguageComboBox.SelectedIndex = 0
+        AccountsListCombo.Items.Add("All")
+        AccountsListCombo.SelectedIndex = 0
         Dim cbi As ComboBoxItem
         Dim _r As DataRow
         For Each _r In _dst.Tables(0).Rows
@@ -344,7 +344,7 @@ Partial Public Class MainWindow
             cbi.Content = _r.Item(1)
             ' Column 1 is shown and column 2 is kept in Tag for lookups.
             cbi.Tag = _r.Item(2)
-            LanguageComboBox.Items.Add(cbi)
+            AccountsListCombo.Items.Add(cbi)
         Next
 
         ' The second combo is refilled here as well, so both lists hold the same accounts.
@@ -354,19 +354,19 @@ Partial Public Class MainWindow
 
     Public Sub fillRetweeterComboBoxAccountsList()
 
-        PageSizeComboBox.Items.Clear()
+        RetweeterAccountsCombo.Items.Clear()
 
         Dim _cdset As DataSet = _accounts.LoadAccountsByKey(String.Empty)
 
-        PageSizeComboBox.Items.Add("All")
-        PageSizeComboBox.SelectedIndex = 0
+        RetweeterAccountsCombo.Items.Add("All")
+        RetweeterAccountsCombo.SelectedIndex = 0
         Dim cbi As ComboBoxItem
         Dim _r As DataRow
         For Each _r In _cdset.Tables(0).Rows
             cbi = New ComboBoxItem
             cbi.Content = _r.Item(1)
             cbi.Tag = _r.Item(2)
-            PageSizeComboBox.Items.Add(cbi)
+            RetweeterAccountsCombo.Items.Add(cbi)
         Next
 
     End Sub
@@ -377,12 +377,12 @@ Partial Public Class MainWindow
     Private Sub OnSearchCleared(sender As Object, e As RoutedEventArgs)
         ' The search box and lists are reset only when the typed name exists in the collection
         ' list.
-        If _dataGateway.DoesUserScreenNameExistCollectionList(SearchTextBox.Text) Then
+        If _dataGateway.DoesUserScreenNameExistCollectionList(newFolderTbox.Text) Then
 
-            SearchTextBox.Text = String.Empty
+            newFolderTbox.Text = String.Empty
 
             Dim ds As DataSet = _dataGateway.GetAllTwitterAccounts()
-            ItemListView.DataContext = ds.Tables(0).DefaultView
+            myFoldersLV.DataContext = ds.Tables(0).DefaultView
 
             PopulateNameList()
 
@@ -397,7 +397,7 @@ Partial Public Class MainWindow
     End Sub
 
     Private Sub ClearPreviews()
-        For Each e In galImgGrd.Children
+        For Each e In galleryWrapPanelCont.Children
 
             Dim _t As New Object
             _t = e.FindName("aicCam_Image")
@@ -410,7 +410,7 @@ Partial Public Class MainWindow
     End Sub
 
     Private Sub DeleteCollectionFiles()
-        Dim _us As Object = ItemListView.SelectedItem
+        Dim _us As Object = myFoldersLV.SelectedItem
         ' This needs a selected row. Indexing a Nothing selection throws.
         Dim _uname As String = _us(1).ToString
 
@@ -421,8 +421,8 @@ Partial Public Class MainWindow
             ' Loads media for all accounts, not only the selected one.
             Dim tms As DataSet = _dataGateway.GetTweetsMediaSource("All", -1, 0)
 
-            TagPanel.Children.Clear()
-            ThumbnailImage2.Source = Nothing
+            collectionWrapPanelCont.Children.Clear()
+            collectionPreviewImg.Source = Nothing
 
             Dim _r As DataRow
             For Each _r In tms.Tables(3).Rows()
@@ -439,7 +439,7 @@ Partial Public Class MainWindow
             If _dataGateway.DeleteAllMedia() = True Then
 
                 Dim _d As DataSet = _dataGateway.GetAllTwitterAccounts()
-                ItemListView.DataContext = _d.Tables(0).DefaultView
+                myFoldersLV.DataContext = _d.Tables(0).DefaultView
 
                 RefreshGallery()
                 PopulateNameList()
@@ -450,7 +450,7 @@ Partial Public Class MainWindow
 
     Private Sub OnDeleteCollectionClick(e As Object, [as] As RoutedEventArgs)
 
-        Dim _us As Object = ItemListView.SelectedItem
+        Dim _us As Object = myFoldersLV.SelectedItem
         Dim _uname As String = _us(1).ToString
 
         Dim _ms As MsgBoxResult = MsgBox("Name: " & _uname & ". Delete " & _uname & " and all of its media?", MsgBoxStyle.YesNo, "Delete Account?????")
@@ -461,8 +461,8 @@ Partial Public Class MainWindow
             ' final delete.
             Dim tms As DataSet = _dataGateway.GetTweetsMediaSource(_uname, -1, 0)
 
-            TagPanel.Children.Clear()
-            ThumbnailImage2.Source = Nothing
+            collectionWrapPanelCont.Children.Clear()
+            collectionPreviewImg.Source = Nothing
 
             Dim _r As DataRow
             For Each _r In tms.Tables(3).Rows()
@@ -476,7 +476,7 @@ Partial Public Class MainWindow
             ' are not refreshed.
             If _dataGateway.DeleteUserScreenNameMedia(_uname) Then
                 Dim _dset As DataSet = _dataGateway.GetAllTwitterAccounts()
-                ItemListView.DataContext = _dset.Tables(0).DefaultView
+                myFoldersLV.DataContext = _dset.Tables(0).DefaultView
 
                 PopulateNameList()
             End If

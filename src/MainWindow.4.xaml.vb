@@ -20,10 +20,10 @@ Partial Public Class MainWindow
         If galleryPageList.SelectedItems.Count > 0 Then
             _appSettings.SetKeyword(e.SelectedItems(0).ToString)
             If _appSettings.GetKeyword() = ResourceStrings.DecodeString(-1084489577) Then
-                GetDownloadSkippedLabel1.Visibility = System.Windows.Visibility.Visible
+                downloadSkippedLbl1.Visibility = System.Windows.Visibility.Visible
             Else
 
-                GetDownloadSkippedLabel1.Visibility = System.Windows.Visibility.Hidden
+                downloadSkippedLbl1.Visibility = System.Windows.Visibility.Hidden
             End If
             ' A new folder starts clean: the queue and counter are cleared, cards deselected, and
             ' paging reset to the first page before the reload.
@@ -31,9 +31,9 @@ Partial Public Class MainWindow
             DeselectAll()
             _currentPage = 0
 
-            DetailScrollViewer.ScrollToHome()
+            collectionScrollView.ScrollToHome()
 
-            ThumbnailImage2.Source = Nothing
+            collectionPreviewImg.Source = Nothing
 
             RefreshGallery()
         End If
@@ -42,11 +42,11 @@ Partial Public Class MainWindow
         Dim getSelection As New List(Of String)
 
         ' The action is skipped when the selected page entry equals one fixed value.
-        If PageListView.SelectedItem.ToString <> ResourceStrings.DecodeString(-1084473249) Then
+        If foldersCombo.SelectedItem.ToString <> ResourceStrings.DecodeString(-1084473249) Then
             getSelection = GetSelectedNames()
             ' The selection is cleared and the page reloaded only when the gateway call returns
             ' True; on False the cards and queue stay as they are.
-            If _dataGateway.insertCollectionToFile(getSelection, PageListView.SelectedItem.ToString) Then
+            If _dataGateway.insertCollectionToFile(getSelection, foldersCombo.SelectedItem.ToString) Then
                 DeselectAll()
                 RefreshGallery()
             End If
@@ -75,14 +75,14 @@ Partial Public Class MainWindow
         ' The selected count always comes from the queue itself, so it cannot drift from
         ' _queueItems.
         _queueOffset = _queueItems.Count
-        CountLabel.Content = collectionCounterTxt
+        collectionCounterLbl.Content = collectionCounterTxt
 
-        ' Browse needs at least one queued item and an entry other than the first in
-        ' LanguageComboBox.
-        If _queueOffset > 0 And LanguageComboBox.SelectedIndex > 0 Then
-            BrowseButton.IsEnabled = True
+        ' Add-to-tweets needs at least one queued item and an entry other than the first in
+        ' AccountsListCombo.
+        If _queueOffset > 0 And AccountsListCombo.SelectedIndex > 0 Then
+            collectionAddToTweetBtn.IsEnabled = True
         Else
-            BrowseButton.IsEnabled = False
+            collectionAddToTweetBtn.IsEnabled = False
         End If
     End Sub
 
@@ -94,7 +94,7 @@ Partial Public Class MainWindow
         _queueItems.Clear()
         _queueCount = 0
         _queueOffset = 0
-        CountLabel.Content = galleryCounterTxt
+        collectionCounterLbl.Content = galleryCounterTxt
     End Sub
     Private Sub OnRefreshClick(e As Object, as1 As System.Windows.RoutedEventArgs)
         RefreshGallery()
@@ -107,8 +107,8 @@ Partial Public Class MainWindow
     Private Sub RefreshGallery()
         ' Old cards are removed first; every card is rebuilt and its handlers attached again on
         ' each refresh.
-        If TagPanel.Children.Count > 0 Then
-            TagPanel.Children.Clear()
+        If collectionWrapPanelCont.Children.Count > 0 Then
+            collectionWrapPanelCont.Children.Clear()
         End If
         Dim tempDataset As New DataSet
 
@@ -118,8 +118,8 @@ Partial Public Class MainWindow
         ' starts at row 40.
         Dim currentPage As Integer = _currentPage * _appSettings.GetCounter()
 
-        If LanguageComboBox.SelectedIndex > 0 Then
-            If EnableCheckBox.IsChecked Then
+        If AccountsListCombo.SelectedIndex > 0 Then
+            If collectionFilterChkbox.IsChecked Then
                 tempDataset = _dataGateway.getSearchData(_appSettings.GetKeyword(), _searchFilter, _appSettings.GetCounter(), currentPage)
 
             Else
@@ -173,7 +173,7 @@ Partial Public Class MainWindow
                         collectionGrid.Tag = ResourceStrings.DecodeString(-1084473213)
                         SelectThumbnail(collectionGrid)
                     End If
-                    TagPanel.Children.Add(collectionGrid)
+                    collectionWrapPanelCont.Children.Add(collectionGrid)
                     AddHandler collectionGrid.MouseEnter, AddressOf OnThumbnailMouseEnter
                     AddHandler collectionGrid.MouseLeave, AddressOf OnThumbnailMouseLeave
 
@@ -189,7 +189,7 @@ Partial Public Class MainWindow
             emptyResultTxt.Content = "Ops, it seem we cannot find any files under the folder : " & _appSettings.GetKeyword() & ". Please check back again."
             emptyResultTxt.FontSize = 25
             emptyResultTxt.Foreground = New SolidColorBrush(Colors.Tan)
-            TagPanel.Children.Add(emptyResultTxt)
+            collectionWrapPanelCont.Children.Add(emptyResultTxt)
 
 
         End If
@@ -206,7 +206,7 @@ Partial Public Class MainWindow
         ' 45 items at 20 per page is 2.25, shown as 3 pages. The page size must be positive or
         ' this total is not finite.
         Dim pageTotal As Double = _totalGalleryItems / _appSettings.GetCounter()
-        NoteLabel.Content = (_currentPage + 1) & "/" & Math.Ceiling(pageTotal)
+        CollectionPageInfoLbl.Content = (_currentPage + 1) & "/" & Math.Ceiling(pageTotal)
 
         ' Forward is offered only while a later page exists. With 3 pages it is enabled on pages 1
         ' and 2 (_currentPage 0 and 1) and disabled on page 3.
@@ -280,7 +280,7 @@ Partial Public Class MainWindow
             higherRes.BeginInit()
             higherRes.UriSource = New Uri(displayPath)
             higherRes.EndInit()
-            ThumbnailImage2.Source = higherRes
+            collectionPreviewImg.Source = higherRes
         End If
 
         currentGridItem = New Object()
@@ -353,7 +353,7 @@ Partial Public Class MainWindow
         End If
     End Sub
     Private Sub SelectAll()
-        For Each collectionGriditem As Object In TagPanel.Children
+        For Each collectionGriditem As Object In collectionWrapPanelCont.Children
 
             SelectThumbnail(collectionGriditem)
             ' The Tag is written after SelectThumbnail so a later toggle on this card deselects
@@ -363,7 +363,7 @@ Partial Public Class MainWindow
         Next
     End Sub
     Private Sub DeselectAll()
-        For Each collectionGriditem As Object In TagPanel.Children
+        For Each collectionGriditem As Object In collectionWrapPanelCont.Children
 
             DeselectThumbnail(collectionGriditem)
             collectionGriditem.Tag = ResourceStrings.DecodeString(-1084474620)
@@ -505,6 +505,6 @@ Partial Public Class MainWindow
         Return _cachedNames
     End Function
     Private Sub ReadVisibility()
-        Dim isShown As Boolean = TagPanel.IsVisible
+        Dim isShown As Boolean = collectionWrapPanelCont.IsVisible
     End Sub
 End Class

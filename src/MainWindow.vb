@@ -53,11 +53,11 @@ Partial Public Class MainWindow
         imageContent = btn_addRetweeter.Content("retweeterImage")
         If TypeOf imageContent Is Image Then
             Dim ImageControl As Image = TryCast(imageContent, Image)
-            SignatureImage.Source = ImageControl.Source
+            retweeterImagePrev.Source = ImageControl.Source
             ' The source is stored as text so OnAddRetweeterClicked can pass it on with
-            ' CStr(SignatureImage.Tag).
-            SignatureImage.Tag = ImageControl.Source.ToString
-            SetPopupDownload3.Visibility = Windows.Visibility.Visible
+            ' CStr(retweeterImagePrev.Tag).
+            retweeterImagePrev.Tag = ImageControl.Source.ToString
+            retweetNowBtn.Visibility = Windows.Visibility.Visible
         End If
 
     End Sub
@@ -76,7 +76,7 @@ Partial Public Class MainWindow
     End Sub
 
     Private Sub ApplyThumbnailStates()
-        For Each retweet As Object In TagPanel2.Children
+        For Each retweet As Object In retweeterWrapPanelCont.Children
             If retweet.IsChecked = False Then
                 If retweet.Content <> "" Then
                     retweet.Content = ""
@@ -122,7 +122,7 @@ Partial Public Class MainWindow
                 sender.IsChecked = Nothing
                 sender.IsChecked = "True"
             End If
-            ' The cursor always mirrors the list size after a change, and the Confirm button
+            ' The cursor always mirrors the list size after a change, and the delete button
             ' depends on it.
             _searchCursor = _searchKeywords.Count
             updateRetweeterCounter()
@@ -130,18 +130,18 @@ Partial Public Class MainWindow
     End Sub
 
     Public Sub updateRetweeterCounter()
-        TimestampLabel.Content = Me.retweeterCounterTxt
-        ' Confirm is enabled only when at least one retweeter is selected.
+        retweeterCounterLbl.Content = Me.retweeterCounterTxt
+        ' The delete button is enabled only when at least one retweeter is selected.
         If _searchCursor > 0 Then
-            ConfirmButton.IsEnabled = True
+            retweeterTrashBtn.IsEnabled = True
         Else
-            ConfirmButton.IsEnabled = False
+            retweeterTrashBtn.IsEnabled = False
         End If
 
     End Sub
 
     Private Sub SyncSelectedRetweeters()
-        For Each retweet As Object In TagPanel2.Children
+        For Each retweet As Object In retweeterWrapPanelCont.Children
             Dim err_msg As New Object
             Dim err_msg_g As Grid
             err_msg = retweet.content("retweeterMarker")
@@ -161,7 +161,7 @@ Partial Public Class MainWindow
     End Sub
 
     Private Sub RemoveDeselectedRetweeters()
-        For Each retweet As Object In TagPanel2.Children
+        For Each retweet As Object In retweeterWrapPanelCont.Children
             Dim err_msg As New Object
             Dim err_msg_g As Grid
             err_msg = retweet.content("retweeterMarker")
@@ -231,13 +231,13 @@ Partial Public Class MainWindow
 
         ' Index 0 counts as no account chosen. Only a later entry enables adding and the count
         ' box, and filters by that screen name.
-        If PageSizeComboBox.SelectedIndex > 0 Then
-            AddButton.IsEnabled = True
+        If RetweeterAccountsCombo.SelectedIndex > 0 Then
+            retweetNowBtn.IsEnabled = True
             nbr_rtwToSearch.IsEnabled = True
-            Dim retu_screenName As String = PageSizeComboBox.SelectedItem.Screenname.ToString
+            Dim retu_screenName As String = RetweeterAccountsCombo.SelectedItem.Screenname.ToString
             _scheduler.dbQ_filterListItemsByRetweeterName(retu_screenName)
         Else
-            AddButton.IsEnabled = False
+            retweetNowBtn.IsEnabled = False
             nbr_rtwToSearch.Text = String.Empty
             nbr_rtwToSearch.IsEnabled = False
         End If
@@ -248,33 +248,33 @@ Partial Public Class MainWindow
     End Sub
 
     Private Sub OnAddRetweeterClicked(sender As Object, e As System.Windows.RoutedEventArgs)
-        If PageSizeComboBox.SelectedIndex > 0 Then
-            Dim retu_screenName As String = PageSizeComboBox.SelectedItem.Screenname.ToString
-            _scheduler.selectRetweeterTweets(CStr(SignatureImage.Tag), retu_screenName)
+        If RetweeterAccountsCombo.SelectedIndex > 0 Then
+            Dim retu_screenName As String = RetweeterAccountsCombo.SelectedItem.Screenname.ToString
+            _scheduler.selectRetweeterTweets(CStr(retweeterImagePrev.Tag), retu_screenName)
         End If
     End Sub
 
     Private Sub OnIncrementClicked(sender As Object, e As System.Windows.RoutedEventArgs)
-        Dim retu_screenName As String = PageSizeComboBox.SelectedItem.Screenname.ToString
+        Dim retu_screenName As String = RetweeterAccountsCombo.SelectedItem.Screenname.ToString
         _scheduler.setRetweeterSelection(1, retu_screenName)
         _scheduler.moveSearchedListIntoListTemp()
     End Sub
 
     Private Sub OnDecrementClicked(sender As Object, e As System.Windows.RoutedEventArgs)
-        Dim retu_screenName As String = PageSizeComboBox.SelectedItem.Screenname.ToString
+        Dim retu_screenName As String = RetweeterAccountsCombo.SelectedItem.Screenname.ToString
         _scheduler.setRetweeterSelection(0, retu_screenName)
         _scheduler.moveSearchedListIntoListTemp()
     End Sub
 
     Private Sub OnCountKeyDown(sender As Object, e As System.Windows.Input.KeyEventArgs)
         If e.Key = Key.Enter Then
-            Dim retu_screenName As String = PageSizeComboBox.SelectedItem.Screenname.ToString
+            Dim retu_screenName As String = RetweeterAccountsCombo.SelectedItem.Screenname.ToString
             Dim tweetCount As Integer
             ' Text that is not a number skips the call because of AndAlso. The parameterless move
             ' and the focus change happen only when the counted move returns True.
             If Integer.TryParse(nbr_rtwToSearch.Text, tweetCount) AndAlso _scheduler.moveSearchedListIntoListTemp(tweetCount, retu_screenName) Then
                 _scheduler.moveSearchedListIntoListTemp()
-                AddButton.Focus()
+                retweetNowBtn.Focus()
             End If
 
         End If

@@ -6,7 +6,7 @@ Imports System.IO
 ''' <summary>
 ''' Sends one queued message per run on one of two background workers: the send-now path, which
 ''' checks the trial limit and updates the selected queue list, and the scheduled path, which shows
-''' the gallery grid. Both count each finished run toward the trial total.
+''' the queue's progress container. Both count each finished run toward the trial total.
 ''' </summary>
 Public NotInheritable Class TweetSender
 
@@ -44,8 +44,8 @@ Public NotInheritable Class TweetSender
         ' the completion handlers, after the run ends.
         If main.trial AndAlso main.sendedTweets > main.maxTrialTweets Then
             MsgBox("Trial limit reached.")
-            main.CloseButton.Visibility = Windows.Visibility.Hidden
-            main.ListGrid.Visibility = Windows.Visibility.Hidden
+            main.sendNowBtn.Visibility = Windows.Visibility.Hidden
+            main.sendNowPBarCont.Visibility = Windows.Visibility.Hidden
             Return
         End If
 
@@ -59,7 +59,7 @@ Public NotInheritable Class TweetSender
         ' While a send is running, a new request is not started.
         If Not sendNowBW.IsBusy Then
             sendNowBW.RunWorkerAsync(info)
-            GetMainWindow().UploadProgressBar.Visibility = Windows.Visibility.Visible
+            GetMainWindow().SendNowProgressBar.Visibility = Windows.Visibility.Visible
             Cursor.Current = Cursors.WaitCursor
         End If
 
@@ -75,20 +75,20 @@ Public NotInheritable Class TweetSender
         GetMainWindow().queueSelectedList.Remove(workingOnTweet)
         GetMainWindow().fillQueue()
 
-        GetMainWindow().UploadProgressBar.Visibility = Windows.Visibility.Hidden
-        GetMainWindow().PhotoImage.Source = Nothing
-        GetMainWindow().NameTextBox.Text = Nothing
-        GetMainWindow().UploadProgressBar.Visibility = Windows.Visibility.Hidden
-        GetMainWindow().CloseButton.Visibility = Windows.Visibility.Hidden
-        GetMainWindow().CloseButton.Visibility = Windows.Visibility.Hidden
+        GetMainWindow().SendNowProgressBar.Visibility = Windows.Visibility.Hidden
+        GetMainWindow().queuePreviewImg.Source = Nothing
+        GetMainWindow().queuePreviewTextBox.Text = Nothing
+        GetMainWindow().SendNowProgressBar.Visibility = Windows.Visibility.Hidden
+        GetMainWindow().sendNowBtn.Visibility = Windows.Visibility.Hidden
+        GetMainWindow().sendNowBtn.Visibility = Windows.Visibility.Hidden
         Cursor.Current = Cursors.Arrow
-        GetMainWindow().ListGrid.Visibility = Windows.Visibility.Hidden
+        GetMainWindow().sendNowPBarCont.Visibility = Windows.Visibility.Hidden
 
     End Sub
 
 
     Private Sub sendNowBW_ProgressChanged(sender As Object, e As ProgressChangedEventArgs)
-        GetMainWindow().UploadProgressBar.Value = e.ProgressPercentage
+        GetMainWindow().SendNowProgressBar.Value = e.ProgressPercentage
     End Sub
 
     ''' <summary>
@@ -252,7 +252,7 @@ Public NotInheritable Class TweetSender
         workingOnTweetScheduled = workingOnTweetId
 
         If sendTweet.IsBusy = False Then
-            GetMainWindow().GalleryGrid.Visibility = Windows.Visibility.Visible
+            GetMainWindow().queueTweetPbarCont.Visibility = Windows.Visibility.Visible
 
             sendTweet.RunWorkerAsync(info)
         End If
@@ -267,11 +267,11 @@ Public NotInheritable Class TweetSender
 
         main.sendedTweets = main.sendedTweets + 1
         GetMainWindow().fillQueue()
-        GetMainWindow().GalleryGrid.Visibility = Windows.Visibility.Hidden
+        GetMainWindow().queueTweetPbarCont.Visibility = Windows.Visibility.Hidden
     End Sub
 
     Private Sub sendTweet_ProgressChanged(ByVal sender As Object, ByVal e As ProgressChangedEventArgs)
-        GetMainWindow().ProgressTW.Value = e.ProgressPercentage
+        GetMainWindow().queueTweetPBar.Value = e.ProgressPercentage
     End Sub
 
     Public Function SendTweetWork(ByVal sender As Object, ByVal e As DoWorkEventArgs)

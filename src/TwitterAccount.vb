@@ -61,7 +61,7 @@ Public NotInheritable Class TwitterAccount
         End Try
 
         ' SetMainWindow must have been called first, or thisWindow is Nothing here.
-        thisWindow.FilterComboBox.DataContext = ds.Tables("collections").DefaultView
+        thisWindow.AccountsListLV.DataContext = ds.Tables("collections").DefaultView
 
         Return ds
 
@@ -119,7 +119,7 @@ Public NotInheritable Class TwitterAccount
 
         monitorPoll = False
         customString = String.Empty
-        thisWindow.TitleTextBox2.Text = String.Empty
+        thisWindow.oAuthPinTbox.Text = String.Empty
         LoadAccounts()
         thisWindow.fillCollectionComboBoxAccountsList()
         thisWindow.fillTaskComboBoxAccountsList()
@@ -132,7 +132,7 @@ Public NotInheritable Class TwitterAccount
 
         monitorPoll = False
         customString = String.Empty
-        thisWindow.TitleTextBox2.Text = String.Empty
+        thisWindow.oAuthPinTbox.Text = String.Empty
         LoadAccounts()
         thisWindow.fillCollectionComboBoxAccountsList()
         thisWindow.fillTaskComboBoxAccountsList()
@@ -149,7 +149,7 @@ Public NotInheritable Class TwitterAccount
 
     Public Sub StartAuthorization()
 
-        If thisWindow.HistoryListView.SelectedItems.Count > 0 Then
+        If thisWindow.licencesLV.SelectedItems.Count > 0 Then
 
             ' Licence credits are checked before the browser opens; a count of zero or less blocks
             ' authorization.

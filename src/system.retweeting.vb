@@ -29,11 +29,11 @@ Public NotInheritable Class RetweetScheduler
         ds_task = md.LoadAccountsByKey(callingTaskID)
         Dim dr_task As DataRow = ds_task.Tables("collections").Rows(0)
 
-        mWindow.tweetBox.Text = dr_task(10)
+        mWindow.automatedRetweeterMinutesTbox.Text = dr_task(10)
         If dr_task(9) = 1 Then
-            mWindow.PinnedCheckBox.IsChecked = True
+            mWindow.automatedRetweetsChBox.IsChecked = True
         Else
-            mWindow.PinnedCheckBox.IsChecked = False
+            mWindow.automatedRetweetsChBox.IsChecked = False
         End If
 
 
@@ -358,10 +358,10 @@ Public NotInheritable Class RetweetScheduler
             params(0) = transferStatus
             params(1) = retweetMsgSource
             If Not retweetNowBW.IsBusy Then
-                mWindow.SetRetweetNowProgressBar.Visibility = System.Windows.Visibility.Visible
-                mWindow.SetRetweetNowBtn.Visibility = System.Windows.Visibility.Hidden
+                mWindow.retweetNowProgressBar.Visibility = System.Windows.Visibility.Visible
+                mWindow.retweetNowBtn.Visibility = System.Windows.Visibility.Hidden
                 retweetNowBW.RunWorkerAsync(params)
-                mWindow.FooterGrid.Visibility = System.Windows.Visibility.Visible
+                mWindow.defaultViewCont.Visibility = System.Windows.Visibility.Visible
                 System.Windows.Forms.Cursor.Current = System.Windows.Forms.Cursors.WaitCursor
             End If
 
@@ -371,13 +371,13 @@ Public NotInheritable Class RetweetScheduler
 
     Private Sub retweetNowBWWorkerCompleted(sender As Object, e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles retweetNowBW.RunWorkerCompleted
         mWindow.fillRetweeter()
-        mWindow.SignatureImage.Source = Nothing
-        mWindow.SetRetweetNowProgressBar.Visibility = System.Windows.Visibility.Hidden
-        mWindow.SetRetweetNowBtn.Visibility = System.Windows.Visibility.Hidden
+        mWindow.retweeterImagePrev.Source = Nothing
+        mWindow.retweetNowProgressBar.Visibility = System.Windows.Visibility.Hidden
+        mWindow.retweetNowBtn.Visibility = System.Windows.Visibility.Hidden
     End Sub
 
     Private Sub retweetNowBW_ProgressChanged(sender As Object, e As System.ComponentModel.ProgressChangedEventArgs)
-        mWindow.SetRetweetNowProgressBar.Value = e.ProgressPercentage
+        mWindow.retweetNowProgressBar.Value = e.ProgressPercentage
     End Sub
 
     Public Function DoRetweetNow(ByVal sender As Object, ByVal e As System.ComponentModel.DoWorkEventArgs) As Object
