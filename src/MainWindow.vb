@@ -229,12 +229,12 @@ Partial Public Class MainWindow
 
     Private Sub OnSourceSelectionChanged(sender As Object, e As System.Windows.Controls.SelectionChangedEventArgs)
 
-        ' Index 0 counts as no account chosen. Only a later entry enables adding and the count
-        ' box, and filters by that screen name.
+        ' Index 0 counts as no account chosen. Only a later entry enables retweeting now and the
+        ' count box, and filters by that screen name.
         If RetweeterAccountsCombo.SelectedIndex > 0 Then
             retweetNowBtn.IsEnabled = True
             nbr_rtwToSearch.IsEnabled = True
-            Dim retu_screenName As String = RetweeterAccountsCombo.SelectedItem.Screenname.ToString
+            Dim retu_screenName As String = RetweeterAccountsCombo.SelectedItem.Content.ToString
             _scheduler.dbQ_filterListItemsByRetweeterName(retu_screenName)
         Else
             retweetNowBtn.IsEnabled = False
@@ -249,26 +249,26 @@ Partial Public Class MainWindow
 
     Private Sub OnAddRetweeterClicked(sender As Object, e As System.Windows.RoutedEventArgs)
         If RetweeterAccountsCombo.SelectedIndex > 0 Then
-            Dim retu_screenName As String = RetweeterAccountsCombo.SelectedItem.Screenname.ToString
-            _scheduler.selectRetweeterTweets(CStr(retweeterImagePrev.Tag), retu_screenName)
+            Dim retu_screenName As String = RetweeterAccountsCombo.SelectedItem.Content.ToString
+            _scheduler.BeginRetweetNow(CStr(retweeterImagePrev.Tag), retu_screenName)
         End If
     End Sub
 
     Private Sub OnIncrementClicked(sender As Object, e As System.Windows.RoutedEventArgs)
-        Dim retu_screenName As String = RetweeterAccountsCombo.SelectedItem.Screenname.ToString
+        Dim retu_screenName As String = RetweeterAccountsCombo.SelectedItem.Content.ToString
         _scheduler.setRetweeterSelection(1, retu_screenName)
         _scheduler.moveSearchedListIntoListTemp()
     End Sub
 
     Private Sub OnDecrementClicked(sender As Object, e As System.Windows.RoutedEventArgs)
-        Dim retu_screenName As String = RetweeterAccountsCombo.SelectedItem.Screenname.ToString
+        Dim retu_screenName As String = RetweeterAccountsCombo.SelectedItem.Content.ToString
         _scheduler.setRetweeterSelection(0, retu_screenName)
         _scheduler.moveSearchedListIntoListTemp()
     End Sub
 
     Private Sub OnCountKeyDown(sender As Object, e As System.Windows.Input.KeyEventArgs)
         If e.Key = Key.Enter Then
-            Dim retu_screenName As String = RetweeterAccountsCombo.SelectedItem.Screenname.ToString
+            Dim retu_screenName As String = RetweeterAccountsCombo.SelectedItem.Content.ToString
             Dim tweetCount As Integer
             ' Text that is not a number skips the call because of AndAlso. The parameterless move
             ' and the focus change happen only when the counted move returns True.
