@@ -119,7 +119,7 @@ Partial Public Class MainWindow
         Me._binder.SetMainWindow(Me)
         Me._binder.SetKeys(Me._appSettings)
         Me._dataGateway.SetMainWindow(Me)
-        Me._layoutHelper.MainWindow(Me)
+        Me._layoutHelper.MainWindow = Me
         Me._licence.SetMainWindow(Me)
         Me._itemFactory.SetPathProvider(Me._appSettings)
         Me._scheduler.SetMainWindow(Me)
@@ -275,7 +275,7 @@ Partial Public Class MainWindow
         Application.Current.ShutdownMode = ShutdownMode.OnMainWindowClose
 
         Me.Cursor = Cursors.Wait
-        Me._licence.RunInBackground("Load")
+        Me._licence.RunInBackground("http://www.licence-server.example/")
 
         Console.WriteLine("lOAD DEFAULT")
 
@@ -494,10 +494,10 @@ Partial Public Class MainWindow
     ''' </summary>
     ''' <remarks></remarks>
     Public Sub loadDefaultFromPopup()
-        ' Restarts the same background "Load" run used at startup, setting the wait cursor
+        ' Restarts the same background reachability check used at startup, setting the wait cursor
         ' first.
         Me.Cursor = Cursors.Wait
-        Me._licence.RunInBackground("Load")
+        Me._licence.RunInBackground("http://www.licence-server.example/")
     End Sub
 
 
@@ -509,7 +509,7 @@ Partial Public Class MainWindow
     ''' <remarks></remarks>
     Private Sub OnRetryClick(ByVal sender As Object, ByVal e As RoutedEventArgs)
         ' Unlike loadDefaultFromPopup, this does not set the wait cursor.
-        Me._licence.RunInBackground("Load")
+        Me._licence.RunInBackground("http://www.licence-server.example/")
 
 
     End Sub

@@ -37,12 +37,6 @@ Class updatePopupWindow
             request.ContentType = "text/html"
 
 
-            ' Get the request stream.
-            dataStream = request.GetRequestStream
-
-            ' Close the Stream object.
-            dataStream.Close()
-
             ' Get the original response.
             response = request.GetResponse
 
