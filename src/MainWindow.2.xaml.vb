@@ -508,7 +508,10 @@ Partial Public Class MainWindow
     ''' <param name="e"></param>
     ''' <remarks></remarks>
     Private Sub OnRetryClick(ByVal sender As Object, ByVal e As RoutedEventArgs)
-        ' Unlike loadDefaultFromPopup, this does not set the wait cursor.
+        ' Unlike loadDefaultFromPopup, this does not set the wait cursor. The popup is hidden
+        ' as in OnDefaultButtonClick; the reload shows again whichever popup still applies.
+        Me.noLicenceServerConnectionPopup.Visibility = Windows.Visibility.Hidden
+        Me.popupCont.Visibility = Windows.Visibility.Hidden
         Me._licence.RunInBackground("http://www.licence-server.example/")
 
 
