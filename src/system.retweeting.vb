@@ -608,24 +608,17 @@ Public NotInheritable Class RetweetScheduler
         Return True
     End Function
 
-    ' The retweeter's list: the account whose tweets it shows (an empty name shows every account's), the page
-    ' shown, how many tweets a page holds (0: all of them on one page) and how many the account has.
+    ' The retweeter's list: the account whose tweets it shows (an empty name: every account's), how many of them
+    ' it shows (the count), and how many the account has.
     Dim retweeterName As String
-    Dim retweeterPage As Integer
-    Dim retweeterPageSize As Integer
+    Dim retweeterCount As Integer
     Dim retweeterTotal As Integer
 
     ''' <summary>
-    ''' Reads the tweets of the account from toReplyTweets (columns 0 id, 1 image) and returns the page of them
-    ''' that the retweeter shows. Another account than the last one starts again with all of its tweets.
+    ''' Reads the tweets of the account from toReplyTweets (columns 0 id, 1 image) and returns the first count of
+    ''' them. The first account, and every other account than the last one, starts with all of its tweets counted.
     ''' </summary>
     Public Function dbQ_filterListItemsByRetweeterName(screenName As String) As DataTable
-
-        If screenName <> retweeterName Then
-            retweeterName = screenName
-            retweeterPage = 0
-            retweeterPageSize = 0
-        End If
 
         Dim da As New SqlCeDataAdapter
         Dim myConnection As New SqlCeConnection(globCS)
@@ -650,55 +643,49 @@ Public NotInheritable Class RetweetScheduler
 
         Dim searchedList As DataTable = ds.Tables("toReplyTweets")
         retweeterTotal = searchedList.Rows.Count
-        If retweeterPageSize = 0 Then
-            Return searchedList
+        If retweeterName Is Nothing OrElse screenName <> retweeterName Then
+            retweeterName = screenName
+            retweeterCount = retweeterTotal
         End If
 
         Dim listTemp As DataTable = searchedList.Clone()
-        For Each tweetRow As DataRow In searchedList.Rows.Cast(Of DataRow)().Skip(retweeterPage * retweeterPageSize).Take(retweeterPageSize)
+        For Each tweetRow As DataRow In searchedList.Rows.Cast(Of DataRow)().Take(retweeterCount)
             listTemp.ImportRow(tweetRow)
         Next
         Return listTemp
     End Function
 
     ''' <summary>
-    ''' Retweets now, from the account, the tweet whose image the retweeter's preview shows.
-    ''' </summary>
-    Public Sub selectRetweeterTweets(tweetSource As String, screenName As String)
-        BeginRetweetNow(tweetSource, screenName)
-    End Sub
-
-    ''' <summary>
-    ''' 1 turns the retweeter to its next page and 0 to the previous one, while it shows that account's tweets a
-    ''' page at a time; there is no page after the last tweet or before the first.
+    ''' 1 counts one tweet more and 0 one less, for the account whose tweets the retweeter shows: from none to all
+    ''' of them.
     ''' </summary>
     Public Sub setRetweeterSelection(direction As Integer, screenName As String)
-        If screenName = retweeterName AndAlso retweeterPageSize > 0 Then
-            If direction = 1 AndAlso (retweeterPage + 1) * retweeterPageSize < retweeterTotal Then
-                retweeterPage += 1
-            ElseIf direction = 0 AndAlso retweeterPage > 0 Then
-                retweeterPage -= 1
+        If screenName = retweeterName Then
+            If direction = 1 AndAlso retweeterCount < retweeterTotal Then
+                retweeterCount += 1
+            ElseIf direction = 0 AndAlso retweeterCount > 0 Then
+                retweeterCount -= 1
             End If
         End If
     End Sub
 
     ''' <summary>
-    ''' The retweeter shows the account's tweets count at a time, from the first page. False, with nothing
-    ''' changed, for a count below 1 or when the retweeter shows another account's tweets.
+    ''' The retweeter shows the first count tweets of the account. False, with nothing changed, when it shows
+    ''' another account's tweets, or count is below 1 or above the account's number of tweets.
     ''' </summary>
     Public Function moveSearchedListIntoListTemp(count As Integer, screenName As String) As Boolean
-        If count < 1 OrElse screenName <> retweeterName Then
+        If screenName <> retweeterName OrElse count < 1 OrElse count > retweeterTotal Then
             Return False
         End If
-        retweeterPageSize = count
-        retweeterPage = 0
+        retweeterCount = count
         Return True
     End Function
 
     ''' <summary>
-    ''' Shows the page that setRetweeterSelection or the count chose.
+    ''' Shows the count in its box, and as many tiles.
     ''' </summary>
     Public Sub moveSearchedListIntoListTemp()
+        mWindow.nbr_rtwToSearch.Text = retweeterCount
         mWindow.fillRetweeter()
     End Sub
 
