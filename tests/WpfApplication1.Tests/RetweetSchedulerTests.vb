@@ -1,0 +1,106 @@
+Imports System.Reflection
+Imports System.Runtime.CompilerServices
+
+''' <summary>
+''' The retweeter's list and the automated retweets (RetweetScheduler) on the program's own database.
+''' </summary>
+Public Class RetweetSchedulerTests
+
+    ''' <summary>
+    ''' The constructor builds a map of WPF DispatcherTimers, which can't load here; the data members need only
+    ''' the connection string, which the constructor takes from App.config's appDb2.
+    ''' </summary>
+    Private Shared Function NewScheduler() As RetweetScheduler
+        Dim scheduler = CType(RuntimeHelpers.GetUninitializedObject(GetType(RetweetScheduler)), RetweetScheduler)
+        GetType(RetweetScheduler).GetField("globCS", BindingFlags.NonPublic Or BindingFlags.Instance).SetValue(scheduler, TestDatabase.ConnectionString)
+        Return scheduler
+    End Function
+
+    Private Shared Sub AddTweets(account As String, ParamArray ids() As String)
+        For Each id In ids
+            TestDatabase.Execute("INSERT INTO toReplyTweets (id, flag, image) VALUES (@p0, @p1, @p2)", id, account, "file:///" & id & ".jpg")
+        Next
+    End Sub
+
+    Private Shared Function Ids(tweets As DataTable) As String()
+        Return tweets.Rows.Cast(Of DataRow).Select(Function(r) CStr(r(0))).ToArray()
+    End Function
+
+    <Fact>
+    Public Sub ChosenAccountListsItsTweetsAndAllListsEveryAccounts()
+        TestDatabase.Fresh()
+        AddTweets("@ann", "1", "2")
+        AddTweets("@bob", "3")
+        Dim scheduler = NewScheduler()
+        Assert.Equal({"1", "2"}, Ids(scheduler.dbQ_filterListItemsByRetweeterName("@ANN")))
+        Assert.Equal("file:///1.jpg", CStr(scheduler.dbQ_filterListItemsByRetweeterName("@ann").Rows(0)(1)))
+        Assert.Equal({"1", "2", "3"}, Ids(scheduler.dbQ_filterListItemsByRetweeterName("")))
+    End Sub
+
+    <Fact>
+    Public Sub CountLimitsTheListAndMinusAndPlusStayWithinTheAccountsTweets()
+        TestDatabase.Fresh()
+        AddTweets("@ann", "1", "2", "3")
+        Dim scheduler = NewScheduler()
+        scheduler.dbQ_filterListItemsByRetweeterName("@ann")
+        Assert.True(scheduler.moveSearchedListIntoListTemp(1, "@ann"))
+        scheduler.setRetweeterSelection(0, "@ann")
+        scheduler.setRetweeterSelection(0, "@ann")
+        Assert.Empty(Ids(scheduler.dbQ_filterListItemsByRetweeterName("@ann")))
+        For i = 1 To 4
+            scheduler.setRetweeterSelection(1, "@ann")
+        Next
+        scheduler.setRetweeterSelection(0, "@bob")
+        Assert.Equal({"1", "2", "3"}, Ids(scheduler.dbQ_filterListItemsByRetweeterName("@ann")))
+    End Sub
+
+    <Fact>
+    Public Sub CountIsRefusedForAnotherAccountOrOutsideTheAccountsTweets()
+        TestDatabase.Fresh()
+        AddTweets("@ann", "1", "2")
+        Dim scheduler = NewScheduler()
+        scheduler.dbQ_filterListItemsByRetweeterName("@ann")
+        Assert.False(scheduler.moveSearchedListIntoListTemp(1, "@bob"))
+        Assert.False(scheduler.moveSearchedListIntoListTemp(0, "@ann"))
+        Assert.False(scheduler.moveSearchedListIntoListTemp(3, "@ann"))
+        Assert.Equal(2, scheduler.dbQ_filterListItemsByRetweeterName("@ann").Rows.Count)
+    End Sub
+
+    <Fact>
+    Public Sub SelectedTweetsAreDeletedAndAFailedDeleteSaysSo()
+        Dim folder = TestDatabase.Fresh()
+        AddTweets("@ann", "1", "2", "3")
+        Dim scheduler = NewScheduler()
+        Assert.True(scheduler.deleteAllRetweeters(New List(Of String) From {"1", "3"}))
+        Assert.Equal({"2"}, Ids(scheduler.dbQ_filterListItemsByRetweeterName("")))
+        File.Delete(Path.Combine(folder, "Database", "appdataDb2.sdf"))
+        Assert.False(scheduler.deleteAllRetweeters(New List(Of String) From {"2"}))
+    End Sub
+
+    <Fact>
+    Public Sub AutomatedRetweetSettingsReachOnlyTheirAccountAsTheTimersReadThem()
+        TestDatabase.Fresh()
+        TestDatabase.Execute("INSERT INTO Collections (CollectionType, CollectionId) VALUES ('@ann', '1'), ('@bob', '2')")
+        Dim scheduler = NewScheduler()
+        scheduler.TryUpdateEntry(1, "'@bob'")
+        scheduler.UpdateEntry(5, "'@bob'")
+        Dim accounts As New TwitterAccount
+        Dim bob = accounts.LoadAccountsByKey("@bob").Tables("collections").Rows(0)
+        Dim ann = accounts.LoadAccountsByKey("@ann").Tables("collections").Rows(0)
+        Assert.Equal({1, 5, 0, 60}, {CInt(bob(9)), CInt(bob(10)), CInt(ann(9)), CInt(ann(10))})
+    End Sub
+
+    <Fact>
+    Public Sub TaskRetweetsTheAccountsFirstWaitingTweetAndNoneWhenNoneWaits()
+        TestDatabase.Fresh()
+        TestDatabase.Execute("INSERT INTO Collections (CollectionType, CollectionId) VALUES ('@ann', '1'), ('@bob', '2')")
+        AddTweets("@bob", "7", "8")
+        ' The statement QueueRetweetFromTask runs.
+        Const nextTweet = "SELECT [transferStatus] FROM [RetweetingTasks] WHERE [flag] = @p0;"
+        Assert.Equal("7", CStr(TestDatabase.Scalar(nextTweet, "@bob")))
+        Assert.Null(TestDatabase.Scalar(nextTweet, "@ann"))
+        NewScheduler().deleteAllRetweeters(New List(Of String) From {"7"})
+        Assert.Equal("8", CStr(TestDatabase.Scalar(nextTweet, "@bob")))
+    End Sub
+
+End Class
