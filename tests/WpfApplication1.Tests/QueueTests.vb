@@ -30,7 +30,8 @@ Public Class QueueTests
         Queue("@ann", "a1")
         Queue("@ann", "a2")
         Dim accounts As New TwitterAccount
-        Dim annIds = accounts.LoadQueue("@ann").Tables("queue").Rows.Cast(Of DataRow).Select(Function(r) CInt(r(0))).ToArray()
+        Dim annQueue As DataSet = accounts.LoadQueue("@ann")
+        Dim annIds = annQueue.Tables("queue").Rows.Cast(Of DataRow).Select(Function(r) CInt(r(0))).ToArray()
         Assert.Equal(annIds(0), CInt(accounts.PickQueuedTweet("@ann", False)))
         Assert.Contains(CInt(accounts.PickQueuedTweet("@ann", True)), annIds)
         Assert.Null(accounts.PickQueuedTweet("@cid", False))
