@@ -98,11 +98,12 @@ Partial Public Class MainWindow
         accountsCombo.Items.Clear()
         accountsCombo.Items.Add("All")
         accountsCombo.SelectedIndex = 0
-        Dim accountsData As DataSet = Me._accounts.LoadAccounts()
+        Dim accountsData As DataSet = Me._accounts.LoadAccountsByKey(String.Empty)
         For Each accountRow As DataRow In accountsData.Tables(0).Rows
             Dim cbi As New ComboBoxItem
-            ' Column 1 is the account's key, "@" and its screen name.
+            ' Column 1, the account's key ("@" and its screen name), is shown; column 2 is kept in Tag.
             cbi.Content = accountRow.Item(1)
+            cbi.Tag = accountRow.Item(2)
             accountsCombo.Items.Add(cbi)
         Next
     End Sub
