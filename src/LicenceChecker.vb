@@ -220,7 +220,7 @@ Public NotInheritable Class LicenceChecker
             con.Close()
         End Try
 
-        GetMainWindow().RecentListView.DataContext = ds.Tables("lic").DefaultView
+        GetMainWindow().licencesLV.DataContext = ds.Tables("lic").DefaultView
 
     End Sub
 
@@ -582,7 +582,7 @@ Public NotInheritable Class LicenceChecker
             End Try
         End If
 
-        mainWnd.NameTextBox3.Text = String.Empty
+        mainWnd.addLiceceTbox.Text = String.Empty
 
         Return True
 
@@ -613,6 +613,7 @@ Public NotInheritable Class LicenceChecker
 
         GetMainWindow().Cursor = System.Windows.Input.Cursors.Wait
 
+        RemoveHandler bw1.DoWork, AddressOf TestUrlReachable
         AddHandler bw1.DoWork, AddressOf TestUrlReachable
 
         If (Not (bw1.IsBusy)) Then

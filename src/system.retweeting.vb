@@ -29,11 +29,11 @@ Public NotInheritable Class RetweetScheduler
         ds_task = md.LoadAccountsByKey(callingTaskID)
         Dim dr_task As DataRow = ds_task.Tables("collections").Rows(0)
 
-        mWindow.tweetBox.Text = dr_task(10)
+        mWindow.automatedRetweeterMinutesTbox.Text = dr_task(10)
         If dr_task(9) = 1 Then
-            mWindow.PinnedCheckBox.IsChecked = True
+            mWindow.automatedRetweetsChBox.IsChecked = True
         Else
-            mWindow.PinnedCheckBox.IsChecked = False
+            mWindow.automatedRetweetsChBox.IsChecked = False
         End If
 
 
@@ -358,10 +358,10 @@ Public NotInheritable Class RetweetScheduler
             params(0) = transferStatus
             params(1) = retweetMsgSource
             If Not retweetNowBW.IsBusy Then
-                mWindow.SetRetweetNowProgressBar.Visibility = System.Windows.Visibility.Visible
-                mWindow.SetRetweetNowBtn.Visibility = System.Windows.Visibility.Hidden
+                mWindow.retweetNowProgressBar.Visibility = System.Windows.Visibility.Visible
+                mWindow.retweetNowBtn.Visibility = System.Windows.Visibility.Hidden
                 retweetNowBW.RunWorkerAsync(params)
-                mWindow.FooterGrid.Visibility = System.Windows.Visibility.Visible
+                mWindow.defaultViewCont.Visibility = System.Windows.Visibility.Visible
                 System.Windows.Forms.Cursor.Current = System.Windows.Forms.Cursors.WaitCursor
             End If
 
@@ -371,13 +371,13 @@ Public NotInheritable Class RetweetScheduler
 
     Private Sub retweetNowBWWorkerCompleted(sender As Object, e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles retweetNowBW.RunWorkerCompleted
         mWindow.fillRetweeter()
-        mWindow.SignatureImage.Source = Nothing
-        mWindow.SetRetweetNowProgressBar.Visibility = System.Windows.Visibility.Hidden
-        mWindow.SetRetweetNowBtn.Visibility = System.Windows.Visibility.Hidden
+        mWindow.retweeterImagePrev.Source = Nothing
+        mWindow.retweetNowProgressBar.Visibility = System.Windows.Visibility.Hidden
+        mWindow.retweetNowBtn.Visibility = System.Windows.Visibility.Hidden
     End Sub
 
     Private Sub retweetNowBW_ProgressChanged(sender As Object, e As System.ComponentModel.ProgressChangedEventArgs)
-        mWindow.SetRetweetNowProgressBar.Value = e.ProgressPercentage
+        mWindow.retweetNowProgressBar.Value = e.ProgressPercentage
     End Sub
 
     Public Function DoRetweetNow(ByVal sender As Object, ByVal e As System.ComponentModel.DoWorkEventArgs) As Object
@@ -571,6 +571,122 @@ Public NotInheritable Class RetweetScheduler
 
     Public Sub SetMainWindow(value As MainWindow)
         mWindow = value
+    End Sub
+
+    ''' <summary>
+    ''' Stops every automated retweet timer, as stopRetweeting does; ReloadTimers starts them again.
+    ''' </summary>
+    Public Sub StopTimers()
+        stopRetweeting()
+    End Sub
+
+    ''' <summary>
+    ''' Takes the tweets with these ids off the retweeter's list. Returns False when the database could not be
+    ''' changed, so the window keeps them selected.
+    ''' </summary>
+    Public Function deleteAllRetweeters(toDelete As List(Of String)) As Boolean
+
+        Dim da As New SqlCeDataAdapter
+        Dim myConnection As New SqlCeConnection(globCS)
+
+        queryStr = "DELETE FROM [toReplyTweets] WHERE [id] = @id;"
+
+        Try
+            myConnection.Open()
+            For Each item As String In toDelete
+                da.DeleteCommand = New SqlCeCommand(queryStr, myConnection)
+                da.DeleteCommand.Parameters.AddWithValue("@id", item)
+                da.DeleteCommand.ExecuteNonQuery()
+            Next
+        Catch myex As Exception
+            Console.WriteLine("[myex]: " + myex.ToString)
+            Return False
+        Finally
+            myConnection.Close()
+        End Try
+
+        Return True
+    End Function
+
+    ' The retweeter's list: the account whose tweets it shows (an empty name: every account's), how many of them
+    ' it shows (the count), and how many the account has.
+    Dim retweeterName As String
+    Dim retweeterCount As Integer
+    Dim retweeterTotal As Integer
+
+    ''' <summary>
+    ''' Reads the tweets of the account from toReplyTweets (columns 0 id, 1 image) and returns the first count of
+    ''' them. The first account, and every other account than the last one, starts with all of its tweets counted.
+    ''' </summary>
+    Public Function dbQ_filterListItemsByRetweeterName(screenName As String) As DataTable
+
+        Dim da As New SqlCeDataAdapter
+        Dim myConnection As New SqlCeConnection(globCS)
+
+        queryStr = "SELECT [id], [image] FROM [toReplyTweets]"
+
+        myConnection.Open()
+        Dim ds As New DataSet
+
+        Try
+            da.SelectCommand = New SqlCeCommand(queryStr, myConnection)
+            If screenName <> String.Empty Then
+                da.SelectCommand.CommandText = queryStr & " WHERE [flag] = @flag;"
+                da.SelectCommand.Parameters.AddWithValue("@flag", screenName)
+            End If
+            da.Fill(ds, "toReplyTweets")
+        Catch myex As Exception
+            Console.WriteLine("[myex]: " + myex.ToString)
+        Finally
+            myConnection.Close()
+        End Try
+
+        Dim searchedList As DataTable = ds.Tables("toReplyTweets")
+        retweeterTotal = searchedList.Rows.Count
+        If retweeterName Is Nothing OrElse screenName <> retweeterName Then
+            retweeterName = screenName
+            retweeterCount = retweeterTotal
+        End If
+
+        Dim listTemp As DataTable = searchedList.Clone()
+        For Each tweetRow As DataRow In searchedList.Rows.Cast(Of DataRow)().Take(retweeterCount)
+            listTemp.ImportRow(tweetRow)
+        Next
+        Return listTemp
+    End Function
+
+    ''' <summary>
+    ''' 1 counts one tweet more and 0 one less, for the account whose tweets the retweeter shows: from none to all
+    ''' of them.
+    ''' </summary>
+    Public Sub setRetweeterSelection(direction As Integer, screenName As String)
+        If screenName = retweeterName Then
+            If direction = 1 AndAlso retweeterCount < retweeterTotal Then
+                retweeterCount += 1
+            ElseIf direction = 0 AndAlso retweeterCount > 0 Then
+                retweeterCount -= 1
+            End If
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' The retweeter shows the first count tweets of the account. False, with nothing changed, when it shows
+    ''' another account's tweets, or count is below 1 or above the account's number of tweets.
+    ''' </summary>
+    Public Function moveSearchedListIntoListTemp(count As Integer, screenName As String) As Boolean
+        If screenName <> retweeterName OrElse count < 1 OrElse count > retweeterTotal Then
+            Return False
+        End If
+        retweeterCount = count
+        Return True
+    End Function
+
+    ''' <summary>
+    ''' Shows the count in its box, and as many tiles.
+    ''' </summary>
+    Public Sub moveSearchedListIntoListTemp()
+        mWindow.nbr_rtwToSearch.Text = retweeterCount
+        mWindow.fillRetweeter()
     End Sub
 
 End Class
