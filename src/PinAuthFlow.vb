@@ -68,6 +68,14 @@ Partial Public NotInheritable Class PinAuthFlow
         auth.Credentials = credentials
         twitterCtx = New TwitterContext(auth)
     End Sub
+
+    ''' <summary>
+    ''' The Next (1) and Previous (0) page buttons, with the gallery's profile as search text. The page
+    ''' they step is the window's own (the gallery's page index, which fillGallery reads and only the
+    ''' window can change), so nothing is done here.
+    ''' </summary>
+    Public Sub search_FollowerMessenger(ByVal direction As Integer, ByVal searchText As String)
+    End Sub
 #End Region
 
 #Region "Collection list"
