@@ -613,7 +613,6 @@ Public NotInheritable Class LicenceChecker
 
         GetMainWindow().Cursor = System.Windows.Input.Cursors.Wait
 
-        RemoveHandler bw1.DoWork, AddressOf TestUrlReachable
         AddHandler bw1.DoWork, AddressOf TestUrlReachable
 
         If (Not (bw1.IsBusy)) Then

@@ -22,7 +22,7 @@ Partial Public Class MainWindow
     Private _itemFactory As New CardFactory
 
     ' -- GALLERRY -- variables --
-    Private _pageIndex As Integer = 0
+    Friend _pageIndex As Integer = 0
     Private _currentPage As Integer = 0
     Private _totalItems As Integer = 0
     Private _resultCount As Integer = 0

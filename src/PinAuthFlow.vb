@@ -17,8 +17,8 @@ Partial Public NotInheritable Class PinAuthFlow
     ''' <summary>
     ''' Field initializers run in declaration order, so recordModel already exists when this runs.
     ''' </summary>
-    Dim consumerKey As String = recordModel.GetDescription()
-    Dim consumerSecret As String
+    Dim consumerKey As String = recordModel.GetPrefix()
+    Dim consumerSecret As String = recordModel.GetSuffix()
 
     Friend WithEvents downloadBW As BackgroundWorker
 
@@ -61,8 +61,8 @@ Partial Public NotInheritable Class PinAuthFlow
     ''' The default account's access token and its secret: the grabber reads Twitter with them.
     ''' </summary>
     Public Sub SetDefaultAccount(ByVal accessToken As String, ByVal accessTokenSecret As String)
-        credentials.ConsumerKey = recordModel.GetPrefix()
-        credentials.ConsumerSecret = recordModel.GetSuffix()
+        credentials.ConsumerKey = consumerKey
+        credentials.ConsumerSecret = consumerSecret
         credentials.AccessToken = accessToken
         credentials.OAuthToken = accessTokenSecret
         auth.Credentials = credentials
@@ -70,11 +70,12 @@ Partial Public NotInheritable Class PinAuthFlow
     End Sub
 
     ''' <summary>
-    ''' The Next (1) and Previous (0) page buttons, with the gallery's profile as search text. The page
-    ''' they step is the window's own (the gallery's page index, which fillGallery reads and only the
-    ''' window can change), so nothing is done here.
+    ''' The gallery's Next (1) and Previous (0) page buttons, with the gallery's profile as search text:
+    ''' steps the window's gallery page and shows it (fillGallery pages by that profile).
     ''' </summary>
     Public Sub search_FollowerMessenger(ByVal direction As Integer, ByVal searchText As String)
+        mainWin._pageIndex += If(direction = 1, 1, -1)
+        mainWin.fillGallery()
     End Sub
 #End Region
 
