@@ -1,10 +1,3 @@
-Imports System.IO
-Imports System.Windows
-Imports System.Windows.Controls
-Imports System.Windows.Input
-Imports System.Windows.Media
-Imports System.Windows.Threading
-
 Partial Public Class MainWindow
     Inherits Window
 

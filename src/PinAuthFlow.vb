@@ -1,7 +1,6 @@
 Imports LinqToTwitter
 Imports System.ComponentModel
 Imports System.Data.SqlServerCe
-Imports System.IO
 
 Partial Public NotInheritable Class PinAuthFlow
     Dim recordModel As New RecordViewModel

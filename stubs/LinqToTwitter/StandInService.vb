@@ -4,8 +4,6 @@
 ' then possibly_sensitive / retweet_of / one "media:" line per item), a blank line, then the text
 ' as sent. Media bytes are saved beside it as <id>-<n>-<file name>. Reading back gives every post
 ' with its author and the addresses of its media files.
-Imports System.IO
-Imports System.Text
 
 Namespace LinqToTwitter
 

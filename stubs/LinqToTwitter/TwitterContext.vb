@@ -3,7 +3,6 @@
 ' Only the members the program calls, written from its callers. Each post and each reading is refused
 ' unless the authorizer is authorized; a post is otherwise recorded by StandInService with a new id,
 ' where what the program sent can be read back.
-Imports System.IO
 
 Namespace LinqToTwitter
 
