@@ -20,6 +20,8 @@ Public NotInheritable Class LicenceChecker
         connStr = _cnst.GetDescription()
         _licMap = New Dictionary(Of String, Integer)()
         bw1 = New BackgroundWorker()
+        ' Attached once: every RunInBackground reuses the worker.
+        AddHandler bw1.DoWork, AddressOf TestUrlReachable
 
         nDaysTrial = 2
         nDaysFull = 2
@@ -612,8 +614,6 @@ Public NotInheritable Class LicenceChecker
     Public Function RunInBackground(licence As String)
 
         GetMainWindow().Cursor = System.Windows.Input.Cursors.Wait
-
-        AddHandler bw1.DoWork, AddressOf TestUrlReachable
 
         If (Not (bw1.IsBusy)) Then
             bw1.RunWorkerAsync(licence)

@@ -214,7 +214,8 @@ Partial Public Class MainWindow
     ''' </summary>
     Private Sub OnQueueAccountChanged(ByVal sender As Object, ByVal e As SelectionChangedEventArgs)
         If Me.queueAccountsListCombo.SelectedIndex > 0 Then
-            Dim accountRow As DataRow = Me._accounts.LoadAccountsByKey(Me.queueAccountKey()).Tables(0).Rows(0)
+            ' The key is searched with LIKE, so "@ann" also finds "@anna": the account is the row whose key it is.
+            Dim accountRow As DataRow = Me._accounts.LoadAccountsByKey(Me.queueAccountKey()).Tables(0).Rows.Cast(Of DataRow).First(Function(r) CStr(r(1)) = Me.queueAccountKey())
             Me.automatedQueueChBox.IsChecked = (accountRow(6) = 1)
             Me.automatedQueueMinutesTbox.Text = CStr(accountRow(7))
             Me.randomizerQueueChkbox.IsChecked = (accountRow(11) = 1)

@@ -23,6 +23,7 @@ Partial Public Class MainWindow
 
     ' -- GALLERRY -- variables --
     Friend _pageIndex As Integer = 0
+    Private _mainViewShown As Boolean
     Private _currentPage As Integer = 0
     Private _totalItems As Integer = 0
     Private _resultCount As Integer = 0
@@ -162,6 +163,8 @@ Partial Public Class MainWindow
         End If
     End Sub
     Private Sub ResumeServices()
+        ' Only a main view that the licence check let through has timers to bring back.
+        If Not Me._mainViewShown Then Return
         'Very important
         Me._scheduler.ReloadTimers()
         ' Timers are rebuilt from the stored settings rather than restarted as they were.
@@ -458,6 +461,7 @@ Partial Public Class MainWindow
     ''' </summary>
     ''' <remarks></remarks>
     Private Sub InitializeMainView()
+        Me._mainViewShown = True
 
         ' Reload all timers
         reloadAllQueueTimerSetings()

@@ -18,15 +18,15 @@ Partial Public Class MainWindow
 
 #Region "getta gallery image gridders"
     ''' <summary>
-    ''' Every tile handler takes the tile as a late-bound Object, so FindName, IsSelected and Tag
-    ''' resolve at run time, and a sender without them throws MissingMemberException.
+    ''' Every tile handler takes the tile as a late-bound Object, so FindName and Tag resolve at run
+    ''' time; Tag "S" marks a selected tile.
     ''' </summary>
     Private Sub OnTileMouseDown(ByVal e As Object, ByVal [as] As RoutedEventArgs)
         ' A right-button press toggles selection. Any other press on an unselected tile only shows
         ' the faint 0.1 overlay and the detail grid.
         If Mouse.RightButton = MouseButtonState.Pressed Then
             ToggleTileSelection(e)
-        ElseIf e.IsSelected = False Then
+        ElseIf e.Tag <> "S" Then
             Dim _t As New Object
             _t = e.FindName("grdGal_Item")
             If TypeOf (_t) Is Grid Then
@@ -42,7 +42,7 @@ Partial Public Class MainWindow
     End Sub
 
     Private Sub OnTileMouseLeave(ByVal e As Object, ByVal [as] As RoutedEventArgs)
-        If e.IsSelected = False Then
+        If e.Tag <> "S" Then
             Dim _t As New Object
             _t = e.FindName("grdGal_Item")
             If TypeOf (_t) Is Grid Then
@@ -130,7 +130,7 @@ Partial Public Class MainWindow
     Private Sub DimAllTiles()
 
         For Each e In galleryWrapPanelCont.Children
-            If e.IsSelected = False Then
+            If e.Tag <> "S" Then
                 ' Selected tiles keep "S". Every other unselected tile is forced to "C" so the
                 ' toggle sees it as unselected.
                 If e.Tag <> "S" Then
@@ -234,7 +234,7 @@ Partial Public Class MainWindow
 
     Private Sub FadeOutTiles()
         For Each e In galleryWrapPanelCont.Children
-            If e.IsSelected = False Then
+            If e.Tag <> "S" Then
                 Dim _t As New Object
                 _t = e.FindName("grdGal_Item")
                 If TypeOf (_t) Is Grid Then

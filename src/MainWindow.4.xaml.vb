@@ -18,7 +18,7 @@ Partial Public Class MainWindow
     Private Sub OnSelectionChanged2(e As Object, ByVal as1 As System.Windows.Controls.SelectionChangedEventArgs)
         Dim galleryPageList As ListView = e
         If galleryPageList.SelectedItems.Count > 0 Then
-            _appSettings.SetKeyword(e.SelectedItems(0).ToString)
+            _appSettings.SetKeyword(e.SelectedItem(1).ToString)
             If _appSettings.GetKeyword() = ResourceStrings.DecodeString(-1084489577) Then
                 downloadSkippedLbl1.Visibility = System.Windows.Visibility.Visible
             Else

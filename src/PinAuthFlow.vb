@@ -42,10 +42,13 @@ Partial Public NotInheritable Class PinAuthFlow
 
     ''' <summary>
     ''' Table "settings", one row: id, the scanner's timer on (1) or off, its minutes, two columns no
-    ''' caller reads, thumbnails per page, and the download folder.
+    ''' caller reads, thumbnails per page, and the download folder, as a full path: the window loads
+    ''' the images in it by URI, which must be absolute.
     ''' </summary>
     Public Function GetSystemSettings() As DataSet
-        Return Fill(New DataSet, "SELECT id, searchTimerEnable, searchTimerInterval, NULL, NULL, thumbsPerPage, downloadFolder FROM systemSettings", "settings")
+        Dim settings = Fill(New DataSet, "SELECT id, searchTimerEnable, searchTimerInterval, NULL, NULL, thumbsPerPage, downloadFolder FROM systemSettings", "settings")
+        settings.Tables("settings").Rows(0)(6) = Path.GetFullPath(CStr(settings.Tables("settings").Rows(0)(6)))
+        Return settings
     End Function
 
     ''' <summary>

@@ -148,6 +148,10 @@ Public NotInheritable Class CardFactory
         rGrid.RegisterName("BorderImage", c)
         rGrid.RegisterName("Selector", selectorGrid)
         rGrid.RegisterName("OriginalImage", img)
+        ' The gallery's tile handlers reach the same parts by these names.
+        rGrid.RegisterName("grdGal_Item", selectorGrid)
+        rGrid.RegisterName("grdGal_ItemSelectedDetail", tool)
+        rGrid.RegisterName("aicCam_Image", img)
 
         Return rGrid
 

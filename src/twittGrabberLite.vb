@@ -226,14 +226,6 @@ Public NotInheritable Class RecordViewModel
         RaisePropertyChanged("path")
     End Sub
     ''' <summary>
-    ''' returns the text the gallery's pages are searched by: the path set with SetTitle (the profile shown)
-    ''' </summary>
-    ''' <returns></returns>
-    ''' <remarks></remarks>
-    Public Function GetSearchText() As String
-        Return _path
-    End Function
-    ''' <summary>
     ''' returns photoLoc (url)
     ''' </summary>
     ''' <returns>string photoLoc </returns>

@@ -1,4 +1,4 @@
-Imports Microsoft.Data.Sqlite
+Imports System.Data.SqlServerCe
 
 ''' <summary>
 ''' The database that ships with the program, and what the window's start (OnAppExit) does to it
@@ -8,27 +8,25 @@ Public Class DatabaseTests
 
     <Fact>
     Public Sub ShippedDatabaseHoldsEveryTableAndColumnOfTheSchema()
-        Dim schema = File.ReadAllText(Path.Combine(AppContext.BaseDirectory, "Database", "schema.sql"))
-        Dim expected As New SqliteConnection("Data Source=:memory:")
-        expected.Open()
-        Dim create = expected.CreateCommand()
-        create.CommandText = schema
-        create.ExecuteNonQuery()
-        Dim shipped As New SqliteConnection("Data Source=" & Path.Combine(AppContext.BaseDirectory, "Database", "appdataDb2.sdf") & ";Mode=ReadOnly")
-        shipped.Open()
-        Assert.Equal(Columns(expected), Columns(shipped))
+        TestDatabase.Fresh()
+        Const fromSchema As String = "Data Source= Database/schema.sdf"
+        File.WriteAllBytes(Path.Combine("Database", "schema.sdf"), New Byte() {})
+        Using connection As New SqlCeConnection(fromSchema)
+            connection.Open()
+            Dim create As New SqlCeCommand(File.ReadAllText(Path.Combine(AppContext.BaseDirectory, "Database", "schema.sql")), connection)
+            create.ExecuteNonQuery()
+        End Using
+        Assert.Equal(Columns(fromSchema), Columns(TestDatabase.ConnectionString))
     End Sub
 
-    Private Shared Function Columns(connection As SqliteConnection) As List(Of String)
-        Dim query = connection.CreateCommand()
-        query.CommandText = "SELECT m.name || '.' || p.name FROM sqlite_master m JOIN pragma_table_info(m.name) p WHERE m.type = 'table' ORDER BY 1"
-        Dim names As New List(Of String)
-        Using reader = query.ExecuteReader()
-            While reader.Read()
-                names.Add(reader.GetString(0))
-            End While
+    Private Shared Function Columns(connectionString As String) As List(Of String)
+        Dim names As New DataTable
+        Using connection As New SqlCeConnection(connectionString)
+            connection.Open()
+            Dim adapter As New SqlCeDataAdapter("SELECT m.name || '.' || p.name FROM sqlite_master m JOIN pragma_table_info(m.name) p ORDER BY 1", connection)
+            adapter.Fill(names)
         End Using
-        Return names
+        Return names.Rows.Cast(Of DataRow).Select(Function(r) CStr(r(0))).ToList()
     End Function
 
     <Fact>

@@ -15,7 +15,7 @@ Public Class PinAuthFlowTests
         TestDatabase.Fresh()
         Dim row = New PinAuthFlow().GetSystemSettings().Tables("settings").Rows(0)
         Assert.Equal({0, 60, 20}, {CInt(row(1)), CInt(row(2)), CInt(row(5))})
-        Assert.Equal("Download\", CStr(row(6)))
+        Assert.Equal(Path.GetFullPath("Download\"), CStr(row(6)))
     End Sub
 
     <Fact>
