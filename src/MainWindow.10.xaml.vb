@@ -13,8 +13,8 @@ Partial Public Class MainWindow
     End Sub
 
     ''' <summary>
-    ''' Starts the scanner's timer again when its box is checked, at the minutes reloadSrchTimerSetings read
-    ''' (ResumeServices, after the other timers are rebuilt).
+    ''' Starts the scanner's timer when its box is checked, at the minutes the settings gave (the main view's
+    ''' start, the box itself, and ResumeServices after the other timers are rebuilt).
     ''' </summary>
     Private Sub continueAllActions()
         If Me.automatedTaskChBox.IsChecked AndAlso Me._appSettings.GetPage > 0 Then

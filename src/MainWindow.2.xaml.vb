@@ -465,6 +465,7 @@ Partial Public Class MainWindow
 
         ' Reload all timers
         reloadAllQueueTimerSetings()
+        Me.continueAllActions()
 
         ' Keep setDefaultAccount ahead of the fill calls, because that is where the account
         ' ids reach _appSettings and _dataGateway.

@@ -76,6 +76,19 @@ Partial Public Class MainWindow
     End Sub
 #End Region
 
+#Region "Scanner"
+    ''' <summary>
+    ''' The scanner's automated box starts its timer (continueAllActions) or stops it.
+    ''' </summary>
+    Private Sub OnAutomatedTaskClick(sender As Object, e As System.Windows.RoutedEventArgs)
+        If Me.automatedTaskChBox.IsChecked Then
+            Me.continueAllActions()
+        Else
+            Me._searchTimer.Stop()
+        End If
+    End Sub
+#End Region
+
 #Region "Queue"
     ''' <summary>
     ''' Sends the most recently selected queue item.
