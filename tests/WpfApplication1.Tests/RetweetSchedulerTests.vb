@@ -12,7 +12,10 @@ Public Class RetweetSchedulerTests
     ''' </summary>
     Private Shared Function NewScheduler() As RetweetScheduler
         Dim scheduler = CType(RuntimeHelpers.GetUninitializedObject(GetType(RetweetScheduler)), RetweetScheduler)
-        GetType(RetweetScheduler).GetField("globCS", BindingFlags.NonPublic Or BindingFlags.Instance).SetValue(scheduler, TestDatabase.ConnectionString)
+        For Each field In {"globCS", "md", "xml"}
+            Dim value As Object = If(field = "globCS", TestDatabase.ConnectionString, If(field = "md", New TwitterAccount, CObj(New RecordViewModel)))
+            GetType(RetweetScheduler).GetField(field, BindingFlags.NonPublic Or BindingFlags.Instance).SetValue(scheduler, value)
+        Next
         Return scheduler
     End Function
 
@@ -101,6 +104,22 @@ Public Class RetweetSchedulerTests
         Assert.Null(TestDatabase.Scalar(nextTweet, "@ann"))
         NewScheduler().deleteAllRetweeters(New List(Of String) From {"7"})
         Assert.Equal("8", CStr(TestDatabase.Scalar(nextTweet, "@bob")))
+    End Sub
+
+    <Fact>
+    Public Sub TaskRetweetIsSentWithTheAccountsTokensAndLeavesTheList()
+        Dim folder = TestDatabase.Fresh()
+        Environment.SetEnvironmentVariable("LINQTOTWITTER_STANDIN_DIR", Path.Combine(folder, "twitter"))
+        TestDatabase.Execute("INSERT INTO Collections (CollectionType, CollectionId, collectionAccessToken, collectionOauthToken) VALUES ('@bob', '2', '2-access', 'secret')")
+        AddTweets("@bob", "7", "8")
+
+        NewScheduler().DoRetweetFromTask(Nothing, New ComponentModel.DoWorkEventArgs(New Object() {"7", "@bob"}))
+
+        Dim sent = File.ReadAllText(Path.Combine(folder, "twitter", "1.txt"))
+        Assert.Contains("kind: retweet", sent)
+        Assert.Contains("retweet_of: 7", sent)
+        Assert.Contains("account: 2-access", sent)
+        Assert.Equal(1L, CLng(TestDatabase.Scalar("SELECT COUNT(*) FROM toReplyTweets")))
     End Sub
 
 End Class
