@@ -89,6 +89,31 @@ Partial Public Class MainWindow
     End Sub
 #End Region
 
+#Region "Refresh and delete buttons"
+    ' Each button does what the panel's key already does (Delete) or refills its panel.
+    Private Sub OnGalleryRefreshClick(sender As Object, e As System.Windows.RoutedEventArgs)
+        Me.fillGallery()
+    End Sub
+
+    Private Sub OnQueueRefreshClick(sender As Object, e As System.Windows.RoutedEventArgs)
+        Me.fillQueue()
+    End Sub
+
+    Private Sub OnRetweeterRefreshClick(sender As Object, e As System.Windows.RoutedEventArgs)
+        Me.fillRetweeter()
+    End Sub
+
+    Private Sub OnDeleteQueueItemsClick(sender As Object, e As System.Windows.RoutedEventArgs)
+        Me.deleteTasksItems()
+        Me.hideSrchTimer()
+    End Sub
+
+    Private Sub OnDeleteTaskItemsClick(sender As Object, e As System.Windows.RoutedEventArgs)
+        Me.deleteQueueItems()
+        Me.hideQueueTimer()
+    End Sub
+#End Region
+
 #Region "Queue"
     ''' <summary>
     ''' Sends the most recently selected queue item.

@@ -221,6 +221,7 @@ Public NotInheritable Class TweetSender
                             Console.WriteLine("Error posting tweet: " + tE.Message)
                             Console.WriteLine("Deeper: " + tE.InnerException.ToString())
                             MsgBox(tE.Message)
+                            tweetErro = False
                         Finally
                             If tweetErro = True Then
                                 tBs.setPublished(contentId)
@@ -378,6 +379,7 @@ Public NotInheritable Class TweetSender
                             Dim tweet = twitterCtx.TweetWithMedia(tweetText, True, mediaItems)
                         Catch tE As TwitterQueryException
                             MsgBox(tE.Message)
+                            tweetErro = False
 
                         Finally
                             If tweetErro = True Then

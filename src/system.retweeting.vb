@@ -18,9 +18,7 @@ Public NotInheritable Class RetweetScheduler
         retweetNowBW.WorkerReportsProgress = True
         AddHandler retweetNowBW.ProgressChanged, AddressOf retweetNowBW_ProgressChanged
         AddHandler retweetNowBW.DoWork, AddressOf DoRetweetNow
-        AddHandler retweetNowBW.RunWorkerCompleted, AddressOf retweetNowBWWorkerCompleted
         AddHandler RetweetFromTaskBW.DoWork, AddressOf DoRetweetFromTask
-        AddHandler RetweetFromTaskBW.RunWorkerCompleted, AddressOf retweetFromTaskBWWorkerCompleted
     End Sub
 
     Sub ShowRetweetSettings(callingTaskID As String)
