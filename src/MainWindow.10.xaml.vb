@@ -303,6 +303,8 @@ Partial Public Class MainWindow
     ''' </summary>
     Public Sub fillRetweeter()
         Me.retweeterWrapPanelCont.Children.Clear()
+        ' The new tiles start unselected, so no selection outlives the old ones.
+        Me._searchKeywords.Clear()
 
         Dim retweeterName As String = String.Empty
         If Me.RetweeterAccountsCombo.SelectedIndex > 0 Then
