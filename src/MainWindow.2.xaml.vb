@@ -622,6 +622,8 @@ Partial Public Class MainWindow
     End Sub
 
     Public Sub setDefaultAccount()
+        ' LoadAccounts binds the accounts list; the default account needs every column of its row.
+        Me._accounts.LoadAccounts()
         Dim returnAcount As New DataSet
         returnAcount = Me._accounts.LoadAccountsByKey(String.Empty)
         ' Only the first account row is used. With no rows nothing is set and _hasAccount

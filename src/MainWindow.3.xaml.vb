@@ -385,6 +385,8 @@ Partial Public Class MainWindow
             myFoldersLV.DataContext = ds.Tables(0).DefaultView
 
             PopulateNameList()
+            ' The names are the gallery's profiles too.
+            BindQueueView()
 
         End If
     End Sub
@@ -479,6 +481,7 @@ Partial Public Class MainWindow
                 myFoldersLV.DataContext = _dset.Tables(0).DefaultView
 
                 PopulateNameList()
+                BindQueueView()
             End If
 
         End If
