@@ -161,12 +161,19 @@ Partial Public Class MainWindow
     End Sub
 
     ''' <summary>
+    ''' Selects or clears every card of a queue or task panel.
+    ''' </summary>
+    Private Sub markAllCards(ByVal cards As Panel, ByVal selectedIds As List(Of Integer), ByVal selected As Boolean)
+        For Each card As Grid In cards.Children
+            Me.markQueueCard(card, selectedIds, selected)
+        Next
+    End Sub
+
+    ''' <summary>
     ''' Queue panel, Ctrl+A: every card selected.
     ''' </summary>
     Private Sub selectAllTasks()
-        For Each queueCard As Grid In Me.queuePicturesWrapPanelCont.Children
-            Me.markQueueCard(queueCard, Me.queueSelectedList, True)
-        Next
+        Me.markAllCards(Me.queuePicturesWrapPanelCont, Me.queueSelectedList, True)
         Me.updateQueueCounter()
     End Sub
 
@@ -174,9 +181,7 @@ Partial Public Class MainWindow
     ''' Queue panel, Ctrl+D: no card selected.
     ''' </summary>
     Private Sub deselectAllTasks()
-        For Each queueCard As Grid In Me.queuePicturesWrapPanelCont.Children
-            Me.markQueueCard(queueCard, Me.queueSelectedList, False)
-        Next
+        Me.markAllCards(Me.queuePicturesWrapPanelCont, Me.queueSelectedList, False)
         Me.updateQueueCounter()
     End Sub
 
@@ -246,9 +251,7 @@ Partial Public Class MainWindow
     ''' Task panel, Ctrl+A: every task card selected.
     ''' </summary>
     Private Sub selectAllQueues()
-        For Each taskCard As Grid In Me.tweetTaskPicturesWrapPanelCont.Children
-            Me.markQueueCard(taskCard, Me._queueSelectionIndexes, True)
-        Next
+        Me.markAllCards(Me.tweetTaskPicturesWrapPanelCont, Me._queueSelectionIndexes, True)
         Me.updateTaskCounter()
     End Sub
 
@@ -256,9 +259,7 @@ Partial Public Class MainWindow
     ''' Task panel, Ctrl+D: no task card selected.
     ''' </summary>
     Private Sub deSelectAllQueues()
-        For Each taskCard As Grid In Me.tweetTaskPicturesWrapPanelCont.Children
-            Me.markQueueCard(taskCard, Me._queueSelectionIndexes, False)
-        Next
+        Me.markAllCards(Me.tweetTaskPicturesWrapPanelCont, Me._queueSelectionIndexes, False)
         Me.updateTaskCounter()
     End Sub
 
