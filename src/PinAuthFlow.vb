@@ -1,6 +1,5 @@
 Imports LinqToTwitter
 Imports System.ComponentModel
-Imports System.Data.SqlServerCe
 
 Partial Public NotInheritable Class PinAuthFlow
     Dim recordModel As New RecordViewModel

@@ -2,7 +2,6 @@
 ' credentials and the PIN sign-in. Only the members the program calls, written from its callers.
 ' The sign-in page is a file in the stand-in's folder (see StandInService); any non-empty PIN signs in,
 ' and the account and its tokens are derived from that PIN and the consumer key.
-Imports System.Security.Cryptography
 
 Namespace LinqToTwitter
 

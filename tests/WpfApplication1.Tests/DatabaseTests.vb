@@ -1,5 +1,3 @@
-Imports System.Data.SqlServerCe
-
 ''' <summary>
 ''' The database that ships with the program, and what the window's start (OnAppExit) does to it
 ''' through DatabaseInitializer.

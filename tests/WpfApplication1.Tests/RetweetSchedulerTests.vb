@@ -1,6 +1,3 @@
-Imports System.Reflection
-Imports System.Runtime.CompilerServices
-
 ''' <summary>
 ''' The retweeter's list and the automated retweets (RetweetScheduler) on the program's own database.
 ''' </summary>

@@ -1,5 +1,3 @@
-Imports System.Data.SqlServerCe
-
 ' The program opens its database through App.config's appDb2, "Data Source= Database/appdataDb2.sdf",
 ' relative to the working directory; the working directory is one per process, so tests run one at a time.
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
