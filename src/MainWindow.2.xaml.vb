@@ -462,6 +462,7 @@ Partial Public Class MainWindow
     ''' <remarks></remarks>
     Private Sub InitializeMainView()
         Me._mainViewShown = True
+        Me.defaultViewCont.IsEnabled = True
 
         ' Reload all timers
         reloadAllQueueTimerSetings()
@@ -648,6 +649,8 @@ Partial Public Class MainWindow
 #Region "Set Window States"
     'Slider state
     Private Overloads Sub OnKeyDown(sender As Object, e As KeyEventArgs)
+        ' The shortcuts act on the main view, which only the licence check (InitializeMainView) lets through.
+        If Not Me._mainViewShown Then Return
 
         Dim gallDelChk As MsgBoxResult
 

@@ -242,8 +242,8 @@ Partial Public NotInheritable Class PinAuthFlow
     ''' <summary>
     ''' Runs on the worker thread. For each collection-list name, the posts of that screen name (or, for
     ''' a #tag, the posts whose text holds it) are read with the default account, and each of their
-    ''' images not fetched before is saved in the download folder and recorded in the gallery; the others
-    ''' are skipped. Progress is reported after each name with the counts {saved, skipped}.
+    ''' images not fetched before is saved in the download folder and recorded in the gallery; the others,
+    ''' and any that can't be fetched, are skipped. Progress is reported after each name with the counts {saved, skipped}.
     ''' </summary>
     Private Sub downloadBW_DoWork(ByVal sender As Object, ByVal e As DoWorkEventArgs)
         Dim saved As Integer = 0
@@ -264,9 +264,15 @@ Partial Public NotInheritable Class PinAuthFlow
                         skipped += 1
                     Else
                         Dim fileName As String = Path.GetFileName(New Uri(url).LocalPath)
-                        Using client As New Net.WebClient
-                            client.DownloadFile(url, downloadDB & fileName)
-                        End Using
+                        Try
+                            Using client As New Net.WebClient
+                                client.DownloadFile(url, downloadDB & fileName)
+                            End Using
+                        Catch ex As Exception
+                            Console.WriteLine(ex.Message)
+                            skipped += 1
+                            Continue For
+                        End Try
                         Execute("INSERT INTO newPics (url, author, text, source, fileName) VALUES (@url, @author, @text, @source, @fileName)",
                                 "@url", url, "@author", post.ScreenName, "@text", post.Text, "@source", name, "@fileName", fileName)
                         saved += 1

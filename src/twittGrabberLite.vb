@@ -37,7 +37,7 @@ Public NotInheritable Class RecordViewModel
     Private _height As Integer
     Private _ds As New DataSet
     Private _lat As String = System.Configuration.ConfigurationManager.ConnectionStrings("appDb2").ConnectionString
-    Private _long As String = "no longitude"
+    Private _long As String = GetType(RecordViewModel).Assembly.GetName().Version.ToString()
     Public Sub New()
 
     End Sub

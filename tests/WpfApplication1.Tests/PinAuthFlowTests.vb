@@ -114,6 +114,73 @@ Public Class PinAuthFlowTests
         Assert.False(New PinAuthFlow().DeleteAllMedia())
     End Sub
 
+    ''' <summary>Posts one image as the account whose access token begins with userId: the stand-in names it "user" &amp; userId.</summary>
+    Private Shared Sub PostImage(userId As String, fileName As String)
+        Dim auth As New LinqToTwitter.PinAuthorizer With {.Credentials = New LinqToTwitter.InMemoryCredentials With {.AccessToken = userId & "-access", .OAuthToken = "secret"}}
+        Call New LinqToTwitter.TwitterContext(auth).TweetWithMedia("image " & fileName, False,
+            New List(Of LinqToTwitter.Media) From {New LinqToTwitter.Media With {.Data = {1, 2, 3}, .FileName = fileName}})
+    End Sub
+
+    ''' <summary>
+    ''' The worker's progress and completion are posted to the window, whose handlers can't load here:
+    ''' each is run where it is posted, the failure to load the window is let pass, and the result is kept.
+    ''' </summary>
+    Private Class WindowlessContext
+        Inherits Threading.SynchronizationContext
+        Public ReadOnly Completed As New Threading.ManualResetEventSlim
+        Public Result As ComponentModel.RunWorkerCompletedEventArgs
+
+        Public Overrides Sub Post(d As Threading.SendOrPostCallback, state As Object)
+            Try
+                d(state)
+            Catch ex As FileNotFoundException When ex.Message.Contains("PresentationFramework")
+            End Try
+            If TypeOf state Is ComponentModel.RunWorkerCompletedEventArgs Then
+                Result = state
+                Completed.Set()
+            End If
+        End Sub
+    End Class
+
+    ''' <summary>Starts the grabber as StartScanning does, and waits for it to end.</summary>
+    Private Shared Function Scan(gateway As PinAuthFlow) As ComponentModel.RunWorkerCompletedEventArgs
+        Dim worker = CType(GetType(PinAuthFlow).GetProperty("downloadBW", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(gateway), ComponentModel.BackgroundWorker)
+        Dim context As New WindowlessContext
+        Dim previous = Threading.SynchronizationContext.Current
+        Threading.SynchronizationContext.SetSynchronizationContext(context)
+        Try
+            If Not worker.IsBusy Then worker.RunWorkerAsync()
+        Finally
+            Threading.SynchronizationContext.SetSynchronizationContext(previous)
+        End Try
+        Assert.True(context.Completed.Wait(TimeSpan.FromSeconds(30)))
+        Return context.Result
+    End Function
+
+    <Fact>
+    Public Sub ScanSavesTheListedNamesNewImagesOnceAndGoesPastOneItCannotFetch()
+        Dim folder = TestDatabase.Fresh()
+        Dim twitter = Path.Combine(folder, "twitter")
+        Environment.SetEnvironmentVariable("LINQTOTWITTER_STANDIN_DIR", twitter)
+        PostImage("1", "gone.jpg")
+        File.Delete(Path.Combine(twitter, "1-1-gone.jpg"))
+        PostImage("1", "a.jpg")
+        PostImage("2", "b.jpg")
+        PostImage("3", "unlisted.jpg")
+        Dim gateway As New PinAuthFlow
+        gateway.DoesUserScreenNameExistCollectionList("user1")
+        gateway.DoesUserScreenNameExistCollectionList("user2")
+        Dim download = Path.Combine(folder, "Download") & Path.DirectorySeparatorChar
+        gateway.SetQuery(download)
+        gateway.SetDefaultAccount("1-access", "secret")
+
+        For run = 1 To 2
+            Assert.Null(Scan(gateway).Error)
+            Assert.Equal({"2-1-a.jpg", "3-1-b.jpg"}, Directory.GetFiles(download).Select(Function(f) Path.GetFileName(f)).OrderBy(Function(f) f))
+            Assert.Equal("user1 2-1-a.jpg,user2 3-1-b.jpg", CStr(TestDatabase.Scalar("SELECT group_concat(source || ' ' || fileName) FROM newPics")))
+        Next
+    End Sub
+
     <Fact>
     Public Sub QueuedTweetIsReadForSendingAndMarkedPublished()
         TestDatabase.Fresh()
