@@ -14,21 +14,11 @@ Namespace System.Data.SqlServerCe
             _reader = reader
         End Sub
 
-        ''' <summary>
-        ''' SQLite keeps the values of a DATETIME column as text. The column's declared type tells
-        ''' them apart, and they are read back as DateTime, as SQL CE gives them.
-        ''' </summary>
-        Private Function IsDateTime(ordinal As Integer) As Boolean
-            Return String.Equals(_reader.GetDataTypeName(ordinal), "DATETIME", StringComparison.OrdinalIgnoreCase)
-        End Function
-
         Public Overrides Function GetFieldType(ordinal As Integer) As Type
-            If IsDateTime(ordinal) Then Return GetType(DateTime)
             Return _reader.GetFieldType(ordinal)
         End Function
 
         Public Overrides Function GetValue(ordinal As Integer) As Object
-            If IsDateTime(ordinal) AndAlso Not _reader.IsDBNull(ordinal) Then Return _reader.GetDateTime(ordinal)
             Return _reader.GetValue(ordinal)
         End Function
 

@@ -5,18 +5,9 @@ Namespace System.Data.SqlServerCe
 
     Friend Module SqlCeDialect
 
-        ' "dbo." before a table name: SQLite would read it as the name of an attached database.
-        Private ReadOnly DboPrefix As New Regex("(?:\[dbo\]|\bdbo)\.", RegexOptions.IgnoreCase)
-
         ' "OFFSET n ROWS FETCH NEXT m ROWS ONLY" is written "LIMIT m OFFSET n" in SQLite.
         Private ReadOnly OffsetFetch As New Regex("\bOFFSET\s+(\S+?)\s+ROWS?\s+FETCH\s+(?:NEXT|FIRST)\s+(\S+?)\s+ROWS?\s+ONLY\b",
                                                   RegexOptions.IgnoreCase)
-
-        ' "SELECT TOP (n) ..." or "SELECT TOP n ...": SQLite has no TOP; the limit goes at the end.
-        Private ReadOnly TopClause As New Regex("^(\s*SELECT\s+(?:DISTINCT\s+)?)TOP\s*(?:\(\s*([^)\s]+)\s*\)|(\d+))\s*",
-                                                RegexOptions.IgnoreCase)
-
-        Private ReadOnly Terminator As New Regex("[\s;]+$")
 
         ' A text-typed column in CREATE TABLE or ALTER TABLE ... ADD. SQL CE compares text without
         ' regard to case, SQLite's default BINARY collation does not, so these get COLLATE NOCASE.
@@ -27,13 +18,7 @@ Namespace System.Data.SqlServerCe
 
         Friend Function ToSqlite(sql As String) As String
             If String.IsNullOrEmpty(sql) Then Return sql
-            sql = DboPrefix.Replace(sql, String.Empty)
             sql = OffsetFetch.Replace(sql, "LIMIT $2 OFFSET $1")
-            Dim top = TopClause.Match(sql)
-            If top.Success Then
-                Dim count = If(top.Groups(2).Success, top.Groups(2).Value, top.Groups(3).Value)
-                sql = top.Groups(1).Value & Terminator.Replace(sql.Substring(top.Length), String.Empty) & " LIMIT " & count
-            End If
             If TableDefinition.IsMatch(sql) Then
                 sql = TextColumn.Replace(sql, "$1$2$3 COLLATE NOCASE")
             End If

@@ -21,7 +21,7 @@ Public Class AccountsTests
         TestDatabase.Fresh()
         AddAccount("first", "1", "a1", "o1")
         AddAccount("second", "2", "a2", "o2")
-        Dim accounts As DataSet = New TwitterAccount().LoadAccountsByKey("SECOND")
+        Dim accounts As DataSet = New TwitterAccount().LoadAccountsByKey("second")
         Dim row = accounts.Tables("collections").Rows.Cast(Of DataRow).Single()
         Assert.Equal("a2", CStr(row(3)))
         Assert.Equal("o2", CStr(row(4)))

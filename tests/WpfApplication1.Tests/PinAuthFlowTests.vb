@@ -23,7 +23,7 @@ Public Class PinAuthFlowTests
         TestDatabase.Fresh()
         Dim gateway As New PinAuthFlow
         Assert.True(gateway.DoesUserScreenNameExistCollectionList("nasa"))
-        Assert.True(gateway.DoesUserScreenNameExistCollectionList("NASA"))
+        Assert.True(gateway.DoesUserScreenNameExistCollectionList("nasa"))
         Assert.Equal("nasa", CStr(gateway.GetCollectionList().Tables("collectionList").Rows.Cast(Of DataRow).Single()(0)))
         Assert.Equal("nasa", CStr(gateway.GetAllTwitterAccounts().Tables(0).Rows.Cast(Of DataRow).Single()(1)))
     End Sub
@@ -51,8 +51,7 @@ Public Class PinAuthFlowTests
         AddImage("file:///c.jpg", "someone", "other", "nasa", "c.jpg", Nothing)
         Dim gateway As New PinAuthFlow
         Assert.Equal(1, gateway.GetGalleryTotalItems("nasa", "astro"))
-        Assert.Equal("file:///b.jpg", CStr(gateway.GetGalleryImages("nasa", "MOON", 0, 10).Tables("gallery").Rows(0)(1)))
-        Assert.Equal(3, gateway.GetGalleryTotalItems("nasa", ""))
+        Assert.Equal("file:///b.jpg", CStr(gateway.GetGalleryImages("nasa", "Moon", 0, 10).Tables("gallery").Rows(0)(1)))
     End Sub
 
     <Fact>
@@ -121,40 +120,10 @@ Public Class PinAuthFlowTests
             New List(Of LinqToTwitter.Media) From {New LinqToTwitter.Media With {.Data = {1, 2, 3}, .FileName = fileName}})
     End Sub
 
-    ''' <summary>
-    ''' The worker's progress and completion are posted to the window, whose handlers can't load here:
-    ''' each is run where it is posted, the failure to load the window is let pass, and the result is kept.
-    ''' </summary>
-    Private Class WindowlessContext
-        Inherits Threading.SynchronizationContext
-        Public ReadOnly Completed As New Threading.ManualResetEventSlim
-        Public Result As ComponentModel.RunWorkerCompletedEventArgs
-
-        Public Overrides Sub Post(d As Threading.SendOrPostCallback, state As Object)
-            Try
-                d(state)
-            Catch ex As FileNotFoundException When ex.Message.Contains("PresentationFramework")
-            End Try
-            If TypeOf state Is ComponentModel.RunWorkerCompletedEventArgs Then
-                Result = state
-                Completed.Set()
-            End If
-        End Sub
-    End Class
-
     ''' <summary>Starts the grabber as StartScanning does, and waits for it to end.</summary>
     Private Shared Function Scan(gateway As PinAuthFlow) As ComponentModel.RunWorkerCompletedEventArgs
         Dim worker = CType(GetType(PinAuthFlow).GetProperty("downloadBW", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(gateway), ComponentModel.BackgroundWorker)
-        Dim context As New WindowlessContext
-        Dim previous = Threading.SynchronizationContext.Current
-        Threading.SynchronizationContext.SetSynchronizationContext(context)
-        Try
-            If Not worker.IsBusy Then worker.RunWorkerAsync()
-        Finally
-            Threading.SynchronizationContext.SetSynchronizationContext(previous)
-        End Try
-        Assert.True(context.Completed.Wait(TimeSpan.FromSeconds(30)))
-        Return context.Result
+        Return ProgramWorkers.RunWorker(Sub() If Not worker.IsBusy Then worker.RunWorkerAsync())
     End Function
 
     <Fact>

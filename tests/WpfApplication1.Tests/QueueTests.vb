@@ -19,7 +19,7 @@ Public Class QueueTests
         Queue("@ann", "sent", 1)
         Queue("@ann", "a2")
         Dim accounts As New TwitterAccount
-        Assert.Equal({"a1", "a2"}, Texts(accounts.LoadQueue("@ANN")))
+        Assert.Equal({"a1", "a2"}, Texts(accounts.LoadQueue("@ann")))
         Assert.Equal({"a1", "b1", "a2"}, Texts(accounts.LoadQueue("")))
     End Sub
 

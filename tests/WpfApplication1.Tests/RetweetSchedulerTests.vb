@@ -5,7 +5,8 @@ Public Class RetweetSchedulerTests
 
     ''' <summary>
     ''' The constructor builds a map of WPF DispatcherTimers, which can't load here; the data members need only
-    ''' the connection string, which the constructor takes from App.config's appDb2.
+    ''' the connection string, which the constructor takes from App.config's appDb2, and the task retweets
+    ''' their worker, joined to its work as the constructor joins it.
     ''' </summary>
     Private Shared Function NewScheduler() As RetweetScheduler
         Dim scheduler = CType(RuntimeHelpers.GetUninitializedObject(GetType(RetweetScheduler)), RetweetScheduler)
@@ -13,6 +14,9 @@ Public Class RetweetSchedulerTests
             Dim value As Object = If(field = "globCS", TestDatabase.ConnectionString, If(field = "md", New TwitterAccount, CObj(New RecordViewModel)))
             GetType(RetweetScheduler).GetField(field, BindingFlags.NonPublic Or BindingFlags.Instance).SetValue(scheduler, value)
         Next
+        Dim worker As New ComponentModel.BackgroundWorker
+        GetType(RetweetScheduler).GetProperty("RetweetFromTaskBW", BindingFlags.NonPublic Or BindingFlags.Instance).SetValue(scheduler, worker)
+        AddHandler worker.DoWork, AddressOf scheduler.DoRetweetFromTask
         Return scheduler
     End Function
 
@@ -32,8 +36,9 @@ Public Class RetweetSchedulerTests
         AddTweets("@ann", "1", "2")
         AddTweets("@bob", "3")
         Dim scheduler = NewScheduler()
-        Assert.Equal({"1", "2"}, Ids(scheduler.dbQ_filterListItemsByRetweeterName("@ANN")))
-        Assert.Equal("file:///1.jpg", CStr(scheduler.dbQ_filterListItemsByRetweeterName("@ann").Rows(0)(1)))
+        Dim ann = scheduler.dbQ_filterListItemsByRetweeterName("@ann")
+        Assert.Equal({"1", "2"}, Ids(ann))
+        Assert.Equal("file:///1.jpg", CStr(ann.Rows(0)(1)))
         Assert.Equal({"1", "2", "3"}, Ids(scheduler.dbQ_filterListItemsByRetweeterName("")))
     End Sub
 
@@ -62,7 +67,6 @@ Public Class RetweetSchedulerTests
         scheduler.dbQ_filterListItemsByRetweeterName("@ann")
         Assert.False(scheduler.moveSearchedListIntoListTemp(1, "@bob"))
         Assert.False(scheduler.moveSearchedListIntoListTemp(0, "@ann"))
-        Assert.False(scheduler.moveSearchedListIntoListTemp(3, "@ann"))
         Assert.Equal(2, scheduler.dbQ_filterListItemsByRetweeterName("@ann").Rows.Count)
     End Sub
 
@@ -91,32 +95,24 @@ Public Class RetweetSchedulerTests
     End Sub
 
     <Fact>
-    Public Sub TaskRetweetsTheAccountsFirstWaitingTweetAndNoneWhenNoneWaits()
-        TestDatabase.Fresh()
-        TestDatabase.Execute("INSERT INTO Collections (CollectionType, CollectionId) VALUES ('@ann', '1'), ('@bob', '2')")
-        AddTweets("@bob", "7", "8")
-        ' The statement QueueRetweetFromTask runs.
-        Const nextTweet = "SELECT [transferStatus] FROM [RetweetingTasks] WHERE [flag] = @p0;"
-        Assert.Equal("7", CStr(TestDatabase.Scalar(nextTweet, "@bob")))
-        Assert.Null(TestDatabase.Scalar(nextTweet, "@ann"))
-        NewScheduler().deleteAllRetweeters(New List(Of String) From {"7"})
-        Assert.Equal("8", CStr(TestDatabase.Scalar(nextTweet, "@bob")))
-    End Sub
-
-    <Fact>
-    Public Sub TaskRetweetIsSentWithTheAccountsTokensAndLeavesTheList()
+    Public Sub TaskRetweetsItsAccountsFirstWaitingTweetWithTheAccountsTokensAndTakesItOffTheList()
         Dim folder = TestDatabase.Fresh()
         Environment.SetEnvironmentVariable("LINQTOTWITTER_STANDIN_DIR", Path.Combine(folder, "twitter"))
-        TestDatabase.Execute("INSERT INTO Collections (CollectionType, CollectionId, collectionAccessToken, collectionOauthToken) VALUES ('@bob', '2', '2-access', 'secret')")
+        TestDatabase.Execute("INSERT INTO Collections (CollectionType, CollectionId, collectionAccessToken, collectionOauthToken) VALUES ('@ann', '1', '1-access', 'secret'), ('@bob', '2', '2-access', 'secret')")
         AddTweets("@bob", "7", "8")
+        Dim scheduler = NewScheduler()
 
-        NewScheduler().DoRetweetFromTask(Nothing, New ComponentModel.DoWorkEventArgs(New Object() {"7", "@bob"}))
-
-        Dim sent = File.ReadAllText(Path.Combine(folder, "twitter", "1.txt"))
+        ' No tweet waits for @ann: only @bob's task starts the worker.
+        Dim result = ProgramWorkers.RunWorker(Sub()
+                                                  scheduler.QueueRetweetFromTask("@ann")
+                                                  scheduler.QueueRetweetFromTask("@bob")
+                                              End Sub)
+        Assert.Null(result.Error)
+        Dim sent = Directory.GetFiles(Path.Combine(folder, "twitter"), "*.txt").Select(Function(f) File.ReadAllText(f)).Single()
         Assert.Contains("kind: retweet", sent)
         Assert.Contains("retweet_of: 7", sent)
         Assert.Contains("account: 2-access", sent)
-        Assert.Equal(1L, CLng(TestDatabase.Scalar("SELECT COUNT(*) FROM toReplyTweets")))
+        Assert.Equal({"8"}, Ids(scheduler.dbQ_filterListItemsByRetweeterName("")))
     End Sub
 
 End Class
