@@ -329,11 +329,11 @@ Partial Public Class MainWindow
     End Sub
 
     ''' <summary>
-    ''' RetweetScheduler's UpdateEntry and TryUpdateEntry put this key into their SQL as it is, so it goes in as a
-    ''' quoted literal: the account's key, "@" and a screen name, holds no quote.
+    ''' The task key whose row RetweetScheduler's UpdateEntry and TryUpdateEntry change: the chosen account's key,
+    ''' "@" and a screen name.
     ''' </summary>
     Private Function retweetTaskKey() As String
-        Return "'" & Me.RetweeterAccountsCombo.SelectedItem.Content.ToString & "'"
+        Return Me.RetweeterAccountsCombo.SelectedItem.Content.ToString
     End Function
 
     ''' <summary>

@@ -58,6 +58,8 @@ Public NotInheritable Class RetweetScheduler
 
         Catch ex As Exception
             Console.WriteLine("[myex]: " + ex.ToString)
+            oConn.Close()
+            Return
         Finally
 
         End Try
@@ -142,13 +144,15 @@ Public NotInheritable Class RetweetScheduler
         Dim da As New SqlCeDataAdapter
         Dim myConnection As New SqlCeConnection(globCS)
 
-        queryStr = "UPDATE [RetweetingTasks] SET [textToRetweet] = " & fCode & "  , flag=" & fText & "  ; "
+        queryStr = "UPDATE [RetweetingTasks] SET [textToRetweet] = @textToRetweet WHERE [taskKey] = @taskKey;"
 
         myConnection.Open()
 
         Try
 
             da.UpdateCommand = New SqlCeCommand(queryStr, myConnection)
+            da.UpdateCommand.Parameters.AddWithValue("@textToRetweet", fCode)
+            da.UpdateCommand.Parameters.AddWithValue("@taskKey", fText)
             da.UpdateCommand.ExecuteNonQuery()
             Console.WriteLine("[Query_executed]...")
         Catch myex As Exception
@@ -168,13 +172,15 @@ Public NotInheritable Class RetweetScheduler
         Dim da As New SqlCeDataAdapter
         Dim myConnection As New SqlCeConnection(globCS)
 
-        queryStr = "UPDATE [RetweetingTasks] SET [autoRetweet] = " & fCode & "  , flag=" & fText & "  ; "
+        queryStr = "UPDATE [RetweetingTasks] SET [autoRetweet] = @autoRetweet WHERE [taskKey] = @taskKey;"
 
         myConnection.Open()
 
         Try
 
             da.UpdateCommand = New SqlCeCommand(queryStr, myConnection)
+            da.UpdateCommand.Parameters.AddWithValue("@autoRetweet", fCode)
+            da.UpdateCommand.Parameters.AddWithValue("@taskKey", fText)
             da.UpdateCommand.ExecuteNonQuery()
             Console.WriteLine("[Query_executed]...")
         Catch myex As Exception
@@ -209,7 +215,7 @@ Public NotInheritable Class RetweetScheduler
                 da.Fill(ds, ResourceStrings.DecodeString(-1084468217))
             Catch myex As Exception
                 Console.WriteLine("[myex]: " + myex.ToString)
-
+                Continue For
             Finally
                 myConnection.Close()
             End Try
@@ -292,11 +298,12 @@ Public NotInheritable Class RetweetScheduler
             da.Fill(ds, ResourceStrings.DecodeString(-1084486039))
         Catch myex As Exception
             Console.WriteLine("[myex]: " + myex.ToString)
-
+            Return Nothing
         Finally
             myConnection.Close()
         End Try
 
+        If ds.Tables(ResourceStrings.DecodeString(-1084486039)).Rows.Count = 0 Then Return Nothing
         Return ds.Tables(ResourceStrings.DecodeString(-1084486039)).Rows(0)(0)
     End Function
 
@@ -346,10 +353,12 @@ Public NotInheritable Class RetweetScheduler
                 da.Fill(data_, "RetweetingTasks")
             Catch myex As Exception
                 Console.WriteLine("[myex]: " + myex.ToString)
+                Return Nothing
             Finally
                 myConnection.Close()
             End Try
 
+            If data_.Tables("RetweetingTasks").Rows.Count = 0 Then Return Nothing
             Dim transferStatus As String = data_.Tables("RetweetingTasks").Rows(0)(0)
 
             Dim params(2) As Object
@@ -386,7 +395,7 @@ Public NotInheritable Class RetweetScheduler
         Dim retweetMsgId As String = CStr(e.Argument(0))
         Dim retweetMsgSource As String = CStr(e.Argument(1))
         retweetNowBW.ReportProgress(5)
-        Dim queryError As Boolean = False
+        Dim queryError As Boolean = True
         Dim taskSubData As DataSet = md.LoadAccountsByKey(retweetMsgSource)
         retweetNowBW.ReportProgress(40)
 
@@ -411,6 +420,7 @@ Public NotInheritable Class RetweetScheduler
             If twitterCtx.AuthorizedClient.IsAuthorized = True Then
                 Try
                     Dim respTweet = twitterCtx.Retweet(retweetMsgId)
+                    queryError = False
                 Catch ex As Exception
                     queryError = True
                 End Try
@@ -427,14 +437,15 @@ Public NotInheritable Class RetweetScheduler
 
 
 
-        queryStr = "DELETE FROM [toReplyTweets] WHERE [id] = @id AND [flag] = @flag;"
+        Dim queryStr As String = "DELETE FROM [toReplyTweets] WHERE [id] = @id AND [flag] = @flag;"
 
         Try
 
             da.DeleteCommand = New SqlCeCommand(queryStr, myConnection)
             da.DeleteCommand.Parameters.AddWithValue("@id", retweetMsgId)
             da.DeleteCommand.Parameters.AddWithValue("@flag", retweetMsgSource)
-            da.DeleteCommand.ExecuteNonQuery()
+            ' Only a retweet that went out takes the tweet off the list; a failed one stays to be tried again.
+            If Not queryError Then da.DeleteCommand.ExecuteNonQuery()
 
         Catch myex As Exception
             Console.WriteLine("[myex]: " + myex.ToString)
@@ -471,6 +482,7 @@ Public NotInheritable Class RetweetScheduler
                 da.Fill(data_, "RetweetingTasks")
             Catch myex As Exception
                 Console.WriteLine("[myex]: " + myex.ToString)
+                Return Nothing
             Finally
                 myConnection.Close()
             End Try
@@ -501,7 +513,7 @@ Public NotInheritable Class RetweetScheduler
         Dim retweetMsgSource As String = CStr(e.Argument(1))
 
 
-        Dim queryError As Boolean = False
+        Dim queryError As Boolean = True
         Dim taskSubData As DataSet = md.LoadAccountsByKey(retweetMsgSource)
 
 
@@ -523,6 +535,7 @@ Public NotInheritable Class RetweetScheduler
             If twitterCtx.AuthorizedClient.IsAuthorized = True Then
                 Try
                     Dim respTweet = twitterCtx.Retweet(retweetMsgId)
+                    queryError = False
                 Catch ex As Exception
                     Console.WriteLine(ex.Message)
                     queryError = True
@@ -538,14 +551,15 @@ Public NotInheritable Class RetweetScheduler
 
         myConnection.Open()
 
-        queryStr = "DELETE FROM [toReplyTweets] WHERE [id] = @id AND [flag] = @flag;"
+        Dim queryStr As String = "DELETE FROM [toReplyTweets] WHERE [id] = @id AND [flag] = @flag;"
 
         Try
 
             da.DeleteCommand = New SqlCeCommand(queryStr, myConnection)
             da.DeleteCommand.Parameters.AddWithValue("@id", retweetMsgId)
             da.DeleteCommand.Parameters.AddWithValue("@flag", retweetMsgSource)
-            da.DeleteCommand.ExecuteNonQuery()
+            ' Only a retweet that went out takes the tweet off the list; a failed one stays to be tried again.
+            If Not queryError Then da.DeleteCommand.ExecuteNonQuery()
 
         Catch myex As Exception
             Console.WriteLine("[myex]: " + myex.ToString)

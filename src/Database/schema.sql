@@ -62,9 +62,9 @@ SELECT c.id, t.id AS transferStatus, c.CollectionType AS taskKey, c.collectionAc
 FROM Collections c
 LEFT JOIN toReplyTweets t ON t.rowid = (SELECT MIN(rowid) FROM toReplyTweets WHERE flag = c.CollectionType);
 
--- RetweetScheduler's UpdateEntry and TryUpdateEntry set flag to a task key on every row: the row whose key that is
--- keeps the new autoRetweet and textToRetweet, in Collections.
-CREATE TRIGGER RetweetingTasksUpdate INSTEAD OF UPDATE ON RetweetingTasks WHEN NEW.flag = OLD.taskKey
+-- RetweetScheduler's UpdateEntry and TryUpdateEntry change the row of one task key: its account, in Collections,
+-- keeps the new autoRetweet and textToRetweet.
+CREATE TRIGGER RetweetingTasksUpdate INSTEAD OF UPDATE ON RetweetingTasks
 BEGIN UPDATE Collections SET retweetTimerEnable = NEW.autoRetweet, retweetTimerInterval = NEW.textToRetweet WHERE id = OLD.id; END;
 
 -- Settings (PinAuthFlow.GetSystemSettings, read by the window at start): the scanner's timer on/off

@@ -86,8 +86,8 @@ Public Class RetweetSchedulerTests
         TestDatabase.Fresh()
         TestDatabase.Execute("INSERT INTO Collections (CollectionType, CollectionId) VALUES ('@ann', '1'), ('@bob', '2')")
         Dim scheduler = NewScheduler()
-        scheduler.TryUpdateEntry(1, "'@bob'")
-        scheduler.UpdateEntry(5, "'@bob'")
+        scheduler.TryUpdateEntry(1, "@bob")
+        scheduler.UpdateEntry(5, "@bob")
         Dim accounts As New TwitterAccount
         Dim bob = accounts.LoadAccountsByKey("@bob").Tables("collections").Rows(0)
         Dim ann = accounts.LoadAccountsByKey("@ann").Tables("collections").Rows(0)
@@ -98,8 +98,9 @@ Public Class RetweetSchedulerTests
     Public Sub TaskRetweetsItsAccountsFirstWaitingTweetWithTheAccountsTokensAndTakesItOffTheList()
         Dim folder = TestDatabase.Fresh()
         Environment.SetEnvironmentVariable("LINQTOTWITTER_STANDIN_DIR", Path.Combine(folder, "twitter"))
-        TestDatabase.Execute("INSERT INTO Collections (CollectionType, CollectionId, collectionAccessToken, collectionOauthToken) VALUES ('@ann', '1', '1-access', 'secret'), ('@bob', '2', '2-access', 'secret')")
+        TestDatabase.Execute("INSERT INTO Collections (CollectionType, CollectionId, collectionAccessToken, collectionOauthToken) VALUES ('@ann', '1', '1-access', 'secret'), ('@bob', '2', '2-access', 'secret'), ('@cid', '3', '', '')")
         AddTweets("@bob", "7", "8")
+        AddTweets("@cid", "9")
         Dim scheduler = NewScheduler()
 
         ' No tweet waits for @ann: only @bob's task starts the worker.
@@ -112,7 +113,11 @@ Public Class RetweetSchedulerTests
         Assert.Contains("kind: retweet", sent)
         Assert.Contains("retweet_of: 7", sent)
         Assert.Contains("account: 2-access", sent)
-        Assert.Equal({"8"}, Ids(scheduler.dbQ_filterListItemsByRetweeterName("")))
+        Assert.Equal({"8", "9"}, Ids(scheduler.dbQ_filterListItemsByRetweeterName("")))
+
+        ' @cid has no tokens, so its retweet can't go out: its tweet stays on the list.
+        Assert.Null(ProgramWorkers.RunWorker(Sub() scheduler.QueueRetweetFromTask("@cid")).Error)
+        Assert.Equal({"8", "9"}, Ids(scheduler.dbQ_filterListItemsByRetweeterName("")))
     End Sub
 
 End Class
