@@ -152,7 +152,7 @@ Public NotInheritable Class EighthTableAdapter
         Me._commandCollection = New Global.System.Data.SqlServerCe.SqlCeCommand(0) {}
         Me._commandCollection(0) = New Global.System.Data.SqlServerCe.SqlCeCommand()
         Me._commandCollection(0).Connection = Me.GetConnection()
-        Me._commandCollection(0).CommandText = "SELECT ID, IDvalue, isFriend FROM dbo.IDList"
+        Me._commandCollection(0).CommandText = "SELECT ID, IDvalue, isFriend FROM IDList"
         Me._commandCollection(0).CommandType = Global.System.Data.CommandType.Text
     End Sub
     

@@ -159,7 +159,7 @@ Public NotInheritable Class FifthTableAdapter
         Me._commandCollection = New Global.System.Data.SqlServerCe.SqlCeCommand(0) {}
         Me._commandCollection(0) = New Global.System.Data.SqlServerCe.SqlCeCommand()
         Me._commandCollection(0).Connection = Me.GetConnection()
-        Me._commandCollection(0).CommandText = "SELECT Id, Progress, ClassVariables, ActiveStream, Languages FROM dbo.Tweeter"
+        Me._commandCollection(0).CommandText = "SELECT Id, Progress, ClassVariables, ActiveStream, Languages FROM Tweeter"
         Me._commandCollection(0).CommandType = Global.System.Data.CommandType.Text
     End Sub
     

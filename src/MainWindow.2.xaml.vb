@@ -744,8 +744,8 @@ Partial Public Class MainWindow
             ' Skipped while the text box has focus, so typing a space does not toggle a queue
             ' item.
             If Me.taskContainer.IsVisible = True And Me.taskPreviewTextBox.IsFocused = False Then
-                ' Each loop casts every child to Grid, so a child of any other type throws
-                ' InvalidCastException. Only the focused child is toggled.
+                ' Only the focused child is toggled. The gallery and collection loops take their
+                ' Grid cards only, past the label an empty panel shows.
                 For Each itemQ As Grid In Me.tweetTaskPicturesWrapPanelCont.Children
                     If itemQ.IsFocused = True Then
                         Me.selectItemQueuePage(itemQ)
@@ -761,7 +761,7 @@ Partial Public Class MainWindow
             End If
 
             If Me.grabberShowCollectionCont.IsVisible = True Then
-                For Each itemSrch As Grid In Me.collectionWrapPanelCont.Children
+                For Each itemSrch As Grid In Me.collectionWrapPanelCont.Children.OfType(Of Grid)()
                     If itemSrch.IsFocused = True Then
                         Me.ToggleThumbnail(itemSrch)
                     End If
@@ -769,7 +769,7 @@ Partial Public Class MainWindow
             End If
 
             If Me.grabberShowGalleryCont.IsVisible = True Then
-                For Each itemGall As Grid In Me.galleryWrapPanelCont.Children
+                For Each itemGall As Grid In Me.galleryWrapPanelCont.Children.OfType(Of Grid)()
                     If itemGall.IsFocused = True Then
                         Me.ToggleTileSelection(itemGall)
                     End If

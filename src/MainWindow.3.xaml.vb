@@ -413,8 +413,8 @@ Partial Public Class MainWindow
 
     Private Sub DeleteCollectionFiles()
         Dim _us As Object = myFoldersLV.SelectedItem
-        ' This needs a selected row. Indexing a Nothing selection throws.
-        Dim _uname As String = _us(1).ToString
+        ' The trash is emptied for every name, with or without a selected row.
+        Dim _uname As String = If(_us Is Nothing, String.Empty, _us(1).ToString)
 
         Dim _ms As MsgBoxResult = MsgBox("Tweets Count: ", MsgBoxStyle.YesNo, "Are you Sure you want to proceed???")
 
@@ -453,6 +453,7 @@ Partial Public Class MainWindow
     Private Sub OnDeleteCollectionClick(e As Object, [as] As RoutedEventArgs)
 
         Dim _us As Object = myFoldersLV.SelectedItem
+        If _us Is Nothing Then Return
         Dim _uname As String = _us(1).ToString
 
         Dim _ms As MsgBoxResult = MsgBox("Name: " & _uname & ". Delete " & _uname & " and all of its media?", MsgBoxStyle.YesNo, "Delete Account?????")

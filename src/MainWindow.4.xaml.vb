@@ -41,8 +41,8 @@ Partial Public Class MainWindow
     Private Sub OnDeleteClick2(e As Object, as1 As System.Windows.RoutedEventArgs)
         Dim getSelection As New List(Of String)
 
-        ' The action is skipped when the selected page entry equals one fixed value.
-        If foldersCombo.SelectedItem.ToString <> ResourceStrings.DecodeString(-1084473249) Then
+        ' The action is skipped when no page entry is selected, or it equals one fixed value.
+        If foldersCombo.SelectedItem IsNot Nothing AndAlso foldersCombo.SelectedItem.ToString <> ResourceStrings.DecodeString(-1084473249) Then
             getSelection = GetSelectedNames()
             ' The selection is cleared and the page reloaded only when the gateway call returns
             ' True; on False the cards and queue stay as they are.

@@ -155,7 +155,7 @@ Public NotInheritable Class TenthTableAdapter
         Me._commandCollection = New Global.System.Data.SqlServerCe.SqlCeCommand(0) {}
         Me._commandCollection(0) = New Global.System.Data.SqlServerCe.SqlCeCommand()
         Me._commandCollection(0).Connection = Me.GetConnection
-        Me._commandCollection(0).CommandText = "SELECT id, cache, type, source, fails FROM dbo.ch"
+        Me._commandCollection(0).CommandText = "SELECT id, cache, type, source, fails FROM ch"
         Me._commandCollection(0).CommandType = Global.System.Data.CommandType.Text
     End Sub
     

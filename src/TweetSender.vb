@@ -52,12 +52,12 @@ Public NotInheritable Class TweetSender
         ' The array has two slots; the worker reads only index 0.
         Dim info As Object() = New Object(1) {}
         info(0) = workingOnTweetId
-        ' Kept on the field so the completion handler knows which id to remove from
-        ' queueSelectedList.
-        workingOnTweet = workingOnTweetId
 
         ' While a send is running, a new request is not started.
         If Not sendNowBW.IsBusy Then
+            ' Kept on the field so the completion handler knows which id to remove from
+            ' queueSelectedList.
+            workingOnTweet = workingOnTweetId
             sendNowBW.RunWorkerAsync(info)
             GetMainWindow().SendNowProgressBar.Visibility = Windows.Visibility.Visible
             Cursor.Current = Cursors.WaitCursor
@@ -219,8 +219,12 @@ Public NotInheritable Class TweetSender
 
                         Catch tE As TwitterQueryException
                             Console.WriteLine("Error posting tweet: " + tE.Message)
-                            Console.WriteLine("Deeper: " + tE.InnerException.ToString())
+                            Console.WriteLine("Deeper: " + tE.InnerException?.ToString())
                             MsgBox(tE.Message)
+                            tweetErro = False
+                        Catch fileE As Exception When TypeOf fileE Is IOException OrElse TypeOf fileE Is UnauthorizedAccessException
+                            ' The image file is missing or can't be read: nothing was posted.
+                            MsgBox(fileE.Message)
                             tweetErro = False
                         Finally
                             If tweetErro = True Then
@@ -352,7 +356,7 @@ Public NotInheritable Class TweetSender
                             status = twitterCtx.UpdateStatus(tweetText)
                         Catch tE As TwitterQueryException
                             Console.WriteLine("Error posting tweet: " + tE.Message)
-                            Console.WriteLine("Deeper: " + tE.InnerException.ToString())
+                            Console.WriteLine("Deeper: " + tE.InnerException?.ToString())
                             MsgBox(tE.Message)
                             tweetErro = False
                         Finally

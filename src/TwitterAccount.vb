@@ -56,6 +56,7 @@ Public NotInheritable Class TwitterAccount
             adapter.Fill(ds, "collections")
         Catch ex As Exception
             System.Console.WriteLine("Error accessing datasource: " + ex.ToString())
+            Return ds
         Finally
             connection.Close()
         End Try
@@ -80,6 +81,7 @@ Public NotInheritable Class TwitterAccount
             adapter.Fill(ds, "collections")
         Catch ex As Exception
             System.Console.WriteLine("Error accessing datasource: " + ex.ToString())
+            Return 0
         Finally
             connection.Close()
         End Try
@@ -246,10 +248,15 @@ Public NotInheritable Class TwitterAccount
             Dim newreader As SqlCeDataReader
 
 
-            ' Open and ExecuteReader sit outside the Try, so their exceptions end DoWork and reach
-            ' RunWorkerCompleted as e.Error.
+            ' Open and ExecuteReader sit outside the reading Try, so their exceptions end DoWork and
+            ' reach RunWorkerCompleted as e.Error; a failed ExecuteReader closes the connection first.
             connection.Open()
-            newreader = checkCommand.ExecuteReader()
+            Try
+                newreader = checkCommand.ExecuteReader()
+            Catch
+                connection.Close()
+                Throw
+            End Try
 
             Try
                 isValid = newreader.Read()
@@ -301,7 +308,7 @@ Public NotInheritable Class TwitterAccount
 
     ''' <summary>
     ''' Polls every 300 ms: while the flag is False the counter is reset to 1, so the loop only
-    ''' exits once SetPinEntered(True) is seen, with no time limit.
+    ''' exits once SetPinEntered(True) is seen or the authorization is cancelled, with no time limit.
     ''' </summary>
     Private Function monitorPollWaitProgress() As String
 
@@ -311,6 +318,9 @@ Public NotInheritable Class TwitterAccount
         For monitorPollWaitTimeout = 1 To 2
 
             Thread.Sleep(300)
+
+            ' A cancelled authorization stops waiting, with no PIN.
+            If bw.CancellationPending Then Return String.Empty
 
             If monitorPoll = True Then
                 monitorPollWaitTimeout = monitorPollWaitTimeout + 1

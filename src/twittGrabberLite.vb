@@ -341,9 +341,12 @@ Public NotInheritable Class DatabaseInitializer
             ' inserting a second status with an ID already stored is rejected.
             Dim excuteString = "CREATE TABLE [twitter_status] (ID NVARCHAR(150) NOT NULL, [User] NVARCHAR(150),CreatedAt DATETIME,InReplyToStatusId NVARCHAR(145),PRIMARY KEY (ID))"
             sqlCeCmd = New System.Data.SqlServerCe.SqlCeCommand(excuteString, DBConnect)
-            sqlCeCmd.ExecuteNonQuery()
-
-            DBConnect.Close()
+            Try
+                sqlCeCmd.ExecuteNonQuery()
+            Finally
+                sqlCeCmd.Dispose()
+                DBConnect.Close()
+            End Try
         Else
             Console.WriteLine("database exists already")
         End If
@@ -367,7 +370,12 @@ Public NotInheritable Class DatabaseInitializer
         Dim columnindex As Integer
         Dim execSelectString = "Select * FROM " + tablename
         Dim sqlDtaAdapter = New System.Data.SqlServerCe.SqlCeDataAdapter(execSelectString, connection)
-        sqlDtaAdapter.Fill(dta)
+        Try
+            sqlDtaAdapter.Fill(dta)
+        Finally
+            sqlDtaAdapter.Dispose()
+            connection.Close()
+        End Try
         ' IndexOf returns -1 when no column of that name came back from the SELECT.
         columnindex = dta.Columns.IndexOf(columname)
         If columnindex = -1 Then

@@ -40,24 +40,29 @@ Class updatePopupWindow
             ' Get the original response.
             response = request.GetResponse
 
-            ' Get the stream containing all content returned by the requested server.
-            If DirectCast(response, HttpWebResponse).StatusDescription = "OK" Then
-                ' Reached only when the status description is exactly "OK"; otherwise the text box
-                ' keeps its empty text.
-                dataStream = response.GetResponseStream
+            Try
+                ' Get the stream containing all content returned by the requested server.
+                If DirectCast(response, HttpWebResponse).StatusDescription = "OK" Then
+                    ' Reached only when the status description is exactly "OK"; otherwise the text box
+                    ' keeps its empty text.
+                    dataStream = response.GetResponseStream
 
-                ' Open the stream using a StreamReader for easy access.
-                Dim reader As New StreamReader(dataStream)
+                    ' Open the stream using a StreamReader for easy access.
+                    Dim reader As New StreamReader(dataStream)
 
-                ' Read the content fully up to the end.
-                responseFromServer = reader.ReadToEnd()
-                UpdatePopupTextBox.Text = responseFromServer
+                    ' Read the content fully up to the end.
+                    responseFromServer = reader.ReadToEnd()
+                    UpdatePopupTextBox.Text = responseFromServer
 
-                ' Cleanup the streams and the response.
-                reader.Close()
-                dataStream.Close()
+                    ' Cleanup the streams and the response.
+                    reader.Close()
+                    dataStream.Close()
+                    response.Close()
+                End If
+            Finally
+                ' The response is closed, and its stream with it, whatever its status or a failed read.
                 response.Close()
-            End If
+            End Try
 
         Catch exc As WebException
             ' A failed request leaves the text box empty; exceptions of any other type escape the
