@@ -58,12 +58,10 @@ Public NotInheritable Class RetweetScheduler
 
         Catch ex As Exception
             Console.WriteLine("[myex]: " + ex.ToString)
-            oConn.Close()
             Return
         Finally
-
+            oConn.Close()
         End Try
-        oConn.Close()
 
 
         '<<finished getting the table of retweeting tasks from the db

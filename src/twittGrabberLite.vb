@@ -384,7 +384,6 @@ Public NotInheritable Class DatabaseInitializer
             HasColumn = True
         End If
         dta.Dispose()
-        connection.Close()
         connection.Dispose()
     End Function
 

@@ -54,10 +54,9 @@ Class updatePopupWindow
                     responseFromServer = reader.ReadToEnd()
                     UpdatePopupTextBox.Text = responseFromServer
 
-                    ' Cleanup the streams and the response.
+                    ' Cleanup the streams; the Finally closes the response.
                     reader.Close()
                     dataStream.Close()
-                    response.Close()
                 End If
             Finally
                 ' The response is closed, and its stream with it, whatever its status or a failed read.
