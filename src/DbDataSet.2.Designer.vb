@@ -179,7 +179,7 @@ Partial Public NotInheritable Class DbDataSet
     
     <Global.System.Serializable(),  _
      Global.System.Xml.Serialization.XmlSchemaProviderAttribute("GetTypedTableSchema")>  _
-    Public NotInheritable Class FileTable
+    Public NotInheritable Class TagsDataTable
         Inherits Global.System.Data.TypedTableBase(Of tagsRow)
         
         Private _idColumn As Global.System.Data.DataColumn
@@ -316,7 +316,7 @@ Partial Public NotInheritable Class DbDataSet
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Overrides Function Clone() As Global.System.Data.DataTable
-            Dim cln As FileTable = CType(MyBase.Clone,FileTable)
+            Dim cln As TagsDataTable = CType(MyBase.Clone,TagsDataTable)
             cln.InitColumns
             Return cln
         End Function
@@ -324,7 +324,7 @@ Partial Public NotInheritable Class DbDataSet
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Protected Overrides Function CreateInstance() As Global.System.Data.DataTable
-            Return New FileTable()
+            Return New TagsDataTable()
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _

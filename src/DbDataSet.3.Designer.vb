@@ -156,7 +156,7 @@ Partial Public NotInheritable Class DbDataSet
     
     <Global.System.Serializable(),  _
      Global.System.Xml.Serialization.XmlSchemaProviderAttribute("GetTypedTableSchema")>  _
-    Public NotInheritable Class SessionTable
+    Public NotInheritable Class TextsDataTable
         Inherits Global.System.Data.TypedTableBase(Of textsRow)
         
         Private _idColumn As Global.System.Data.DataColumn
@@ -293,7 +293,7 @@ Partial Public NotInheritable Class DbDataSet
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Overrides Function Clone() As Global.System.Data.DataTable
-            Dim cln As SessionTable = CType(MyBase.Clone,SessionTable)
+            Dim cln As TextsDataTable = CType(MyBase.Clone,TextsDataTable)
             cln.InitVars
             Return cln
         End Function
@@ -301,7 +301,7 @@ Partial Public NotInheritable Class DbDataSet
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Protected Overrides Function CreateInstance() As Global.System.Data.DataTable
-            Return New SessionTable()
+            Return New TextsDataTable()
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _

@@ -149,7 +149,7 @@ Partial Public NotInheritable Class DbDataSet
     '''</summary>
     <Global.System.Serializable(),  _
      Global.System.Xml.Serialization.XmlSchemaProviderAttribute("GetTypedTableSchema")>  _
-    Public NotInheritable Class StatusTable
+    Public NotInheritable Class TweetsToSendListDataTable
         Inherits Global.System.Data.TypedTableBase(Of tweetsToSendListRow)
         
         Private _idColumn As Global.System.Data.DataColumn
@@ -298,7 +298,7 @@ Partial Public NotInheritable Class DbDataSet
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Overrides Function Clone() As Global.System.Data.DataTable
-            Dim cln As StatusTable = CType(MyBase.Clone,StatusTable)
+            Dim cln As TweetsToSendListDataTable = CType(MyBase.Clone,TweetsToSendListDataTable)
             cln.InitVars
             Return cln
         End Function
@@ -306,7 +306,7 @@ Partial Public NotInheritable Class DbDataSet
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Protected Overrides Function CreateInstance() As Global.System.Data.DataTable
-            Return New StatusTable()
+            Return New TweetsToSendListDataTable()
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _

@@ -197,7 +197,7 @@ Partial Public NotInheritable Class DbDataSet
     '''</summary>
     <Global.System.Serializable(),  _
      Global.System.Xml.Serialization.XmlSchemaProviderAttribute("GetTypedTableSchema")>  _
-    Public NotInheritable Class LogTable
+    Public NotInheritable Class SystemSettingsDataTable
         Inherits Global.System.Data.TypedTableBase(Of systemSettingsRow)
         
         Private _idColumn As Global.System.Data.DataColumn
@@ -358,7 +358,7 @@ Partial Public NotInheritable Class DbDataSet
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Overrides Function Clone() As Global.System.Data.DataTable
-            Dim cln As LogTable = CType(MyBase.Clone,LogTable)
+            Dim cln As SystemSettingsDataTable = CType(MyBase.Clone,SystemSettingsDataTable)
             cln.BindColumns
             Return cln
         End Function
@@ -366,7 +366,7 @@ Partial Public NotInheritable Class DbDataSet
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Protected Overrides Function CreateInstance() As Global.System.Data.DataTable
-            Return New LogTable()
+            Return New SystemSettingsDataTable()
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
@@ -735,52 +735,52 @@ Partial Public NotInheritable Class DbDataSet
     Public Class systemSettingsRow
         Inherits Global.System.Data.DataRow
         
-        Private _systemSettingsTable As LogTable
+        Private _systemSettingsTable As SystemSettingsDataTable
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Friend Sub New(ByVal rb As Global.System.Data.DataRowBuilder)
             MyBase.New(rb)
-            Me._systemSettingsTable = CType(Me.Table,LogTable)
+            Me._systemSettingsTable = CType(Me.Table,SystemSettingsDataTable)
         End Sub
     End Class
     
     Public Class tagsRow
         Inherits Global.System.Data.DataRow
         
-        Private _tagsTable As FileTable
+        Private _tagsTable As TagsDataTable
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Friend Sub New(ByVal rb As Global.System.Data.DataRowBuilder)
             MyBase.New(rb)
-            Me._tagsTable = CType(Me.Table,FileTable)
+            Me._tagsTable = CType(Me.Table,TagsDataTable)
         End Sub
     End Class
     
     Public Class textsRow
         Inherits Global.System.Data.DataRow
         
-        Private _textsTable As SessionTable
+        Private _textsTable As TextsDataTable
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Friend Sub New(ByVal rb As Global.System.Data.DataRowBuilder)
             MyBase.New(rb)
-            Me._textsTable = CType(Me.Table,SessionTable)
+            Me._textsTable = CType(Me.Table,TextsDataTable)
         End Sub
     End Class
     
     Public Class tweetsToSendListRow
         Inherits Global.System.Data.DataRow
         
-        Private _tweetsToSendListTable As StatusTable
+        Private _tweetsToSendListTable As TweetsToSendListDataTable
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Friend Sub New(ByVal rb As Global.System.Data.DataRowBuilder)
             MyBase.New(rb)
-            Me._tweetsToSendListTable = CType(Me.Table,StatusTable)
+            Me._tweetsToSendListTable = CType(Me.Table,TweetsToSendListDataTable)
         End Sub
     End Class
     

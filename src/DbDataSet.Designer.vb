@@ -24,13 +24,13 @@ Partial Public NotInheritable Class DbDataSet
     
     Private _schedules As NewPicsDataTable
     
-    Private _logs As LogTable
+    Private _logs As SystemSettingsDataTable
     
-    Private _files As FileTable
+    Private _files As TagsDataTable
     
-    Private _sessions As SessionTable
+    Private _sessions As TextsDataTable
     
-    Private _statuses As StatusTable
+    Private _statuses As TweetsToSendListDataTable
     
     Private _schemaMode As Global.System.Data.SchemaSerializationMode = Global.System.Data.SchemaSerializationMode.IncludeSchema
     
@@ -80,16 +80,16 @@ Partial Public NotInheritable Class DbDataSet
                 MyBase.Tables.Add(New NewPicsDataTable(ds.Tables("pagesList")))
             End If
             If (Not (ds.Tables("profilesList")) Is Nothing) Then
-                MyBase.Tables.Add(New LogTable(ds.Tables("profilesList")))
+                MyBase.Tables.Add(New SystemSettingsDataTable(ds.Tables("profilesList")))
             End If
             If (Not (ds.Tables("userpicAdjust")) Is Nothing) Then
-                MyBase.Tables.Add(New FileTable(ds.Tables("userpicAdjust")))
+                MyBase.Tables.Add(New TagsDataTable(ds.Tables("userpicAdjust")))
             End If
             If (Not (ds.Tables("reviewsDownloaded")) Is Nothing) Then
-                MyBase.Tables.Add(New SessionTable(ds.Tables("reviewsDownloaded")))
+                MyBase.Tables.Add(New TextsDataTable(ds.Tables("reviewsDownloaded")))
             End If
             If (Not (ds.Tables("reviewsOn")) Is Nothing) Then
-                MyBase.Tables.Add(New StatusTable(ds.Tables("reviewsOn")))
+                MyBase.Tables.Add(New TweetsToSendListDataTable(ds.Tables("reviewsOn")))
             End If
             Me.DataSetName = ds.DataSetName
             Me.Prefix = ds.Prefix
@@ -132,19 +132,19 @@ Partial Public NotInheritable Class DbDataSet
         Return Me._schedules
     End Function
     
-    Public Function GetLogs() As LogTable
+    Public Function GetLogs() As SystemSettingsDataTable
         Return Me._logs
     End Function
     
-    Public Function GetFiles() As FileTable
+    Public Function GetFiles() As TagsDataTable
         Return Me._files
     End Function
     
-    Public Function GetSessions() As SessionTable
+    Public Function GetSessions() As TextsDataTable
         Return Me._sessions
     End Function
     
-    Public Function GetStatuses() As StatusTable
+    Public Function GetStatuses() As TweetsToSendListDataTable
         Return Me._statuses
     End Function
     
@@ -224,16 +224,16 @@ Partial Public NotInheritable Class DbDataSet
                 MyBase.Tables.Add(New NewPicsDataTable(ds.Tables("pagesList")))
             End If
             If (Not (ds.Tables("profilesList")) Is Nothing) Then
-                MyBase.Tables.Add(New LogTable(ds.Tables("profilesList")))
+                MyBase.Tables.Add(New SystemSettingsDataTable(ds.Tables("profilesList")))
             End If
             If (Not (ds.Tables("userpicAdjust")) Is Nothing) Then
-                MyBase.Tables.Add(New FileTable(ds.Tables("userpicAdjust")))
+                MyBase.Tables.Add(New TagsDataTable(ds.Tables("userpicAdjust")))
             End If
             If (Not (ds.Tables("reviewsDownloaded")) Is Nothing) Then
-                MyBase.Tables.Add(New SessionTable(ds.Tables("reviewsDownloaded")))
+                MyBase.Tables.Add(New TextsDataTable(ds.Tables("reviewsDownloaded")))
             End If
             If (Not (ds.Tables("reviewsOn")) Is Nothing) Then
-                MyBase.Tables.Add(New StatusTable(ds.Tables("reviewsOn")))
+                MyBase.Tables.Add(New TweetsToSendListDataTable(ds.Tables("reviewsOn")))
             End If
             Me.DataSetName = ds.DataSetName
             Me.Prefix = ds.Prefix
@@ -303,25 +303,25 @@ Partial Public NotInheritable Class DbDataSet
                 Me._schedules.InitVars
             End If
         End If
-        Me._logs = CType(MyBase.Tables("profilesList"),LogTable)
+        Me._logs = CType(MyBase.Tables("profilesList"),SystemSettingsDataTable)
         If (initTable = true) Then
             If (Not (Me._logs) Is Nothing) Then
                 Me._logs.BindColumns
             End If
         End If
-        Me._files = CType(MyBase.Tables("userpicAdjust"),FileTable)
+        Me._files = CType(MyBase.Tables("userpicAdjust"),TagsDataTable)
         If (initTable = true) Then
             If (Not (Me._files) Is Nothing) Then
                 Me._files.InitColumns
             End If
         End If
-        Me._sessions = CType(MyBase.Tables("reviewsDownloaded"),SessionTable)
+        Me._sessions = CType(MyBase.Tables("reviewsDownloaded"),TextsDataTable)
         If (initTable = true) Then
             If (Not (Me._sessions) Is Nothing) Then
                 Me._sessions.InitVars
             End If
         End If
-        Me._statuses = CType(MyBase.Tables("reviewsOn"),StatusTable)
+        Me._statuses = CType(MyBase.Tables("reviewsOn"),TweetsToSendListDataTable)
         If (initTable = true) Then
             If (Not (Me._statuses) Is Nothing) Then
                 Me._statuses.InitVars
@@ -349,13 +349,13 @@ Partial Public NotInheritable Class DbDataSet
         MyBase.Tables.Add(Me._proxies)
         Me._schedules = New NewPicsDataTable()
         MyBase.Tables.Add(Me._schedules)
-        Me._logs = New LogTable()
+        Me._logs = New SystemSettingsDataTable()
         MyBase.Tables.Add(Me._logs)
-        Me._files = New FileTable()
+        Me._files = New TagsDataTable()
         MyBase.Tables.Add(Me._files)
-        Me._sessions = New SessionTable()
+        Me._sessions = New TextsDataTable()
         MyBase.Tables.Add(Me._sessions)
-        Me._statuses = New StatusTable()
+        Me._statuses = New TweetsToSendListDataTable()
         MyBase.Tables.Add(Me._statuses)
     End Sub
     

@@ -188,7 +188,7 @@ Partial Public NotInheritable Class DbDataSet1
     '''</summary>
     <Global.System.Serializable(),  _
      Global.System.Xml.Serialization.XmlSchemaProviderAttribute("GetTypedTableSchema")>  _
-    Public NotInheritable Class ItemTable2
+    Public NotInheritable Class SystemSettingsDataTable
         Inherits Global.System.Data.TypedTableBase(Of systemSettingsRow)
         
         Private _idColumn As Global.System.Data.DataColumn
@@ -349,7 +349,7 @@ Partial Public NotInheritable Class DbDataSet1
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Overrides Function Clone() As Global.System.Data.DataTable
-            Dim cln As ItemTable2 = CType(MyBase.Clone,ItemTable2)
+            Dim cln As SystemSettingsDataTable = CType(MyBase.Clone,SystemSettingsDataTable)
             cln.InitVars
             Return cln
         End Function
@@ -357,7 +357,7 @@ Partial Public NotInheritable Class DbDataSet1
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Protected Overrides Function CreateInstance() As Global.System.Data.DataTable
-            Return New ItemTable2()
+            Return New SystemSettingsDataTable()
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _

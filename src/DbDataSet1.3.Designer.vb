@@ -189,7 +189,7 @@ Partial Public NotInheritable Class DbDataSet1
     <Global.System.Serializable(),  _
      Global.System.Xml.Serialization.XmlSchemaProviderAttribute("GetTypedTableSchema"),  _
      Global.System.Reflection.DefaultMember("Item")>  _
-    Public NotInheritable Class ItemTable7
+    Public NotInheritable Class TagsDataTable
         Inherits Global.System.Data.TypedTableBase(Of tagsRow)
         
         Private _idColumn As Global.System.Data.DataColumn
@@ -326,7 +326,7 @@ Partial Public NotInheritable Class DbDataSet1
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Overrides Function Clone() As Global.System.Data.DataTable
-            Dim cln As ItemTable7 = CType(MyBase.Clone,ItemTable7)
+            Dim cln As TagsDataTable = CType(MyBase.Clone,TagsDataTable)
             cln.InitVars
             Return cln
         End Function
@@ -334,7 +334,7 @@ Partial Public NotInheritable Class DbDataSet1
         <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0"),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
         Protected Overrides Function CreateInstance() As Global.System.Data.DataTable
-            Return New ItemTable7()
+            Return New TagsDataTable()
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _

@@ -217,7 +217,7 @@ Partial Public NotInheritable Class DbDataSet1
     '''</summary>
     <Global.System.Serializable(),  _
      Global.System.Xml.Serialization.XmlSchemaProviderAttribute("GetTypedTableSchema")>  _
-    Public NotInheritable Class ItemTable8
+    Public NotInheritable Class TextsDataTable
         Inherits Global.System.Data.TypedTableBase(Of textsRow)
         
         Private _idColumn As Global.System.Data.DataColumn
@@ -354,7 +354,7 @@ Partial Public NotInheritable Class DbDataSet1
         <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0"),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
         Public Overrides Function Clone() As Global.System.Data.DataTable
-            Dim cln As ItemTable8 = CType(MyBase.Clone,ItemTable8)
+            Dim cln As TextsDataTable = CType(MyBase.Clone,TextsDataTable)
             cln.InitColumns
             Return cln
         End Function
@@ -362,7 +362,7 @@ Partial Public NotInheritable Class DbDataSet1
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Protected Overrides Function CreateInstance() As Global.System.Data.DataTable
-            Return New ItemTable8()
+            Return New TextsDataTable()
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
@@ -566,7 +566,7 @@ Partial Public NotInheritable Class DbDataSet1
     '''</summary>
     <Global.System.Serializable(),  _
      Global.System.Xml.Serialization.XmlSchemaProviderAttribute("GetTypedTableSchema")>  _
-    Partial Public NotInheritable Class ItemTable5
+    Partial Public NotInheritable Class NewPicsDataTable
         Inherits Global.System.Data.TypedTableBase(Of newPicsRow)
         
         Private _idColumn As Global.System.Data.DataColumn

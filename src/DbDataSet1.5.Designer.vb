@@ -4,7 +4,7 @@ Option Explicit On
 Partial Public Class DbDataSet1
     Inherits Global.System.Data.DataSet
     
-    Partial Public Class ItemTable5
+    Partial Public Class NewPicsDataTable
         Inherits Global.System.Data.TypedTableBase(Of newPicsRow)
         
         Private _textColumnFour As Global.System.Data.DataColumn
@@ -28,7 +28,7 @@ Partial Public Class DbDataSet1
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Overrides Function Clone() As Global.System.Data.DataTable
-            Dim cln As ItemTable5 = CType(MyBase.Clone,ItemTable5)
+            Dim cln As NewPicsDataTable = CType(MyBase.Clone,NewPicsDataTable)
             cln.BindColumns
             Return cln
         End Function
@@ -36,7 +36,7 @@ Partial Public Class DbDataSet1
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Protected Overrides Function CreateInstance() As Global.System.Data.DataTable
-            Return New ItemTable5()
+            Return New NewPicsDataTable()
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
@@ -245,7 +245,7 @@ Partial Public Class DbDataSet1
     '''</summary>
     <Global.System.Serializable(),  _
      Global.System.Xml.Serialization.XmlSchemaProviderAttribute("GetTypedTableSchema")>  _
-    Partial Public Class ItemTable9
+    Partial Public Class TweetsToSendListDataTable
         Inherits Global.System.Data.TypedTableBase(Of tweetsToSendListRow)
         
         Private _idColumn As Global.System.Data.DataColumn
@@ -394,7 +394,7 @@ Partial Public Class DbDataSet1
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Overrides Function Clone() As Global.System.Data.DataTable
-            Dim cln As ItemTable9 = CType(MyBase.Clone,ItemTable9)
+            Dim cln As TweetsToSendListDataTable = CType(MyBase.Clone,TweetsToSendListDataTable)
             cln.BindColumns
             Return cln
         End Function
@@ -402,7 +402,7 @@ Partial Public Class DbDataSet1
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Protected Overrides Function CreateInstance() As Global.System.Data.DataTable
-            Return New ItemTable9()
+            Return New TweetsToSendListDataTable()
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
@@ -572,7 +572,7 @@ Partial Public Class DbDataSet1
     '''</summary>
     <Global.System.Serializable(),  _
      Global.System.Xml.Serialization.XmlSchemaProviderAttribute("GetTypedTableSchema")>  _
-    Partial Public Class ItemTable6
+    Partial Public Class RetweeterDataTable
         Inherits Global.System.Data.TypedTableBase(Of retweeterRow)
         
         Private _idColumn As Global.System.Data.DataColumn

@@ -4,7 +4,7 @@ Option Explicit On
 Partial Public NotInheritable Class DbDataSet1
     Inherits Global.System.Data.DataSet
     
-    Partial Public NotInheritable Class ItemTable6
+    Partial Public NotInheritable Class RetweeterDataTable
         Inherits Global.System.Data.TypedTableBase(Of retweeterRow)
         
         Private _retweetDateColumn As Global.System.Data.DataColumn
@@ -74,7 +74,7 @@ Partial Public NotInheritable Class DbDataSet1
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Overrides Function Clone() As Global.System.Data.DataTable
-            Dim cln As ItemTable6 = CType(MyBase.Clone,ItemTable6)
+            Dim cln As RetweeterDataTable = CType(MyBase.Clone,RetweeterDataTable)
             cln.InitVars
             Return cln
         End Function
@@ -82,7 +82,7 @@ Partial Public NotInheritable Class DbDataSet1
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Protected Overrides Function CreateInstance() As Global.System.Data.DataTable
-            Return New ItemTable6()
+            Return New RetweeterDataTable()
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
@@ -706,78 +706,78 @@ Partial Public NotInheritable Class DbDataSet1
     Public Class newPicsRow
         Inherits Global.System.Data.DataRow
         
-        Private _newPicsTable As ItemTable5
+        Private _newPicsTable As NewPicsDataTable
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Friend Sub New(ByVal rb As Global.System.Data.DataRowBuilder)
             MyBase.New(rb)
-            Me._newPicsTable = CType(Me.Table,ItemTable5)
+            Me._newPicsTable = CType(Me.Table,NewPicsDataTable)
         End Sub
     End Class
     
     Public Class retweeterRow
         Inherits Global.System.Data.DataRow
         
-        Private _retweeterTable As ItemTable6
+        Private _retweeterTable As RetweeterDataTable
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Friend Sub New(ByVal rb As Global.System.Data.DataRowBuilder)
             MyBase.New(rb)
-            Me._retweeterTable = CType(Me.Table,ItemTable6)
+            Me._retweeterTable = CType(Me.Table,RetweeterDataTable)
         End Sub
     End Class
     
     Public Class systemSettingsRow
         Inherits Global.System.Data.DataRow
         
-        Private _systemSettingsTable As ItemTable2
+        Private _systemSettingsTable As SystemSettingsDataTable
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Friend Sub New(ByVal rb As Global.System.Data.DataRowBuilder)
             MyBase.New(rb)
-            Me._systemSettingsTable = CType(Me.Table,ItemTable2)
+            Me._systemSettingsTable = CType(Me.Table,SystemSettingsDataTable)
         End Sub
     End Class
     
     Public Class tagsRow
         Inherits Global.System.Data.DataRow
         
-        Private _tagsTable As ItemTable7
+        Private _tagsTable As TagsDataTable
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Friend Sub New(ByVal rb As Global.System.Data.DataRowBuilder)
             MyBase.New(rb)
-            Me._tagsTable = CType(Me.Table,ItemTable7)
+            Me._tagsTable = CType(Me.Table,TagsDataTable)
         End Sub
     End Class
     
     Public Class textsRow
         Inherits Global.System.Data.DataRow
         
-        Private _textsTable As ItemTable8
+        Private _textsTable As TextsDataTable
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Friend Sub New(ByVal rb As Global.System.Data.DataRowBuilder)
             MyBase.New(rb)
-            Me._textsTable = CType(Me.Table,ItemTable8)
+            Me._textsTable = CType(Me.Table,TextsDataTable)
         End Sub
     End Class
     
     Public Class tweetsToSendListRow
         Inherits Global.System.Data.DataRow
         
-        Private _tweetsToSendListTable As ItemTable9
+        Private _tweetsToSendListTable As TweetsToSendListDataTable
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Friend Sub New(ByVal rb As Global.System.Data.DataRowBuilder)
             MyBase.New(rb)
-            Me._tweetsToSendListTable = CType(Me.Table,ItemTable9)
+            Me._tweetsToSendListTable = CType(Me.Table,TweetsToSendListDataTable)
         End Sub
     End Class
     

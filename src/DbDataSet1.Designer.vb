@@ -23,17 +23,17 @@ Partial Public NotInheritable Class DbDataSet1
     
     Private _itemTable4 As MyCollectionTable
     
-    Private _itemTable5 As ItemTable5
+    Private _itemTable5 As NewPicsDataTable
     
-    Private _itemTable6 As ItemTable6
+    Private _itemTable6 As RetweeterDataTable
     
-    Private _itemTable2 As ItemTable2
+    Private _itemTable2 As SystemSettingsDataTable
     
-    Private _itemTable7 As ItemTable7
+    Private _itemTable7 As TagsDataTable
     
-    Private _itemTable8 As ItemTable8
+    Private _itemTable8 As TextsDataTable
     
-    Private _itemTable9 As ItemTable9
+    Private _itemTable9 As TweetsToSendListDataTable
     
     Private _schemaSerializationMode As Global.System.Data.SchemaSerializationMode = Global.System.Data.SchemaSerializationMode.IncludeSchema
     
@@ -80,22 +80,22 @@ Partial Public NotInheritable Class DbDataSet1
                 MyBase.Tables.Add(New MyCollectionTable(ds.Tables(ResourceStrings.DecodeString(-1084481637))))
             End If
             If (Not (ds.Tables(ResourceStrings.DecodeString(-1084481761))) Is Nothing) Then
-                MyBase.Tables.Add(New ItemTable5(ds.Tables(ResourceStrings.DecodeString(-1084481761))))
+                MyBase.Tables.Add(New NewPicsDataTable(ds.Tables(ResourceStrings.DecodeString(-1084481761))))
             End If
             If (Not (ds.Tables(ResourceStrings.DecodeString(-1084479591))) Is Nothing) Then
-                MyBase.Tables.Add(New ItemTable6(ds.Tables(ResourceStrings.DecodeString(-1084479591))))
+                MyBase.Tables.Add(New RetweeterDataTable(ds.Tables(ResourceStrings.DecodeString(-1084479591))))
             End If
             If (Not (ds.Tables(ResourceStrings.DecodeString(-1084482231))) Is Nothing) Then
-                MyBase.Tables.Add(New ItemTable2(ds.Tables(ResourceStrings.DecodeString(-1084482231))))
+                MyBase.Tables.Add(New SystemSettingsDataTable(ds.Tables(ResourceStrings.DecodeString(-1084482231))))
             End If
             If (Not (ds.Tables(ResourceStrings.DecodeString(-1084488674))) Is Nothing) Then
-                MyBase.Tables.Add(New ItemTable7(ds.Tables(ResourceStrings.DecodeString(-1084488674))))
+                MyBase.Tables.Add(New TagsDataTable(ds.Tables(ResourceStrings.DecodeString(-1084488674))))
             End If
             If (Not (ds.Tables(ResourceStrings.DecodeString(-1084483717))) Is Nothing) Then
-                MyBase.Tables.Add(New ItemTable8(ds.Tables(ResourceStrings.DecodeString(-1084483717))))
+                MyBase.Tables.Add(New TextsDataTable(ds.Tables(ResourceStrings.DecodeString(-1084483717))))
             End If
             If (Not (ds.Tables(ResourceStrings.DecodeString(-1084482934))) Is Nothing) Then
-                MyBase.Tables.Add(New ItemTable9(ds.Tables(ResourceStrings.DecodeString(-1084482934))))
+                MyBase.Tables.Add(New TweetsToSendListDataTable(ds.Tables(ResourceStrings.DecodeString(-1084482934))))
             End If
             Me.DataSetName = ds.DataSetName
             Me.Prefix = ds.Prefix
@@ -134,27 +134,27 @@ Partial Public NotInheritable Class DbDataSet1
         Return Me._itemTable4
     End Function
     
-    Public Function GetItemTable5() As ItemTable5
+    Public Function GetItemTable5() As NewPicsDataTable
         Return Me._itemTable5
     End Function
     
-    Public Function GetItemTable6() As ItemTable6
+    Public Function GetItemTable6() As RetweeterDataTable
         Return Me._itemTable6
     End Function
     
-    Public Function GetItemTable2() As ItemTable2
+    Public Function GetItemTable2() As SystemSettingsDataTable
         Return Me._itemTable2
     End Function
     
-    Public Function GetItemTable7() As ItemTable7
+    Public Function GetItemTable7() As TagsDataTable
         Return Me._itemTable7
     End Function
     
-    Public Function GetItemTable8() As ItemTable8
+    Public Function GetItemTable8() As TextsDataTable
         Return Me._itemTable8
     End Function
     
-    Public Function GetItemTable9() As ItemTable9
+    Public Function GetItemTable9() As TweetsToSendListDataTable
         Return Me._itemTable9
     End Function
     
@@ -231,22 +231,22 @@ Partial Public NotInheritable Class DbDataSet1
                 MyBase.Tables.Add(New MyCollectionTable(ds.Tables(ResourceStrings.DecodeString(-1084481637))))
             End If
             If (Not (ds.Tables(ResourceStrings.DecodeString(-1084481761))) Is Nothing) Then
-                MyBase.Tables.Add(New ItemTable5(ds.Tables(ResourceStrings.DecodeString(-1084481761))))
+                MyBase.Tables.Add(New NewPicsDataTable(ds.Tables(ResourceStrings.DecodeString(-1084481761))))
             End If
             If (Not (ds.Tables(ResourceStrings.DecodeString(-1084479591))) Is Nothing) Then
-                MyBase.Tables.Add(New ItemTable6(ds.Tables(ResourceStrings.DecodeString(-1084479591))))
+                MyBase.Tables.Add(New RetweeterDataTable(ds.Tables(ResourceStrings.DecodeString(-1084479591))))
             End If
             If (Not (ds.Tables(ResourceStrings.DecodeString(-1084482231))) Is Nothing) Then
-                MyBase.Tables.Add(New ItemTable2(ds.Tables(ResourceStrings.DecodeString(-1084482231))))
+                MyBase.Tables.Add(New SystemSettingsDataTable(ds.Tables(ResourceStrings.DecodeString(-1084482231))))
             End If
             If (Not (ds.Tables(ResourceStrings.DecodeString(-1084488674))) Is Nothing) Then
-                MyBase.Tables.Add(New ItemTable7(ds.Tables(ResourceStrings.DecodeString(-1084488674))))
+                MyBase.Tables.Add(New TagsDataTable(ds.Tables(ResourceStrings.DecodeString(-1084488674))))
             End If
             If (Not (ds.Tables(ResourceStrings.DecodeString(-1084483717))) Is Nothing) Then
-                MyBase.Tables.Add(New ItemTable8(ds.Tables(ResourceStrings.DecodeString(-1084483717))))
+                MyBase.Tables.Add(New TextsDataTable(ds.Tables(ResourceStrings.DecodeString(-1084483717))))
             End If
             If (Not (ds.Tables(ResourceStrings.DecodeString(-1084482934))) Is Nothing) Then
-                MyBase.Tables.Add(New ItemTable9(ds.Tables(ResourceStrings.DecodeString(-1084482934))))
+                MyBase.Tables.Add(New TweetsToSendListDataTable(ds.Tables(ResourceStrings.DecodeString(-1084482934))))
             End If
             Me.DataSetName = ds.DataSetName
             Me.Prefix = ds.Prefix
@@ -310,37 +310,37 @@ Partial Public NotInheritable Class DbDataSet1
                 Me._itemTable4.InitColumns
             End If
         End If
-        Me._itemTable5 = CType(MyBase.Tables(ResourceStrings.DecodeString(-1084481761)),ItemTable5)
+        Me._itemTable5 = CType(MyBase.Tables(ResourceStrings.DecodeString(-1084481761)),NewPicsDataTable)
         If (initTable = true) Then
             If (Not (Me._itemTable5) Is Nothing) Then
                 Me._itemTable5.BindColumns
             End If
         End If
-        Me._itemTable6 = CType(MyBase.Tables(ResourceStrings.DecodeString(-1084479591)),ItemTable6)
+        Me._itemTable6 = CType(MyBase.Tables(ResourceStrings.DecodeString(-1084479591)),RetweeterDataTable)
         If (initTable = true) Then
             If (Not (Me._itemTable6) Is Nothing) Then
                 Me._itemTable6.InitVars
             End If
         End If
-        Me._itemTable2 = CType(MyBase.Tables(ResourceStrings.DecodeString(-1084482231)),ItemTable2)
+        Me._itemTable2 = CType(MyBase.Tables(ResourceStrings.DecodeString(-1084482231)),SystemSettingsDataTable)
         If (initTable = true) Then
             If (Not (Me._itemTable2) Is Nothing) Then
                 Me._itemTable2.InitVars
             End If
         End If
-        Me._itemTable7 = CType(MyBase.Tables(ResourceStrings.DecodeString(-1084488674)),ItemTable7)
+        Me._itemTable7 = CType(MyBase.Tables(ResourceStrings.DecodeString(-1084488674)),TagsDataTable)
         If (initTable = true) Then
             If (Not (Me._itemTable7) Is Nothing) Then
                 Me._itemTable7.InitVars
             End If
         End If
-        Me._itemTable8 = CType(MyBase.Tables(ResourceStrings.DecodeString(-1084483717)),ItemTable8)
+        Me._itemTable8 = CType(MyBase.Tables(ResourceStrings.DecodeString(-1084483717)),TextsDataTable)
         If (initTable = true) Then
             If (Not (Me._itemTable8) Is Nothing) Then
                 Me._itemTable8.InitColumns
             End If
         End If
-        Me._itemTable9 = CType(MyBase.Tables(ResourceStrings.DecodeString(-1084482934)),ItemTable9)
+        Me._itemTable9 = CType(MyBase.Tables(ResourceStrings.DecodeString(-1084482934)),TweetsToSendListDataTable)
         If (initTable = true) Then
             If (Not (Me._itemTable9) Is Nothing) Then
                 Me._itemTable9.BindColumns
@@ -366,17 +366,17 @@ Partial Public NotInheritable Class DbDataSet1
         MyBase.Tables.Add(Me._itemTable3)
         Me._itemTable4 = New MyCollectionTable()
         MyBase.Tables.Add(Me._itemTable4)
-        Me._itemTable5 = New ItemTable5()
+        Me._itemTable5 = New NewPicsDataTable()
         MyBase.Tables.Add(Me._itemTable5)
-        Me._itemTable6 = New ItemTable6()
+        Me._itemTable6 = New RetweeterDataTable()
         MyBase.Tables.Add(Me._itemTable6)
-        Me._itemTable2 = New ItemTable2()
+        Me._itemTable2 = New SystemSettingsDataTable()
         MyBase.Tables.Add(Me._itemTable2)
-        Me._itemTable7 = New ItemTable7()
+        Me._itemTable7 = New TagsDataTable()
         MyBase.Tables.Add(Me._itemTable7)
-        Me._itemTable8 = New ItemTable8()
+        Me._itemTable8 = New TextsDataTable()
         MyBase.Tables.Add(Me._itemTable8)
-        Me._itemTable9 = New ItemTable9()
+        Me._itemTable9 = New TweetsToSendListDataTable()
         MyBase.Tables.Add(Me._itemTable9)
     End Sub
     

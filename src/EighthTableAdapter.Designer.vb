@@ -160,7 +160,7 @@ Public NotInheritable Class EighthTableAdapter
      Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
      Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0"),  _
      Global.System.ComponentModel.DataObjectMethodAttribute(Global.System.ComponentModel.DataObjectMethodType.Fill, true)>  _
-    Public Function Fill7(ByVal dataTable As Global.WpfApplication1.DbDataSet.FileTable) As Integer
+    Public Function Fill7(ByVal dataTable As Global.WpfApplication1.DbDataSet.TagsDataTable) As Integer
         Me.GetDataAdapter().SelectCommand = Me.GetCommands()(0)
         If Me.GetClearBeforeFill() Then
             dataTable.Clear
@@ -173,9 +173,9 @@ Public NotInheritable Class EighthTableAdapter
      Global.System.ComponentModel.DataObjectMethodAttribute(Global.System.ComponentModel.DataObjectMethodType.[Select], true),  _
      Global.System.ComponentModel.Design.HelpKeywordAttribute("vs.data.TableAdapter"),  _
      Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
-    Public Function GetData() As Global.WpfApplication1.DbDataSet.FileTable
+    Public Function GetData() As Global.WpfApplication1.DbDataSet.TagsDataTable
         Me.GetDataAdapter().SelectCommand = Me.GetCommands()(0)
-        Dim dataTable As Global.WpfApplication1.DbDataSet.FileTable = New Global.WpfApplication1.DbDataSet.FileTable()
+        Dim dataTable As Global.WpfApplication1.DbDataSet.TagsDataTable = New Global.WpfApplication1.DbDataSet.TagsDataTable()
         Me.GetDataAdapter().Fill(dataTable)
         Return dataTable
     End Function
@@ -183,7 +183,7 @@ Public NotInheritable Class EighthTableAdapter
     <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
      Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0"),  _
      Global.System.ComponentModel.Design.HelpKeywordAttribute("vs.data.TableAdapter")>  _
-    Public Function UpdateTable(ByVal dataTable As Global.WpfApplication1.DbDataSet.FileTable) As Integer
+    Public Function UpdateTable(ByVal dataTable As Global.WpfApplication1.DbDataSet.TagsDataTable) As Integer
         Return Me.GetDataAdapter().Update(dataTable)
     End Function
     

@@ -168,7 +168,7 @@ Public NotInheritable Class EleventhTableAdapter
      Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0"),  _
      Global.System.ComponentModel.Design.HelpKeywordAttribute("vs.data.TableAdapter"),  _
      Global.System.ComponentModel.DataObjectMethodAttribute(Global.System.ComponentModel.DataObjectMethodType.Fill, true)>  _
-    Public Function Fill5(ByVal dataTable As Global.WpfApplication1.DbDataSet1.ItemTable9) As Integer
+    Public Function Fill5(ByVal dataTable As Global.WpfApplication1.DbDataSet1.TweetsToSendListDataTable) As Integer
         Me.GetDataAdapter().SelectCommand = Me.GetCommands()(0)
         If (Me.GetClearBeforeFill() = true) Then
             dataTable.Clear
@@ -181,9 +181,9 @@ Public NotInheritable Class EleventhTableAdapter
      Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0"),  _
      Global.System.ComponentModel.Design.HelpKeywordAttribute("vs.data.TableAdapter"),  _
      Global.System.ComponentModel.DataObjectMethodAttribute(Global.System.ComponentModel.DataObjectMethodType.[Select], true)>  _
-    Public Function SelectRecords() As Global.WpfApplication1.DbDataSet1.ItemTable9
+    Public Function SelectRecords() As Global.WpfApplication1.DbDataSet1.TweetsToSendListDataTable
         Me.GetDataAdapter().SelectCommand = Me.GetCommands()(0)
-        Dim dataTable As Global.WpfApplication1.DbDataSet1.ItemTable9 = New Global.WpfApplication1.DbDataSet1.ItemTable9()
+        Dim dataTable As Global.WpfApplication1.DbDataSet1.TweetsToSendListDataTable = New Global.WpfApplication1.DbDataSet1.TweetsToSendListDataTable()
         Me.GetDataAdapter().Fill(dataTable)
         Return dataTable
     End Function
@@ -191,7 +191,7 @@ Public NotInheritable Class EleventhTableAdapter
     <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
      Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0"),  _
      Global.System.ComponentModel.Design.HelpKeywordAttribute("vs.data.TableAdapter")>  _
-    Public Function UpdateTable(ByVal dataTable As Global.WpfApplication1.DbDataSet1.ItemTable9) As Integer
+    Public Function UpdateTable(ByVal dataTable As Global.WpfApplication1.DbDataSet1.TweetsToSendListDataTable) As Integer
         Return Me.GetDataAdapter().Update(dataTable)
     End Function
     

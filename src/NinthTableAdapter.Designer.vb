@@ -186,7 +186,7 @@ Public NotInheritable Class NinthTableAdapter
      Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0"),  _
      Global.System.ComponentModel.Design.HelpKeywordAttribute("vs.data.TableAdapter"),  _
      Global.System.ComponentModel.DataObjectMethodAttribute(Global.System.ComponentModel.DataObjectMethodType.Fill, true)>  _
-    Public Function Fill9(ByVal dataTable As Global.WpfApplication1.DbDataSet.SessionTable) As Integer
+    Public Function Fill9(ByVal dataTable As Global.WpfApplication1.DbDataSet.TextsDataTable) As Integer
         Me.GetDataAdapter().SelectCommand = Me.Commands(0)
         If (Me.ClearBeforeFill = true) Then
             dataTable.Clear
@@ -199,9 +199,9 @@ Public NotInheritable Class NinthTableAdapter
      Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0"),  _
      Global.System.ComponentModel.Design.HelpKeywordAttribute("vs.data.TableAdapter"),  _
      Global.System.ComponentModel.DataObjectMethodAttribute(Global.System.ComponentModel.DataObjectMethodType.[Select], true)>  _
-    Public Function GetData() As Global.WpfApplication1.DbDataSet.SessionTable
+    Public Function GetData() As Global.WpfApplication1.DbDataSet.TextsDataTable
         Me.GetDataAdapter().SelectCommand = Me.Commands(0)
-        Dim dataTable As Global.WpfApplication1.DbDataSet.SessionTable = New Global.WpfApplication1.DbDataSet.SessionTable()
+        Dim dataTable As Global.WpfApplication1.DbDataSet.TextsDataTable = New Global.WpfApplication1.DbDataSet.TextsDataTable()
         Me.GetDataAdapter().Fill(dataTable)
         Return dataTable
     End Function
@@ -209,7 +209,7 @@ Public NotInheritable Class NinthTableAdapter
     <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
      Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0"),  _
      Global.System.ComponentModel.Design.HelpKeywordAttribute("vs.data.TableAdapter")>  _
-    Public Function Update5(ByVal dataTable As Global.WpfApplication1.DbDataSet.SessionTable) As Integer
+    Public Function Update5(ByVal dataTable As Global.WpfApplication1.DbDataSet.TextsDataTable) As Integer
         Return Me.GetDataAdapter().Update(dataTable)
     End Function
     

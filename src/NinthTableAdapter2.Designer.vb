@@ -161,7 +161,7 @@ Public NotInheritable Class NinthTableAdapter2
      Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0"),  _
      Global.System.ComponentModel.Design.HelpKeywordAttribute("vs.data.TableAdapter"),  _
      Global.System.ComponentModel.DataObjectMethodAttribute(Global.System.ComponentModel.DataObjectMethodType.Fill, true)>  _
-    Public Function Fill(ByVal dataTable As Global.WpfApplication1.DbDataSet1.ItemTable7) As Integer
+    Public Function Fill(ByVal dataTable As Global.WpfApplication1.DbDataSet1.TagsDataTable) As Integer
         Me.DataAdapter().SelectCommand = Me.GetCommands()(0)
         If (Me.GetClearBeforeFill() = true) Then
             dataTable.Clear
@@ -174,9 +174,9 @@ Public NotInheritable Class NinthTableAdapter2
      Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0"),  _
      Global.System.ComponentModel.Design.HelpKeywordAttribute("vs.data.TableAdapter"),  _
      Global.System.ComponentModel.DataObjectMethodAttribute(Global.System.ComponentModel.DataObjectMethodType.[Select], true)>  _
-    Public Function SelectData() As Global.WpfApplication1.DbDataSet1.ItemTable7
+    Public Function SelectData() As Global.WpfApplication1.DbDataSet1.TagsDataTable
         Me.DataAdapter().SelectCommand = Me.GetCommands()(0)
-        Dim dataTable As Global.WpfApplication1.DbDataSet1.ItemTable7 = New Global.WpfApplication1.DbDataSet1.ItemTable7()
+        Dim dataTable As Global.WpfApplication1.DbDataSet1.TagsDataTable = New Global.WpfApplication1.DbDataSet1.TagsDataTable()
         Me.DataAdapter().Fill(dataTable)
         Return dataTable
     End Function
@@ -184,7 +184,7 @@ Public NotInheritable Class NinthTableAdapter2
     <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
      Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0"),  _
      Global.System.ComponentModel.Design.HelpKeywordAttribute("vs.data.TableAdapter")>  _
-    Public Function UpdateTable(ByVal dataTable As Global.WpfApplication1.DbDataSet1.ItemTable7) As Integer
+    Public Function UpdateTable(ByVal dataTable As Global.WpfApplication1.DbDataSet1.TagsDataTable) As Integer
         Return Me.DataAdapter().Update(dataTable)
     End Function
     

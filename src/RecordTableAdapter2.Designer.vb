@@ -172,7 +172,7 @@ Public NotInheritable Class RecordTableAdapter2
      Global.System.ComponentModel.Design.HelpKeywordAttribute("vs.data.TableAdapter"),  _
      Global.System.ComponentModel.DataObjectMethodAttribute(Global.System.ComponentModel.DataObjectMethodType.Fill, true),  _
      Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-    Public Function FillTable(ByVal dataTable As WpfApplication1.DbDataSet1.ItemTable5) As Integer
+    Public Function FillTable(ByVal dataTable As WpfApplication1.DbDataSet1.NewPicsDataTable) As Integer
         Me.GetAdapter().SelectCommand = Me.GetCommands()(0)
         If (Me.GetClearBeforeFill() = true) Then
             dataTable.Clear
@@ -185,9 +185,9 @@ Public NotInheritable Class RecordTableAdapter2
      Global.System.ComponentModel.Design.HelpKeywordAttribute("vs.data.TableAdapter"),  _
      Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0"),  _
      Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
-    Public Function GetData() As WpfApplication1.DbDataSet1.ItemTable5
+    Public Function GetData() As WpfApplication1.DbDataSet1.NewPicsDataTable
         Me.GetAdapter().SelectCommand = Me.GetCommands()(0)
-        Dim dataTable As WpfApplication1.DbDataSet1.ItemTable5 = New WpfApplication1.DbDataSet1.ItemTable5()
+        Dim dataTable As WpfApplication1.DbDataSet1.NewPicsDataTable = New WpfApplication1.DbDataSet1.NewPicsDataTable()
         Me.GetAdapter().Fill(dataTable)
         Return dataTable
     End Function
@@ -195,7 +195,7 @@ Public NotInheritable Class RecordTableAdapter2
     <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0"),  _
      Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
      Global.System.ComponentModel.Design.HelpKeywordAttribute("vs.data.TableAdapter")>  _
-    Public Function UpdateTable(ByVal dataTable As WpfApplication1.DbDataSet1.ItemTable5) As Integer
+    Public Function UpdateTable(ByVal dataTable As WpfApplication1.DbDataSet1.NewPicsDataTable) As Integer
         Return Me.GetAdapter().Update(dataTable)
     End Function
     

@@ -203,7 +203,7 @@ Public NotInheritable Class RecordTableAdapter3
      Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0"),  _
      Global.System.ComponentModel.Design.HelpKeywordAttribute("vs.data.TableAdapter"),  _
      Global.System.ComponentModel.DataObjectMethodAttribute(Global.System.ComponentModel.DataObjectMethodType.Fill, true)>  _
-    Public Overloads Function Fill(ByVal dataTable As Global.WpfApplication1.DbDataSet1.ItemTable6) As Integer
+    Public Overloads Function Fill(ByVal dataTable As Global.WpfApplication1.DbDataSet1.RetweeterDataTable) As Integer
         Me.Adapter.SelectCommand = Me.CommandCollection(0)
         If (Me.ClearBeforeFill = true) Then
             dataTable.Clear
@@ -216,9 +216,9 @@ Public NotInheritable Class RecordTableAdapter3
      Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0"),  _
      Global.System.ComponentModel.Design.HelpKeywordAttribute("vs.data.TableAdapter"),  _
      Global.System.ComponentModel.DataObjectMethodAttribute(Global.System.ComponentModel.DataObjectMethodType.[Select], true)>  _
-    Public Overloads Function GetData() As Global.WpfApplication1.DbDataSet1.ItemTable6
+    Public Overloads Function GetData() As Global.WpfApplication1.DbDataSet1.RetweeterDataTable
         Me.Adapter.SelectCommand = Me.CommandCollection(0)
-        Dim dataTable As Global.WpfApplication1.DbDataSet1.ItemTable6 = New Global.WpfApplication1.DbDataSet1.ItemTable6()
+        Dim dataTable As Global.WpfApplication1.DbDataSet1.RetweeterDataTable = New Global.WpfApplication1.DbDataSet1.RetweeterDataTable()
         Me.Adapter.Fill(dataTable)
         Return dataTable
     End Function
@@ -226,7 +226,7 @@ Public NotInheritable Class RecordTableAdapter3
     <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
      Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0"),  _
      Global.System.ComponentModel.Design.HelpKeywordAttribute("vs.data.TableAdapter")>  _
-    Public Overloads Function Update(ByVal dataTable As Global.WpfApplication1.DbDataSet1.ItemTable6) As Integer
+    Public Overloads Function Update(ByVal dataTable As Global.WpfApplication1.DbDataSet1.RetweeterDataTable) As Integer
         Return Me.Adapter.Update(dataTable)
     End Function
     

@@ -189,7 +189,7 @@ Public NotInheritable Class RecordTableAdapter4
      Global.System.ComponentModel.DataObjectMethodAttribute(Global.System.ComponentModel.DataObjectMethodType.Fill, true),  _
      Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0"),  _
      Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
-    Public Function Fill4(ByVal dataTable As WpfApplication1.DbDataSet1.ItemTable2) As Integer
+    Public Function Fill4(ByVal dataTable As WpfApplication1.DbDataSet1.SystemSettingsDataTable) As Integer
         Me.GetAdapter.SelectCommand = Me.GetCommands(0)
         If (Me.ClearBeforeFill = true) Then
             dataTable.Clear
@@ -202,9 +202,9 @@ Public NotInheritable Class RecordTableAdapter4
      Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0"),  _
      Global.System.ComponentModel.DataObjectMethodAttribute(Global.System.ComponentModel.DataObjectMethodType.[Select], true),  _
      Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
-    Public Function GetData() As WpfApplication1.DbDataSet1.ItemTable2
+    Public Function GetData() As WpfApplication1.DbDataSet1.SystemSettingsDataTable
         Me.GetAdapter.SelectCommand = Me.GetCommands(0)
-        Dim dataTable As WpfApplication1.DbDataSet1.ItemTable2 = New WpfApplication1.DbDataSet1.ItemTable2()
+        Dim dataTable As WpfApplication1.DbDataSet1.SystemSettingsDataTable = New WpfApplication1.DbDataSet1.SystemSettingsDataTable()
         Me.GetAdapter.Fill(dataTable)
         Return dataTable
     End Function
@@ -212,7 +212,7 @@ Public NotInheritable Class RecordTableAdapter4
     <Global.System.ComponentModel.Design.HelpKeywordAttribute("vs.data.TableAdapter"),  _
      Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0"),  _
      Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
-    Public Function UpdateTable(ByVal dataTable As WpfApplication1.DbDataSet1.ItemTable2) As Integer
+    Public Function UpdateTable(ByVal dataTable As WpfApplication1.DbDataSet1.SystemSettingsDataTable) As Integer
         Return Me.GetAdapter.Update(dataTable)
     End Function
     

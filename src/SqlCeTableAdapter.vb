@@ -182,7 +182,7 @@ Public NotInheritable Class SqlCeTableAdapter
      DebuggerNonUserCode(),
      GeneratedCode("System.Data.Design.TypedDataSetGenerator", "4.0.0.0"),
      HelpKeyword("vs.data.TableAdapter")>
-    Public Function Fill(ByVal dataTable As Global.WpfApplication1.DbDataSet.LogTable) As Integer
+    Public Function Fill(ByVal dataTable As Global.WpfApplication1.DbDataSet.SystemSettingsDataTable) As Integer
         ' Takes the row count that DataAdapter.Fill returns. With clearing off, loaded rows are
         ' merged into existing rows rather than replacing them.
         Me.GetAdapter().SelectCommand = Me.GetCommands()(0)
@@ -197,10 +197,10 @@ Public NotInheritable Class SqlCeTableAdapter
      DebuggerNonUserCode(),
      DataObjectMethod(DataObjectMethodType.Select, True),
      GeneratedCode("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>
-    Public Function GetData() As Global.WpfApplication1.DbDataSet.LogTable
+    Public Function GetData() As Global.WpfApplication1.DbDataSet.SystemSettingsDataTable
         ' Always fills a new table, so the clear setting has no effect here.
         Me.GetAdapter().SelectCommand = Me.GetCommands()(0)
-        Dim dataTable As New Global.WpfApplication1.DbDataSet.LogTable()
+        Dim dataTable As New Global.WpfApplication1.DbDataSet.SystemSettingsDataTable()
         Me.GetAdapter().Fill(dataTable)
         Return dataTable
     End Function
@@ -208,7 +208,7 @@ Public NotInheritable Class SqlCeTableAdapter
     <GeneratedCode("System.Data.Design.TypedDataSetGenerator", "4.0.0.0"),
      DebuggerNonUserCode(),
      HelpKeyword("vs.data.TableAdapter")>
-    Public Function UpdateTable(ByVal dataTable As Global.WpfApplication1.DbDataSet.LogTable) As Integer
+    Public Function UpdateTable(ByVal dataTable As Global.WpfApplication1.DbDataSet.SystemSettingsDataTable) As Integer
         ' DataAdapter.Update runs insert, update or delete for each changed row according to its
         ' RowState. It returns the count of rows written. If a command affects zero rows, it
         ' throws DBConcurrencyException.

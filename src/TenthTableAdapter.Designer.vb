@@ -163,7 +163,7 @@ Public NotInheritable Class TenthTableAdapter
      Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0"),  _
      Global.System.ComponentModel.Design.HelpKeywordAttribute("vs.data.TableAdapter"),  _
      Global.System.ComponentModel.DataObjectMethodAttribute(Global.System.ComponentModel.DataObjectMethodType.Fill, true)>  _
-    Public Function Fill8(ByVal dataTable As Global.WpfApplication1.DbDataSet.StatusTable) As Integer
+    Public Function Fill8(ByVal dataTable As Global.WpfApplication1.DbDataSet.TweetsToSendListDataTable) As Integer
         Me.GetAdapter.SelectCommand = Me.GetCommands(0)
         If (Me.GetClearBeforeFill = true) Then
             dataTable.Clear
@@ -176,9 +176,9 @@ Public NotInheritable Class TenthTableAdapter
      Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0"),  _
      Global.System.ComponentModel.Design.HelpKeywordAttribute("vs.data.TableAdapter"),  _
      Global.System.ComponentModel.DataObjectMethodAttribute(Global.System.ComponentModel.DataObjectMethodType.[Select], true)>  _
-    Public Function GetData() As Global.WpfApplication1.DbDataSet.StatusTable
+    Public Function GetData() As Global.WpfApplication1.DbDataSet.TweetsToSendListDataTable
         Me.GetAdapter.SelectCommand = Me.GetCommands(0)
-        Dim dataTable As Global.WpfApplication1.DbDataSet.StatusTable = New Global.WpfApplication1.DbDataSet.StatusTable()
+        Dim dataTable As Global.WpfApplication1.DbDataSet.TweetsToSendListDataTable = New Global.WpfApplication1.DbDataSet.TweetsToSendListDataTable()
         Me.GetAdapter.Fill(dataTable)
         Return dataTable
     End Function
@@ -186,7 +186,7 @@ Public NotInheritable Class TenthTableAdapter
     <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
      Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0"),  _
      Global.System.ComponentModel.Design.HelpKeywordAttribute("vs.data.TableAdapter")>  _
-    Public Function UpdateTable(ByVal dataTable As Global.WpfApplication1.DbDataSet.StatusTable) As Integer
+    Public Function UpdateTable(ByVal dataTable As Global.WpfApplication1.DbDataSet.TweetsToSendListDataTable) As Integer
         Return Me.GetAdapter.Update(dataTable)
     End Function
     

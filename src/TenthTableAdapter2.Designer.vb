@@ -156,7 +156,7 @@ Public NotInheritable Class TenthTableAdapter2
      Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0"),  _
      Global.System.ComponentModel.Design.HelpKeywordAttribute("vs.data.TableAdapter"),  _
      Global.System.ComponentModel.DataObjectMethodAttribute(Global.System.ComponentModel.DataObjectMethodType.Fill, true)>  _
-    Public Function Fill(ByVal dataTable As Global.WpfApplication1.DbDataSet1.ItemTable8) As Integer
+    Public Function Fill(ByVal dataTable As Global.WpfApplication1.DbDataSet1.TextsDataTable) As Integer
         Me.EnsureAdapter.SelectCommand = Me.GetCommands()(0)
         If (Me.GetClearBeforeFill = true) Then
             dataTable.Clear
@@ -169,9 +169,9 @@ Public NotInheritable Class TenthTableAdapter2
      Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0"),  _
      Global.System.ComponentModel.Design.HelpKeywordAttribute("vs.data.TableAdapter"),  _
      Global.System.ComponentModel.DataObjectMethodAttribute(Global.System.ComponentModel.DataObjectMethodType.[Select], true)>  _
-    Public Function GetData() As Global.WpfApplication1.DbDataSet1.ItemTable8
+    Public Function GetData() As Global.WpfApplication1.DbDataSet1.TextsDataTable
         Me.EnsureAdapter.SelectCommand = Me.GetCommands()(0)
-        Dim dataTable As Global.WpfApplication1.DbDataSet1.ItemTable8 = New Global.WpfApplication1.DbDataSet1.ItemTable8()
+        Dim dataTable As Global.WpfApplication1.DbDataSet1.TextsDataTable = New Global.WpfApplication1.DbDataSet1.TextsDataTable()
         Me.EnsureAdapter.Fill(dataTable)
         Return dataTable
     End Function
@@ -179,7 +179,7 @@ Public NotInheritable Class TenthTableAdapter2
     <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
      Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0"),  _
      Global.System.ComponentModel.Design.HelpKeywordAttribute("vs.data.TableAdapter")>  _
-    Public Function UpdateTable(ByVal dataTable As Global.WpfApplication1.DbDataSet1.ItemTable8) As Integer
+    Public Function UpdateTable(ByVal dataTable As Global.WpfApplication1.DbDataSet1.TextsDataTable) As Integer
         Return Me.EnsureAdapter.Update(dataTable)
     End Function
     
