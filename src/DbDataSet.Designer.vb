@@ -116,35 +116,35 @@ Partial Public NotInheritable Class DbDataSet
         Return Me._downloadList
     End Function
     
-    Public Function GetSettings() As FoldersDataTable
+    Public Function GetFolders() As FoldersDataTable
         Return Me._settings
     End Function
     
-    Public Function GetHistory() As LicencesDataTable
+    Public Function GetLicences() As LicencesDataTable
         Return Me._history
     End Function
     
-    Public Function GetProxies() As MyCollectionDataTable
+    Public Function GetMyCollection() As MyCollectionDataTable
         Return Me._proxies
     End Function
     
-    Public Function GetSchedules() As NewPicsDataTable
+    Public Function GetNewPics() As NewPicsDataTable
         Return Me._schedules
     End Function
     
-    Public Function GetLogs() As SystemSettingsDataTable
+    Public Function GetSystemSettings() As SystemSettingsDataTable
         Return Me._logs
     End Function
     
-    Public Function GetFiles() As TagsDataTable
+    Public Function GetTags() As TagsDataTable
         Return Me._files
     End Function
     
-    Public Function GetSessions() As TextsDataTable
+    Public Function GetTexts() As TextsDataTable
         Return Me._sessions
     End Function
     
-    Public Function GetStatuses() As TweetsToSendListDataTable
+    Public Function GetTweetsToSendList() As TweetsToSendListDataTable
         Return Me._statuses
     End Function
     

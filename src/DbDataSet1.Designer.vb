@@ -122,39 +122,39 @@ Partial Public NotInheritable Class DbDataSet1
         Return Me._downloadListTable
     End Function
     
-    Public Function GetItemTable1() As FoldersTable
+    Public Function GetFoldersTable() As FoldersTable
         Return Me._itemTable1
     End Function
     
-    Public Function GetItemTable3() As LicencesTable
+    Public Function GetLicencesTable() As LicencesTable
         Return Me._itemTable3
     End Function
     
-    Public Function GetItemTable4() As MyCollectionTable
+    Public Function GetMyCollectionTable() As MyCollectionTable
         Return Me._itemTable4
     End Function
     
-    Public Function GetItemTable5() As NewPicsDataTable
+    Public Function GetNewPicsTable() As NewPicsDataTable
         Return Me._itemTable5
     End Function
     
-    Public Function GetItemTable6() As RetweeterDataTable
+    Public Function GetRetweeterTable() As RetweeterDataTable
         Return Me._itemTable6
     End Function
     
-    Public Function GetItemTable2() As SystemSettingsDataTable
+    Public Function GetSystemSettingsTable() As SystemSettingsDataTable
         Return Me._itemTable2
     End Function
     
-    Public Function GetItemTable7() As TagsDataTable
+    Public Function GetTagsTable() As TagsDataTable
         Return Me._itemTable7
     End Function
     
-    Public Function GetItemTable8() As TextsDataTable
+    Public Function GetTextsTable() As TextsDataTable
         Return Me._itemTable8
     End Function
     
-    Public Function GetItemTable9() As TweetsToSendListDataTable
+    Public Function GetTweetsToSendListTable() As TweetsToSendListDataTable
         Return Me._itemTable9
     End Function
     

@@ -242,7 +242,7 @@ Partial Public NotInheritable Class TableAdapterManager
             End If
         End If
         If (Not (Me._recordTableAdapter) Is Nothing) Then
-            Dim updatedRows() As Global.System.Data.DataRow = dataSet.GetSettings().Select(Nothing, Nothing, Global.System.Data.DataViewRowState.ModifiedCurrent)
+            Dim updatedRows() As Global.System.Data.DataRow = dataSet.GetFolders().Select(Nothing, Nothing, Global.System.Data.DataViewRowState.ModifiedCurrent)
             updatedRows = Me.GetRealUpdatedRows(updatedRows, allAddedRows)
             If ((Not (updatedRows) Is Nothing)  _
                         AndAlso (0 < updatedRows.Length)) Then
@@ -251,7 +251,7 @@ Partial Public NotInheritable Class TableAdapterManager
             End If
         End If
         If (Not (Me._itemTableAdapter) Is Nothing) Then
-            Dim updatedRows() As Global.System.Data.DataRow = dataSet.GetHistory().Select(Nothing, Nothing, Global.System.Data.DataViewRowState.ModifiedCurrent)
+            Dim updatedRows() As Global.System.Data.DataRow = dataSet.GetLicences().Select(Nothing, Nothing, Global.System.Data.DataViewRowState.ModifiedCurrent)
             updatedRows = Me.GetRealUpdatedRows(updatedRows, allAddedRows)
             If ((Not (updatedRows) Is Nothing)  _
                         AndAlso (0 < updatedRows.Length)) Then
@@ -260,7 +260,7 @@ Partial Public NotInheritable Class TableAdapterManager
             End If
         End If
         If (Not (Me._ceTableAdapter) Is Nothing) Then
-            Dim updatedRows() As Global.System.Data.DataRow = dataSet.GetProxies().Select(Nothing, Nothing, Global.System.Data.DataViewRowState.ModifiedCurrent)
+            Dim updatedRows() As Global.System.Data.DataRow = dataSet.GetMyCollection().Select(Nothing, Nothing, Global.System.Data.DataViewRowState.ModifiedCurrent)
             updatedRows = Me.GetRealUpdatedRows(updatedRows, allAddedRows)
             If ((Not (updatedRows) Is Nothing)  _
                         AndAlso (0 < updatedRows.Length)) Then
@@ -269,7 +269,7 @@ Partial Public NotInheritable Class TableAdapterManager
             End If
         End If
         If (Not (Me._textsTableAdapter) Is Nothing) Then
-            Dim updatedRows() As Global.System.Data.DataRow = dataSet.GetSchedules().Select(Nothing, Nothing, Global.System.Data.DataViewRowState.ModifiedCurrent)
+            Dim updatedRows() As Global.System.Data.DataRow = dataSet.GetNewPics().Select(Nothing, Nothing, Global.System.Data.DataViewRowState.ModifiedCurrent)
             updatedRows = Me.GetRealUpdatedRows(updatedRows, allAddedRows)
             If ((Not (updatedRows) Is Nothing)  _
                         AndAlso (0 < updatedRows.Length)) Then
@@ -278,7 +278,7 @@ Partial Public NotInheritable Class TableAdapterManager
             End If
         End If
         If (Not (Me._sqlCeTableAdapter) Is Nothing) Then
-            Dim updatedRows() As Global.System.Data.DataRow = dataSet.GetLogs().Select(Nothing, Nothing, Global.System.Data.DataViewRowState.ModifiedCurrent)
+            Dim updatedRows() As Global.System.Data.DataRow = dataSet.GetSystemSettings().Select(Nothing, Nothing, Global.System.Data.DataViewRowState.ModifiedCurrent)
             updatedRows = Me.GetRealUpdatedRows(updatedRows, allAddedRows)
             If ((Not (updatedRows) Is Nothing)  _
                         AndAlso (0 < updatedRows.Length)) Then
@@ -287,7 +287,7 @@ Partial Public NotInheritable Class TableAdapterManager
             End If
         End If
         If (Not (Me._eighthTableAdapter) Is Nothing) Then
-            Dim updatedRows() As Global.System.Data.DataRow = dataSet.GetFiles().Select(Nothing, Nothing, Global.System.Data.DataViewRowState.ModifiedCurrent)
+            Dim updatedRows() As Global.System.Data.DataRow = dataSet.GetTags().Select(Nothing, Nothing, Global.System.Data.DataViewRowState.ModifiedCurrent)
             updatedRows = Me.GetRealUpdatedRows(updatedRows, allAddedRows)
             If ((Not (updatedRows) Is Nothing)  _
                         AndAlso (0 < updatedRows.Length)) Then
@@ -296,7 +296,7 @@ Partial Public NotInheritable Class TableAdapterManager
             End If
         End If
         If (Not (Me._ninthTableAdapter) Is Nothing) Then
-            Dim updatedRows() As Global.System.Data.DataRow = dataSet.GetSessions().Select(Nothing, Nothing, Global.System.Data.DataViewRowState.ModifiedCurrent)
+            Dim updatedRows() As Global.System.Data.DataRow = dataSet.GetTexts().Select(Nothing, Nothing, Global.System.Data.DataViewRowState.ModifiedCurrent)
             updatedRows = Me.GetRealUpdatedRows(updatedRows, allAddedRows)
             If ((Not (updatedRows) Is Nothing)  _
                         AndAlso (0 < updatedRows.Length)) Then
@@ -305,7 +305,7 @@ Partial Public NotInheritable Class TableAdapterManager
             End If
         End If
         If (Not (Me._tenthTableAdapter) Is Nothing) Then
-            Dim updatedRows() As Global.System.Data.DataRow = dataSet.GetStatuses().Select(Nothing, Nothing, Global.System.Data.DataViewRowState.ModifiedCurrent)
+            Dim updatedRows() As Global.System.Data.DataRow = dataSet.GetTweetsToSendList().Select(Nothing, Nothing, Global.System.Data.DataViewRowState.ModifiedCurrent)
             updatedRows = Me.GetRealUpdatedRows(updatedRows, allAddedRows)
             If ((Not (updatedRows) Is Nothing)  _
                         AndAlso (0 < updatedRows.Length)) Then
@@ -340,7 +340,7 @@ Partial Public NotInheritable Class TableAdapterManager
             End If
         End If
         If (Not (Me._recordTableAdapter) Is Nothing) Then
-            Dim addedRows() As Global.System.Data.DataRow = dataSet.GetSettings().Select(Nothing, Nothing, Global.System.Data.DataViewRowState.Added)
+            Dim addedRows() As Global.System.Data.DataRow = dataSet.GetFolders().Select(Nothing, Nothing, Global.System.Data.DataViewRowState.Added)
             If ((Not (addedRows) Is Nothing)  _
                         AndAlso (0 < addedRows.Length)) Then
                 result = (result + Me._recordTableAdapter.UpdateRows(addedRows))
@@ -348,7 +348,7 @@ Partial Public NotInheritable Class TableAdapterManager
             End If
         End If
         If (Not (Me._itemTableAdapter) Is Nothing) Then
-            Dim addedRows() As Global.System.Data.DataRow = dataSet.GetHistory().Select(Nothing, Nothing, Global.System.Data.DataViewRowState.Added)
+            Dim addedRows() As Global.System.Data.DataRow = dataSet.GetLicences().Select(Nothing, Nothing, Global.System.Data.DataViewRowState.Added)
             If ((Not (addedRows) Is Nothing)  _
                         AndAlso (0 < addedRows.Length)) Then
                 result = (result + Me._itemTableAdapter.UpdateRows(addedRows))
@@ -356,7 +356,7 @@ Partial Public NotInheritable Class TableAdapterManager
             End If
         End If
         If (Not (Me._ceTableAdapter) Is Nothing) Then
-            Dim addedRows() As Global.System.Data.DataRow = dataSet.GetProxies().Select(Nothing, Nothing, Global.System.Data.DataViewRowState.Added)
+            Dim addedRows() As Global.System.Data.DataRow = dataSet.GetMyCollection().Select(Nothing, Nothing, Global.System.Data.DataViewRowState.Added)
             If ((Not (addedRows) Is Nothing)  _
                         AndAlso (0 < addedRows.Length)) Then
                 result = (result + Me._ceTableAdapter.UpdateRows(addedRows))
@@ -364,7 +364,7 @@ Partial Public NotInheritable Class TableAdapterManager
             End If
         End If
         If (Not (Me._textsTableAdapter) Is Nothing) Then
-            Dim addedRows() As Global.System.Data.DataRow = dataSet.GetSchedules().Select(Nothing, Nothing, Global.System.Data.DataViewRowState.Added)
+            Dim addedRows() As Global.System.Data.DataRow = dataSet.GetNewPics().Select(Nothing, Nothing, Global.System.Data.DataViewRowState.Added)
             If ((Not (addedRows) Is Nothing)  _
                         AndAlso (0 < addedRows.Length)) Then
                 result = (result + Me._textsTableAdapter.UpdateRows(addedRows))
@@ -372,7 +372,7 @@ Partial Public NotInheritable Class TableAdapterManager
             End If
         End If
         If (Not (Me._sqlCeTableAdapter) Is Nothing) Then
-            Dim addedRows() As Global.System.Data.DataRow = dataSet.GetLogs().Select(Nothing, Nothing, Global.System.Data.DataViewRowState.Added)
+            Dim addedRows() As Global.System.Data.DataRow = dataSet.GetSystemSettings().Select(Nothing, Nothing, Global.System.Data.DataViewRowState.Added)
             If ((Not (addedRows) Is Nothing)  _
                         AndAlso (0 < addedRows.Length)) Then
                 result = (result + Me._sqlCeTableAdapter.UpdateRows(addedRows))
@@ -380,7 +380,7 @@ Partial Public NotInheritable Class TableAdapterManager
             End If
         End If
         If (Not (Me._eighthTableAdapter) Is Nothing) Then
-            Dim addedRows() As Global.System.Data.DataRow = dataSet.GetFiles().Select(Nothing, Nothing, Global.System.Data.DataViewRowState.Added)
+            Dim addedRows() As Global.System.Data.DataRow = dataSet.GetTags().Select(Nothing, Nothing, Global.System.Data.DataViewRowState.Added)
             If ((Not (addedRows) Is Nothing)  _
                         AndAlso (0 < addedRows.Length)) Then
                 result = (result + Me._eighthTableAdapter.UpdateRows(addedRows))
@@ -388,7 +388,7 @@ Partial Public NotInheritable Class TableAdapterManager
             End If
         End If
         If (Not (Me._ninthTableAdapter) Is Nothing) Then
-            Dim addedRows() As Global.System.Data.DataRow = dataSet.GetSessions().Select(Nothing, Nothing, Global.System.Data.DataViewRowState.Added)
+            Dim addedRows() As Global.System.Data.DataRow = dataSet.GetTexts().Select(Nothing, Nothing, Global.System.Data.DataViewRowState.Added)
             If ((Not (addedRows) Is Nothing)  _
                         AndAlso (0 < addedRows.Length)) Then
                 result = (result + Me._ninthTableAdapter.UpdateRows(addedRows))
@@ -396,7 +396,7 @@ Partial Public NotInheritable Class TableAdapterManager
             End If
         End If
         If (Not (Me._tenthTableAdapter) Is Nothing) Then
-            Dim addedRows() As Global.System.Data.DataRow = dataSet.GetStatuses().Select(Nothing, Nothing, Global.System.Data.DataViewRowState.Added)
+            Dim addedRows() As Global.System.Data.DataRow = dataSet.GetTweetsToSendList().Select(Nothing, Nothing, Global.System.Data.DataViewRowState.Added)
             If ((Not (addedRows) Is Nothing)  _
                         AndAlso (0 < addedRows.Length)) Then
                 result = (result + Me._tenthTableAdapter.UpdateRows(addedRows))
@@ -414,7 +414,7 @@ Partial Public NotInheritable Class TableAdapterManager
     Private Function UpdateDeletedRows(ByVal dataSet As Global.WpfApplication1.DbDataSet, ByVal allChangedRows As Global.System.Collections.Generic.List(Of Global.System.Data.DataRow)) As Integer
         Dim result As Integer = 0
         If (Not (Me._tenthTableAdapter) Is Nothing) Then
-            Dim deletedRows() As Global.System.Data.DataRow = dataSet.GetStatuses().Select(Nothing, Nothing, Global.System.Data.DataViewRowState.Deleted)
+            Dim deletedRows() As Global.System.Data.DataRow = dataSet.GetTweetsToSendList().Select(Nothing, Nothing, Global.System.Data.DataViewRowState.Deleted)
             If ((Not (deletedRows) Is Nothing)  _
                         AndAlso (0 < deletedRows.Length)) Then
                 result = (result + Me._tenthTableAdapter.UpdateRows(deletedRows))
@@ -422,7 +422,7 @@ Partial Public NotInheritable Class TableAdapterManager
             End If
         End If
         If (Not (Me._ninthTableAdapter) Is Nothing) Then
-            Dim deletedRows() As Global.System.Data.DataRow = dataSet.GetSessions().Select(Nothing, Nothing, Global.System.Data.DataViewRowState.Deleted)
+            Dim deletedRows() As Global.System.Data.DataRow = dataSet.GetTexts().Select(Nothing, Nothing, Global.System.Data.DataViewRowState.Deleted)
             If ((Not (deletedRows) Is Nothing)  _
                         AndAlso (0 < deletedRows.Length)) Then
                 result = (result + Me._ninthTableAdapter.UpdateRows(deletedRows))
@@ -430,7 +430,7 @@ Partial Public NotInheritable Class TableAdapterManager
             End If
         End If
         If (Not (Me._eighthTableAdapter) Is Nothing) Then
-            Dim deletedRows() As Global.System.Data.DataRow = dataSet.GetFiles().Select(Nothing, Nothing, Global.System.Data.DataViewRowState.Deleted)
+            Dim deletedRows() As Global.System.Data.DataRow = dataSet.GetTags().Select(Nothing, Nothing, Global.System.Data.DataViewRowState.Deleted)
             If ((Not (deletedRows) Is Nothing)  _
                         AndAlso (0 < deletedRows.Length)) Then
                 result = (result + Me._eighthTableAdapter.UpdateRows(deletedRows))
@@ -438,7 +438,7 @@ Partial Public NotInheritable Class TableAdapterManager
             End If
         End If
         If (Not (Me._sqlCeTableAdapter) Is Nothing) Then
-            Dim deletedRows() As Global.System.Data.DataRow = dataSet.GetLogs().Select(Nothing, Nothing, Global.System.Data.DataViewRowState.Deleted)
+            Dim deletedRows() As Global.System.Data.DataRow = dataSet.GetSystemSettings().Select(Nothing, Nothing, Global.System.Data.DataViewRowState.Deleted)
             If ((Not (deletedRows) Is Nothing)  _
                         AndAlso (0 < deletedRows.Length)) Then
                 result = (result + Me._sqlCeTableAdapter.UpdateRows(deletedRows))
@@ -446,7 +446,7 @@ Partial Public NotInheritable Class TableAdapterManager
             End If
         End If
         If (Not (Me._textsTableAdapter) Is Nothing) Then
-            Dim deletedRows() As Global.System.Data.DataRow = dataSet.GetSchedules().Select(Nothing, Nothing, Global.System.Data.DataViewRowState.Deleted)
+            Dim deletedRows() As Global.System.Data.DataRow = dataSet.GetNewPics().Select(Nothing, Nothing, Global.System.Data.DataViewRowState.Deleted)
             If ((Not (deletedRows) Is Nothing)  _
                         AndAlso (0 < deletedRows.Length)) Then
                 result = (result + Me._textsTableAdapter.UpdateRows(deletedRows))
@@ -454,7 +454,7 @@ Partial Public NotInheritable Class TableAdapterManager
             End If
         End If
         If (Not (Me._ceTableAdapter) Is Nothing) Then
-            Dim deletedRows() As Global.System.Data.DataRow = dataSet.GetProxies().Select(Nothing, Nothing, Global.System.Data.DataViewRowState.Deleted)
+            Dim deletedRows() As Global.System.Data.DataRow = dataSet.GetMyCollection().Select(Nothing, Nothing, Global.System.Data.DataViewRowState.Deleted)
             If ((Not (deletedRows) Is Nothing)  _
                         AndAlso (0 < deletedRows.Length)) Then
                 result = (result + Me._ceTableAdapter.UpdateRows(deletedRows))
@@ -462,7 +462,7 @@ Partial Public NotInheritable Class TableAdapterManager
             End If
         End If
         If (Not (Me._itemTableAdapter) Is Nothing) Then
-            Dim deletedRows() As Global.System.Data.DataRow = dataSet.GetHistory().Select(Nothing, Nothing, Global.System.Data.DataViewRowState.Deleted)
+            Dim deletedRows() As Global.System.Data.DataRow = dataSet.GetLicences().Select(Nothing, Nothing, Global.System.Data.DataViewRowState.Deleted)
             If ((Not (deletedRows) Is Nothing)  _
                         AndAlso (0 < deletedRows.Length)) Then
                 result = (result + Me._itemTableAdapter.UpdateRows(deletedRows))
@@ -470,7 +470,7 @@ Partial Public NotInheritable Class TableAdapterManager
             End If
         End If
         If (Not (Me._recordTableAdapter) Is Nothing) Then
-            Dim deletedRows() As Global.System.Data.DataRow = dataSet.GetSettings().Select(Nothing, Nothing, Global.System.Data.DataViewRowState.Deleted)
+            Dim deletedRows() As Global.System.Data.DataRow = dataSet.GetFolders().Select(Nothing, Nothing, Global.System.Data.DataViewRowState.Deleted)
             If ((Not (deletedRows) Is Nothing)  _
                         AndAlso (0 < deletedRows.Length)) Then
                 result = (result + Me._recordTableAdapter.UpdateRows(deletedRows))

@@ -263,7 +263,7 @@ Partial Public NotInheritable Class TableAdapterManager2
             End If
         End If
         If (Not (Me._thirdAdapter) Is Nothing) Then
-            Dim updatedRows() As Global.System.Data.DataRow = dataSet.GetItemTable1.Select(Nothing, Nothing, Global.System.Data.DataViewRowState.ModifiedCurrent)
+            Dim updatedRows() As Global.System.Data.DataRow = dataSet.GetFoldersTable.Select(Nothing, Nothing, Global.System.Data.DataViewRowState.ModifiedCurrent)
             updatedRows = Me.GetRealUpdatedRows(updatedRows, allAddedRows)
             If ((Not (updatedRows) Is Nothing)  _
                         AndAlso (0 < updatedRows.Length)) Then
@@ -272,7 +272,7 @@ Partial Public NotInheritable Class TableAdapterManager2
             End If
         End If
         If (Not (Me._fourthAdapter) Is Nothing) Then
-            Dim updatedRows() As Global.System.Data.DataRow = dataSet.GetItemTable3.Select(Nothing, Nothing, Global.System.Data.DataViewRowState.ModifiedCurrent)
+            Dim updatedRows() As Global.System.Data.DataRow = dataSet.GetLicencesTable.Select(Nothing, Nothing, Global.System.Data.DataViewRowState.ModifiedCurrent)
             updatedRows = Me.GetRealUpdatedRows(updatedRows, allAddedRows)
             If ((Not (updatedRows) Is Nothing)  _
                         AndAlso (0 < updatedRows.Length)) Then
@@ -281,7 +281,7 @@ Partial Public NotInheritable Class TableAdapterManager2
             End If
         End If
         If (Not (Me._fifthAdapter) Is Nothing) Then
-            Dim updatedRows() As Global.System.Data.DataRow = dataSet.GetItemTable4.Select(Nothing, Nothing, Global.System.Data.DataViewRowState.ModifiedCurrent)
+            Dim updatedRows() As Global.System.Data.DataRow = dataSet.GetMyCollectionTable.Select(Nothing, Nothing, Global.System.Data.DataViewRowState.ModifiedCurrent)
             updatedRows = Me.GetRealUpdatedRows(updatedRows, allAddedRows)
             If ((Not (updatedRows) Is Nothing)  _
                         AndAlso (0 < updatedRows.Length)) Then
@@ -290,7 +290,7 @@ Partial Public NotInheritable Class TableAdapterManager2
             End If
         End If
         If (Not (Me._sixthAdapter) Is Nothing) Then
-            Dim updatedRows() As Global.System.Data.DataRow = dataSet.GetItemTable5.Select(Nothing, Nothing, Global.System.Data.DataViewRowState.ModifiedCurrent)
+            Dim updatedRows() As Global.System.Data.DataRow = dataSet.GetNewPicsTable.Select(Nothing, Nothing, Global.System.Data.DataViewRowState.ModifiedCurrent)
             updatedRows = Me.GetRealUpdatedRows(updatedRows, allAddedRows)
             If ((Not (updatedRows) Is Nothing)  _
                         AndAlso (0 < updatedRows.Length)) Then
@@ -299,7 +299,7 @@ Partial Public NotInheritable Class TableAdapterManager2
             End If
         End If
         If (Not (Me._seventhAdapter) Is Nothing) Then
-            Dim updatedRows() As Global.System.Data.DataRow = dataSet.GetItemTable6.Select(Nothing, Nothing, Global.System.Data.DataViewRowState.ModifiedCurrent)
+            Dim updatedRows() As Global.System.Data.DataRow = dataSet.GetRetweeterTable.Select(Nothing, Nothing, Global.System.Data.DataViewRowState.ModifiedCurrent)
             updatedRows = Me.GetRealUpdatedRows(updatedRows, allAddedRows)
             If ((Not (updatedRows) Is Nothing)  _
                         AndAlso (0 < updatedRows.Length)) Then
@@ -308,7 +308,7 @@ Partial Public NotInheritable Class TableAdapterManager2
             End If
         End If
         If (Not (Me._eighthAdapter) Is Nothing) Then
-            Dim updatedRows() As Global.System.Data.DataRow = dataSet.GetItemTable2.Select(Nothing, Nothing, Global.System.Data.DataViewRowState.ModifiedCurrent)
+            Dim updatedRows() As Global.System.Data.DataRow = dataSet.GetSystemSettingsTable.Select(Nothing, Nothing, Global.System.Data.DataViewRowState.ModifiedCurrent)
             updatedRows = Me.GetRealUpdatedRows(updatedRows, allAddedRows)
             If ((Not (updatedRows) Is Nothing)  _
                         AndAlso (0 < updatedRows.Length)) Then
@@ -317,7 +317,7 @@ Partial Public NotInheritable Class TableAdapterManager2
             End If
         End If
         If (Not (Me._ninthAdapter) Is Nothing) Then
-            Dim updatedRows() As Global.System.Data.DataRow = dataSet.GetItemTable7.Select(Nothing, Nothing, Global.System.Data.DataViewRowState.ModifiedCurrent)
+            Dim updatedRows() As Global.System.Data.DataRow = dataSet.GetTagsTable.Select(Nothing, Nothing, Global.System.Data.DataViewRowState.ModifiedCurrent)
             updatedRows = Me.GetRealUpdatedRows(updatedRows, allAddedRows)
             If ((Not (updatedRows) Is Nothing)  _
                         AndAlso (0 < updatedRows.Length)) Then
@@ -326,7 +326,7 @@ Partial Public NotInheritable Class TableAdapterManager2
             End If
         End If
         If (Not (Me._tenthAdapter) Is Nothing) Then
-            Dim updatedRows() As Global.System.Data.DataRow = dataSet.GetItemTable8.Select(Nothing, Nothing, Global.System.Data.DataViewRowState.ModifiedCurrent)
+            Dim updatedRows() As Global.System.Data.DataRow = dataSet.GetTextsTable.Select(Nothing, Nothing, Global.System.Data.DataViewRowState.ModifiedCurrent)
             updatedRows = Me.GetRealUpdatedRows(updatedRows, allAddedRows)
             If ((Not (updatedRows) Is Nothing)  _
                         AndAlso (0 < updatedRows.Length)) Then
@@ -335,7 +335,7 @@ Partial Public NotInheritable Class TableAdapterManager2
             End If
         End If
         If (Not (Me._eleventhAdapter) Is Nothing) Then
-            Dim updatedRows() As Global.System.Data.DataRow = dataSet.GetItemTable9.Select(Nothing, Nothing, Global.System.Data.DataViewRowState.ModifiedCurrent)
+            Dim updatedRows() As Global.System.Data.DataRow = dataSet.GetTweetsToSendListTable.Select(Nothing, Nothing, Global.System.Data.DataViewRowState.ModifiedCurrent)
             updatedRows = Me.GetRealUpdatedRows(updatedRows, allAddedRows)
             If ((Not (updatedRows) Is Nothing)  _
                         AndAlso (0 < updatedRows.Length)) Then
@@ -370,7 +370,7 @@ Partial Public NotInheritable Class TableAdapterManager2
             End If
         End If
         If (Not (Me._thirdAdapter) Is Nothing) Then
-            Dim addedRows() As Global.System.Data.DataRow = dataSet.GetItemTable1.Select(Nothing, Nothing, Global.System.Data.DataViewRowState.Added)
+            Dim addedRows() As Global.System.Data.DataRow = dataSet.GetFoldersTable.Select(Nothing, Nothing, Global.System.Data.DataViewRowState.Added)
             If ((Not (addedRows) Is Nothing)  _
                         AndAlso (0 < addedRows.Length)) Then
                 result = (result + Me._thirdAdapter.UpdateRows(addedRows))
@@ -378,7 +378,7 @@ Partial Public NotInheritable Class TableAdapterManager2
             End If
         End If
         If (Not (Me._fourthAdapter) Is Nothing) Then
-            Dim addedRows() As Global.System.Data.DataRow = dataSet.GetItemTable3.Select(Nothing, Nothing, Global.System.Data.DataViewRowState.Added)
+            Dim addedRows() As Global.System.Data.DataRow = dataSet.GetLicencesTable.Select(Nothing, Nothing, Global.System.Data.DataViewRowState.Added)
             If ((Not (addedRows) Is Nothing)  _
                         AndAlso (0 < addedRows.Length)) Then
                 result = (result + Me._fourthAdapter.UpdateRows(addedRows))
@@ -386,7 +386,7 @@ Partial Public NotInheritable Class TableAdapterManager2
             End If
         End If
         If (Not (Me._fifthAdapter) Is Nothing) Then
-            Dim addedRows() As Global.System.Data.DataRow = dataSet.GetItemTable4.Select(Nothing, Nothing, Global.System.Data.DataViewRowState.Added)
+            Dim addedRows() As Global.System.Data.DataRow = dataSet.GetMyCollectionTable.Select(Nothing, Nothing, Global.System.Data.DataViewRowState.Added)
             If ((Not (addedRows) Is Nothing)  _
                         AndAlso (0 < addedRows.Length)) Then
                 result = (result + Me._fifthAdapter.UpdateRows(addedRows))
@@ -394,7 +394,7 @@ Partial Public NotInheritable Class TableAdapterManager2
             End If
         End If
         If (Not (Me._sixthAdapter) Is Nothing) Then
-            Dim addedRows() As Global.System.Data.DataRow = dataSet.GetItemTable5.Select(Nothing, Nothing, Global.System.Data.DataViewRowState.Added)
+            Dim addedRows() As Global.System.Data.DataRow = dataSet.GetNewPicsTable.Select(Nothing, Nothing, Global.System.Data.DataViewRowState.Added)
             If ((Not (addedRows) Is Nothing)  _
                         AndAlso (0 < addedRows.Length)) Then
                 result = (result + Me._sixthAdapter.UpdateRows(addedRows))
@@ -402,7 +402,7 @@ Partial Public NotInheritable Class TableAdapterManager2
             End If
         End If
         If (Not (Me._seventhAdapter) Is Nothing) Then
-            Dim addedRows() As Global.System.Data.DataRow = dataSet.GetItemTable6.Select(Nothing, Nothing, Global.System.Data.DataViewRowState.Added)
+            Dim addedRows() As Global.System.Data.DataRow = dataSet.GetRetweeterTable.Select(Nothing, Nothing, Global.System.Data.DataViewRowState.Added)
             If ((Not (addedRows) Is Nothing)  _
                         AndAlso (0 < addedRows.Length)) Then
                 result = (result + Me._seventhAdapter.UpdateRows(addedRows))
@@ -410,7 +410,7 @@ Partial Public NotInheritable Class TableAdapterManager2
             End If
         End If
         If (Not (Me._eighthAdapter) Is Nothing) Then
-            Dim addedRows() As Global.System.Data.DataRow = dataSet.GetItemTable2.Select(Nothing, Nothing, Global.System.Data.DataViewRowState.Added)
+            Dim addedRows() As Global.System.Data.DataRow = dataSet.GetSystemSettingsTable.Select(Nothing, Nothing, Global.System.Data.DataViewRowState.Added)
             If ((Not (addedRows) Is Nothing)  _
                         AndAlso (0 < addedRows.Length)) Then
                 result = (result + Me._eighthAdapter.UpdateRows(addedRows))
@@ -418,7 +418,7 @@ Partial Public NotInheritable Class TableAdapterManager2
             End If
         End If
         If (Not (Me._ninthAdapter) Is Nothing) Then
-            Dim addedRows() As Global.System.Data.DataRow = dataSet.GetItemTable7.Select(Nothing, Nothing, Global.System.Data.DataViewRowState.Added)
+            Dim addedRows() As Global.System.Data.DataRow = dataSet.GetTagsTable.Select(Nothing, Nothing, Global.System.Data.DataViewRowState.Added)
             If ((Not (addedRows) Is Nothing)  _
                         AndAlso (0 < addedRows.Length)) Then
                 result = (result + Me._ninthAdapter.UpdateRows(addedRows))
@@ -426,7 +426,7 @@ Partial Public NotInheritable Class TableAdapterManager2
             End If
         End If
         If (Not (Me._tenthAdapter) Is Nothing) Then
-            Dim addedRows() As Global.System.Data.DataRow = dataSet.GetItemTable8.Select(Nothing, Nothing, Global.System.Data.DataViewRowState.Added)
+            Dim addedRows() As Global.System.Data.DataRow = dataSet.GetTextsTable.Select(Nothing, Nothing, Global.System.Data.DataViewRowState.Added)
             If ((Not (addedRows) Is Nothing)  _
                         AndAlso (0 < addedRows.Length)) Then
                 result = (result + Me._tenthAdapter.UpdateRows(addedRows))
@@ -434,7 +434,7 @@ Partial Public NotInheritable Class TableAdapterManager2
             End If
         End If
         If (Not (Me._eleventhAdapter) Is Nothing) Then
-            Dim addedRows() As Global.System.Data.DataRow = dataSet.GetItemTable9.Select(Nothing, Nothing, Global.System.Data.DataViewRowState.Added)
+            Dim addedRows() As Global.System.Data.DataRow = dataSet.GetTweetsToSendListTable.Select(Nothing, Nothing, Global.System.Data.DataViewRowState.Added)
             If ((Not (addedRows) Is Nothing)  _
                         AndAlso (0 < addedRows.Length)) Then
                 result = (result + Me._eleventhAdapter.UpdateRows(addedRows))
@@ -452,7 +452,7 @@ Partial Public NotInheritable Class TableAdapterManager2
     Private Function UpdateDeletedRows(ByVal dataSet As Global.WpfApplication1.DbDataSet1, ByVal allChangedRows As Global.System.Collections.Generic.List(Of Global.System.Data.DataRow)) As Integer
         Dim result As Integer = 0
         If (Not (Me._eleventhAdapter) Is Nothing) Then
-            Dim deletedRows() As Global.System.Data.DataRow = dataSet.GetItemTable9.Select(Nothing, Nothing, Global.System.Data.DataViewRowState.Deleted)
+            Dim deletedRows() As Global.System.Data.DataRow = dataSet.GetTweetsToSendListTable.Select(Nothing, Nothing, Global.System.Data.DataViewRowState.Deleted)
             If ((Not (deletedRows) Is Nothing)  _
                         AndAlso (0 < deletedRows.Length)) Then
                 result = (result + Me._eleventhAdapter.UpdateRows(deletedRows))
@@ -460,7 +460,7 @@ Partial Public NotInheritable Class TableAdapterManager2
             End If
         End If
         If (Not (Me._tenthAdapter) Is Nothing) Then
-            Dim deletedRows() As Global.System.Data.DataRow = dataSet.GetItemTable8.Select(Nothing, Nothing, Global.System.Data.DataViewRowState.Deleted)
+            Dim deletedRows() As Global.System.Data.DataRow = dataSet.GetTextsTable.Select(Nothing, Nothing, Global.System.Data.DataViewRowState.Deleted)
             If ((Not (deletedRows) Is Nothing)  _
                         AndAlso (0 < deletedRows.Length)) Then
                 result = (result + Me._tenthAdapter.UpdateRows(deletedRows))
@@ -468,7 +468,7 @@ Partial Public NotInheritable Class TableAdapterManager2
             End If
         End If
         If (Not (Me._ninthAdapter) Is Nothing) Then
-            Dim deletedRows() As Global.System.Data.DataRow = dataSet.GetItemTable7.Select(Nothing, Nothing, Global.System.Data.DataViewRowState.Deleted)
+            Dim deletedRows() As Global.System.Data.DataRow = dataSet.GetTagsTable.Select(Nothing, Nothing, Global.System.Data.DataViewRowState.Deleted)
             If ((Not (deletedRows) Is Nothing)  _
                         AndAlso (0 < deletedRows.Length)) Then
                 result = (result + Me._ninthAdapter.UpdateRows(deletedRows))
@@ -476,7 +476,7 @@ Partial Public NotInheritable Class TableAdapterManager2
             End If
         End If
         If (Not (Me._eighthAdapter) Is Nothing) Then
-            Dim deletedRows() As Global.System.Data.DataRow = dataSet.GetItemTable2.Select(Nothing, Nothing, Global.System.Data.DataViewRowState.Deleted)
+            Dim deletedRows() As Global.System.Data.DataRow = dataSet.GetSystemSettingsTable.Select(Nothing, Nothing, Global.System.Data.DataViewRowState.Deleted)
             If ((Not (deletedRows) Is Nothing)  _
                         AndAlso (0 < deletedRows.Length)) Then
                 result = (result + Me._eighthAdapter.UpdateRows(deletedRows))
@@ -484,7 +484,7 @@ Partial Public NotInheritable Class TableAdapterManager2
             End If
         End If
         If (Not (Me._seventhAdapter) Is Nothing) Then
-            Dim deletedRows() As Global.System.Data.DataRow = dataSet.GetItemTable6.Select(Nothing, Nothing, Global.System.Data.DataViewRowState.Deleted)
+            Dim deletedRows() As Global.System.Data.DataRow = dataSet.GetRetweeterTable.Select(Nothing, Nothing, Global.System.Data.DataViewRowState.Deleted)
             If ((Not (deletedRows) Is Nothing)  _
                         AndAlso (0 < deletedRows.Length)) Then
                 result = (result + Me._seventhAdapter.UpdateRows(deletedRows))
@@ -492,7 +492,7 @@ Partial Public NotInheritable Class TableAdapterManager2
             End If
         End If
         If (Not (Me._sixthAdapter) Is Nothing) Then
-            Dim deletedRows() As Global.System.Data.DataRow = dataSet.GetItemTable5.Select(Nothing, Nothing, Global.System.Data.DataViewRowState.Deleted)
+            Dim deletedRows() As Global.System.Data.DataRow = dataSet.GetNewPicsTable.Select(Nothing, Nothing, Global.System.Data.DataViewRowState.Deleted)
             If ((Not (deletedRows) Is Nothing)  _
                         AndAlso (0 < deletedRows.Length)) Then
                 result = (result + Me._sixthAdapter.UpdateRows(deletedRows))
@@ -500,7 +500,7 @@ Partial Public NotInheritable Class TableAdapterManager2
             End If
         End If
         If (Not (Me._fifthAdapter) Is Nothing) Then
-            Dim deletedRows() As Global.System.Data.DataRow = dataSet.GetItemTable4.Select(Nothing, Nothing, Global.System.Data.DataViewRowState.Deleted)
+            Dim deletedRows() As Global.System.Data.DataRow = dataSet.GetMyCollectionTable.Select(Nothing, Nothing, Global.System.Data.DataViewRowState.Deleted)
             If ((Not (deletedRows) Is Nothing)  _
                         AndAlso (0 < deletedRows.Length)) Then
                 result = (result + Me._fifthAdapter.UpdateRows(deletedRows))
@@ -508,7 +508,7 @@ Partial Public NotInheritable Class TableAdapterManager2
             End If
         End If
         If (Not (Me._fourthAdapter) Is Nothing) Then
-            Dim deletedRows() As Global.System.Data.DataRow = dataSet.GetItemTable3.Select(Nothing, Nothing, Global.System.Data.DataViewRowState.Deleted)
+            Dim deletedRows() As Global.System.Data.DataRow = dataSet.GetLicencesTable.Select(Nothing, Nothing, Global.System.Data.DataViewRowState.Deleted)
             If ((Not (deletedRows) Is Nothing)  _
                         AndAlso (0 < deletedRows.Length)) Then
                 result = (result + Me._fourthAdapter.UpdateRows(deletedRows))
@@ -516,7 +516,7 @@ Partial Public NotInheritable Class TableAdapterManager2
             End If
         End If
         If (Not (Me._thirdAdapter) Is Nothing) Then
-            Dim deletedRows() As Global.System.Data.DataRow = dataSet.GetItemTable1.Select(Nothing, Nothing, Global.System.Data.DataViewRowState.Deleted)
+            Dim deletedRows() As Global.System.Data.DataRow = dataSet.GetFoldersTable.Select(Nothing, Nothing, Global.System.Data.DataViewRowState.Deleted)
             If ((Not (deletedRows) Is Nothing)  _
                         AndAlso (0 < deletedRows.Length)) Then
                 result = (result + Me._thirdAdapter.UpdateRows(deletedRows))
