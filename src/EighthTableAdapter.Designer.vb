@@ -6,7 +6,7 @@
  Global.System.ComponentModel.DataObjectAttribute(true),  _
  Global.System.ComponentModel.Design.HelpKeywordAttribute("vs.data.TableAdapter"),  _
  Global.System.ComponentModel.ToolboxItem(true)>  _
-Public NotInheritable Class EighthTableAdapter
+Public NotInheritable Class TagsTableAdapter
     Inherits Global.System.ComponentModel.Component
     
     Private WithEvents _adapter As Global.System.Data.SqlServerCe.SqlCeDataAdapter

@@ -6,7 +6,7 @@
  Global.System.ComponentModel.Design.HelpKeywordAttribute("vs.data.TableAdapter"),  _
  Global.System.ComponentModel.ToolboxItem(true),  _
  Global.System.ComponentModel.DataObjectAttribute(true)>  _
-Public NotInheritable Class FifthTableAdapter
+Public NotInheritable Class DbDataSet1MyCollectionTableAdapter
     Inherits Global.System.ComponentModel.Component
     
     Private WithEvents _adapter As Global.System.Data.SqlServerCe.SqlCeDataAdapter

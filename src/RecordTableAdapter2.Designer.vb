@@ -6,7 +6,7 @@
  Global.System.ComponentModel.ToolboxItem(true),  _
  Global.System.ComponentModel.Design.HelpKeywordAttribute("vs.data.TableAdapter"),  _
  Global.System.ComponentModel.DataObjectAttribute(true)>  _
-Public NotInheritable Class RecordTableAdapter2
+Public NotInheritable Class DbDataSet1NewPicsTableAdapter
     Inherits Global.System.ComponentModel.Component
     
     Private WithEvents _adapter As Global.System.Data.SqlServerCe.SqlCeDataAdapter

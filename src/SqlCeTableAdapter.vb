@@ -8,7 +8,7 @@ Imports System.Data.SqlServerCe
  Designer("Microsoft.VSDesigner.DataSource.Design.TableAdapterDesigner, Microsoft.VSDesigner, Version=10.0.0.0, Culture=neutral, PublicKeyToken=b03f5f7f11d50a3a"),
  HelpKeyword("vs.data.TableAdapter"),
  ToolboxItem(True)>
-Public NotInheritable Class SqlCeTableAdapter
+Public NotInheritable Class SystemSettingsTableAdapter
     Inherits Component
 
     Private WithEvents _adapter As SqlCeDataAdapter

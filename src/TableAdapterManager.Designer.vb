@@ -10,25 +10,25 @@ Partial Public NotInheritable Class TableAdapterManager
     
     Private _updateOrder As UpdateOrder
     
-    Private _firstTableAdapter As FirstTableAdapter
+    Private _firstTableAdapter As AccountsTableAdapter
     
-    Private _dbTableAdapter As DbTableAdapter
+    Private _dbTableAdapter As DownloadListTableAdapter
     
-    Private _recordTableAdapter As RecordTableAdapter
+    Private _recordTableAdapter As FoldersTableAdapter
     
-    Private _itemTableAdapter As ItemTableAdapter
+    Private _itemTableAdapter As LicencesTableAdapter
     
-    Private _ceTableAdapter As CeTableAdapter
+    Private _ceTableAdapter As MyCollectionTableAdapter
     
-    Private _textsTableAdapter As TextsTableAdapter
+    Private _textsTableAdapter As NewPicsTableAdapter
     
-    Private _sqlCeTableAdapter As SqlCeTableAdapter
+    Private _sqlCeTableAdapter As SystemSettingsTableAdapter
     
-    Private _eighthTableAdapter As EighthTableAdapter
+    Private _eighthTableAdapter As TagsTableAdapter
     
-    Private _ninthTableAdapter As NinthTableAdapter
+    Private _ninthTableAdapter As TextsTableAdapter
     
-    Private _tenthTableAdapter As TenthTableAdapter
+    Private _tenthTableAdapter As TweetsToSendListTableAdapter
     
     Private _backupDataSetBeforeUpdate As Boolean
     
@@ -42,83 +42,83 @@ Partial Public NotInheritable Class TableAdapterManager
         Me._updateOrder = value
     End Sub
     
-    Public Function GetFirstAdapter() As FirstTableAdapter
+    Public Function GetAccountsAdapter() As AccountsTableAdapter
         Return Me._firstTableAdapter
     End Function
     
-    Public Sub SetFirstAdapter(ByVal value As FirstTableAdapter)
+    Public Sub SetAccountsAdapter(ByVal value As AccountsTableAdapter)
         Me._firstTableAdapter = value
     End Sub
     
-    Public Function GetSecondAdapter() As DbTableAdapter
+    Public Function GetDownloadListAdapter() As DownloadListTableAdapter
         Return Me._dbTableAdapter
     End Function
     
-    Public Sub SetSecondAdapter(ByVal value As DbTableAdapter)
+    Public Sub SetDownloadListAdapter(ByVal value As DownloadListTableAdapter)
         Me._dbTableAdapter = value
     End Sub
     
-    Public Function GetThirdAdapter() As RecordTableAdapter
+    Public Function GetFoldersAdapter() As FoldersTableAdapter
         Return Me._recordTableAdapter
     End Function
     
-    Public Sub SetThirdAdapter(ByVal value As RecordTableAdapter)
+    Public Sub SetFoldersAdapter(ByVal value As FoldersTableAdapter)
         Me._recordTableAdapter = value
     End Sub
     
-    Public Function GetFourthAdapter() As ItemTableAdapter
+    Public Function GetLicencesAdapter() As LicencesTableAdapter
         Return Me._itemTableAdapter
     End Function
     
-    Public Sub SetFourthAdapter(ByVal value As ItemTableAdapter)
+    Public Sub SetLicencesAdapter(ByVal value As LicencesTableAdapter)
         Me._itemTableAdapter = value
     End Sub
     
-    Public Function GetFifthAdapter() As CeTableAdapter
+    Public Function GetMyCollectionAdapter() As MyCollectionTableAdapter
         Return Me._ceTableAdapter
     End Function
     
-    Public Sub SetFifthAdapter(ByVal value As CeTableAdapter)
+    Public Sub SetMyCollectionAdapter(ByVal value As MyCollectionTableAdapter)
         Me._ceTableAdapter = value
     End Sub
     
-    Public Function GetSixthAdapter() As TextsTableAdapter
+    Public Function GetNewPicsAdapter() As NewPicsTableAdapter
         Return Me._textsTableAdapter
     End Function
     
-    Public Sub SetSixthAdapter(ByVal value As TextsTableAdapter)
+    Public Sub SetNewPicsAdapter(ByVal value As NewPicsTableAdapter)
         Me._textsTableAdapter = value
     End Sub
     
-    Public Function GetSeventhAdapter() As SqlCeTableAdapter
+    Public Function GetSystemSettingsAdapter() As SystemSettingsTableAdapter
         Return Me._sqlCeTableAdapter
     End Function
     
-    Public Sub SetSeventhAdapter(ByVal value As SqlCeTableAdapter)
+    Public Sub SetSystemSettingsAdapter(ByVal value As SystemSettingsTableAdapter)
         Me._sqlCeTableAdapter = value
     End Sub
     
-    Public Function GetEighthAdapter() As EighthTableAdapter
+    Public Function GetTagsAdapter() As TagsTableAdapter
         Return Me._eighthTableAdapter
     End Function
     
-    Public Sub SetEighthAdapter(ByVal value As EighthTableAdapter)
+    Public Sub SetTagsAdapter(ByVal value As TagsTableAdapter)
         Me._eighthTableAdapter = value
     End Sub
     
-    Public Function GetNinthAdapter() As NinthTableAdapter
+    Public Function GetTextsAdapter() As TextsTableAdapter
         Return Me._ninthTableAdapter
     End Function
     
-    Public Sub SetNinthAdapter(ByVal value As NinthTableAdapter)
+    Public Sub SetTextsAdapter(ByVal value As TextsTableAdapter)
         Me._ninthTableAdapter = value
     End Sub
     
-    Public Function GetTenthAdapter() As TenthTableAdapter
+    Public Function GetTweetsToSendListAdapter() As TweetsToSendListTableAdapter
         Return Me._tenthTableAdapter
     End Function
     
-    Public Sub SetTenthAdapter(ByVal value As TenthTableAdapter)
+    Public Sub SetTweetsToSendListAdapter(ByVal value As TweetsToSendListTableAdapter)
         Me._tenthTableAdapter = value
     End Sub
     

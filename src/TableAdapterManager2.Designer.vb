@@ -5,32 +5,32 @@ Option Explicit On
 <Global.System.ComponentModel.ToolboxItem(True),  _
  Global.System.ComponentModel.DesignerAttribute("Microsoft.VSDesigner.DataSource.Design.TableAdapterManagerDesigner, Microsoft.VSDesigner, Version=10.0.0.0, Culture=neutral, PublicKeyToken=b03f5f7f11d50a3a"),  _
  Global.System.ComponentModel.Design.HelpKeywordAttribute("vs.data.TableAdapterManager")>  _
-Partial Public NotInheritable Class TableAdapterManager2
+Partial Public NotInheritable Class DbDataSet1TableAdapterManager
     Inherits Global.System.ComponentModel.Component
     
     Private _updateOrder As UpdateOrder
     
-    Private _firstAdapter As FirstTableAdapter
+    Private _firstAdapter As AccountsTableAdapter
     
-    Private _secondAdapter As DbTableAdapter
+    Private _secondAdapter As DownloadListTableAdapter
     
-    Private _thirdAdapter As RecordTableAdapter
+    Private _thirdAdapter As FoldersTableAdapter
     
-    Private _fourthAdapter As ItemTableAdapter
+    Private _fourthAdapter As LicencesTableAdapter
     
-    Private _fifthAdapter As FifthTableAdapter
+    Private _fifthAdapter As DbDataSet1MyCollectionTableAdapter
     
-    Private _sixthAdapter As RecordTableAdapter2
+    Private _sixthAdapter As DbDataSet1NewPicsTableAdapter
     
-    Private _seventhAdapter As RecordTableAdapter3
+    Private _seventhAdapter As DbDataSet1RetweeterTableAdapter
     
-    Private _eighthAdapter As RecordTableAdapter4
+    Private _eighthAdapter As DbDataSet1SystemSettingsTableAdapter
     
-    Private _ninthAdapter As NinthTableAdapter2
+    Private _ninthAdapter As DbDataSet1TagsTableAdapter
     
-    Private _tenthAdapter As TenthTableAdapter2
+    Private _tenthAdapter As DbDataSet1TextsTableAdapter
     
-    Private _eleventhAdapter As EleventhTableAdapter
+    Private _eleventhAdapter As DbDataSet1TweetsToSendListTableAdapter
     
     Private _keepBackup As Boolean
     
@@ -48,91 +48,91 @@ Partial Public NotInheritable Class TableAdapterManager2
         Me._updateOrder = value
     End Sub
     
-    Public Function GetFirstAdapter() As FirstTableAdapter
+    Public Function GetAccountsAdapter() As AccountsTableAdapter
         Return Me._firstAdapter
     End Function
     
-    Public Sub SetFirstAdapter(ByVal value As FirstTableAdapter)
+    Public Sub SetAccountsAdapter(ByVal value As AccountsTableAdapter)
         Me._firstAdapter = value
     End Sub
     
-    Public Function GetSecondAdapter() As DbTableAdapter
+    Public Function GetDownloadListAdapter() As DownloadListTableAdapter
         Return Me._secondAdapter
     End Function
     
-    Public Sub SetSecondAdapter(ByVal value As DbTableAdapter)
+    Public Sub SetDownloadListAdapter(ByVal value As DownloadListTableAdapter)
         Me._secondAdapter = value
     End Sub
     
-    Public Function GetThirdAdapter() As RecordTableAdapter
+    Public Function GetFoldersAdapter() As FoldersTableAdapter
         Return Me._thirdAdapter
     End Function
     
-    Public Sub SetThirdAdapter(ByVal value As RecordTableAdapter)
+    Public Sub SetFoldersAdapter(ByVal value As FoldersTableAdapter)
         Me._thirdAdapter = value
     End Sub
     
-    Public Function GetFourthAdapter() As ItemTableAdapter
+    Public Function GetLicencesAdapter() As LicencesTableAdapter
         Return Me._fourthAdapter
     End Function
     
-    Public Sub SetFourthAdapter(ByVal value As ItemTableAdapter)
+    Public Sub SetLicencesAdapter(ByVal value As LicencesTableAdapter)
         Me._fourthAdapter = value
     End Sub
     
-    Public Function GetFifthAdapter() As FifthTableAdapter
+    Public Function GetMyCollectionAdapter() As DbDataSet1MyCollectionTableAdapter
         Return Me._fifthAdapter
     End Function
     
-    Public Sub SetFifthAdapter(ByVal value As FifthTableAdapter)
+    Public Sub SetMyCollectionAdapter(ByVal value As DbDataSet1MyCollectionTableAdapter)
         Me._fifthAdapter = value
     End Sub
     
-    Public Function GetSixthAdapter() As RecordTableAdapter2
+    Public Function GetNewPicsAdapter() As DbDataSet1NewPicsTableAdapter
         Return Me._sixthAdapter
     End Function
     
-    Public Sub SetSixthAdapter(ByVal value As RecordTableAdapter2)
+    Public Sub SetNewPicsAdapter(ByVal value As DbDataSet1NewPicsTableAdapter)
         Me._sixthAdapter = value
     End Sub
     
-    Public Function GetSeventhAdapter() As RecordTableAdapter3
+    Public Function GetRetweeterAdapter() As DbDataSet1RetweeterTableAdapter
         Return Me._seventhAdapter
     End Function
     
-    Public Sub SetSeventhAdapter(ByVal value As RecordTableAdapter3)
+    Public Sub SetRetweeterAdapter(ByVal value As DbDataSet1RetweeterTableAdapter)
         Me._seventhAdapter = value
     End Sub
     
-    Public Function GetEighthAdapter() As RecordTableAdapter4
+    Public Function GetSystemSettingsAdapter() As DbDataSet1SystemSettingsTableAdapter
         Return Me._eighthAdapter
     End Function
     
-    Public Sub SetEighthAdapter(ByVal value As RecordTableAdapter4)
+    Public Sub SetSystemSettingsAdapter(ByVal value As DbDataSet1SystemSettingsTableAdapter)
         Me._eighthAdapter = value
     End Sub
     
-    Public Function GetNinthAdapter() As NinthTableAdapter2
+    Public Function GetTagsAdapter() As DbDataSet1TagsTableAdapter
         Return Me._ninthAdapter
     End Function
     
-    Public Sub SetNinthAdapter(ByVal value As NinthTableAdapter2)
+    Public Sub SetTagsAdapter(ByVal value As DbDataSet1TagsTableAdapter)
         Me._ninthAdapter = value
     End Sub
     
-    Public Function GetTenthAdapter() As TenthTableAdapter2
+    Public Function GetTextsAdapter() As DbDataSet1TextsTableAdapter
         Return Me._tenthAdapter
     End Function
     
-    Public Sub SetTenthAdapter(ByVal value As TenthTableAdapter2)
+    Public Sub SetTextsAdapter(ByVal value As DbDataSet1TextsTableAdapter)
         Me._tenthAdapter = value
     End Sub
     
-    Public Function GetEleventhAdapter() As EleventhTableAdapter
+    Public Function GetTweetsToSendListAdapter() As DbDataSet1TweetsToSendListTableAdapter
         Return Me._eleventhAdapter
     End Function
     
-    Public Sub SetEleventhAdapter(ByVal value As EleventhTableAdapter)
+    Public Sub SetTweetsToSendListAdapter(ByVal value As DbDataSet1TweetsToSendListTableAdapter)
         Me._eleventhAdapter = value
     End Sub
     

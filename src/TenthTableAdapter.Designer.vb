@@ -9,7 +9,7 @@ Option Explicit On
  Global.System.ComponentModel.DesignerAttribute("Microsoft.VSDesigner.DataSource.Design.TableAdapterDesigner, Microsoft.VSDesigner"& _ 
     ", Version=10.0.0.0, Culture=neutral, PublicKeyToken=b03f5f7f11d50a3a"),  _
  Global.System.ComponentModel.Design.HelpKeywordAttribute("vs.data.TableAdapter")>  _
-Public NotInheritable Class TenthTableAdapter
+Public NotInheritable Class TweetsToSendListTableAdapter
     Inherits Global.System.ComponentModel.Component
     
     Private WithEvents _adapter As Global.System.Data.SqlServerCe.SqlCeDataAdapter

@@ -6,7 +6,7 @@ Option Explicit On
  Global.System.ComponentModel.Design.HelpKeywordAttribute("vs.data.TableAdapter"),  _
  Global.System.ComponentModel.DesignerAttribute("Microsoft.VSDesigner.DataSource.Design.TableAdapterDesigner, Microsoft.VSDesigner"& _ 
     ", Version=10.0.0.0, Culture=neutral, PublicKeyToken=b03f5f7f11d50a3a")>  _
-Public NotInheritable Class TenthTableAdapter2
+Public NotInheritable Class DbDataSet1TextsTableAdapter
     Inherits Global.System.ComponentModel.Component
     
     Private WithEvents _adapter As Global.System.Data.SqlServerCe.SqlCeDataAdapter
