@@ -165,7 +165,7 @@ Public NotInheritable Class MyCollectionTableAdapter
      Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0"),  _
      Global.System.ComponentModel.Design.HelpKeywordAttribute("vs.data.TableAdapter"),  _
      Global.System.ComponentModel.DataObjectMethodAttribute(Global.System.ComponentModel.DataObjectMethodType.Fill, true)>  _
-    Public Function Fill3(ByVal dataTable As Global.WpfApplication1.DbDataSet.MyCollectionDataTable) As Integer
+    Public Function Fill(ByVal dataTable As Global.WpfApplication1.DbDataSet.MyCollectionDataTable) As Integer
         Me.GetAdapter.SelectCommand = Me.GetCommands(0)
         If (Me.ClearBeforeFill = true) Then
             dataTable.Clear

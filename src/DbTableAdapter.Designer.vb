@@ -161,7 +161,7 @@ Public NotInheritable Class DownloadListTableAdapter
      Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0"),  _
      Global.System.ComponentModel.Design.HelpKeywordAttribute("vs.data.TableAdapter"),  _
      Global.System.ComponentModel.DataObjectMethodAttribute(Global.System.ComponentModel.DataObjectMethodType.Fill, true)>  _
-    Public Function Fill2(ByVal dataTable As Global.WpfApplication1.DbDataSet.DownloadListTable) As Integer
+    Public Function Fill(ByVal dataTable As Global.WpfApplication1.DbDataSet.DownloadListTable) As Integer
         Me.EnsureAdapter.SelectCommand = Me.GetCommands()(0)
         If (Me.GetClearBeforeFill = true) Then
             dataTable.Clear

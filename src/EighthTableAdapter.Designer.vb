@@ -160,7 +160,7 @@ Public NotInheritable Class TagsTableAdapter
      Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
      Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0"),  _
      Global.System.ComponentModel.DataObjectMethodAttribute(Global.System.ComponentModel.DataObjectMethodType.Fill, true)>  _
-    Public Function Fill7(ByVal dataTable As Global.WpfApplication1.DbDataSet.TagsDataTable) As Integer
+    Public Function Fill(ByVal dataTable As Global.WpfApplication1.DbDataSet.TagsDataTable) As Integer
         Me.GetDataAdapter().SelectCommand = Me.GetCommands()(0)
         If Me.GetClearBeforeFill() Then
             dataTable.Clear

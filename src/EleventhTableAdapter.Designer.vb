@@ -168,7 +168,7 @@ Public NotInheritable Class DbDataSet1TweetsToSendListTableAdapter
      Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0"),  _
      Global.System.ComponentModel.Design.HelpKeywordAttribute("vs.data.TableAdapter"),  _
      Global.System.ComponentModel.DataObjectMethodAttribute(Global.System.ComponentModel.DataObjectMethodType.Fill, true)>  _
-    Public Function Fill5(ByVal dataTable As Global.WpfApplication1.DbDataSet1.TweetsToSendListDataTable) As Integer
+    Public Function Fill(ByVal dataTable As Global.WpfApplication1.DbDataSet1.TweetsToSendListDataTable) As Integer
         Me.GetDataAdapter().SelectCommand = Me.GetCommands()(0)
         If (Me.GetClearBeforeFill() = true) Then
             dataTable.Clear

@@ -181,7 +181,7 @@ Public NotInheritable Class AccountsTableAdapter
      Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0"),  _
      Global.System.ComponentModel.Design.HelpKeywordAttribute("vs.data.TableAdapter"),  _
      Global.System.ComponentModel.DataObjectMethodAttribute(Global.System.ComponentModel.DataObjectMethodType.Fill, true)>  _
-    Public Overloads Function Fill6(ByVal dataTable As Global.WpfApplication1.DbDataSet.AccountsDataTable) As Integer
+    Public Overloads Function Fill(ByVal dataTable As Global.WpfApplication1.DbDataSet.AccountsDataTable) As Integer
         Me.RequireAdapter.SelectCommand = Me.GetCommands()(0)
         If (Me.GetClearBeforeFill = true) Then
             dataTable.Clear

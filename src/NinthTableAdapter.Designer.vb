@@ -186,7 +186,7 @@ Public NotInheritable Class TextsTableAdapter
      Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0"),  _
      Global.System.ComponentModel.Design.HelpKeywordAttribute("vs.data.TableAdapter"),  _
      Global.System.ComponentModel.DataObjectMethodAttribute(Global.System.ComponentModel.DataObjectMethodType.Fill, true)>  _
-    Public Function Fill9(ByVal dataTable As Global.WpfApplication1.DbDataSet.TextsDataTable) As Integer
+    Public Function Fill(ByVal dataTable As Global.WpfApplication1.DbDataSet.TextsDataTable) As Integer
         Me.GetDataAdapter().SelectCommand = Me.Commands(0)
         If (Me.ClearBeforeFill = true) Then
             dataTable.Clear
@@ -209,7 +209,7 @@ Public NotInheritable Class TextsTableAdapter
     <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
      Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0"),  _
      Global.System.ComponentModel.Design.HelpKeywordAttribute("vs.data.TableAdapter")>  _
-    Public Function Update5(ByVal dataTable As Global.WpfApplication1.DbDataSet.TextsDataTable) As Integer
+    Public Function Update(ByVal dataTable As Global.WpfApplication1.DbDataSet.TextsDataTable) As Integer
         Return Me.GetDataAdapter().Update(dataTable)
     End Function
     
@@ -223,19 +223,19 @@ Public NotInheritable Class TextsTableAdapter
     <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
      Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0"),  _
      Global.System.ComponentModel.Design.HelpKeywordAttribute("vs.data.TableAdapter")>  _
-    Public Function Update4(ByVal dataRow As Global.System.Data.DataRow) As Integer
+    Public Function Update(ByVal dataRow As Global.System.Data.DataRow) As Integer
         Return Me.GetDataAdapter().Update(New Global.System.Data.DataRow() {dataRow})
     End Function
     
     <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
      Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0"),  _
      Global.System.ComponentModel.Design.HelpKeywordAttribute("vs.data.TableAdapter")>  _
-    Public Function Update6(ByVal dataRows() As Global.System.Data.DataRow) As Integer
+    Public Function Update(ByVal dataRows() As Global.System.Data.DataRow) As Integer
         Return Me.GetDataAdapter().Update(dataRows)
     End Function
     
     Public Function UpdateRows(ByVal dataRows() As Global.System.Data.DataRow) As Integer
-        Return Me.Update6(dataRows)
+        Return Me.Update(dataRows)
     End Function
     
     <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
@@ -293,7 +293,7 @@ Public NotInheritable Class TextsTableAdapter
      Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0"),  _
      Global.System.ComponentModel.Design.HelpKeywordAttribute("vs.data.TableAdapter"),  _
      Global.System.ComponentModel.DataObjectMethodAttribute(Global.System.ComponentModel.DataObjectMethodType.Update, true)>  _
-    Public Function Update3(ByVal cd As String, ByVal artist As String, ByVal Original_id As Long) As Integer
+    Public Function Update(ByVal cd As String, ByVal artist As String, ByVal Original_id As Long) As Integer
         If (cd Is Nothing) Then
             Throw New Global.System.ArgumentNullException("cd")
         Else

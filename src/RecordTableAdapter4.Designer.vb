@@ -189,7 +189,7 @@ Public NotInheritable Class DbDataSet1SystemSettingsTableAdapter
      Global.System.ComponentModel.DataObjectMethodAttribute(Global.System.ComponentModel.DataObjectMethodType.Fill, true),  _
      Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0"),  _
      Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
-    Public Function Fill4(ByVal dataTable As WpfApplication1.DbDataSet1.SystemSettingsDataTable) As Integer
+    Public Function Fill(ByVal dataTable As WpfApplication1.DbDataSet1.SystemSettingsDataTable) As Integer
         Me.GetAdapter.SelectCommand = Me.GetCommands(0)
         If (Me.ClearBeforeFill = true) Then
             dataTable.Clear
@@ -308,7 +308,7 @@ Public NotInheritable Class DbDataSet1SystemSettingsTableAdapter
      Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
      Global.System.ComponentModel.DataObjectMethodAttribute(Global.System.ComponentModel.DataObjectMethodType.Update, true),  _
      Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-    Public Function Update2(ByVal twInteraction As Global.System.Nullable(Of Integer), ByVal twBet As Global.System.Nullable(Of Integer), ByVal twFav As Global.System.Nullable(Of Integer), ByVal twRetw As Global.System.Nullable(Of Integer), ByVal twUtente As Integer, ByVal twTesto As String, ByVal Original_Id As Long) As Integer
+    Public Function UpdateRecord(ByVal twInteraction As Global.System.Nullable(Of Integer), ByVal twBet As Global.System.Nullable(Of Integer), ByVal twFav As Global.System.Nullable(Of Integer), ByVal twRetw As Global.System.Nullable(Of Integer), ByVal twUtente As Integer, ByVal twTesto As String, ByVal Original_Id As Long) As Integer
         If (twInteraction.HasValue = true) Then
             Me.GetAdapter.UpdateCommand.Parameters(0).Value = CType(twInteraction.Value,Integer)
         Else
