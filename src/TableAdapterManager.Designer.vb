@@ -20,7 +20,7 @@ Partial Public NotInheritable Class TableAdapterManager
     
     Private _ceTableAdapter As MyCollectionTableAdapter
     
-    Private _textsTableAdapter As NewPicsTableAdapter
+    Private _newPicsTableAdapter As NewPicsTableAdapter
     
     Private _sqlCeTableAdapter As SystemSettingsTableAdapter
     
@@ -83,11 +83,11 @@ Partial Public NotInheritable Class TableAdapterManager
     End Sub
     
     Public Function GetNewPicsAdapter() As NewPicsTableAdapter
-        Return Me._textsTableAdapter
+        Return Me._newPicsTableAdapter
     End Function
     
     Public Sub SetNewPicsAdapter(ByVal value As NewPicsTableAdapter)
-        Me._textsTableAdapter = value
+        Me._newPicsTableAdapter = value
     End Sub
     
     Public Function GetSystemSettingsAdapter() As SystemSettingsTableAdapter
@@ -154,9 +154,9 @@ Partial Public NotInheritable Class TableAdapterManager
                     AndAlso (Not (Me._ceTableAdapter.Connection) Is Nothing)) Then
             Return Me._ceTableAdapter.Connection
         End If
-        If ((Not (Me._textsTableAdapter) Is Nothing)  _
-                    AndAlso (Not (Me._textsTableAdapter.GetConnection()) Is Nothing)) Then
-            Return Me._textsTableAdapter.GetConnection()
+        If ((Not (Me._newPicsTableAdapter) Is Nothing)  _
+                    AndAlso (Not (Me._newPicsTableAdapter.GetConnection()) Is Nothing)) Then
+            Return Me._newPicsTableAdapter.GetConnection()
         End If
         If ((Not (Me._sqlCeTableAdapter) Is Nothing)  _
                     AndAlso (Not (Me._sqlCeTableAdapter.GetConnection()) Is Nothing)) Then
@@ -198,7 +198,7 @@ Partial Public NotInheritable Class TableAdapterManager
         If (Not (Me._ceTableAdapter) Is Nothing) Then
             count = (count + 1)
         End If
-        If (Not (Me._textsTableAdapter) Is Nothing) Then
+        If (Not (Me._newPicsTableAdapter) Is Nothing) Then
             count = (count + 1)
         End If
         If (Not (Me._sqlCeTableAdapter) Is Nothing) Then
@@ -268,12 +268,12 @@ Partial Public NotInheritable Class TableAdapterManager
                 allChangedRows.AddRange(updatedRows)
             End If
         End If
-        If (Not (Me._textsTableAdapter) Is Nothing) Then
+        If (Not (Me._newPicsTableAdapter) Is Nothing) Then
             Dim updatedRows() As Global.System.Data.DataRow = dataSet.GetNewPics().Select(Nothing, Nothing, Global.System.Data.DataViewRowState.ModifiedCurrent)
             updatedRows = Me.GetRealUpdatedRows(updatedRows, allAddedRows)
             If ((Not (updatedRows) Is Nothing)  _
                         AndAlso (0 < updatedRows.Length)) Then
-                result = (result + Me._textsTableAdapter.UpdateRows(updatedRows))
+                result = (result + Me._newPicsTableAdapter.UpdateRows(updatedRows))
                 allChangedRows.AddRange(updatedRows)
             End If
         End If
@@ -363,11 +363,11 @@ Partial Public NotInheritable Class TableAdapterManager
                 allAddedRows.AddRange(addedRows)
             End If
         End If
-        If (Not (Me._textsTableAdapter) Is Nothing) Then
+        If (Not (Me._newPicsTableAdapter) Is Nothing) Then
             Dim addedRows() As Global.System.Data.DataRow = dataSet.GetNewPics().Select(Nothing, Nothing, Global.System.Data.DataViewRowState.Added)
             If ((Not (addedRows) Is Nothing)  _
                         AndAlso (0 < addedRows.Length)) Then
-                result = (result + Me._textsTableAdapter.UpdateRows(addedRows))
+                result = (result + Me._newPicsTableAdapter.UpdateRows(addedRows))
                 allAddedRows.AddRange(addedRows)
             End If
         End If
@@ -445,11 +445,11 @@ Partial Public NotInheritable Class TableAdapterManager
                 allChangedRows.AddRange(deletedRows)
             End If
         End If
-        If (Not (Me._textsTableAdapter) Is Nothing) Then
+        If (Not (Me._newPicsTableAdapter) Is Nothing) Then
             Dim deletedRows() As Global.System.Data.DataRow = dataSet.GetNewPics().Select(Nothing, Nothing, Global.System.Data.DataViewRowState.Deleted)
             If ((Not (deletedRows) Is Nothing)  _
                         AndAlso (0 < deletedRows.Length)) Then
-                result = (result + Me._textsTableAdapter.UpdateRows(deletedRows))
+                result = (result + Me._newPicsTableAdapter.UpdateRows(deletedRows))
                 allChangedRows.AddRange(deletedRows)
             End If
         End If
@@ -554,8 +554,8 @@ Partial Public NotInheritable Class TableAdapterManager
                     AndAlso (Me.MatchesConnection(Me._ceTableAdapter.Connection) = false)) Then
             Throw New Global.System.ArgumentException(ResourceStrings.DecodeString(-1084476153))
         End If
-        If ((Not (Me._textsTableAdapter) Is Nothing)  _
-                    AndAlso (Me.MatchesConnection(Me._textsTableAdapter.GetConnection()) = false)) Then
+        If ((Not (Me._newPicsTableAdapter) Is Nothing)  _
+                    AndAlso (Me.MatchesConnection(Me._newPicsTableAdapter.GetConnection()) = false)) Then
             Throw New Global.System.ArgumentException(ResourceStrings.DecodeString(-1084476153))
         End If
         If ((Not (Me._sqlCeTableAdapter) Is Nothing)  _
@@ -649,13 +649,13 @@ Partial Public NotInheritable Class TableAdapterManager
                     adaptersWithAcceptChangesDuringUpdate.Add(Me._ceTableAdapter.GetAdapter())
                 End If
             End If
-            If (Not (Me._textsTableAdapter) Is Nothing) Then
-                revertConnections.Add(Me._textsTableAdapter, Me._textsTableAdapter.GetConnection())
-                Me._textsTableAdapter.SetConnection(CType(workConnection,Global.System.Data.SqlServerCe.SqlCeConnection))
-                Me._textsTableAdapter.SetTransaction(CType(workTransaction,Global.System.Data.SqlServerCe.SqlCeTransaction))
-                If Me._textsTableAdapter.EnsureAdapter().AcceptChangesDuringUpdate Then
-                    Me._textsTableAdapter.EnsureAdapter().AcceptChangesDuringUpdate = false
-                    adaptersWithAcceptChangesDuringUpdate.Add(Me._textsTableAdapter.EnsureAdapter())
+            If (Not (Me._newPicsTableAdapter) Is Nothing) Then
+                revertConnections.Add(Me._newPicsTableAdapter, Me._newPicsTableAdapter.GetConnection())
+                Me._newPicsTableAdapter.SetConnection(CType(workConnection,Global.System.Data.SqlServerCe.SqlCeConnection))
+                Me._newPicsTableAdapter.SetTransaction(CType(workTransaction,Global.System.Data.SqlServerCe.SqlCeTransaction))
+                If Me._newPicsTableAdapter.EnsureAdapter().AcceptChangesDuringUpdate Then
+                    Me._newPicsTableAdapter.EnsureAdapter().AcceptChangesDuringUpdate = false
+                    adaptersWithAcceptChangesDuringUpdate.Add(Me._newPicsTableAdapter.EnsureAdapter())
                 End If
             End If
             If (Not (Me._sqlCeTableAdapter) Is Nothing) Then
@@ -773,9 +773,9 @@ Partial Public NotInheritable Class TableAdapterManager
                 Me._ceTableAdapter.Connection = CType(revertConnections(Me._ceTableAdapter),Global.System.Data.SqlServerCe.SqlCeConnection)
                 Me._ceTableAdapter.Transaction = Nothing
             End If
-            If (Not (Me._textsTableAdapter) Is Nothing) Then
-                Me._textsTableAdapter.SetConnection(CType(revertConnections(Me._textsTableAdapter),Global.System.Data.SqlServerCe.SqlCeConnection))
-                Me._textsTableAdapter.SetTransaction(Nothing)
+            If (Not (Me._newPicsTableAdapter) Is Nothing) Then
+                Me._newPicsTableAdapter.SetConnection(CType(revertConnections(Me._newPicsTableAdapter),Global.System.Data.SqlServerCe.SqlCeConnection))
+                Me._newPicsTableAdapter.SetTransaction(Nothing)
             End If
             If (Not (Me._sqlCeTableAdapter) Is Nothing) Then
                 Me._sqlCeTableAdapter.SetConnection(CType(revertConnections(Me._sqlCeTableAdapter),Global.System.Data.SqlServerCe.SqlCeConnection))
