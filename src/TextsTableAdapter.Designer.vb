@@ -167,7 +167,7 @@ Public NotInheritable Class NewPicsTableAdapter
      Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0"),  _
      Global.System.ComponentModel.Design.HelpKeywordAttribute("vs.data.TableAdapter"),  _
      Global.System.ComponentModel.DataObjectMethodAttribute(Global.System.ComponentModel.DataObjectMethodType.Fill, true)>  _
-    Public Function FillTexts(ByVal dataTable As Global.WpfApplication1.DbDataSet.NewPicsDataTable) As Integer
+    Public Function Fill(ByVal dataTable As Global.WpfApplication1.DbDataSet.NewPicsDataTable) As Integer
         Me.EnsureAdapter().SelectCommand = Me.GetCommands()(0)
         If (Me.GetClearBeforeFill() = true) Then
             dataTable.Clear
@@ -180,7 +180,7 @@ Public NotInheritable Class NewPicsTableAdapter
      Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0"),  _
      Global.System.ComponentModel.Design.HelpKeywordAttribute("vs.data.TableAdapter"),  _
      Global.System.ComponentModel.DataObjectMethodAttribute(Global.System.ComponentModel.DataObjectMethodType.[Select], true)>  _
-    Public Function GetTexts() As Global.WpfApplication1.DbDataSet.NewPicsDataTable
+    Public Function GetData() As Global.WpfApplication1.DbDataSet.NewPicsDataTable
         Me.EnsureAdapter().SelectCommand = Me.GetCommands()(0)
         Dim dataTable As Global.WpfApplication1.DbDataSet.NewPicsDataTable = New Global.WpfApplication1.DbDataSet.NewPicsDataTable()
         Me.EnsureAdapter().Fill(dataTable)
@@ -240,7 +240,7 @@ Public NotInheritable Class NewPicsTableAdapter
      Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0"),  _
      Global.System.ComponentModel.Design.HelpKeywordAttribute("vs.data.TableAdapter"),  _
      Global.System.ComponentModel.DataObjectMethodAttribute(Global.System.ComponentModel.DataObjectMethodType.Insert, true)>  _
-    Public Function InsertText(ByVal account As String, ByVal text As String, ByVal photoLoc As String, ByVal path As String, ByVal loaded As Global.System.Nullable(Of Date), ByVal classi As Global.System.Nullable(Of Integer)) As Integer
+    Public Function Insert(ByVal account As String, ByVal text As String, ByVal photoLoc As String, ByVal path As String, ByVal loaded As Global.System.Nullable(Of Date), ByVal classi As Global.System.Nullable(Of Integer)) As Integer
         If (account Is Nothing) Then
             Me.EnsureAdapter().InsertCommand.Parameters(0).Value = Global.System.DBNull.Value
         Else
@@ -290,7 +290,7 @@ Public NotInheritable Class NewPicsTableAdapter
      Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0"),  _
      Global.System.ComponentModel.Design.HelpKeywordAttribute("vs.data.TableAdapter"),  _
      Global.System.ComponentModel.DataObjectMethodAttribute(Global.System.ComponentModel.DataObjectMethodType.Update, true)>  _
-    Public Function UpdateText(ByVal account As String, ByVal text As String, ByVal photoLoc As String, ByVal path As String, ByVal loaded As Global.System.Nullable(Of Date), ByVal classi As Global.System.Nullable(Of Integer), ByVal Original_Id As Long) As Integer
+    Public Function UpdateRecord(ByVal account As String, ByVal text As String, ByVal photoLoc As String, ByVal path As String, ByVal loaded As Global.System.Nullable(Of Date), ByVal classi As Global.System.Nullable(Of Integer), ByVal Original_Id As Long) As Integer
         If (account Is Nothing) Then
             Me.EnsureAdapter().UpdateCommand.Parameters(0).Value = Global.System.DBNull.Value
         Else
