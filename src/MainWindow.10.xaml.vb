@@ -17,8 +17,8 @@ Partial Public Class MainWindow
     ''' start, the box itself, and ResumeServices after the other timers are rebuilt).
     ''' </summary>
     Private Sub continueAllActions()
-        If Me.automatedTaskChBox.IsChecked AndAlso Me._appSettings.GetPage > 0 Then
-            Me._searchTimer.Interval = New TimeSpan(0, Me._appSettings.GetPage, 0)
+        If Me.automatedTaskChBox.IsChecked AndAlso Me._appSettings.GetSearchTimerMinutes > 0 Then
+            Me._searchTimer.Interval = New TimeSpan(0, Me._appSettings.GetSearchTimerMinutes, 0)
             Me._searchTimer.Start()
         End If
     End Sub
@@ -117,7 +117,7 @@ Partial Public Class MainWindow
         Dim position As Integer = 0
         For Each queueRow As DataRow In queueRows
             Dim queueCard As Grid
-            If IsDBNull(queueRow(1)) OrElse Not File.Exists(Me._appSettings.GetNote() & queueRow(1)) Then
+            If IsDBNull(queueRow(1)) OrElse Not File.Exists(Me._appSettings.GetDownloadFolder() & queueRow(1)) Then
                 queueCard = Me._itemFactory.BuildTextCard(position, queueRow(0), queueRow(2).ToString)
             Else
                 queueCard = Me._itemFactory.BuildDetailCard(CStr(queueRow(1)), position, queueRow(0), queueRow(2).ToString)

@@ -491,7 +491,7 @@ Partial Public Class MainWindow
         Me.fillCollectionComboBoxAccountsList()
         Me.fillTaskComboBoxAccountsList()
 
-        Me._appSettings.SetKeyword("load")
+        Me._appSettings.SetCollectionFolder("load")
 
     End Sub
 
@@ -545,10 +545,10 @@ Partial Public Class MainWindow
         Dim srchValue As Integer = CInt(srchRow(1))
         Dim srchUnits As Integer = CInt(srchRow(2))
 
-        Me._appSettings.SetPageSize(srchValue)
-        Me._appSettings.SetPage(srchUnits)
+        Me._appSettings.SetSearchTimerEnable(srchValue)
+        Me._appSettings.SetSearchTimerMinutes(srchUnits)
 
-        Me.automatedTaskMinutesTbox.Text = CStr(Me._appSettings.GetPage)
+        Me.automatedTaskMinutesTbox.Text = CStr(Me._appSettings.GetSearchTimerMinutes)
 
         ' A value of 1 checks the box; any other value leaves it as it was, since it is never
         ' unchecked here.
@@ -581,17 +581,17 @@ Partial Public Class MainWindow
         Dim kSpeed As Integer = CInt(oneRow(5))
         Dim kUrl As String = CStr(oneRow(6))
 
-        Me._appSettings.SetPageSize(kSessions)
-        Me._appSettings.SetPage(kUnits)
-        ' SetCounter must run before SelectComboBoxItem, which matches against GetCounter.
-        ' fillGallery also uses GetCounter as its page size.
-        Me._appSettings.SetCounter(kSpeed)
+        Me._appSettings.SetSearchTimerEnable(kSessions)
+        Me._appSettings.SetSearchTimerMinutes(kUnits)
+        ' SetThumbsPerPage must run before SelectComboBoxItem, which matches against GetThumbsPerPage.
+        ' fillGallery also uses GetThumbsPerPage as its page size.
+        Me._appSettings.SetThumbsPerPage(kSpeed)
 
         ' speed
         SelectComboBoxItem()
 
         ' url
-        Me._appSettings.SetNote(kUrl)
+        Me._appSettings.SetDownloadFolder(kUrl)
         ' The column 6 text goes to four places: the _appSettings note, the _binder media
         ' folder, the _dataGateway query and settingsDownloadFolderTbox.
         Me._binder.SetMediaFolder(kUrl)
@@ -599,7 +599,7 @@ Partial Public Class MainWindow
         Me._dataGateway.SetQuery(kUrl)
         Me.settingsDownloadFolderTbox.Text = kUrl
 
-        Me.automatedTaskMinutesTbox.Text = CStr(Me._appSettings.GetPage)
+        Me.automatedTaskMinutesTbox.Text = CStr(Me._appSettings.GetSearchTimerMinutes)
 
         If kSessions = 1 Then
             Me.automatedTaskChBox.IsChecked = True
@@ -616,7 +616,7 @@ Partial Public Class MainWindow
         Dim setIndex As Integer = -1
         For Each setItem As ComboBoxItem In Me.setupThumbsPerPageCombo.Items
             setIndex += 1
-            If setItem.Content.ToString = Me._appSettings.GetCounter.ToString Then
+            If setItem.Content.ToString = Me._appSettings.GetThumbsPerPage.ToString Then
                 Me.setupThumbsPerPageCombo.SelectedIndex = setIndex
             End If
         Next
@@ -632,15 +632,15 @@ Partial Public Class MainWindow
         If returnAcount.Tables("collections").Rows.Count > 0 Then
             Me._hasAccount = True
 
-            ' Column 3 goes to SetCategory and column 4 to SetSearch, and both reach
+            ' Column 3 goes to SetAccessToken and column 4 to SetAccessTokenSecret, and both reach
             ' _dataGateway in that order.
             Dim loggedLicence As DataRow = returnAcount.Tables("collections").Rows(0)
 
             Me._appSettings.SetCurrentRow(loggedLicence)
 
             ' # add user ID
-            Me._appSettings.SetCategory(CStr(loggedLicence(3)))
-            Me._appSettings.SetSearch(CStr(loggedLicence(4)))
+            Me._appSettings.SetAccessToken(CStr(loggedLicence(3)))
+            Me._appSettings.SetAccessTokenSecret(CStr(loggedLicence(4)))
             Me._dataGateway.SetDefaultAccount(CStr(loggedLicence(3)), CStr(loggedLicence(4)))
         End If
     End Sub
@@ -813,7 +813,7 @@ Partial Public Class MainWindow
         Me.galleryImagePrev.Source = Nothing
         Dim ComboList As ListView = CType(sender, ListView)
         If ComboList.SelectedItems.Count > 0 Then
-            Me._appSettings.SetTitle(sender.SelectedItem(0).ToString)
+            Me._appSettings.SetGalleryProfile(sender.SelectedItem(0).ToString)
 
 
             ' Changing the collection returns to page 0 and drops remembered selections from
@@ -832,7 +832,7 @@ Partial Public Class MainWindow
     ''' </summary>
     Public ReadOnly Property galleryCounterTxt As String
         Get
-            Return Me._selectedCount & " od " & Me._galleryTotal & " iz " & Me._appSettings.GetTitle & " - "
+            Return Me._selectedCount & " od " & Me._galleryTotal & " iz " & Me._appSettings.GetGalleryProfile & " - "
         End Get
     End Property
 
@@ -866,7 +866,7 @@ Partial Public Class MainWindow
 
         ' The offset is the page index times the counter; page index 2 with a counter of 12
         ' skips 24 rows.
-        Dim galeryLimitOffset As Integer = Me._pageIndex * Me._appSettings.GetCounter()
+        Dim galeryLimitOffset As Integer = Me._pageIndex * Me._appSettings.GetThumbsPerPage()
 
         Dim pohranaPodatakaListview As DataSet
 
@@ -886,11 +886,11 @@ Partial Public Class MainWindow
 
             ' With galleryFilterChkBox checked, the filtered overloads supply both the page and
             ' the total.
-            pohranaPodatakaListview = Me._dataGateway.GetGalleryImages(Me._appSettings.GetTitle, reload_search, galeryLimitOffset, Me._appSettings.GetCounter)
-            Me._totalItems = CInt(Me._dataGateway.GetGalleryTotalItems(Me._appSettings.GetTitle, reload_search))
+            pohranaPodatakaListview = Me._dataGateway.GetGalleryImages(Me._appSettings.GetGalleryProfile, reload_search, galeryLimitOffset, Me._appSettings.GetThumbsPerPage)
+            Me._totalItems = CInt(Me._dataGateway.GetGalleryTotalItems(Me._appSettings.GetGalleryProfile, reload_search))
         Else
-            pohranaPodatakaListview = Me._dataGateway.GetGalleryImages(Me._appSettings.GetTitle, galeryLimitOffset, Me._appSettings.GetCounter)
-            Me._totalItems = CInt(Me._dataGateway.GetGalleryTotalItems(Me._appSettings.GetTitle))
+            pohranaPodatakaListview = Me._dataGateway.GetGalleryImages(Me._appSettings.GetGalleryProfile, galeryLimitOffset, Me._appSettings.GetThumbsPerPage)
+            Me._totalItems = CInt(Me._dataGateway.GetGalleryTotalItems(Me._appSettings.GetGalleryProfile))
         End If
 
         Me._galleryTotal = Me._totalItems
@@ -931,7 +931,7 @@ Partial Public Class MainWindow
         Else
             ' Shown whenever the total is 0.
             Dim noTweets As New Label()
-            noTweets.Content = "Ne postoje slike iz profila: " & Me._appSettings.GetTitle & " - "
+            noTweets.Content = "Ne postoje slike iz profila: " & Me._appSettings.GetGalleryProfile & " - "
             noTweets.FontSize = 25
             noTweets.Foreground = New SolidColorBrush(System.Windows.Media.Colors.Tan)
             Me.galleryWrapPanelCont.Children.Add(noTweets)
@@ -946,7 +946,7 @@ Partial Public Class MainWindow
         End If
         ' / on these values gives a Double. 25 items at 12 per page give 2.083, rounded up to
         ' 3 pages, so the label reads "1 od 3"; with 0 items it reads "1 od 0".
-        Dim totalPages As Double = Me._totalItems / Me._appSettings.GetCounter
+        Dim totalPages As Double = Me._totalItems / Me._appSettings.GetThumbsPerPage
         Me.galleryPageInfoLbl.Content = Me._pageIndex + 1 & " od " & Math.Ceiling(totalPages)
 
         ' Next is offered only while a later page exists: at page index 1 of 3 pages, 2 < 3

@@ -76,7 +76,7 @@ Partial Public Class MainWindow
         If vl.Count > 0 Then
             ' The preview and selection view change only when the removal reports success. On
             ' False, the preview and the list stay as they were.
-            If _dataGateway.RemoveListOfFiles(vl, _appSettings.GetTitle()) Then
+            If _dataGateway.RemoveListOfFiles(vl, _appSettings.GetGalleryProfile()) Then
 
                 galleryImagePrev.Source = Nothing
                 RefreshSelectionView()
@@ -430,8 +430,8 @@ Partial Public Class MainWindow
             For Each _r In tms.Tables(3).Rows()
                 ' The prefix is joined to the name by plain concatenation, so it must end with a
                 ' path separator. A media row is deleted only when its file still exists.
-                If File.Exists(_appSettings.GetNote() & _r.Item(1)) Then
-                    File.Delete(_appSettings.GetNote() & _r.Item(1))
+                If File.Exists(_appSettings.GetDownloadFolder() & _r.Item(1)) Then
+                    File.Delete(_appSettings.GetDownloadFolder() & _r.Item(1))
                     _dataGateway.DeleteMedia(_r.Item(1))
                 End If
             Next
@@ -469,8 +469,8 @@ Partial Public Class MainWindow
 
             Dim _r As DataRow
             For Each _r In tms.Tables(3).Rows()
-                If File.Exists(_appSettings.GetNote() & _r.Item(1)) Then
-                    File.Delete(_appSettings.GetNote() & _r.Item(1))
+                If File.Exists(_appSettings.GetDownloadFolder() & _r.Item(1)) Then
+                    File.Delete(_appSettings.GetDownloadFolder() & _r.Item(1))
                     _dataGateway.DeleteMedia(_r.Item(1))
                 End If
             Next

@@ -18,8 +18,8 @@ Partial Public Class MainWindow
     Private Sub OnSelectionChanged2(e As Object, ByVal as1 As System.Windows.Controls.SelectionChangedEventArgs)
         Dim galleryPageList As ListView = e
         If galleryPageList.SelectedItems.Count > 0 Then
-            _appSettings.SetKeyword(e.SelectedItem(1).ToString)
-            If _appSettings.GetKeyword() = ResourceStrings.DecodeString(-1084489577) Then
+            _appSettings.SetCollectionFolder(e.SelectedItem(1).ToString)
+            If _appSettings.GetCollectionFolder() = ResourceStrings.DecodeString(-1084489577) Then
                 downloadSkippedLbl1.Visibility = System.Windows.Visibility.Visible
             Else
 
@@ -63,7 +63,7 @@ Partial Public Class MainWindow
     Public ReadOnly Property collectionCounterTxt As String
         Get
             ' Format is selected/total followed directly by the keyword.
-            Return _queueOffset & "/" & _queueCount & "" & _appSettings.GetKeyword()
+            Return _queueOffset & "/" & _queueCount & "" & _appSettings.GetCollectionFolder()
         End Get
 
     End Property
@@ -116,17 +116,17 @@ Partial Public Class MainWindow
 
         ' Row offset for the query: page index times page size, e.g. page 2 with 20 per page
         ' starts at row 40.
-        Dim currentPage As Integer = _currentPage * _appSettings.GetCounter()
+        Dim currentPage As Integer = _currentPage * _appSettings.GetThumbsPerPage()
 
         If AccountsListCombo.SelectedIndex > 0 Then
             If collectionFilterChkbox.IsChecked Then
-                tempDataset = _dataGateway.getSearchData(_appSettings.GetKeyword(), _searchFilter, _appSettings.GetCounter(), currentPage)
+                tempDataset = _dataGateway.getSearchData(_appSettings.GetCollectionFolder(), _searchFilter, _appSettings.GetThumbsPerPage(), currentPage)
 
             Else
-                tempDataset = _dataGateway.getSearchData(_appSettings.GetKeyword(), _appSettings.GetCounter(), currentPage)
+                tempDataset = _dataGateway.getSearchData(_appSettings.GetCollectionFolder(), _appSettings.GetThumbsPerPage(), currentPage)
             End If
         Else
-            tempDataset = _dataGateway.getSearchData(_appSettings.GetKeyword(), _appSettings.GetCounter(), currentPage)
+            tempDataset = _dataGateway.getSearchData(_appSettings.GetCollectionFolder(), _appSettings.GetThumbsPerPage(), currentPage)
         End If
 
         tempTable = New DataTable
@@ -137,8 +137,8 @@ Partial Public Class MainWindow
 
         ' With no keyword the total stays zero, which shows the empty-folder message instead of
         ' cards.
-        If _appSettings.GetKeyword() <> Nothing Then
-            _totalGalleryItems = _dataGateway.totalImageMember(_appSettings.GetKeyword())
+        If _appSettings.GetCollectionFolder() <> Nothing Then
+            _totalGalleryItems = _dataGateway.totalImageMember(_appSettings.GetCollectionFolder())
         End If
 
         ' The total is stored before updateCollectionCounter so the label reads selected/total for
@@ -153,9 +153,9 @@ Partial Public Class MainWindow
                 ' A null file column falls back to a fixed file name under the same folder for the
                 ' existence check.
                 If Not IsDBNull(dr(1)) Then
-                    imagePath = _appSettings.GetNote() & dr(1)
+                    imagePath = _appSettings.GetDownloadFolder() & dr(1)
                 Else
-                    imagePath = _appSettings.GetNote() & ResourceStrings.DecodeString(-1084469411)
+                    imagePath = _appSettings.GetDownloadFolder() & ResourceStrings.DecodeString(-1084469411)
                 End If
 
                 Dim fileExists As Boolean
@@ -186,7 +186,7 @@ Partial Public Class MainWindow
             Next
         Else
             Dim emptyResultTxt As New Label
-            emptyResultTxt.Content = "Ops, it seem we cannot find any files under the folder : " & _appSettings.GetKeyword() & ". Please check back again."
+            emptyResultTxt.Content = "Ops, it seem we cannot find any files under the folder : " & _appSettings.GetCollectionFolder() & ". Please check back again."
             emptyResultTxt.FontSize = 25
             emptyResultTxt.Foreground = New SolidColorBrush(Colors.Tan)
             collectionWrapPanelCont.Children.Add(emptyResultTxt)
@@ -205,7 +205,7 @@ Partial Public Class MainWindow
         ' Integer operands with / give a Double, so a partial last page still counts. For example,
         ' 45 items at 20 per page is 2.25, shown as 3 pages. The page size must be positive or
         ' this total is not finite.
-        Dim pageTotal As Double = _totalGalleryItems / _appSettings.GetCounter()
+        Dim pageTotal As Double = _totalGalleryItems / _appSettings.GetThumbsPerPage()
         CollectionPageInfoLbl.Content = (_currentPage + 1) & "/" & Math.Ceiling(pageTotal)
 
         ' Forward is offered only while a later page exists. With 3 pages it is enabled on pages 1
@@ -269,13 +269,13 @@ Partial Public Class MainWindow
         Dim currentGridItem = New Object()
         currentGridItem = New Object()
 
-        ' The inner grid's Tag holds the file name relative to the folder from GetNote. It is used
+        ' The inner grid's Tag holds the file name relative to the folder from GetDownloadFolder. It is used
         ' both for the preview path and as the key in _queueItems.
         currentGridItem = e.FindName(ResourceStrings.DecodeString(-1084474689))
 
         If TypeOf currentGridItem Is Grid Then
             Dim currentGrid As Grid = TryCast(currentGridItem, Grid)
-            Dim displayPath As String = _appSettings.GetNote() & currentGrid.Tag
+            Dim displayPath As String = _appSettings.GetDownloadFolder() & currentGrid.Tag
             Dim higherRes As New BitmapImage
             higherRes.BeginInit()
             higherRes.UriSource = New Uri(displayPath)

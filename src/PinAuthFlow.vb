@@ -15,8 +15,8 @@ Partial Public NotInheritable Class PinAuthFlow
     ''' <summary>
     ''' Field initializers run in declaration order, so recordModel already exists when this runs.
     ''' </summary>
-    Dim consumerKey As String = recordModel.GetPrefix()
-    Dim consumerSecret As String = recordModel.GetSuffix()
+    Dim consumerKey As String = recordModel.GetConsumerKey()
+    Dim consumerSecret As String = recordModel.GetConsumerSecret()
 
     Friend WithEvents downloadBW As BackgroundWorker
 

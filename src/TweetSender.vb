@@ -154,8 +154,8 @@ Public NotInheritable Class TweetSender
                 accessTokenSecret = tokenDS.Tables("collections").Rows(0).Item(4)
 
 
-                credentials.ConsumerKey = vc.GetPrefix()
-                credentials.ConsumerSecret = vc.GetSuffix()
+                credentials.ConsumerKey = vc.GetConsumerKey()
+                credentials.ConsumerSecret = vc.GetConsumerSecret()
                 credentials.AccessToken = accessToken
                 credentials.OAuthToken = accessTokenSecret
 
@@ -328,8 +328,8 @@ Public NotInheritable Class TweetSender
                 accessTokenSecret = tokenDS.Tables("collections").Rows(0).Item(4)
 
 
-                credentials.ConsumerKey = vc.GetPrefix()
-                credentials.ConsumerSecret = vc.GetSuffix()
+                credentials.ConsumerKey = vc.GetConsumerKey()
+                credentials.ConsumerSecret = vc.GetConsumerSecret()
                 credentials.AccessToken = accessToken
                 credentials.OAuthToken = accessTokenSecret
 

@@ -211,8 +211,8 @@ Public NotInheritable Class TwitterAccount
         Dim thisAuth As PinAuthorizer
         Dim thisCreds As IOAuthCredentials = New InMemoryCredentials()
 
-        thisCreds.ConsumerKey = auth.GetPrefix
-        thisCreds.ConsumerSecret = auth.GetSuffix
+        thisCreds.ConsumerKey = auth.GetConsumerKey
+        thisCreds.ConsumerSecret = auth.GetConsumerSecret
         thisAuth = New PinAuthorizer
 
         With thisAuth

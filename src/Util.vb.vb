@@ -174,7 +174,7 @@ Public NotInheritable Class CardFactory
         bi.BeginInit()
         ' fileName is appended directly with no separator. The result must form an absolute path
         ' or URI, or New Uri below throws.
-        destinationPath = pathProvider.GetNote() + fileName
+        destinationPath = pathProvider.GetDownloadFolder() + fileName
 
 
         ' OnLoad decodes the whole file during EndInit, so a missing file fails here. Decoding at
@@ -282,7 +282,7 @@ Public NotInheritable Class CardFactory
 
 
         bi.BeginInit()
-        destinationPath = pathProvider.GetNote() + fileName
+        destinationPath = pathProvider.GetDownloadFolder() + fileName
 
 
         bi.UriSource = New Uri(destinationPath)

@@ -406,8 +406,8 @@ Public NotInheritable Class RetweetScheduler
             Access_token = taskSubData.Tables("collections").Rows(0)(3)
             Access_Secret = taskSubData.Tables("collections").Rows(0)(4)
 
-            MyTwitterCred.ConsumerKey = xml.GetPrefix()
-            MyTwitterCred.ConsumerSecret = xml.GetSuffix()
+            MyTwitterCred.ConsumerKey = xml.GetConsumerKey()
+            MyTwitterCred.ConsumerSecret = xml.GetConsumerSecret()
             MyTwitterCred.AccessToken = Access_token
             MyTwitterCred.OAuthToken = Access_Secret
             auth.Credentials = MyTwitterCred
@@ -523,8 +523,8 @@ Public NotInheritable Class RetweetScheduler
             Access_token = taskSubData.Tables("collections").Rows(0)(3)
             Access_Secret = taskSubData.Tables("collections").Rows(0)(4)
 
-            MyTwitterCred.ConsumerKey = xml.GetPrefix()
-            MyTwitterCred.ConsumerSecret = xml.GetSuffix()
+            MyTwitterCred.ConsumerKey = xml.GetConsumerKey()
+            MyTwitterCred.ConsumerSecret = xml.GetConsumerSecret()
             MyTwitterCred.AccessToken = Access_token
             MyTwitterCred.OAuthToken = Access_Secret
             auth.Credentials = MyTwitterCred

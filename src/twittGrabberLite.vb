@@ -11,28 +11,28 @@ Public NotInheritable Class RecordViewModel
     Private _dataRow As DataRow
 
     Private _search As TwitterAccount
-    Private _ID As String
-    Private _key As Integer
+    Private _downloadFolder As String
+    Private _thumbsPerPage As Integer
     Private _link As Boolean
-    Private _path As String
+    Private _galleryProfile As String
     Private _photoLoc As String
-    Private _classe As String
+    Private _collectionFolder As String
     ''' <summary>
-    ''' These defaults are what the getters return before any setter runs. _account and _text have
-    ''' no setter in this class, so GetPrefix and GetSuffix always return these values.
+    ''' These defaults are what the getters return before any setter runs. _consumerKey and
+    ''' _consumerSecret have no setter in this class, so their getters always return these values.
     ''' </summary>
-    Private _account As String = "sena"
-    Private _text As String = "blank text"
+    Private _consumerKey As String = "sena"
+    Private _consumerSecret As String = "blank text"
     ''' <summary>
     ''' _load is never assigned in this class, so GetLevelText always returns "5".
     ''' </summary>
     Private _load As Integer = 5
-    Private _loaded As String
-    Private _source As String
+    Private _accessTokenSecret As String
+    Private _accessToken As String
     Private _mime As String
     Private _extension As String
-    Private _fileSize As Integer
-    Private _size As Integer
+    Private _searchTimerEnable As Integer
+    Private _searchTimerMinutes As Integer
     Private _width As Integer
     Private _height As Integer
     Private _ds As New DataSet
@@ -45,9 +45,8 @@ Public NotInheritable Class RecordViewModel
 #Region "properties of an item"
 
     ''' <summary>
-    ''' Method names do not match the fields they use. Each setter raises the field name, not the
-    ''' method name: SetDescription raises "lat" and SetLimit raises "height". Bindings must listen
-    ''' for those names.
+    ''' Each setter raises a name of its own, not the method name: SetDescription raises "lat" and
+    ''' SetSearchTimerMinutes raises "size". Bindings must listen for those names.
     ''' </summary>
     Public Function GetHeader() As String
         Return _long
@@ -60,42 +59,42 @@ Public NotInheritable Class RecordViewModel
         _lat = lat
         RaisePropertyChanged("lat")
     End Sub
-    Public Function GetLimit() As Integer
+    Public Function GetHeight() As Integer
         Return _height
     End Function
-    Public Sub SetLimit(ByVal height As Integer)
+    Public Sub SetHeight(ByVal height As Integer)
         _height = height
         RaisePropertyChanged("height")
     End Sub
-    Public Function GetOffset() As Integer
+    Public Function GetWidth() As Integer
         Return _width
     End Function
-    Public Sub SetOffset(ByVal width As Integer)
+    Public Sub SetWidth(ByVal width As Integer)
         _width = width
         RaisePropertyChanged("width")
     End Sub
-    Public Function GetPage() As Integer
-        Return _size
+    Public Function GetSearchTimerMinutes() As Integer
+        Return _searchTimerMinutes
     End Function
-    Public Sub SetPage(ByVal size As Integer)
-        _size = size
+    Public Sub SetSearchTimerMinutes(ByVal minutes As Integer)
+        _searchTimerMinutes = minutes
         RaisePropertyChanged("size")
     End Sub
-    Public Function GetPageSize() As Integer
-        Return _fileSize
+    Public Function GetSearchTimerEnable() As Integer
+        Return _searchTimerEnable
     End Function
     ''' <summary>
-    ''' SetPageSize writes _fileSize but raises "size", the same name SetPage raises for _size. A
-    ''' listener for "size" cannot tell which of the two changed.
+    ''' SetSearchTimerEnable raises "size", the same name SetSearchTimerMinutes raises. A listener
+    ''' for "size" cannot tell which of the two changed.
     ''' </summary>
-    Public Sub SetPageSize(ByVal size As Integer)
-        _fileSize = size
+    Public Sub SetSearchTimerEnable(ByVal enable As Integer)
+        _searchTimerEnable = enable
         RaisePropertyChanged("size")
     End Sub
-    Public Function GetFilter() As String
+    Public Function GetExtension() As String
         Return _extension
     End Function
-    Public Sub SetFilter(ByVal e As String)
+    Public Sub SetExtension(ByVal e As String)
         _extension = e
         RaisePropertyChanged("extension")
     End Sub
@@ -104,7 +103,7 @@ Public NotInheritable Class RecordViewModel
     ''' </summary>
     ''' <returns>string extension of an image</returns>
     ''' <remarks></remarks>
-    Public Function GetSort() As String
+    Public Function GetMime() As String
         Return _mime
     End Function
     ''' <summary>
@@ -112,7 +111,7 @@ Public NotInheritable Class RecordViewModel
     ''' </summary>
     ''' <param name="m">string extension (.png,.jpg)</param>
     ''' <remarks></remarks>
-    Public Sub SetSort(ByVal m As String)
+    Public Sub SetMime(ByVal m As String)
         _mime = m
         RaisePropertyChanged("mime")
     End Sub
@@ -142,87 +141,87 @@ Public NotInheritable Class RecordViewModel
         Return CStr(_load)
     End Function
     ''' <summary>
-    ''' returns loaded - one of the TwitterStatus properties
+    ''' returns the default account's access token secret
     ''' </summary>
     ''' <returns></returns>
     ''' <remarks></remarks>
-    Public Function GetSearch() As String
-        Return _loaded
+    Public Function GetAccessTokenSecret() As String
+        Return _accessTokenSecret
     End Function
     ''' <summary>
-    ''' sets loaded in bindingClass
+    ''' sets the default account's access token secret
     ''' </summary>
-    ''' <param name="l"></param>
+    ''' <param name="secret"></param>
     ''' <remarks></remarks>
-    Public Sub SetSearch(ByVal l As String)
-        _loaded = l
+    Public Sub SetAccessTokenSecret(ByVal secret As String)
+        _accessTokenSecret = secret
         RaisePropertyChanged("loaded")
     End Sub
     ''' <summary>
-    ''' returns source property of TwitterStatus
+    ''' returns the default account's access token
     ''' </summary>
     ''' <returns></returns>
     ''' <remarks></remarks>
-    Public Function GetCategory() As String
-        Return _source
+    Public Function GetAccessToken() As String
+        Return _accessToken
     End Function
     ''' <summary>
-    ''' sets source in bindingClass
+    ''' sets the default account's access token
     ''' </summary>
-    ''' <param name="s">property of TwitterStatus</param>
+    ''' <param name="token">column 3 of the account's row</param>
     ''' <remarks></remarks>
-    Public Sub SetCategory(ByVal s As String)
-        _source = s
+    Public Sub SetAccessToken(ByVal token As String)
+        _accessToken = token
         RaisePropertyChanged("source")
     End Sub
     ''' <summary>
-    ''' return account property of TwitterStatus
+    ''' returns the consumer key the Twitter requests are signed with
     ''' </summary>
     ''' <returns></returns>
     ''' <remarks></remarks>
-    Public Function GetPrefix() As String
-        Return _account
+    Public Function GetConsumerKey() As String
+        Return _consumerKey
     End Function
     ''' <summary>
-    ''' return text property of the TwitterStatus
+    ''' returns the consumer secret that goes with the consumer key
     ''' </summary>
     ''' <returns></returns>
     ''' <remarks></remarks>
-    Public Function GetSuffix() As String
-        Return _text
+    Public Function GetConsumerSecret() As String
+        Return _consumerSecret
     End Function
     ''' <summary>
-    ''' return classe attribute
+    ''' returns the collection folder whose images the collection shows
     ''' </summary>
-    ''' <returns>image classification</returns>
+    ''' <returns>folder name</returns>
     ''' <remarks></remarks>
-    Public Function GetKeyword() As String
-        Return _classe
+    Public Function GetCollectionFolder() As String
+        Return _collectionFolder
     End Function
     ''' <summary>
-    ''' set classe in bindingClass
+    ''' sets the collection folder whose images the collection shows
     ''' </summary>
-    ''' <param name="c"></param>
+    ''' <param name="folder"></param>
     ''' <remarks></remarks>
-    Public Sub SetKeyword(ByVal c As String)
-        _classe = c
+    Public Sub SetCollectionFolder(ByVal folder As String)
+        _collectionFolder = folder
         RaisePropertyChanged("classe")
     End Sub
     ''' <summary>
-    ''' returns path assigned to an item.
+    ''' returns the collection-list name whose images the gallery shows.
     ''' </summary>
     ''' <returns></returns>
     ''' <remarks></remarks>
-    Public Function GetTitle() As String
-        Return _path
+    Public Function GetGalleryProfile() As String
+        Return _galleryProfile
     End Function
     ''' <summary>
-    ''' sets path to an item in bindingClass
+    ''' sets the collection-list name whose images the gallery shows
     ''' </summary>
-    ''' <param name="p"> path to an image</param>
+    ''' <param name="profile"> screen name or #tag</param>
     ''' <remarks></remarks>
-    Public Sub SetTitle(ByVal p As String)
-        _path = p
+    Public Sub SetGalleryProfile(ByVal profile As String)
+        _galleryProfile = profile
         RaisePropertyChanged("path")
     End Sub
     ''' <summary>
@@ -230,7 +229,7 @@ Public NotInheritable Class RecordViewModel
     ''' </summary>
     ''' <returns>string photoLoc </returns>
     ''' <remarks></remarks>
-    Public Function GetCaption() As String
+    Public Function GetPhotoLoc() As String
         Return _photoLoc
     End Function
     ''' <summary>
@@ -238,7 +237,7 @@ Public NotInheritable Class RecordViewModel
     ''' </summary>
     ''' <param name="p">string (url)</param>
     ''' <remarks></remarks>
-    Public Sub SetCaption(ByVal p As String)
+    Public Sub SetPhotoLoc(ByVal p As String)
         _photoLoc = p
         RaisePropertyChanged("photoLoc")
     End Sub
@@ -247,7 +246,7 @@ Public NotInheritable Class RecordViewModel
     ''' </summary>
     ''' <returns></returns>
     ''' <remarks></remarks>
-    Public Function GetIsEnabled() As Boolean
+    Public Function GetLink() As Boolean
         Return _link
     End Function
     ''' <summary>
@@ -255,42 +254,42 @@ Public NotInheritable Class RecordViewModel
     ''' </summary>
     ''' <param name="h"></param>
     ''' <remarks></remarks>
-    Public Sub SetIsEnabled(ByVal h As Boolean)
-        ' No change notification is raised here, nor in SetCounter or SetNote. A bound view shows
-        ' the new value only after it reads the property again.
+    Public Sub SetLink(ByVal h As Boolean)
+        ' No change notification is raised here, nor in SetThumbsPerPage or SetDownloadFolder. A
+        ' bound view shows the new value only after it reads the property again.
         _link = h
     End Sub
     ''' <summary>
-    ''' returns search/id - used to retrieve tweets 
+    ''' returns the number of thumbnails per page 
     ''' </summary>
     ''' <returns></returns>
     ''' <remarks></remarks>
-    Public Function GetCounter() As Integer
-        Return _key
+    Public Function GetThumbsPerPage() As Integer
+        Return _thumbsPerPage
     End Function
     ''' <summary>
-    ''' set id/search
+    ''' set the number of thumbnails per page
     ''' </summary>
-    ''' <param name="q"></param>
+    ''' <param name="count"></param>
     ''' <remarks></remarks>
-    Public Sub SetCounter(ByVal q As Integer)
-        _key = q
+    Public Sub SetThumbsPerPage(ByVal count As Integer)
+        _thumbsPerPage = count
     End Sub
     ''' <summary>
-    ''' returns field ID
+    ''' returns the download folder, which file names are joined to as they are
     ''' </summary>
     ''' <returns></returns>
     ''' <remarks></remarks>
-    Public Function GetNote() As String
-        Return _ID
+    Public Function GetDownloadFolder() As String
+        Return _downloadFolder
     End Function
     ''' <summary>
-    ''' set ID
+    ''' set the download folder
     ''' </summary>
-    ''' <param name="i"></param>
+    ''' <param name="folder"></param>
     ''' <remarks></remarks>
-    Public Sub SetNote(ByVal i As String)
-        _ID = i
+    Public Sub SetDownloadFolder(ByVal folder As String)
+        _downloadFolder = folder
     End Sub
 
 #End Region
