@@ -18,7 +18,7 @@ Partial Public Class MainWindow
     Private _binder As New TweetSender
     Private _layoutHelper As New ResultPanelController
     Private _licence As New LicenceChecker
-    Private _dataGateway As New PinAuthFlow
+    Private _dataGateway As New DataGateway
     Private _itemFactory As New CardFactory
 
     ' -- GALLERRY -- variables --

@@ -1,7 +1,7 @@
 Imports LinqToTwitter
 Imports System.ComponentModel
 
-Partial Public NotInheritable Class PinAuthFlow
+Partial Public NotInheritable Class DataGateway
     Dim recordModel As New RecordViewModel
     Dim screenname As String
     Dim downloadDB As String

@@ -15,7 +15,7 @@ Public NotInheritable Class TweetSender
     ''' stays Nothing until it is set.
     ''' </summary>
     Dim tCr As TwitterAccount = New TwitterAccount
-    Dim tBs As PinAuthFlow = New PinAuthFlow
+    Dim tBs As DataGateway = New DataGateway
     Dim vc As RecordViewModel = New RecordViewModel
     Dim main As WpfApplication1.MainWindow
     Dim workImagePath As String

@@ -67,7 +67,7 @@ LEFT JOIN toReplyTweets t ON t.rowid = (SELECT MIN(rowid) FROM toReplyTweets WHE
 CREATE TRIGGER RetweetingTasksUpdate INSTEAD OF UPDATE ON RetweetingTasks
 BEGIN UPDATE Collections SET retweetTimerEnable = NEW.autoRetweet, retweetTimerInterval = NEW.textToRetweet WHERE id = OLD.id; END;
 
--- Settings (PinAuthFlow.GetSystemSettings, read by the window at start): the scanner's timer on/off
+-- Settings (DataGateway.GetSystemSettings, read by the window at start): the scanner's timer on/off
 -- and its minutes, thumbnails per page, and the download folder the grabber saves images in. One row.
 CREATE TABLE systemSettings (
     id INTEGER PRIMARY KEY,
@@ -79,14 +79,14 @@ CREATE TABLE systemSettings (
 
 INSERT INTO systemSettings (downloadFolder) VALUES ('Download\');
 
--- The Twitter screen names and #tags whose images the grabber fetches (PinAuthFlow); each is also a
+-- The Twitter screen names and #tags whose images the grabber fetches (DataGateway); each is also a
 -- folder of the collection and an entry of the gallery's list.
 CREATE TABLE collectionList (
     id INTEGER PRIMARY KEY,
     screenName NVARCHAR(100) COLLATE NOCASE
 );
 
--- Images the grabber fetched (PinAuthFlow): url where it came from, author and text of its post,
+-- Images the grabber fetched (DataGateway): url where it came from, author and text of its post,
 -- source the collectionList name it was fetched for, fileName its file in the download folder, and
 -- folder the collection folder it was moved to from the gallery (NULL while it is in the gallery).
 CREATE TABLE newPics (

@@ -1,8 +1,8 @@
 ''' <summary>
-''' The window's data gateway (PinAuthFlow) on the program's own database: settings, the collection
+''' The window's data gateway on the program's own database: settings, the collection
 ''' list, the gallery and the collection of grabbed images, and the tweet queue.
 ''' </summary>
-Public Class PinAuthFlowTests
+Public Class DataGatewayTests
 
     ''' <summary>Records a grabbed image; folder Nothing keeps it in the gallery.</summary>
     Private Shared Sub AddImage(url As String, author As String, text As String, source As String, fileName As String, folder As String)
@@ -13,7 +13,7 @@ Public Class PinAuthFlowTests
     <Fact>
     Public Sub SystemSettingsGiveTheShippedRowAtTheColumnsTheWindowReads()
         TestDatabase.Fresh()
-        Dim row = New PinAuthFlow().GetSystemSettings().Tables("settings").Rows(0)
+        Dim row = New DataGateway().GetSystemSettings().Tables("settings").Rows(0)
         Assert.Equal({0, 60, 20}, {CInt(row(1)), CInt(row(2)), CInt(row(5))})
         Assert.Equal(Path.GetFullPath("Download\"), CStr(row(6)))
     End Sub
@@ -21,7 +21,7 @@ Public Class PinAuthFlowTests
     <Fact>
     Public Sub AddedNameIsListedOnceInTheGalleryListAndAsAFolder()
         TestDatabase.Fresh()
-        Dim gateway As New PinAuthFlow
+        Dim gateway As New DataGateway
         Assert.True(gateway.DoesUserScreenNameExistCollectionList("nasa"))
         Assert.True(gateway.DoesUserScreenNameExistCollectionList("nasa"))
         Assert.Equal("nasa", CStr(gateway.GetCollectionList().Tables("collectionList").Rows.Cast(Of DataRow).Single()(0)))
@@ -36,7 +36,7 @@ Public Class PinAuthFlowTests
         Next
         AddImage("file:///moved.jpg", "someone", "moved", "nasa", "moved.jpg", "nasa")
         AddImage("file:///other.jpg", "someone", "other", "esa", "other.jpg", Nothing)
-        Dim gateway As New PinAuthFlow
+        Dim gateway As New DataGateway
         Dim page = gateway.GetGalleryImages("nasa", 2, 2).Tables("gallery").Rows
         Assert.Equal({"file:///i3.jpg", "file:///i4.jpg"}, page.Cast(Of DataRow).Select(Function(r) CStr(r(1))))
         Assert.Equal({"someone", "post 3"}, {CStr(page(0)(2)), CStr(page(0)(3))})
@@ -49,7 +49,7 @@ Public Class PinAuthFlowTests
         AddImage("file:///a.jpg", "Astronaut", "launch", "nasa", "a.jpg", Nothing)
         AddImage("file:///b.jpg", "someone", "Moon landing", "nasa", "b.jpg", Nothing)
         AddImage("file:///c.jpg", "someone", "other", "nasa", "c.jpg", Nothing)
-        Dim gateway As New PinAuthFlow
+        Dim gateway As New DataGateway
         Assert.Equal(1, gateway.GetGalleryTotalItems("nasa", "astro"))
         Assert.Equal("file:///b.jpg", CStr(gateway.GetGalleryImages("nasa", "Moon", 0, 10).Tables("gallery").Rows(0)(1)))
     End Sub
@@ -59,7 +59,7 @@ Public Class PinAuthFlowTests
         TestDatabase.Fresh()
         AddImage("file:///a.jpg", "someone", "a", "nasa", "a.jpg", Nothing)
         AddImage("file:///b.jpg", "someone", "b", "nasa", "b.jpg", Nothing)
-        Dim gateway As New PinAuthFlow
+        Dim gateway As New DataGateway
         Assert.True(gateway.RemoveListOfFiles(New List(Of String) From {"file:///a.jpg"}, "nasa"))
         Assert.Equal(1, gateway.GetGalleryTotalItems("nasa"))
         Assert.Equal(1, gateway.totalImageMember("nasa"))
@@ -77,7 +77,7 @@ Public Class PinAuthFlowTests
         File.WriteAllText(folder & "b.jpg", "")
         AddImage("file:///a.jpg", "someone", "a", "nasa", "a.jpg", Nothing)
         AddImage("file:///b.jpg", "someone", "b", "nasa", "b.jpg", "nasa")
-        Dim gateway As New PinAuthFlow
+        Dim gateway As New DataGateway
         gateway.SetQuery(folder)
         Assert.True(gateway.DeleteFiles(New List(Of String) From {"file:///a.jpg"}))
         Assert.True(gateway.RemoveGallery(New List(Of String) From {"b.jpg"}, "Obriši kolekciju"))
@@ -88,7 +88,7 @@ Public Class PinAuthFlowTests
     <Fact>
     Public Sub DeletingANameDropsItAndTheRecordsOfItsMediaOnly()
         TestDatabase.Fresh()
-        Dim gateway As New PinAuthFlow
+        Dim gateway As New DataGateway
         gateway.DoesUserScreenNameExistCollectionList("nasa")
         gateway.DoesUserScreenNameExistCollectionList("esa")
         AddImage("file:///a.jpg", "someone", "a", "nasa", "a.jpg", Nothing)
@@ -110,7 +110,7 @@ Public Class PinAuthFlowTests
     Public Sub AFailedChangeIsReportedSoTheWindowKeepsItsView()
         TestDatabase.Fresh()
         TestDatabase.Execute("DROP TABLE newPics")
-        Assert.False(New PinAuthFlow().DeleteAllMedia())
+        Assert.False(New DataGateway().DeleteAllMedia())
     End Sub
 
     ''' <summary>Posts one image as the account whose access token begins with userId: the stand-in names it "user" &amp; userId.</summary>
@@ -121,8 +121,8 @@ Public Class PinAuthFlowTests
     End Sub
 
     ''' <summary>Starts the grabber as StartScanning does, and waits for it to end.</summary>
-    Private Shared Function Scan(gateway As PinAuthFlow) As ComponentModel.RunWorkerCompletedEventArgs
-        Dim worker = CType(GetType(PinAuthFlow).GetProperty("downloadBW", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(gateway), ComponentModel.BackgroundWorker)
+    Private Shared Function Scan(gateway As DataGateway) As ComponentModel.RunWorkerCompletedEventArgs
+        Dim worker = CType(GetType(DataGateway).GetProperty("downloadBW", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(gateway), ComponentModel.BackgroundWorker)
         Return ProgramWorkers.RunWorker(Sub() If Not worker.IsBusy Then worker.RunWorkerAsync())
     End Function
 
@@ -136,7 +136,7 @@ Public Class PinAuthFlowTests
         PostImage("1", "a.jpg")
         PostImage("2", "b.jpg")
         PostImage("3", "unlisted.jpg")
-        Dim gateway As New PinAuthFlow
+        Dim gateway As New DataGateway
         gateway.DoesUserScreenNameExistCollectionList("user1")
         gateway.DoesUserScreenNameExistCollectionList("user2")
         Dim download = Path.Combine(folder, "Download") & Path.DirectorySeparatorChar
@@ -155,7 +155,7 @@ Public Class PinAuthFlowTests
         TestDatabase.Fresh()
         TestDatabase.Execute("INSERT INTO tweetsToSendList (image, text, account) VALUES (NULL, @p0, @p1)", "hello", "@first")
         Dim id = CLng(TestDatabase.Scalar("SELECT id FROM tweetsToSendList"))
-        Dim gateway As New PinAuthFlow
+        Dim gateway As New DataGateway
         Dim row = gateway.ajaxSetPublished(id.ToString()).Tables("result").Rows(0)
         Assert.Equal(id, CLng(row(0)))
         Assert.True(IsDBNull(row(1)))
