@@ -596,7 +596,7 @@ Partial Public Class MainWindow
         ' folder, the _dataGateway query and settingsDownloadFolderTbox.
         Me._binder.SetMediaFolder(kUrl)
 
-        Me._dataGateway.SetQuery(kUrl)
+        Me._dataGateway.SetDownloadFolder(kUrl)
         Me.settingsDownloadFolderTbox.Text = kUrl
 
         Me.automatedTaskMinutesTbox.Text = CStr(Me._appSettings.GetSearchTimerMinutes)
@@ -663,8 +663,8 @@ Partial Public Class MainWindow
                     Dim listOfImages As New List(Of String)
                     listOfImages = Me.GetSelectedNames
 
-                    ' The collection view is reset only when RemoveGallery returns True.
-                    If CBool(Me._dataGateway.RemoveGallery(listOfImages, "Obriši kolekciju")) Then
+                    ' The collection view is reset only when DeleteCollectionImages returns True.
+                    If CBool(Me._dataGateway.DeleteCollectionImages(listOfImages, "Obriši kolekciju")) Then
                         Me.resetCollectionCounter()
                         Me._currentPage = 0
                         Me.RefreshGallery()

@@ -76,7 +76,7 @@ Partial Public Class MainWindow
         If vl.Count > 0 Then
             ' The preview and selection view change only when the removal reports success. On
             ' False, the preview and the list stay as they were.
-            If _dataGateway.RemoveListOfFiles(vl, _appSettings.GetGalleryProfile()) Then
+            If _dataGateway.MoveGalleryImages(vl, _appSettings.GetGalleryProfile()) Then
 
                 galleryImagePrev.Source = Nothing
                 RefreshSelectionView()
@@ -304,7 +304,7 @@ Partial Public Class MainWindow
 
 #Region "Populate GridListSelectedItems"
     Private Sub BindAccountCombo()
-        Dim dsTwitterAccnts As DataSet = _dataGateway.GetAllTwitterAccounts()
+        Dim dsTwitterAccnts As DataSet = _dataGateway.GetCollectionFolders()
         myFoldersLV.DataContext = dsTwitterAccnts.Tables(0).DefaultView
 
         PopulateNameList()
@@ -314,7 +314,7 @@ Partial Public Class MainWindow
     Private Sub PopulateNameList()
         foldersCombo.Items.Clear()
 
-        Dim dsTwitterAccnts As DataSet = _dataGateway.GetAllTwitterAccounts()
+        Dim dsTwitterAccnts As DataSet = _dataGateway.GetCollectionFolders()
 
         ' "All" sits at index 0, so account rows start at index 1.
         foldersCombo.Items.Add("All")
@@ -377,11 +377,11 @@ Partial Public Class MainWindow
     Private Sub OnSearchCleared(sender As Object, e As RoutedEventArgs)
         ' The search box and lists are reset only when the typed name exists in the collection
         ' list.
-        If _dataGateway.DoesUserScreenNameExistCollectionList(newFolderTbox.Text) Then
+        If _dataGateway.AddToCollectionList(newFolderTbox.Text) Then
 
             newFolderTbox.Text = String.Empty
 
-            Dim ds As DataSet = _dataGateway.GetAllTwitterAccounts()
+            Dim ds As DataSet = _dataGateway.GetCollectionFolders()
             myFoldersLV.DataContext = ds.Tables(0).DefaultView
 
             PopulateNameList()
@@ -440,7 +440,7 @@ Partial Public Class MainWindow
             ' succeeds.
             If _dataGateway.DeleteAllMedia() = True Then
 
-                Dim _d As DataSet = _dataGateway.GetAllTwitterAccounts()
+                Dim _d As DataSet = _dataGateway.GetCollectionFolders()
                 myFoldersLV.DataContext = _d.Tables(0).DefaultView
 
                 RefreshGallery()
@@ -478,7 +478,7 @@ Partial Public Class MainWindow
             ' Files removed above stay deleted even if this returns False. In that case the lists
             ' are not refreshed.
             If _dataGateway.DeleteUserScreenNameMedia(_uname) Then
-                Dim _dset As DataSet = _dataGateway.GetAllTwitterAccounts()
+                Dim _dset As DataSet = _dataGateway.GetCollectionFolders()
                 myFoldersLV.DataContext = _dset.Tables(0).DefaultView
 
                 PopulateNameList()

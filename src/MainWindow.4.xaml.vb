@@ -46,7 +46,7 @@ Partial Public Class MainWindow
             getSelection = GetSelectedNames()
             ' The selection is cleared and the page reloaded only when the gateway call returns
             ' True; on False the cards and queue stay as they are.
-            If _dataGateway.insertCollectionToFile(getSelection, foldersCombo.SelectedItem.ToString) Then
+            If _dataGateway.MoveCollectionImages(getSelection, foldersCombo.SelectedItem.ToString) Then
                 DeselectAll()
                 RefreshGallery()
             End If
@@ -120,13 +120,13 @@ Partial Public Class MainWindow
 
         If AccountsListCombo.SelectedIndex > 0 Then
             If collectionFilterChkbox.IsChecked Then
-                tempDataset = _dataGateway.getSearchData(_appSettings.GetCollectionFolder(), _searchFilter, _appSettings.GetThumbsPerPage(), currentPage)
+                tempDataset = _dataGateway.GetCollectionImages(_appSettings.GetCollectionFolder(), _searchFilter, _appSettings.GetThumbsPerPage(), currentPage)
 
             Else
-                tempDataset = _dataGateway.getSearchData(_appSettings.GetCollectionFolder(), _appSettings.GetThumbsPerPage(), currentPage)
+                tempDataset = _dataGateway.GetCollectionImages(_appSettings.GetCollectionFolder(), _appSettings.GetThumbsPerPage(), currentPage)
             End If
         Else
-            tempDataset = _dataGateway.getSearchData(_appSettings.GetCollectionFolder(), _appSettings.GetThumbsPerPage(), currentPage)
+            tempDataset = _dataGateway.GetCollectionImages(_appSettings.GetCollectionFolder(), _appSettings.GetThumbsPerPage(), currentPage)
         End If
 
         tempTable = New DataTable
@@ -138,7 +138,7 @@ Partial Public Class MainWindow
         ' With no keyword the total stays zero, which shows the empty-folder message instead of
         ' cards.
         If _appSettings.GetCollectionFolder() <> Nothing Then
-            _totalGalleryItems = _dataGateway.totalImageMember(_appSettings.GetCollectionFolder())
+            _totalGalleryItems = _dataGateway.GetCollectionTotalItems(_appSettings.GetCollectionFolder())
         End If
 
         ' The total is stored before updateCollectionCounter so the label reads selected/total for

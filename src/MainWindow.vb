@@ -284,11 +284,11 @@ Partial Public Class MainWindow
     Private Sub OnNextPageClicked(sender As Object, e As System.Windows.RoutedEventArgs)
         ' The argument is 1 here and 0 for the previous page. The search text is read again on
         ' every click.
-        _dataGateway.search_FollowerMessenger(1, _appSettings.GetGalleryProfile())
+        _dataGateway.StepGalleryPage(1, _appSettings.GetGalleryProfile())
     End Sub
 
     Private Sub OnPreviousPageClicked(sender As Object, e As System.Windows.RoutedEventArgs)
-        _dataGateway.search_FollowerMessenger(0, _appSettings.GetGalleryProfile())
+        _dataGateway.StepGalleryPage(0, _appSettings.GetGalleryProfile())
     End Sub
 
 

@@ -2,9 +2,9 @@ Imports LinqToTwitter
 Imports System.ComponentModel
 
 Partial Public NotInheritable Class DataGateway
-    Dim recordModel As New RecordViewModel
+    Dim appSettings As New RecordViewModel
     Dim screenname As String
-    Dim downloadDB As String
+    Dim downloadFolder As String
     Dim binDirectory As String
     Dim dataDirectory As String
     Dim mainWin As WpfApplication1.MainWindow
@@ -13,10 +13,10 @@ Partial Public NotInheritable Class DataGateway
     Dim twitterCtx As TwitterContext
     Dim auth As New PinAuthorizer()
     ''' <summary>
-    ''' Field initializers run in declaration order, so recordModel already exists when this runs.
+    ''' Field initializers run in declaration order, so appSettings already exists when this runs.
     ''' </summary>
-    Dim consumerKey As String = recordModel.GetConsumerKey()
-    Dim consumerSecret As String = recordModel.GetConsumerSecret()
+    Dim consumerKey As String = appSettings.GetConsumerKey()
+    Dim consumerSecret As String = appSettings.GetConsumerSecret()
 
     Friend WithEvents downloadBW As BackgroundWorker
 
@@ -54,8 +54,8 @@ Partial Public NotInheritable Class DataGateway
     ''' The download folder the grabber saves images in. Like the window, it joins file names to it
     ''' as they are, so it ends with a path separator.
     ''' </summary>
-    Public Sub SetQuery(ByVal folder As String)
-        downloadDB = folder
+    Public Sub SetDownloadFolder(ByVal folder As String)
+        downloadFolder = folder
     End Sub
 
     ''' <summary>
@@ -74,7 +74,7 @@ Partial Public NotInheritable Class DataGateway
     ''' The gallery's Next (1) and Previous (0) page buttons, with the gallery's profile as search text:
     ''' steps the window's gallery page and shows it (fillGallery pages by that profile).
     ''' </summary>
-    Public Sub search_FollowerMessenger(ByVal direction As Integer, ByVal searchText As String)
+    Public Sub StepGalleryPage(ByVal direction As Integer, ByVal searchText As String)
         mainWin._pageIndex += If(direction = 1, 1, -1)
         mainWin.fillGallery()
     End Sub
@@ -92,14 +92,14 @@ Partial Public NotInheritable Class DataGateway
     ''' <summary>
     ''' The same names as the collection's folders: id, name.
     ''' </summary>
-    Public Function GetAllTwitterAccounts() As DataSet
+    Public Function GetCollectionFolders() As DataSet
         Return Fill(New DataSet, "SELECT id, screenName FROM collectionList ORDER BY id", "collectionList")
     End Function
 
     ''' <summary>
     ''' Adds the name to the collection list unless it is there already; True once it is there.
     ''' </summary>
-    Public Function DoesUserScreenNameExistCollectionList(ByVal screenName As String) As Boolean
+    Public Function AddToCollectionList(ByVal screenName As String) As Boolean
         If Fill(New DataSet, "SELECT id FROM collectionList WHERE screenName = @screenName", "found",
                 "@screenName", screenName).Tables("found").Rows.Count > 0 Then
             Return True
@@ -149,7 +149,7 @@ Partial Public NotInheritable Class DataGateway
     ''' <summary>
     ''' Moves the gallery images with these urls into the collection folder.
     ''' </summary>
-    Public Function RemoveListOfFiles(ByVal urls As List(Of String), ByVal folder As String) As Boolean
+    Public Function MoveGalleryImages(ByVal urls As List(Of String), ByVal folder As String) As Boolean
         Return MoveImages("url", urls, folder)
     End Function
 
@@ -168,17 +168,17 @@ Partial Public NotInheritable Class DataGateway
     ''' window reads the rows under a table name that is hidden (DecodeString); they are filled as
     ''' "collection".
     ''' </summary>
-    Public Function getSearchData(ByVal folder As String, ByVal search As String, ByVal count As Integer, ByVal offset As Integer) As DataSet
+    Public Function GetCollectionImages(ByVal folder As String, ByVal search As String, ByVal count As Integer, ByVal offset As Integer) As DataSet
         Return Fill(New DataSet, "SELECT id, fileName FROM newPics WHERE folder = @folder" &
                     " AND (author LIKE @search OR text LIKE @search) ORDER BY id OFFSET @offset ROWS FETCH NEXT @count ROWS ONLY", "collection",
                     "@folder", folder, "@search", "%" & search & "%", "@offset", offset, "@count", count)
     End Function
 
-    Public Function getSearchData(ByVal folder As String, ByVal count As Integer, ByVal offset As Integer) As DataSet
-        Return getSearchData(folder, String.Empty, count, offset)
+    Public Function GetCollectionImages(ByVal folder As String, ByVal count As Integer, ByVal offset As Integer) As DataSet
+        Return GetCollectionImages(folder, String.Empty, count, offset)
     End Function
 
-    Public Function totalImageMember(ByVal folder As String) As Integer
+    Public Function GetCollectionTotalItems(ByVal folder As String) As Integer
         Return Fill(New DataSet, "SELECT COUNT(*) FROM newPics WHERE folder = @folder", "total",
                     "@folder", folder).Tables("total").Rows(0)(0)
     End Function
@@ -186,7 +186,7 @@ Partial Public NotInheritable Class DataGateway
     ''' <summary>
     ''' Moves the collection images with these file names into another folder.
     ''' </summary>
-    Public Function insertCollectionToFile(ByVal fileNames As List(Of String), ByVal folder As String) As Boolean
+    Public Function MoveCollectionImages(ByVal fileNames As List(Of String), ByVal folder As String) As Boolean
         Return MoveImages("fileName", fileNames, folder)
     End Function
 
@@ -194,7 +194,7 @@ Partial Public NotInheritable Class DataGateway
     ''' Deletes the collection images with these file names: their files and their records. The
     ''' caption is the title of the caller's own confirmation.
     ''' </summary>
-    Public Function RemoveGallery(ByVal fileNames As List(Of String), ByVal caption As String) As Boolean
+    Public Function DeleteCollectionImages(ByVal fileNames As List(Of String), ByVal caption As String) As Boolean
         Return DeleteImages("fileName", fileNames)
     End Function
 
@@ -229,7 +229,7 @@ Partial Public NotInheritable Class DataGateway
     ''' <summary>
     ''' Table "result": the queued tweet with this id: id, image file name, text, account search key.
     ''' </summary>
-    Public Function ajaxSetPublished(ByVal id As Object) As DataSet
+    Public Function GetQueuedTweet(ByVal id As Object) As DataSet
         Return Fill(New DataSet, "SELECT id, image, text, account FROM tweetsToSendList WHERE id = @id", "result", "@id", id)
     End Function
 
@@ -251,7 +251,7 @@ Partial Public NotInheritable Class DataGateway
         downloadBW.ReportProgress(0, New Integer() {saved, skipped})
         If twitterCtx Is Nothing OrElse Not twitterCtx.AuthorizedClient.IsAuthorized Then Return
 
-        If DirectoryMissing(downloadDB) Then Directory.CreateDirectory(downloadDB)
+        If DirectoryMissing(downloadFolder) Then Directory.CreateDirectory(downloadFolder)
         Dim names As DataRowCollection = GetCollectionList().Tables("collectionList").Rows
         For i = 0 To names.Count - 1
             Dim name As String = CStr(names(i)(0))
@@ -266,7 +266,7 @@ Partial Public NotInheritable Class DataGateway
                         Dim fileName As String = Path.GetFileName(New Uri(url).LocalPath)
                         Try
                             Using client As New Net.WebClient
-                                client.DownloadFile(url, downloadDB & fileName)
+                                client.DownloadFile(url, downloadFolder & fileName)
                             End Using
                         Catch ex As Exception
                             Console.WriteLine(ex.Message)
@@ -309,7 +309,7 @@ Partial Public NotInheritable Class DataGateway
     ''' </summary>
     Private Function Fill(ByVal ds As DataSet, ByVal sql As String, ByVal table As String, ByVal ParamArray values() As Object) As DataSet
         Dim da As New SqlCeDataAdapter
-        Dim con As SqlCeConnection = New SqlCeConnection(recordModel.GetDescription())
+        Dim con As SqlCeConnection = New SqlCeConnection(appSettings.GetDescription())
 
         con.Open()
         Try
@@ -331,7 +331,7 @@ Partial Public NotInheritable Class DataGateway
     ''' Runs one change; values as for Fill. False when it failed.
     ''' </summary>
     Private Function Execute(ByVal sql As String, ByVal ParamArray values() As Object) As Boolean
-        Dim con As SqlCeConnection = New SqlCeConnection(recordModel.GetDescription())
+        Dim con As SqlCeConnection = New SqlCeConnection(appSettings.GetDescription())
 
         con.Open()
         Try
@@ -369,8 +369,8 @@ Partial Public NotInheritable Class DataGateway
         For Each value In values
             For Each row As DataRow In Fill(New DataSet, "SELECT fileName FROM newPics WHERE " & column & " = @value", "files",
                                             "@value", value).Tables("files").Rows
-                If File.Exists(downloadDB & row(0)) Then
-                    File.Delete(downloadDB & row(0))
+                If File.Exists(downloadFolder & row(0)) Then
+                    File.Delete(downloadFolder & row(0))
                 End If
             Next
             done = Execute("DELETE FROM newPics WHERE " & column & " = @value", "@value", value) And done

@@ -108,7 +108,7 @@ Public NotInheritable Class TweetSender
         Dim resultDS As DataSet
         ' The "result" table holds: column 0 is the content id, 1 is the image file name, 2 is the
         ' text, and 3 is the account search key.
-        resultDS = tBs.ajaxSetPublished(e.Argument(0))
+        resultDS = tBs.GetQueuedTweet(e.Argument(0))
 
 
         If resultDS.Tables("result").Rows.Count > 0 Then
@@ -289,7 +289,7 @@ Public NotInheritable Class TweetSender
         sendTweet.ReportProgress(5)
 
         Dim resultDS As DataSet
-        resultDS = tBs.ajaxSetPublished(e.Argument(0))
+        resultDS = tBs.GetQueuedTweet(e.Argument(0))
 
         If resultDS.Tables("result").Rows.Count > 0 Then
             Dim contentId As Integer = resultDS.Tables("result").Rows(0).Item(0)

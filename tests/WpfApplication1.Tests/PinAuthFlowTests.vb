@@ -22,10 +22,10 @@ Public Class DataGatewayTests
     Public Sub AddedNameIsListedOnceInTheGalleryListAndAsAFolder()
         TestDatabase.Fresh()
         Dim gateway As New DataGateway
-        Assert.True(gateway.DoesUserScreenNameExistCollectionList("nasa"))
-        Assert.True(gateway.DoesUserScreenNameExistCollectionList("nasa"))
+        Assert.True(gateway.AddToCollectionList("nasa"))
+        Assert.True(gateway.AddToCollectionList("nasa"))
         Assert.Equal("nasa", CStr(gateway.GetCollectionList().Tables("collectionList").Rows.Cast(Of DataRow).Single()(0)))
-        Assert.Equal("nasa", CStr(gateway.GetAllTwitterAccounts().Tables(0).Rows.Cast(Of DataRow).Single()(1)))
+        Assert.Equal("nasa", CStr(gateway.GetCollectionFolders().Tables(0).Rows.Cast(Of DataRow).Single()(1)))
     End Sub
 
     <Fact>
@@ -60,14 +60,14 @@ Public Class DataGatewayTests
         AddImage("file:///a.jpg", "someone", "a", "nasa", "a.jpg", Nothing)
         AddImage("file:///b.jpg", "someone", "b", "nasa", "b.jpg", Nothing)
         Dim gateway As New DataGateway
-        Assert.True(gateway.RemoveListOfFiles(New List(Of String) From {"file:///a.jpg"}, "nasa"))
+        Assert.True(gateway.MoveGalleryImages(New List(Of String) From {"file:///a.jpg"}, "nasa"))
         Assert.Equal(1, gateway.GetGalleryTotalItems("nasa"))
-        Assert.Equal(1, gateway.totalImageMember("nasa"))
-        Assert.Equal("a.jpg", CStr(gateway.getSearchData("nasa", 10, 0).Tables("collection").Rows(0)(1)))
+        Assert.Equal(1, gateway.GetCollectionTotalItems("nasa"))
+        Assert.Equal("a.jpg", CStr(gateway.GetCollectionImages("nasa", 10, 0).Tables("collection").Rows(0)(1)))
 
-        Assert.True(gateway.insertCollectionToFile(New List(Of String) From {"a.jpg"}, "favourites"))
-        Assert.Equal(0, gateway.totalImageMember("nasa"))
-        Assert.Equal(1, gateway.totalImageMember("favourites"))
+        Assert.True(gateway.MoveCollectionImages(New List(Of String) From {"a.jpg"}, "favourites"))
+        Assert.Equal(0, gateway.GetCollectionTotalItems("nasa"))
+        Assert.Equal(1, gateway.GetCollectionTotalItems("favourites"))
     End Sub
 
     <Fact>
@@ -78,9 +78,9 @@ Public Class DataGatewayTests
         AddImage("file:///a.jpg", "someone", "a", "nasa", "a.jpg", Nothing)
         AddImage("file:///b.jpg", "someone", "b", "nasa", "b.jpg", "nasa")
         Dim gateway As New DataGateway
-        gateway.SetQuery(folder)
+        gateway.SetDownloadFolder(folder)
         Assert.True(gateway.DeleteFiles(New List(Of String) From {"file:///a.jpg"}))
-        Assert.True(gateway.RemoveGallery(New List(Of String) From {"b.jpg"}, "Obriši kolekciju"))
+        Assert.True(gateway.DeleteCollectionImages(New List(Of String) From {"b.jpg"}, "Obriši kolekciju"))
         Assert.False(File.Exists(folder & "a.jpg") OrElse File.Exists(folder & "b.jpg"))
         Assert.Equal(0L, CLng(TestDatabase.Scalar("SELECT COUNT(*) FROM newPics")))
     End Sub
@@ -89,8 +89,8 @@ Public Class DataGatewayTests
     Public Sub DeletingANameDropsItAndTheRecordsOfItsMediaOnly()
         TestDatabase.Fresh()
         Dim gateway As New DataGateway
-        gateway.DoesUserScreenNameExistCollectionList("nasa")
-        gateway.DoesUserScreenNameExistCollectionList("esa")
+        gateway.AddToCollectionList("nasa")
+        gateway.AddToCollectionList("esa")
         AddImage("file:///a.jpg", "someone", "a", "nasa", "a.jpg", Nothing)
         AddImage("file:///b.jpg", "someone", "b", "esa", "b.jpg", "nasa")
         AddImage("file:///c.jpg", "someone", "c", "esa", "c.jpg", Nothing)
@@ -100,7 +100,7 @@ Public Class DataGatewayTests
 
         gateway.DeleteMedia("a.jpg")
         Assert.True(gateway.DeleteUserScreenNameMedia("nasa"))
-        Assert.Equal("esa", CStr(gateway.GetAllTwitterAccounts().Tables(0).Rows.Cast(Of DataRow).Single()(1)))
+        Assert.Equal("esa", CStr(gateway.GetCollectionFolders().Tables(0).Rows.Cast(Of DataRow).Single()(1)))
         Assert.Equal("c.jpg", CStr(TestDatabase.Scalar("SELECT fileName FROM newPics")))
         Assert.True(gateway.DeleteAllMedia())
         Assert.Null(TestDatabase.Scalar("SELECT fileName FROM newPics"))
@@ -137,10 +137,10 @@ Public Class DataGatewayTests
         PostImage("2", "b.jpg")
         PostImage("3", "unlisted.jpg")
         Dim gateway As New DataGateway
-        gateway.DoesUserScreenNameExistCollectionList("user1")
-        gateway.DoesUserScreenNameExistCollectionList("user2")
+        gateway.AddToCollectionList("user1")
+        gateway.AddToCollectionList("user2")
         Dim download = Path.Combine(folder, "Download") & Path.DirectorySeparatorChar
-        gateway.SetQuery(download)
+        gateway.SetDownloadFolder(download)
         gateway.SetDefaultAccount("1-access", "secret")
 
         For run = 1 To 2
@@ -156,7 +156,7 @@ Public Class DataGatewayTests
         TestDatabase.Execute("INSERT INTO tweetsToSendList (image, text, account) VALUES (NULL, @p0, @p1)", "hello", "@first")
         Dim id = CLng(TestDatabase.Scalar("SELECT id FROM tweetsToSendList"))
         Dim gateway As New DataGateway
-        Dim row = gateway.ajaxSetPublished(id.ToString()).Tables("result").Rows(0)
+        Dim row = gateway.GetQueuedTweet(id.ToString()).Tables("result").Rows(0)
         Assert.Equal(id, CLng(row(0)))
         Assert.True(IsDBNull(row(1)))
         Assert.Equal({"hello", "@first"}, {CStr(row(2)), CStr(row(3))})
