@@ -312,7 +312,7 @@ Partial Public Class MainWindow
             retweeterName = Me.RetweeterAccountsCombo.SelectedItem.Content.ToString
         End If
 
-        For Each tweetRow As DataRow In Me._scheduler.dbQ_filterListItemsByRetweeterName(retweeterName).Rows
+        For Each tweetRow As DataRow In Me._scheduler.GetRetweeterTweets(retweeterName).Rows
             Dim tile As Grid = Me._itemFactory.BuildRetweeterTile(CStr(tweetRow(1)), CStr(tweetRow(0)))
             AddHandler tile.MouseLeftButtonUp, AddressOf OnImageClicked
             AddHandler tile.MouseDown, AddressOf OnTileInvoke
@@ -329,7 +329,7 @@ Partial Public Class MainWindow
     End Sub
 
     ''' <summary>
-    ''' The task key whose row RetweetScheduler's UpdateEntry and TryUpdateEntry change: the chosen account's key,
+    ''' The task key whose row RetweetScheduler's SaveRetweetInterval and SaveAutoRetweet change: the chosen account's key,
     ''' "@" and a screen name.
     ''' </summary>
     Private Function retweetTaskKey() As String
@@ -342,7 +342,7 @@ Partial Public Class MainWindow
     ''' </summary>
     Private Sub OnAutomatedRetweetsClick(ByVal sender As Object, ByVal e As RoutedEventArgs)
         If Me.RetweeterAccountsCombo.SelectedIndex > 0 Then
-            Me._scheduler.TryUpdateEntry(If(Me.automatedRetweetsChBox.IsChecked, 1, 0), Me.retweetTaskKey())
+            Me._scheduler.SaveAutoRetweet(If(Me.automatedRetweetsChBox.IsChecked, 1, 0), Me.retweetTaskKey())
             Me._scheduler.ReloadTimers()
         End If
     End Sub
@@ -354,7 +354,7 @@ Partial Public Class MainWindow
     Private Sub OnAutomatedRetweeterMinutesChanged(ByVal sender As Object, ByVal e As RoutedEventArgs)
         Dim minutes As Integer
         If Me.RetweeterAccountsCombo.SelectedIndex > 0 AndAlso Integer.TryParse(Me.automatedRetweeterMinutesTbox.Text, minutes) AndAlso minutes > 0 Then
-            Me._scheduler.UpdateEntry(minutes, Me.retweetTaskKey())
+            Me._scheduler.SaveRetweetInterval(minutes, Me.retweetTaskKey())
             Me._scheduler.restartRetweeting(Me.RetweeterAccountsCombo.SelectedItem.Content.ToString)
         End If
     End Sub

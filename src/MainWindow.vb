@@ -194,7 +194,7 @@ Partial Public Class MainWindow
 
         ' This copies the reference, not the list, so templist is _searchKeywords itself.
         ' resetRetweeterCounter clears it, which is why that call waits until after
-        ' deleteAllRetweeters has used it.
+        ' DeleteRetweeterTweets has used it.
         templist = _searchKeywords
         resp = MsgBox("Are you sure you want to delete " & templist.Count & " branch(es)", MsgBoxStyle.YesNo, "Delete retweeter")
 
@@ -205,7 +205,7 @@ Partial Public Class MainWindow
             If templist.Count > 0 Then
                 ' The selection is reset and the tiles refilled only when the delete reports
                 ' success. On failure the same accounts stay selected for another try.
-                If _scheduler.deleteAllRetweeters(templist) Then
+                If _scheduler.DeleteRetweeterTweets(templist) Then
                     resetRetweeterCounter()
                     updateRetweeterCounter()
                     fillRetweeter()
@@ -235,7 +235,7 @@ Partial Public Class MainWindow
             retweetNowBtn.IsEnabled = True
             nbr_rtwToSearch.IsEnabled = True
             Dim retu_screenName As String = RetweeterAccountsCombo.SelectedItem.Content.ToString
-            _scheduler.dbQ_filterListItemsByRetweeterName(retu_screenName)
+            _scheduler.GetRetweeterTweets(retu_screenName)
         Else
             retweetNowBtn.IsEnabled = False
             nbr_rtwToSearch.Text = String.Empty
@@ -256,14 +256,14 @@ Partial Public Class MainWindow
 
     Private Sub OnIncrementClicked(sender As Object, e As System.Windows.RoutedEventArgs)
         Dim retu_screenName As String = RetweeterAccountsCombo.SelectedItem.Content.ToString
-        _scheduler.setRetweeterSelection(1, retu_screenName)
-        _scheduler.moveSearchedListIntoListTemp()
+        _scheduler.StepRetweeterCount(1, retu_screenName)
+        _scheduler.ShowRetweeterCount()
     End Sub
 
     Private Sub OnDecrementClicked(sender As Object, e As System.Windows.RoutedEventArgs)
         Dim retu_screenName As String = RetweeterAccountsCombo.SelectedItem.Content.ToString
-        _scheduler.setRetweeterSelection(0, retu_screenName)
-        _scheduler.moveSearchedListIntoListTemp()
+        _scheduler.StepRetweeterCount(0, retu_screenName)
+        _scheduler.ShowRetweeterCount()
     End Sub
 
     Private Sub OnCountKeyDown(sender As Object, e As System.Windows.Input.KeyEventArgs)
@@ -272,8 +272,8 @@ Partial Public Class MainWindow
             Dim tweetCount As Integer
             ' Text that is not a number skips the call because of AndAlso. The parameterless move
             ' and the focus change happen only when the counted move returns True.
-            If Integer.TryParse(nbr_rtwToSearch.Text, tweetCount) AndAlso _scheduler.moveSearchedListIntoListTemp(tweetCount, retu_screenName) Then
-                _scheduler.moveSearchedListIntoListTemp()
+            If Integer.TryParse(nbr_rtwToSearch.Text, tweetCount) AndAlso _scheduler.SetRetweeterCount(tweetCount, retu_screenName) Then
+                _scheduler.ShowRetweeterCount()
                 retweetNowBtn.Focus()
             End If
 

@@ -4,14 +4,14 @@ Imports System.Data.SqlServerCe
 
 Public NotInheritable Class RetweetScheduler
 
-    Dim xml As New RecordViewModel
+    Dim appSettings As New RecordViewModel
     Private mWindow As MainWindow
     Dim MyTwitterCred As IOAuthCredentials = New InMemoryCredentials()
     Dim twitterCtx As TwitterContext
     Dim auth As New PinAuthorizer()
-    Dim globCS As String = xml.GetDescription()
+    Dim connectionString As String = appSettings.GetDescription()
     Dim queryStr As String
-    Dim md As New TwitterAccount
+    Dim accounts As New TwitterAccount
     Dim taskList As New Dictionary(Of String, System.Windows.Threading.DispatcherTimer)
 
     Public Sub New()
@@ -24,11 +24,11 @@ Public NotInheritable Class RetweetScheduler
     Sub ShowRetweetSettings(callingTaskID As String)
 
         Dim ds_task As DataSet
-        ds_task = md.LoadAccountsByKey(callingTaskID)
-        Dim dr_task As DataRow = ds_task.Tables("collections").Rows(0)
+        ds_task = accounts.LoadAccountsByKey(callingTaskID)
+        Dim taskRow As DataRow = ds_task.Tables("collections").Rows(0)
 
-        mWindow.automatedRetweeterMinutesTbox.Text = dr_task(10)
-        If dr_task(9) = 1 Then
+        mWindow.automatedRetweeterMinutesTbox.Text = taskRow(10)
+        If taskRow(9) = 1 Then
             mWindow.automatedRetweetsChBox.IsChecked = True
         Else
             mWindow.automatedRetweetsChBox.IsChecked = False
@@ -47,7 +47,7 @@ Public NotInheritable Class RetweetScheduler
 
         Dim data_set As DataSet
         Dim oAdapt As SqlCeDataAdapter = New SqlCeDataAdapter
-        Dim oConn As SqlCeConnection = New SqlCeConnection(globCS)
+        Dim oConn As SqlCeConnection = New SqlCeConnection(connectionString)
         queryStr = "SELECT * FROM [RetweetingTasks]"
         oConn.Open()
         data_set = New DataSet
@@ -68,16 +68,16 @@ Public NotInheritable Class RetweetScheduler
 
         '<<now looping and starting  periodically retweeting for each service:
 
-        Dim dr_task As DataRow
-        For Each dr_task In data_set.Tables("RetweetingTasks").Rows
+        Dim taskRow As DataRow
+        For Each taskRow In data_set.Tables("RetweetingTasks").Rows
             Dim timer As System.Windows.Threading.DispatcherTimer
             Dim taskID As String
-            If dr_task(9) = 1 Then
-                taskID = dr_task(2)
+            If taskRow(9) = 1 Then
+                taskID = taskRow(2)
                 timer = New System.Windows.Threading.DispatcherTimer
                 ' storing the taskID in the .TAG , because we could handle n correspondent timers
                 timer.Tag = taskID
-                timer.Interval = New TimeSpan(0, dr_task(10), 0)
+                timer.Interval = New TimeSpan(0, taskRow(10), 0)
                 taskList.Add(taskID, timer)
             End If
         Next
@@ -85,7 +85,7 @@ Public NotInheritable Class RetweetScheduler
         Dim keyValuePair As KeyValuePair(Of String, System.Windows.Threading.DispatcherTimer)
 
         For Each keyValuePair In taskList
-            AddHandler keyValuePair.Value.Tick, AddressOf backgroundRetweetNowBW_DoWork
+            AddHandler keyValuePair.Value.Tick, AddressOf OnTaskTimerTick
 
             keyValuePair.Value.Start()
         Next
@@ -107,9 +107,9 @@ Public NotInheritable Class RetweetScheduler
     Sub restartRetweeting(callingTaskID As String)
 
         Dim data_task As DataSet
-        data_task = md.LoadAccountsByKey(callingTaskID)
+        data_task = accounts.LoadAccountsByKey(callingTaskID)
 
-        Dim dr_task As DataRow = data_task.Tables("collections").Rows(0)
+        Dim taskRow As DataRow = data_task.Tables("collections").Rows(0)
 
         'if exists timerJob that handles "callingTaskID"-"task" ... stop it 
         If taskList.ContainsKey(callingTaskID) Then
@@ -117,10 +117,10 @@ Public NotInheritable Class RetweetScheduler
             taskList(callingTaskID).Stop()
             ' review "times" the timer fire:
 
-            taskList(callingTaskID).Interval = New TimeSpan(0, dr_task(10), 0)
+            taskList(callingTaskID).Interval = New TimeSpan(0, taskRow(10), 0)
 
             'still a step further; wether the task is/not autoRetweet set...
-            If dr_task(9) = 1 Then
+            If taskRow(9) = 1 Then
                 'now check if... restart it
                 taskList(callingTaskID).Start()
             Else
@@ -132,15 +132,15 @@ Public NotInheritable Class RetweetScheduler
     End Sub
 
 
-    Private Sub backgroundRetweetNowBW_DoWork(sender As Object, e As EventArgs)
+    Private Sub OnTaskTimerTick(sender As Object, e As EventArgs)
         QueueRetweetFromTask(sender.tag)
     End Sub
 
-    Public Function UpdateEntry(fCode As Integer, fText As String)
+    Public Function SaveRetweetInterval(minutes As Integer, taskKey As String)
 
 
         Dim da As New SqlCeDataAdapter
-        Dim myConnection As New SqlCeConnection(globCS)
+        Dim myConnection As New SqlCeConnection(connectionString)
 
         queryStr = "UPDATE [RetweetingTasks] SET [textToRetweet] = @textToRetweet WHERE [taskKey] = @taskKey;"
 
@@ -149,8 +149,8 @@ Public NotInheritable Class RetweetScheduler
         Try
 
             da.UpdateCommand = New SqlCeCommand(queryStr, myConnection)
-            da.UpdateCommand.Parameters.AddWithValue("@textToRetweet", fCode)
-            da.UpdateCommand.Parameters.AddWithValue("@taskKey", fText)
+            da.UpdateCommand.Parameters.AddWithValue("@textToRetweet", minutes)
+            da.UpdateCommand.Parameters.AddWithValue("@taskKey", taskKey)
             da.UpdateCommand.ExecuteNonQuery()
             Console.WriteLine("[Query_executed]...")
         Catch myex As Exception
@@ -164,11 +164,11 @@ Public NotInheritable Class RetweetScheduler
         myConnection.Close()
 
     End Function
-    Public Function TryUpdateEntry(fCode As Integer, fText As String)
+    Public Function SaveAutoRetweet(enable As Integer, taskKey As String)
 
 
         Dim da As New SqlCeDataAdapter
-        Dim myConnection As New SqlCeConnection(globCS)
+        Dim myConnection As New SqlCeConnection(connectionString)
 
         queryStr = "UPDATE [RetweetingTasks] SET [autoRetweet] = @autoRetweet WHERE [taskKey] = @taskKey;"
 
@@ -177,8 +177,8 @@ Public NotInheritable Class RetweetScheduler
         Try
 
             da.UpdateCommand = New SqlCeCommand(queryStr, myConnection)
-            da.UpdateCommand.Parameters.AddWithValue("@autoRetweet", fCode)
-            da.UpdateCommand.Parameters.AddWithValue("@taskKey", fText)
+            da.UpdateCommand.Parameters.AddWithValue("@autoRetweet", enable)
+            da.UpdateCommand.Parameters.AddWithValue("@taskKey", taskKey)
             da.UpdateCommand.ExecuteNonQuery()
             Console.WriteLine("[Query_executed]...")
         Catch myex As Exception
@@ -198,7 +198,7 @@ Public NotInheritable Class RetweetScheduler
 
 
         Dim da As New SqlCeDataAdapter
-        Dim myConnection As New SqlCeConnection(globCS)
+        Dim myConnection As New SqlCeConnection(connectionString)
         Dim iRowsUpdated As Integer = 0
 
         For Each item As String In toTweet
@@ -261,7 +261,7 @@ Public NotInheritable Class RetweetScheduler
     Public Function FetchEntries(fText As String, fStart As Integer, fCount As Integer)
 
         Dim da As New SqlCeDataAdapter
-        Dim myConnection As New SqlCeConnection(globCS)
+        Dim myConnection As New SqlCeConnection(connectionString)
 
         queryStr = ResourceStrings.DecodeString(-1084468431) & fText & ResourceStrings.DecodeString(-1084483855) & fStart & ResourceStrings.DecodeString(-1084485762) & fCount & ResourceStrings.DecodeString(-1084485786)
 
@@ -284,7 +284,7 @@ Public NotInheritable Class RetweetScheduler
     Public Function FetchSingleValue(fText As String)
 
         Dim da As New SqlCeDataAdapter
-        Dim myConnection As New SqlCeConnection(globCS)
+        Dim myConnection As New SqlCeConnection(connectionString)
 
         queryStr = ResourceStrings.DecodeString(-1084468477) & fText & ResourceStrings.DecodeString(-1084483903)
 
@@ -308,7 +308,7 @@ Public NotInheritable Class RetweetScheduler
     Public Function DeleteEntries(toDelete As List(Of String))
 
         Dim da As New SqlCeDataAdapter
-        Dim myConnection As New SqlCeConnection(globCS)
+        Dim myConnection As New SqlCeConnection(connectionString)
 
         myConnection.Open()
 
@@ -341,7 +341,7 @@ Public NotInheritable Class RetweetScheduler
 
             Dim data_ As DataSet
             Dim da As New SqlCeDataAdapter
-            Dim myConnection As New SqlCeConnection(globCS)
+            Dim myConnection As New SqlCeConnection(connectionString)
 
             queryStr = ResourceStrings.DecodeString(-1084468574) & columnName & ResourceStrings.DecodeString(-1084468621) & retweetMsgSource & "  ; "
             myConnection.Open()
@@ -394,7 +394,7 @@ Public NotInheritable Class RetweetScheduler
         Dim retweetMsgSource As String = CStr(e.Argument(1))
         retweetNowBW.ReportProgress(5)
         Dim queryError As Boolean = True
-        Dim taskSubData As DataSet = md.LoadAccountsByKey(retweetMsgSource)
+        Dim taskSubData As DataSet = accounts.LoadAccountsByKey(retweetMsgSource)
         retweetNowBW.ReportProgress(40)
 
 
@@ -406,8 +406,8 @@ Public NotInheritable Class RetweetScheduler
             Access_token = taskSubData.Tables("collections").Rows(0)(3)
             Access_Secret = taskSubData.Tables("collections").Rows(0)(4)
 
-            MyTwitterCred.ConsumerKey = xml.GetConsumerKey()
-            MyTwitterCred.ConsumerSecret = xml.GetConsumerSecret()
+            MyTwitterCred.ConsumerKey = appSettings.GetConsumerKey()
+            MyTwitterCred.ConsumerSecret = appSettings.GetConsumerSecret()
             MyTwitterCred.AccessToken = Access_token
             MyTwitterCred.OAuthToken = Access_Secret
             auth.Credentials = MyTwitterCred
@@ -429,7 +429,7 @@ Public NotInheritable Class RetweetScheduler
         End If
 
         Dim da As New SqlCeDataAdapter
-        Dim myConnection As New SqlCeConnection(globCS)
+        Dim myConnection As New SqlCeConnection(connectionString)
         retweetNowBW.ReportProgress(75)
         myConnection.Open()
 
@@ -469,7 +469,7 @@ Public NotInheritable Class RetweetScheduler
 
             Dim data_ As DataSet
             Dim da As New SqlCeDataAdapter
-            Dim myConnection As New SqlCeConnection(globCS)
+            Dim myConnection As New SqlCeConnection(connectionString)
 
             queryStr = "SELECT [transferStatus] FROM [RetweetingTasks] WHERE [flag] = @flag;"
             myConnection.Open()
@@ -512,7 +512,7 @@ Public NotInheritable Class RetweetScheduler
 
 
         Dim queryError As Boolean = True
-        Dim taskSubData As DataSet = md.LoadAccountsByKey(retweetMsgSource)
+        Dim taskSubData As DataSet = accounts.LoadAccountsByKey(retweetMsgSource)
 
 
         '###############here we get just the first account available. 
@@ -523,8 +523,8 @@ Public NotInheritable Class RetweetScheduler
             Access_token = taskSubData.Tables("collections").Rows(0)(3)
             Access_Secret = taskSubData.Tables("collections").Rows(0)(4)
 
-            MyTwitterCred.ConsumerKey = xml.GetConsumerKey()
-            MyTwitterCred.ConsumerSecret = xml.GetConsumerSecret()
+            MyTwitterCred.ConsumerKey = appSettings.GetConsumerKey()
+            MyTwitterCred.ConsumerSecret = appSettings.GetConsumerSecret()
             MyTwitterCred.AccessToken = Access_token
             MyTwitterCred.OAuthToken = Access_Secret
             auth.Credentials = MyTwitterCred
@@ -544,7 +544,7 @@ Public NotInheritable Class RetweetScheduler
         End If
 
         Dim da As New SqlCeDataAdapter
-        Dim myConnection As New SqlCeConnection(globCS)
+        Dim myConnection As New SqlCeConnection(connectionString)
 
 
         myConnection.Open()
@@ -594,10 +594,10 @@ Public NotInheritable Class RetweetScheduler
     ''' Takes the tweets with these ids off the retweeter's list. Returns False when the database could not be
     ''' changed, so the window keeps them selected.
     ''' </summary>
-    Public Function deleteAllRetweeters(toDelete As List(Of String)) As Boolean
+    Public Function DeleteRetweeterTweets(toDelete As List(Of String)) As Boolean
 
         Dim da As New SqlCeDataAdapter
-        Dim myConnection As New SqlCeConnection(globCS)
+        Dim myConnection As New SqlCeConnection(connectionString)
 
         queryStr = "DELETE FROM [toReplyTweets] WHERE [id] = @id;"
 
@@ -628,10 +628,10 @@ Public NotInheritable Class RetweetScheduler
     ''' Reads the tweets of the account from toReplyTweets (columns 0 id, 1 image) and returns the first count of
     ''' them. The first account, and every other account than the last one, starts with all of its tweets counted.
     ''' </summary>
-    Public Function dbQ_filterListItemsByRetweeterName(screenName As String) As DataTable
+    Public Function GetRetweeterTweets(screenName As String) As DataTable
 
         Dim da As New SqlCeDataAdapter
-        Dim myConnection As New SqlCeConnection(globCS)
+        Dim myConnection As New SqlCeConnection(connectionString)
 
         queryStr = "SELECT [id], [image] FROM [toReplyTweets]"
 
@@ -669,7 +669,7 @@ Public NotInheritable Class RetweetScheduler
     ''' 1 counts one tweet more and 0 one less, for the account whose tweets the retweeter shows: from none to all
     ''' of them.
     ''' </summary>
-    Public Sub setRetweeterSelection(direction As Integer, screenName As String)
+    Public Sub StepRetweeterCount(direction As Integer, screenName As String)
         If screenName = retweeterName Then
             If direction = 1 AndAlso retweeterCount < retweeterTotal Then
                 retweeterCount += 1
@@ -683,7 +683,7 @@ Public NotInheritable Class RetweetScheduler
     ''' The retweeter shows the first count tweets of the account. False, with nothing changed, when it shows
     ''' another account's tweets, or count is below 1 or above the account's number of tweets.
     ''' </summary>
-    Public Function moveSearchedListIntoListTemp(count As Integer, screenName As String) As Boolean
+    Public Function SetRetweeterCount(count As Integer, screenName As String) As Boolean
         If screenName <> retweeterName OrElse count < 1 OrElse count > retweeterTotal Then
             Return False
         End If
@@ -694,7 +694,7 @@ Public NotInheritable Class RetweetScheduler
     ''' <summary>
     ''' Shows the count in its box, and as many tiles.
     ''' </summary>
-    Public Sub moveSearchedListIntoListTemp()
+    Public Sub ShowRetweeterCount()
         mWindow.nbr_rtwToSearch.Text = retweeterCount
         mWindow.fillRetweeter()
     End Sub

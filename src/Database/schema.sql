@@ -62,7 +62,7 @@ SELECT c.id, t.id AS transferStatus, c.CollectionType AS taskKey, c.collectionAc
 FROM Collections c
 LEFT JOIN toReplyTweets t ON t.rowid = (SELECT MIN(rowid) FROM toReplyTweets WHERE flag = c.CollectionType);
 
--- RetweetScheduler's UpdateEntry and TryUpdateEntry change the row of one task key: its account, in Collections,
+-- RetweetScheduler's SaveRetweetInterval and SaveAutoRetweet change the row of one task key: its account, in Collections,
 -- keeps the new autoRetweet and textToRetweet.
 CREATE TRIGGER RetweetingTasksUpdate INSTEAD OF UPDATE ON RetweetingTasks
 BEGIN UPDATE Collections SET retweetTimerEnable = NEW.autoRetweet, retweetTimerInterval = NEW.textToRetweet WHERE id = OLD.id; END;

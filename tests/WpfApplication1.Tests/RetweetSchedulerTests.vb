@@ -10,8 +10,8 @@ Public Class RetweetSchedulerTests
     ''' </summary>
     Private Shared Function NewScheduler() As RetweetScheduler
         Dim scheduler = CType(RuntimeHelpers.GetUninitializedObject(GetType(RetweetScheduler)), RetweetScheduler)
-        For Each field In {"globCS", "md", "xml"}
-            Dim value As Object = If(field = "globCS", TestDatabase.ConnectionString, If(field = "md", New TwitterAccount, CObj(New RecordViewModel)))
+        For Each field In {"connectionString", "accounts", "appSettings"}
+            Dim value As Object = If(field = "connectionString", TestDatabase.ConnectionString, If(field = "accounts", New TwitterAccount, CObj(New RecordViewModel)))
             GetType(RetweetScheduler).GetField(field, BindingFlags.NonPublic Or BindingFlags.Instance).SetValue(scheduler, value)
         Next
         Dim worker As New ComponentModel.BackgroundWorker
@@ -36,10 +36,10 @@ Public Class RetweetSchedulerTests
         AddTweets("@ann", "1", "2")
         AddTweets("@bob", "3")
         Dim scheduler = NewScheduler()
-        Dim ann = scheduler.dbQ_filterListItemsByRetweeterName("@ann")
+        Dim ann = scheduler.GetRetweeterTweets("@ann")
         Assert.Equal({"1", "2"}, Ids(ann))
         Assert.Equal("file:///1.jpg", CStr(ann.Rows(0)(1)))
-        Assert.Equal({"1", "2", "3"}, Ids(scheduler.dbQ_filterListItemsByRetweeterName("")))
+        Assert.Equal({"1", "2", "3"}, Ids(scheduler.GetRetweeterTweets("")))
     End Sub
 
     <Fact>
@@ -47,16 +47,16 @@ Public Class RetweetSchedulerTests
         TestDatabase.Fresh()
         AddTweets("@ann", "1", "2", "3")
         Dim scheduler = NewScheduler()
-        scheduler.dbQ_filterListItemsByRetweeterName("@ann")
-        Assert.True(scheduler.moveSearchedListIntoListTemp(1, "@ann"))
-        scheduler.setRetweeterSelection(0, "@ann")
-        scheduler.setRetweeterSelection(0, "@ann")
-        Assert.Empty(Ids(scheduler.dbQ_filterListItemsByRetweeterName("@ann")))
+        scheduler.GetRetweeterTweets("@ann")
+        Assert.True(scheduler.SetRetweeterCount(1, "@ann"))
+        scheduler.StepRetweeterCount(0, "@ann")
+        scheduler.StepRetweeterCount(0, "@ann")
+        Assert.Empty(Ids(scheduler.GetRetweeterTweets("@ann")))
         For i = 1 To 4
-            scheduler.setRetweeterSelection(1, "@ann")
+            scheduler.StepRetweeterCount(1, "@ann")
         Next
-        scheduler.setRetweeterSelection(0, "@bob")
-        Assert.Equal({"1", "2", "3"}, Ids(scheduler.dbQ_filterListItemsByRetweeterName("@ann")))
+        scheduler.StepRetweeterCount(0, "@bob")
+        Assert.Equal({"1", "2", "3"}, Ids(scheduler.GetRetweeterTweets("@ann")))
     End Sub
 
     <Fact>
@@ -64,10 +64,10 @@ Public Class RetweetSchedulerTests
         TestDatabase.Fresh()
         AddTweets("@ann", "1", "2")
         Dim scheduler = NewScheduler()
-        scheduler.dbQ_filterListItemsByRetweeterName("@ann")
-        Assert.False(scheduler.moveSearchedListIntoListTemp(1, "@bob"))
-        Assert.False(scheduler.moveSearchedListIntoListTemp(0, "@ann"))
-        Assert.Equal(2, scheduler.dbQ_filterListItemsByRetweeterName("@ann").Rows.Count)
+        scheduler.GetRetweeterTweets("@ann")
+        Assert.False(scheduler.SetRetweeterCount(1, "@bob"))
+        Assert.False(scheduler.SetRetweeterCount(0, "@ann"))
+        Assert.Equal(2, scheduler.GetRetweeterTweets("@ann").Rows.Count)
     End Sub
 
     <Fact>
@@ -75,10 +75,10 @@ Public Class RetweetSchedulerTests
         Dim folder = TestDatabase.Fresh()
         AddTweets("@ann", "1", "2", "3")
         Dim scheduler = NewScheduler()
-        Assert.True(scheduler.deleteAllRetweeters(New List(Of String) From {"1", "3"}))
-        Assert.Equal({"2"}, Ids(scheduler.dbQ_filterListItemsByRetweeterName("")))
+        Assert.True(scheduler.DeleteRetweeterTweets(New List(Of String) From {"1", "3"}))
+        Assert.Equal({"2"}, Ids(scheduler.GetRetweeterTweets("")))
         File.Delete(Path.Combine(folder, "Database", "appdataDb2.sdf"))
-        Assert.False(scheduler.deleteAllRetweeters(New List(Of String) From {"2"}))
+        Assert.False(scheduler.DeleteRetweeterTweets(New List(Of String) From {"2"}))
     End Sub
 
     <Fact>
@@ -86,8 +86,8 @@ Public Class RetweetSchedulerTests
         TestDatabase.Fresh()
         TestDatabase.Execute("INSERT INTO Collections (CollectionType, CollectionId) VALUES ('@ann', '1'), ('@bob', '2')")
         Dim scheduler = NewScheduler()
-        scheduler.TryUpdateEntry(1, "@bob")
-        scheduler.UpdateEntry(5, "@bob")
+        scheduler.SaveAutoRetweet(1, "@bob")
+        scheduler.SaveRetweetInterval(5, "@bob")
         Dim accounts As New TwitterAccount
         Dim bob = accounts.LoadAccountsByKey("@bob").Tables("collections").Rows(0)
         Dim ann = accounts.LoadAccountsByKey("@ann").Tables("collections").Rows(0)
@@ -113,11 +113,11 @@ Public Class RetweetSchedulerTests
         Assert.Contains("kind: retweet", sent)
         Assert.Contains("retweet_of: 7", sent)
         Assert.Contains("account: 2-access", sent)
-        Assert.Equal({"8", "9"}, Ids(scheduler.dbQ_filterListItemsByRetweeterName("")))
+        Assert.Equal({"8", "9"}, Ids(scheduler.GetRetweeterTweets("")))
 
         ' @cid has no tokens, so its retweet can't go out: its tweet stays on the list.
         Assert.Null(ProgramWorkers.RunWorker(Sub() scheduler.QueueRetweetFromTask("@cid")).Error)
-        Assert.Equal({"8", "9"}, Ids(scheduler.dbQ_filterListItemsByRetweeterName("")))
+        Assert.Equal({"8", "9"}, Ids(scheduler.GetRetweeterTweets("")))
     End Sub
 
 End Class
