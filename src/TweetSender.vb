@@ -14,9 +14,9 @@ Public NotInheritable Class TweetSender
     ''' These default instances are replaced through SetKeys and SetMediaFolder; the media folder
     ''' stays Nothing until it is set.
     ''' </summary>
-    Dim tCr As TwitterAccount = New TwitterAccount
-    Dim tBs As DataGateway = New DataGateway
-    Dim vc As RecordViewModel = New RecordViewModel
+    Dim accounts As TwitterAccount = New TwitterAccount
+    Dim gateway As DataGateway = New DataGateway
+    Dim appSettings As RecordViewModel = New RecordViewModel
     Dim main As WpfApplication1.MainWindow
     Dim workImagePath As String
 
@@ -108,18 +108,18 @@ Public NotInheritable Class TweetSender
         Dim resultDS As DataSet
         ' The "result" table holds: column 0 is the content id, 1 is the image file name, 2 is the
         ' text, and 3 is the account search key.
-        resultDS = tBs.GetQueuedTweet(e.Argument(0))
+        resultDS = gateway.GetQueuedTweet(e.Argument(0))
 
 
         If resultDS.Tables("result").Rows.Count > 0 Then
             Dim contentId As Integer = resultDS.Tables("result").Rows(0).Item(0)
 
-            Dim tweetId As String
+            Dim imageFile As String
 
             If Not IsDBNull(resultDS.Tables("result").Rows(0).Item(1)) Then
-                tweetId = resultDS.Tables("result").Rows(0).Item(1)
+                imageFile = resultDS.Tables("result").Rows(0).Item(1)
             Else
-                tweetId = Nothing
+                imageFile = Nothing
             End If
 
             sendNowBW.ReportProgress(20)
@@ -142,9 +142,9 @@ Public NotInheritable Class TweetSender
 
 
             ' Unlike columns 1 and 2, column 3 is not checked for DBNull.
-            Dim searchWord As String = resultDS.Tables("result").Rows(0).Item(3)
+            Dim accountKey As String = resultDS.Tables("result").Rows(0).Item(3)
 
-            Dim tokenDS As DataSet = tCr.LoadAccountsByKey(searchWord)
+            Dim tokenDS As DataSet = accounts.LoadAccountsByKey(accountKey)
             sendNowBW.ReportProgress(40)
 
             If tokenDS.Tables("collections").Rows.Count > 0 Then
@@ -154,8 +154,8 @@ Public NotInheritable Class TweetSender
                 accessTokenSecret = tokenDS.Tables("collections").Rows(0).Item(4)
 
 
-                credentials.ConsumerKey = vc.GetConsumerKey()
-                credentials.ConsumerSecret = vc.GetConsumerSecret()
+                credentials.ConsumerKey = appSettings.GetConsumerKey()
+                credentials.ConsumerSecret = appSettings.GetConsumerSecret()
                 credentials.AccessToken = accessToken
                 credentials.OAuthToken = accessTokenSecret
 
@@ -168,16 +168,16 @@ Public NotInheritable Class TweetSender
                 sendNowBW.ReportProgress(45)
                 ' True means the send did not fail. Each Finally block marks the content published
                 ' only while this flag is still True.
-                Dim tweetErro As Boolean = True
+                Dim sendOk As Boolean = True
 
 
                 ' When the client is not authorized, nothing is posted, yet progress still reaches
                 ' 100 and the function returns True.
                 If (twitterCtx.AuthorizedClient.IsAuthorized) Then
 
-                    If IsNothing(tweetId) Then
+                    If IsNothing(imageFile) Then
 
-                        ' tweetId nem kell kép
+                        ' No image file: the text goes alone.
                         Console.WriteLine("csak szöveg")
 
                         ' tweet send
@@ -192,10 +192,10 @@ Public NotInheritable Class TweetSender
 
                         Catch tE As TwitterQueryException
                             MsgBox(tE.Message)
-                            tweetErro = False
+                            sendOk = False
                         Finally
-                            If tweetErro = True Then
-                                tBs.setPublished(contentId)
+                            If sendOk = True Then
+                                gateway.setPublished(contentId)
                             End If
                         End Try
 
@@ -207,7 +207,7 @@ Public NotInheritable Class TweetSender
                             Dim mediaOne = New Media()
 
                             ' Using GetFileBytes is optional. You can load your the image as a stream however you want.
-                            mediaOne.Data = Utilities.GetFileBytes(workImagePath & tweetId)
+                            mediaOne.Data = Utilities.GetFileBytes(workImagePath & imageFile)
                             ' The upload name is fixed; the bytes come from the stored file name.
                             mediaOne.FileName = "two.jpg"
                             Dim mediaItems = New List(Of Media)()
@@ -221,14 +221,14 @@ Public NotInheritable Class TweetSender
                             Console.WriteLine("Error posting tweet: " + tE.Message)
                             Console.WriteLine("Deeper: " + tE.InnerException?.ToString())
                             MsgBox(tE.Message)
-                            tweetErro = False
+                            sendOk = False
                         Catch fileE As Exception When TypeOf fileE Is IOException OrElse TypeOf fileE Is UnauthorizedAccessException
                             ' The image file is missing or can't be read: nothing was posted.
                             MsgBox(fileE.Message)
-                            tweetErro = False
+                            sendOk = False
                         Finally
-                            If tweetErro = True Then
-                                tBs.setPublished(contentId)
+                            If sendOk = True Then
+                                gateway.setPublished(contentId)
                             End If
                         End Try
 
@@ -289,17 +289,17 @@ Public NotInheritable Class TweetSender
         sendTweet.ReportProgress(5)
 
         Dim resultDS As DataSet
-        resultDS = tBs.GetQueuedTweet(e.Argument(0))
+        resultDS = gateway.GetQueuedTweet(e.Argument(0))
 
         If resultDS.Tables("result").Rows.Count > 0 Then
             Dim contentId As Integer = resultDS.Tables("result").Rows(0).Item(0)
 
-            Dim tweetId As String
+            Dim imageFile As String
 
             If Not IsDBNull(resultDS.Tables("result").Rows(0).Item(1)) Then
-                tweetId = resultDS.Tables("result").Rows(0).Item(1)
+                imageFile = resultDS.Tables("result").Rows(0).Item(1)
             Else
-                tweetId = Nothing
+                imageFile = Nothing
             End If
 
             sendTweet.ReportProgress(20)
@@ -317,9 +317,9 @@ Public NotInheritable Class TweetSender
 
             sendTweet.ReportProgress(30)
 
-            Dim searchWord As String = resultDS.Tables("result").Rows(0).Item(3)
+            Dim accountKey As String = resultDS.Tables("result").Rows(0).Item(3)
 
-            Dim tokenDS As DataSet = tCr.LoadAccountsByKey(searchWord)
+            Dim tokenDS As DataSet = accounts.LoadAccountsByKey(accountKey)
             sendTweet.ReportProgress(40)
 
             If tokenDS.Tables("collections").Rows.Count > 0 Then
@@ -328,8 +328,8 @@ Public NotInheritable Class TweetSender
                 accessTokenSecret = tokenDS.Tables("collections").Rows(0).Item(4)
 
 
-                credentials.ConsumerKey = vc.GetConsumerKey()
-                credentials.ConsumerSecret = vc.GetConsumerSecret()
+                credentials.ConsumerKey = appSettings.GetConsumerKey()
+                credentials.ConsumerSecret = appSettings.GetConsumerSecret()
                 credentials.AccessToken = accessToken
                 credentials.OAuthToken = accessTokenSecret
 
@@ -340,15 +340,15 @@ Public NotInheritable Class TweetSender
                 ''''''' LINQ TO TWITTER PART '''''''
 
                 sendTweet.ReportProgress(45)
-                Dim tweetErro As Boolean = True
+                Dim sendOk As Boolean = True
                 If (twitterCtx.AuthorizedClient.IsAuthorized) Then
 
                     ' Comparing a String with "= Nothing" in VB is also true for an empty string,
                     ' so an empty file name goes text-only here. The IsNothing test in SendNowWork
                     ' sends an empty name down the image branch.
-                    If tweetId = Nothing Then
+                    If imageFile = Nothing Then
 
-                        ' tweetId nem kell kép
+                        ' No image file: the text goes alone.
                         ' tweet send
                         Dim status As Status
 
@@ -358,10 +358,10 @@ Public NotInheritable Class TweetSender
                             Console.WriteLine("Error posting tweet: " + tE.Message)
                             Console.WriteLine("Deeper: " + tE.InnerException?.ToString())
                             MsgBox(tE.Message)
-                            tweetErro = False
+                            sendOk = False
                         Finally
-                            If tweetErro = True Then
-                                tBs.setPublished(contentId)
+                            If sendOk = True Then
+                                gateway.setPublished(contentId)
                             End If
                         End Try
 
@@ -373,7 +373,7 @@ Public NotInheritable Class TweetSender
 
 
                         ' Using GetFileBytes is optional. You can load your the image as a stream however you want.
-                        mediaOne.Data = Utilities.GetFileBytes(workImagePath & tweetId)
+                        mediaOne.Data = Utilities.GetFileBytes(workImagePath & imageFile)
                         mediaOne.FileName = "two.jpg"
                         Dim mediaItems = New List(Of Media)()
                         mediaItems.Add(mediaOne)
@@ -383,11 +383,11 @@ Public NotInheritable Class TweetSender
                             Dim tweet = twitterCtx.TweetWithMedia(tweetText, True, mediaItems)
                         Catch tE As TwitterQueryException
                             MsgBox(tE.Message)
-                            tweetErro = False
+                            sendOk = False
 
                         Finally
-                            If tweetErro = True Then
-                                tBs.setPublished(contentId)
+                            If sendOk = True Then
+                                gateway.setPublished(contentId)
                             End If
                         End Try
 
@@ -426,11 +426,11 @@ Public NotInheritable Class TweetSender
     End Sub
 
     Public Function GetKeys() As RecordViewModel
-        Return vc
+        Return appSettings
     End Function
 
     Public Sub SetKeys(ByVal value As RecordViewModel)
-        vc = value
+        appSettings = value
     End Sub
 
 End Class
