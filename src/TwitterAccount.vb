@@ -9,12 +9,12 @@ Imports System.Data.SqlServerCe
 ''' </summary>
 Public NotInheritable Class TwitterAccount
 
-    Dim auth As New RecordViewModel
+    Dim appSettings As New RecordViewModel
 
     ''' <summary>
-    ''' Field initializers run in declaration order, so auth must stay declared above this line.
+    ''' Field initializers run in declaration order, so appSettings must stay declared above this line.
     ''' </summary>
-    Dim connectionString As String = auth.GetDescription()
+    Dim connectionString As String = appSettings.GetDescription()
 
     Dim selectSQL As String
     Dim adapter As New SqlCeDataAdapter
@@ -29,8 +29,8 @@ Public NotInheritable Class TwitterAccount
 
     Private WithEvents bw As BackgroundWorker = New BackgroundWorker
 
-    Dim monitorPoll As Boolean = False
-    Dim customString As String
+    Dim pinEntered As Boolean = False
+    Dim pinCode As String
     Dim thisWindow As WpfApplication1.MainWindow
 
     ''' <summary>
@@ -92,7 +92,7 @@ Public NotInheritable Class TwitterAccount
 
     End Function
 
-    Public Function LoadAccountsByKey(ByVal customString As String) As Object
+    Public Function LoadAccountsByKey(ByVal accountKey As String) As Object
 
         selectSQL = "Select * from Collections where CollectionType like @pattern"
         connection.Open()
@@ -102,7 +102,7 @@ Public NotInheritable Class TwitterAccount
             adapter.SelectCommand = New SqlCeCommand(selectSQL, connection)
             ' The term is wrapped on both sides: "abc" becomes "%abc%". An empty term matches
             ' every row, and % or _ typed by the user act as wildcards.
-            adapter.SelectCommand.Parameters.AddWithValue("@pattern", "%" & customString & "%")
+            adapter.SelectCommand.Parameters.AddWithValue("@pattern", "%" & accountKey & "%")
             adapter.Fill(ds, "collections")
         Catch ex As Exception
             System.Console.WriteLine("Error accessing datasource: " + ex.ToString())
@@ -117,10 +117,10 @@ Public NotInheritable Class TwitterAccount
     ''' <summary>
     ''' Clearing the PIN flag and text means the next authorization waits for a freshly entered PIN.
     ''' </summary>
-    Private Sub monitorPollCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles bw.RunWorkerCompleted
+    Private Sub OnAuthorizationCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles bw.RunWorkerCompleted
 
-        monitorPoll = False
-        customString = String.Empty
+        pinEntered = False
+        pinCode = String.Empty
         thisWindow.oAuthPinTbox.Text = String.Empty
         LoadAccounts()
         thisWindow.fillCollectionComboBoxAccountsList()
@@ -130,10 +130,10 @@ Public NotInheritable Class TwitterAccount
 
     End Sub
 
-    Private Sub monitorPollCancelCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles bw.Disposed
+    Private Sub OnWorkerDisposed(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles bw.Disposed
 
-        monitorPoll = False
-        customString = String.Empty
+        pinEntered = False
+        pinCode = String.Empty
         thisWindow.oAuthPinTbox.Text = String.Empty
         LoadAccounts()
         thisWindow.fillCollectionComboBoxAccountsList()
@@ -142,7 +142,7 @@ Public NotInheritable Class TwitterAccount
 
     End Sub
 
-    Private Sub monitorPollCancel(ByVal sender As Object, ByVal e As System.ComponentModel.ProgressChangedEventArgs) Handles bw.ProgressChanged
+    Private Sub OnAuthorizationProgress(ByVal sender As Object, ByVal e As System.ComponentModel.ProgressChangedEventArgs) Handles bw.ProgressChanged
 
         'Nothing just required for procedure
 
@@ -206,13 +206,13 @@ Public NotInheritable Class TwitterAccount
     ''' </summary>
     Public Sub AuthorizeAccount(ByVal sender As System.Object, ByVal e As System.ComponentModel.DoWorkEventArgs)
 
-        Dim isValid As Boolean
+        Dim alreadyAdded As Boolean
 
         Dim thisAuth As PinAuthorizer
         Dim thisCreds As IOAuthCredentials = New InMemoryCredentials()
 
-        thisCreds.ConsumerKey = auth.GetConsumerKey
-        thisCreds.ConsumerSecret = auth.GetConsumerSecret
+        thisCreds.ConsumerKey = appSettings.GetConsumerKey
+        thisCreds.ConsumerSecret = appSettings.GetConsumerSecret
         thisAuth = New PinAuthorizer
 
         With thisAuth
@@ -222,7 +222,7 @@ Public NotInheritable Class TwitterAccount
 
 
             ' The callback's return value is the PIN passed to Twitter.
-            .GetPin = AddressOf monitorPollWaitProgress
+            .GetPin = AddressOf WaitForPin
 
             .GoToTwitterAuthorization =
                 Sub(pageLink)
@@ -259,7 +259,7 @@ Public NotInheritable Class TwitterAccount
             End Try
 
             Try
-                isValid = newreader.Read()
+                alreadyAdded = newreader.Read()
             Catch ex As Exception
                 System.Console.WriteLine("Error accessing datasource: " + ex.ToString())
             Finally
@@ -268,7 +268,7 @@ Public NotInheritable Class TwitterAccount
             End Try
 
             ' A row with this user id means the account is already stored.
-            If isValid Then
+            If alreadyAdded Then
 
                 MsgBox("This account has already been added", MsgBoxStyle.OkOnly)
 
@@ -310,7 +310,7 @@ Public NotInheritable Class TwitterAccount
     ''' Polls every 300 ms: while the flag is False the counter is reset to 1, so the loop only
     ''' exits once SetPinEntered(True) is seen or the authorization is cancelled, with no time limit.
     ''' </summary>
-    Private Function monitorPollWaitProgress() As String
+    Private Function WaitForPin() As String
 
         Dim monitorPollWaitTimeout As Integer = 1
 
@@ -322,7 +322,7 @@ Public NotInheritable Class TwitterAccount
             ' A cancelled authorization stops waiting, with no PIN.
             If bw.CancellationPending Then Return String.Empty
 
-            If monitorPoll = True Then
+            If pinEntered = True Then
                 monitorPollWaitTimeout = monitorPollWaitTimeout + 1
 
             Else
@@ -333,7 +333,7 @@ Public NotInheritable Class TwitterAccount
 
         Next
 
-        Return customString
+        Return pinCode
 
     End Function
 
@@ -347,16 +347,16 @@ Public NotInheritable Class TwitterAccount
 
 
     Public Function GetPinEntered() As Boolean
-        GetPinEntered = monitorPoll
+        GetPinEntered = pinEntered
     End Function
     Public Sub SetPinEntered(ByVal value As Boolean)
-        monitorPoll = value
+        pinEntered = value
     End Sub
 
 
     Public Function GetPinCode() As String
 
-        GetPinCode = customString
+        GetPinCode = pinCode
 
     End Function
 
@@ -364,7 +364,7 @@ Public NotInheritable Class TwitterAccount
     ''' Set the PIN before SetPinEntered(True), or the polling loop can return the previous value.
     ''' </summary>
     Public Sub SetPinCode(ByVal value As String)
-        customString = value
+        pinCode = value
     End Sub
 
 
