@@ -16,7 +16,7 @@ Partial Public Class MainWindow
     Private _appSettings As New RecordViewModel
     Private _accounts As New TwitterAccount
     Private _binder As New TweetSender
-    Private _layoutHelper As New ResultPanelController
+    Private _layoutHelper As New CommPopupController
     Private _licence As New LicenceChecker
     Private _dataGateway As New DataGateway
     Private _itemFactory As New CardFactory

@@ -8,7 +8,7 @@ Partial Public NotInheritable Class DataGateway
     Dim binDirectory As String
     Dim dataDirectory As String
     Dim mainWin As WpfApplication1.MainWindow
-    Dim resultPanel As New ResultPanelController
+    Dim commPopup As New CommPopupController
     Dim credentials As IOAuthCredentials = New InMemoryCredentials()
     Dim twitterCtx As TwitterContext
     Dim auth As New PinAuthorizer()

@@ -1,9 +1,9 @@
 ''' <summary>
 ''' Every method uses _mainWindow directly, so MainWindow must be set before any Show or Hide call.
 ''' </summary>
-Public NotInheritable Class ResultPanelController
+Public NotInheritable Class CommPopupController
     Private _mainWindow As WpfApplication1.MainWindow
-    Public Sub ShowDetails()
+    Public Sub ShowFolderList()
         ' Requires a selection: with none, SelectedItem is Nothing and indexing it with 1 throws.
         _mainWindow.AddFromDiskDestfolderLbl.Content = _mainWindow.myFoldersLV.SelectedItem(1).ToString
         _mainWindow.CommPopup.Visibility = Windows.Visibility.Visible
@@ -14,27 +14,27 @@ Public NotInheritable Class ResultPanelController
     ''' CommPopup is shared by all three panels, so any Hide call collapses it even while
     ''' another panel stays visible.
     ''' </summary>
-    Public Sub HideDetails()
+    Public Sub HideFolderList()
         _mainWindow.CommPopup.Visibility = Windows.Visibility.Collapsed
         _mainWindow.myFoldersLV.Visibility = Windows.Visibility.Collapsed
     End Sub
 
-    Public Sub ShowSummary()
+    Public Sub ShowCollectionCounter()
         _mainWindow.CommPopup.Visibility = Windows.Visibility.Visible
         _mainWindow.collectionCounterLbl.Visibility = Windows.Visibility.Visible
 
 
     End Sub
-    Public Sub HideSummary()
+    Public Sub HideCollectionCounter()
         _mainWindow.CommPopup.Visibility = Windows.Visibility.Collapsed
         _mainWindow.collectionCounterLbl.Visibility = Windows.Visibility.Collapsed
     End Sub
 
-    Public Sub ShowHistory()
+    Public Sub ShowTaskPageInfo()
         _mainWindow.CommPopup.Visibility = Windows.Visibility.Visible
         _mainWindow.taskPageInfoLbl.Visibility = Windows.Visibility.Visible
     End Sub
-    Public Sub HideHistory()
+    Public Sub HideTaskPageInfo()
         _mainWindow.CommPopup.Visibility = Windows.Visibility.Collapsed
         _mainWindow.taskPageInfoLbl.Visibility = Windows.Visibility.Collapsed
     End Sub
