@@ -239,7 +239,7 @@ Partial Public Class MainWindow
 
                 Dim dataBaseSteam As String = System.AppDomain.CurrentDomain.BaseDirectory & "Database"
 
-                If CBool(Me._dataGateway.DirectoryMissing(dataBaseSteam)) Then
+                If Me._dataGateway.DirectoryMissing(dataBaseSteam) Then
                     Directory.CreateDirectory(System.AppDomain.CurrentDomain.BaseDirectory & "Database")
                     For Each elemNew As XmlNode In elemList
                         If elemNew.Attributes("name").Value = "appDb2" Then
@@ -664,7 +664,7 @@ Partial Public Class MainWindow
                     listOfImages = Me.GetSelectedNames
 
                     ' The collection view is reset only when DeleteCollectionImages returns True.
-                    If CBool(Me._dataGateway.DeleteCollectionImages(listOfImages, "Obriši kolekciju")) Then
+                    If Me._dataGateway.DeleteCollectionImages(listOfImages, "Obriši kolekciju") Then
                         Me.resetCollectionCounter()
                         Me._currentPage = 0
                         Me.RefreshGallery()
@@ -887,10 +887,10 @@ Partial Public Class MainWindow
             ' With galleryFilterChkBox checked, the filtered overloads supply both the page and
             ' the total.
             pohranaPodatakaListview = Me._dataGateway.GetGalleryImages(Me._appSettings.GetGalleryProfile, reload_search, galeryLimitOffset, Me._appSettings.GetThumbsPerPage)
-            Me._totalItems = CInt(Me._dataGateway.GetGalleryTotalItems(Me._appSettings.GetGalleryProfile, reload_search))
+            Me._totalItems = Me._dataGateway.GetGalleryTotalItems(Me._appSettings.GetGalleryProfile, reload_search)
         Else
             pohranaPodatakaListview = Me._dataGateway.GetGalleryImages(Me._appSettings.GetGalleryProfile, galeryLimitOffset, Me._appSettings.GetThumbsPerPage)
-            Me._totalItems = CInt(Me._dataGateway.GetGalleryTotalItems(Me._appSettings.GetGalleryProfile))
+            Me._totalItems = Me._dataGateway.GetGalleryTotalItems(Me._appSettings.GetGalleryProfile)
         End If
 
         Me._galleryTotal = Me._totalItems
