@@ -22,12 +22,6 @@ Public NotInheritable Class CardFactory
         Dim img As New Image
         Dim rGrid As New Grid
 
-        bi = New BitmapImage
-
-        img = New Image
-
-        Dim ms As New MemoryStream
-
         bi.BeginInit()
 
         ' With None, nothing is cached, and the image is loaded from imageUrl when it is needed.
@@ -65,8 +59,6 @@ Public NotInheritable Class CardFactory
         ' the same when a highlight brush is set later. Tag "nonselected" is the starting
         ' selection state.
         b.BorderBrush = Nothing
-
-        rGrid = New Grid
 
         rGrid.Height = 200
         rGrid.Margin = New Thickness(5)
@@ -165,11 +157,6 @@ Public NotInheritable Class CardFactory
         Dim bi As New BitmapImage
         Dim img As New Image
         Dim rGrid As New Grid
-        bi = New BitmapImage
-        img = New Image
-
-        Dim ms As New MemoryStream
-
         Dim destinationPath As String
         bi.BeginInit()
         ' fileName is appended directly with no separator. The result must form an absolute path
@@ -205,8 +192,6 @@ Public NotInheritable Class CardFactory
         b.Child = c
         b.Tag = ("nonselected")
         b.BorderBrush = Nothing
-
-        rGrid = New Grid
 
         rGrid.Height = 200
         rGrid.Margin = New Thickness(5)
@@ -276,8 +261,6 @@ Public NotInheritable Class CardFactory
         Dim bi As New BitmapImage
         Dim img As New Image
         Dim rGrid As New Grid
-        bi = New BitmapImage
-        img = New Image
         Dim destinationPath As String
 
 
@@ -309,8 +292,6 @@ Public NotInheritable Class CardFactory
         b.Child = c
         b.Tag = ("nonselected")
         b.BorderBrush = Nothing
-
-        rGrid = New Grid
 
         rGrid.ToolTip = "Click on me"
         rGrid.Height = 200 + 4
@@ -415,8 +396,6 @@ Public NotInheritable Class CardFactory
         Dim img As New Image
         Dim rGrid As New Grid
 
-        img = New Image
-
         ' There is no picture, but the same image, border and overlay structure is kept. That way
         ' the window can treat this card like the image cards.
         img.Source = Nothing
@@ -439,8 +418,6 @@ Public NotInheritable Class CardFactory
         b.Child = c
         b.Tag = ("nonselected")
         b.BorderBrush = Nothing
-
-        rGrid = New Grid
 
         rGrid.ToolTip = ""
         rGrid.Height = 200 + 4
@@ -539,8 +516,6 @@ Public NotInheritable Class CardFactory
         Dim b As Border
         Dim rr As Grid
         Dim tb As TextBox
-
-        rGrid = New Grid
 
         rGrid.ToolTip = "Click on me"
         rGrid.Height = 200 + 4

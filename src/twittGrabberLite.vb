@@ -332,9 +332,7 @@ Public NotInheritable Class DatabaseInitializer
 
             Dim sqlCeCmd As System.Data.SqlServerCe.SqlCeCommand
             Dim DBConnect As System.Data.SqlServerCe.SqlCeConnection
-            Dim connetionString As String
-            connetionString = _connectionString
-            DBConnect = New System.Data.SqlServerCe.SqlCeConnection(connetionString)
+            DBConnect = New System.Data.SqlServerCe.SqlCeConnection(_connectionString)
             DBConnect.Open()
             ' User is bracketed because USER is a reserved word. ID is the primary key, so
             ' inserting a second status with an ID already stored is rejected.
