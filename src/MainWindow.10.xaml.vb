@@ -419,7 +419,7 @@ Partial Public Class MainWindow
     End Sub
 
     ''' <summary>
-    ''' The key of the licence chosen in licencesLV (its row's column 1), or Nothing. TwitterAccount reads it on its
+    ''' The key of the licence chosen in licencesLV (its row's column 1), or Nothing. AccountStore reads it on its
     ''' worker thread, so the list is read on the window's thread.
     ''' </summary>
     Public ReadOnly Property SelectedLicenceKey As String

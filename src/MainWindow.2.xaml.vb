@@ -14,7 +14,7 @@ Partial Public Class MainWindow
     '*************************************** Var & Default ***************************************
 
     Private _appSettings As New RecordViewModel
-    Private _accounts As New TwitterAccount
+    Private _accounts As New AccountStore
     Private _binder As New TweetSender
     Private _layoutHelper As New CommPopupController
     Private _licence As New LicenceChecker

@@ -14,7 +14,7 @@ Public NotInheritable Class TweetSender
     ''' These default instances are replaced through SetKeys and SetMediaFolder; the media folder
     ''' stays Nothing until it is set.
     ''' </summary>
-    Dim accounts As TwitterAccount = New TwitterAccount
+    Dim accounts As AccountStore = New AccountStore
     Dim gateway As DataGateway = New DataGateway
     Dim appSettings As RecordViewModel = New RecordViewModel
     Dim main As WpfApplication1.MainWindow

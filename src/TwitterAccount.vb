@@ -7,7 +7,7 @@ Imports System.Data.SqlServerCe
 ''' Keeps one connection and one adapter for all queries, so the methods expect to run one at a time
 ''' and each opens and closes the connection itself.
 ''' </summary>
-Public NotInheritable Class TwitterAccount
+Public NotInheritable Class AccountStore
 
     Dim appSettings As New RecordViewModel
 
@@ -312,10 +312,10 @@ Public NotInheritable Class TwitterAccount
     ''' </summary>
     Private Function WaitForPin() As String
 
-        Dim monitorPollWaitTimeout As Integer = 1
+        Dim pollCount As Integer = 1
 
 
-        For monitorPollWaitTimeout = 1 To 2
+        For pollCount = 1 To 2
 
             Thread.Sleep(300)
 
@@ -323,10 +323,10 @@ Public NotInheritable Class TwitterAccount
             If bw.CancellationPending Then Return String.Empty
 
             If pinEntered = True Then
-                monitorPollWaitTimeout = monitorPollWaitTimeout + 1
+                pollCount = pollCount + 1
 
             Else
-                monitorPollWaitTimeout = 1
+                pollCount = 1
 
 
             End If

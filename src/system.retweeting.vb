@@ -11,7 +11,7 @@ Public NotInheritable Class RetweetScheduler
     Dim auth As New PinAuthorizer()
     Dim connectionString As String = appSettings.GetDescription()
     Dim queryStr As String
-    Dim accounts As New TwitterAccount
+    Dim accounts As New AccountStore
     Dim taskList As New Dictionary(Of String, System.Windows.Threading.DispatcherTimer)
 
     Public Sub New()

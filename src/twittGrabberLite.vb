@@ -10,7 +10,7 @@ Public NotInheritable Class RecordViewModel
     ''' </summary>
     Private _dataRow As DataRow
 
-    Private _search As TwitterAccount
+    Private _search As AccountStore
     Private _downloadFolder As String
     Private _thumbsPerPage As Integer
     Private _link As Boolean

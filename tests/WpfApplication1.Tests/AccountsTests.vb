@@ -13,7 +13,7 @@ Public Class AccountsTests
         TestDatabase.Fresh()
         AddAccount("first", "1", "a1", "o1")
         AddAccount("second", "2", "a2", "o2")
-        Assert.Equal(2, CInt(New TwitterAccount().CountAccounts()))
+        Assert.Equal(2, CInt(New AccountStore().CountAccounts()))
     End Sub
 
     <Fact>
@@ -21,12 +21,12 @@ Public Class AccountsTests
         TestDatabase.Fresh()
         AddAccount("first", "1", "a1", "o1")
         AddAccount("second", "2", "a2", "o2")
-        Dim accounts As DataSet = New TwitterAccount().LoadAccountsByKey("second")
+        Dim accounts As DataSet = New AccountStore().LoadAccountsByKey("second")
         Dim row = accounts.Tables("collections").Rows.Cast(Of DataRow).Single()
         Assert.Equal("a2", CStr(row(3)))
         Assert.Equal("o2", CStr(row(4)))
         ' An empty term is how the window lists every account.
-        Assert.Equal(2, New TwitterAccount().LoadAccountsByKey(String.Empty).Tables("collections").Rows.Count)
+        Assert.Equal(2, New AccountStore().LoadAccountsByKey(String.Empty).Tables("collections").Rows.Count)
     End Sub
 
     <Fact>

@@ -1,5 +1,5 @@
 ''' <summary>
-''' The tweet queue and its per-account timers (TwitterAccount) on the program's own database.
+''' The tweet queue and its per-account timers (AccountStore) on the program's own database.
 ''' </summary>
 Public Class QueueTests
 
@@ -18,7 +18,7 @@ Public Class QueueTests
         Queue("@bob", "b1")
         Queue("@ann", "sent", 1)
         Queue("@ann", "a2")
-        Dim accounts As New TwitterAccount
+        Dim accounts As New AccountStore
         Assert.Equal({"a1", "a2"}, Texts(accounts.LoadQueue("@ann")))
         Assert.Equal({"a1", "b1", "a2"}, Texts(accounts.LoadQueue("")))
     End Sub
@@ -29,7 +29,7 @@ Public Class QueueTests
         Queue("@bob", "b1")
         Queue("@ann", "a1")
         Queue("@ann", "a2")
-        Dim accounts As New TwitterAccount
+        Dim accounts As New AccountStore
         Dim annQueue As DataSet = accounts.LoadQueue("@ann")
         Dim annIds = annQueue.Tables("queue").Rows.Cast(Of DataRow).Select(Function(r) CInt(r(0))).ToArray()
         Assert.Equal(annIds(0), CInt(accounts.PickQueuedTweet("@ann", False)))
@@ -42,7 +42,7 @@ Public Class QueueTests
         Dim folder = TestDatabase.Fresh()
         Queue("@ann", "a1")
         Queue("@ann", "a2")
-        Dim accounts As New TwitterAccount
+        Dim accounts As New AccountStore
         Dim first = CInt(accounts.PickQueuedTweet("@ann", False))
         Assert.True(accounts.DeleteQueueItems(New List(Of Integer) From {first}))
         Assert.Equal({"a2"}, Texts(accounts.LoadQueue("@ann")))
@@ -54,7 +54,7 @@ Public Class QueueTests
     Public Sub QueueTimerSettingsAreStoredForTheirAccountOnly()
         TestDatabase.Fresh()
         TestDatabase.Execute("INSERT INTO Collections (CollectionType, CollectionId) VALUES ('@ann', '1'), ('@bob', '2')")
-        Dim accounts As New TwitterAccount
+        Dim accounts As New AccountStore
         accounts.SaveQueueTimer("@bob", 1, 15, 1)
         ' As reloadAllQueueTimerSetings reads them: 6 on, 7 minutes, 11 random order.
         Dim rows = accounts.LoadAccountsByKey(String.Empty).Tables("collections").Rows

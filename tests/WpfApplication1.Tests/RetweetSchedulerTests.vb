@@ -11,7 +11,7 @@ Public Class RetweetSchedulerTests
     Private Shared Function NewScheduler() As RetweetScheduler
         Dim scheduler = CType(RuntimeHelpers.GetUninitializedObject(GetType(RetweetScheduler)), RetweetScheduler)
         For Each field In {"connectionString", "accounts", "appSettings"}
-            Dim value As Object = If(field = "connectionString", TestDatabase.ConnectionString, If(field = "accounts", New TwitterAccount, CObj(New RecordViewModel)))
+            Dim value As Object = If(field = "connectionString", TestDatabase.ConnectionString, If(field = "accounts", New AccountStore, CObj(New RecordViewModel)))
             GetType(RetweetScheduler).GetField(field, BindingFlags.NonPublic Or BindingFlags.Instance).SetValue(scheduler, value)
         Next
         Dim worker As New ComponentModel.BackgroundWorker
@@ -88,7 +88,7 @@ Public Class RetweetSchedulerTests
         Dim scheduler = NewScheduler()
         scheduler.SaveAutoRetweet(1, "@bob")
         scheduler.SaveRetweetInterval(5, "@bob")
-        Dim accounts As New TwitterAccount
+        Dim accounts As New AccountStore
         Dim bob = accounts.LoadAccountsByKey("@bob").Tables("collections").Rows(0)
         Dim ann = accounts.LoadAccountsByKey("@ann").Tables("collections").Rows(0)
         Assert.Equal({1, 5, 0, 60}, {CInt(bob(9)), CInt(bob(10)), CInt(ann(9)), CInt(ann(10))})
