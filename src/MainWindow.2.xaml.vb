@@ -118,7 +118,7 @@ Partial Public Class MainWindow
         Me._accounts.SetLicences(Me._licence)
         Me._itemFactory.SetMainWindow(Me)
         Me._binder.SetMainWindow(Me)
-        Me._binder.SetKeys(Me._appSettings)
+        Me._binder.SetAppSettings(Me._appSettings)
         Me._dataGateway.SetMainWindow(Me)
         Me._layoutHelper.MainWindow = Me
         Me._licence.SetMainWindow(Me)

@@ -11,7 +11,7 @@ Imports System.IO
 Public NotInheritable Class TweetSender
 
     ''' <summary>
-    ''' These default instances are replaced through SetKeys and SetMediaFolder; the media folder
+    ''' These default instances are replaced through SetAppSettings and SetMediaFolder; the media folder
     ''' stays Nothing until it is set.
     ''' </summary>
     Dim accounts As AccountStore = New AccountStore
@@ -425,11 +425,11 @@ Public NotInheritable Class TweetSender
         workImagePath = value
     End Sub
 
-    Public Function GetKeys() As RecordViewModel
+    Public Function GetAppSettings() As RecordViewModel
         Return appSettings
     End Function
 
-    Public Sub SetKeys(ByVal value As RecordViewModel)
+    Public Sub SetAppSettings(ByVal value As RecordViewModel)
         appSettings = value
     End Sub
 
