@@ -407,14 +407,14 @@ Partial Public Class MainWindow
     ''' <summary>
     ''' The tray's "Minimiziraj".
     ''' </summary>
-    Private Sub bcc()
+    Private Sub MinimizeWindow()
         Me.WindowState = WindowState.Minimized
     End Sub
 
     ''' <summary>
     ''' Once loaded, the window takes the keyboard focus, so its key shortcuts (OnKeyDown) work from the start.
     ''' </summary>
-    Private Sub bcy()
+    Private Sub FocusWindow()
         Me.Focus()
     End Sub
 

@@ -194,25 +194,25 @@ Partial Public Class MainWindow
         ' The path is relative and resolves against the current working directory; a missing
         ' file throws here and no tray icon is created.
         Me._trayIcon.Icon = New System.Drawing.Icon("logo\mini.ico")
-        AddHandler Me._trayIcon.MouseDoubleClick, AddressOf OnPanelMouseRefresh
+        AddHandler Me._trayIcon.MouseDoubleClick, AddressOf OnTrayIconDoubleClick
 
         Me._trayMenu = New System.Windows.Forms.ContextMenuStrip()
-        Dim ToolStripMenuItem_Exit, ToolStripMenuItem_Show As System.Windows.Forms.ToolStripMenuItem
+        Dim ToolStripMenuItem_Exit, ToolStripMenuItem_Minimize As System.Windows.Forms.ToolStripMenuItem
         ' First item
-        Dim Item1 As New System.Windows.Forms.ToolStripMenuItem()
-        Item1.Text = "Otvori Twitter Asistent"
-        AddHandler Item1.Click, AddressOf OnPanelRefresh
-        Me._trayMenu.Items.Add(Item1)
+        Dim ToolStripMenuItem_Open As New System.Windows.Forms.ToolStripMenuItem()
+        ToolStripMenuItem_Open.Text = "Otvori Twitter Asistent"
+        AddHandler ToolStripMenuItem_Open.Click, AddressOf OnTrayOpenClick
+        Me._trayMenu.Items.Add(ToolStripMenuItem_Open)
         ' Second Item
-        ToolStripMenuItem_Show = New System.Windows.Forms.ToolStripMenuItem()
-        ToolStripMenuItem_Show.Name = "ToolStripMenuItem_Show"
-        ToolStripMenuItem_Show.Text = "Minimiziraj"
-        AddHandler ToolStripMenuItem_Show.Click, AddressOf OnPanelAction
-        Me._trayMenu.Items.Add(ToolStripMenuItem_Show)
+        ToolStripMenuItem_Minimize = New System.Windows.Forms.ToolStripMenuItem()
+        ToolStripMenuItem_Minimize.Name = "ToolStripMenuItem_Show"
+        ToolStripMenuItem_Minimize.Text = "Minimiziraj"
+        AddHandler ToolStripMenuItem_Minimize.Click, AddressOf OnTrayMinimizeClick
+        Me._trayMenu.Items.Add(ToolStripMenuItem_Minimize)
         ' Third Item
         ToolStripMenuItem_Exit = New System.Windows.Forms.ToolStripMenuItem()
         ToolStripMenuItem_Exit.Text = "Izlaz"
-        AddHandler ToolStripMenuItem_Exit.Click, AddressOf OnPanelUpdate
+        AddHandler ToolStripMenuItem_Exit.Click, AddressOf OnTrayExitClick
         Me._trayMenu.Items.Add(ToolStripMenuItem_Exit)
 
         Me._trayIcon.ContextMenuStrip = Me._trayMenu

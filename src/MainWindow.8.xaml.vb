@@ -10,28 +10,28 @@ Imports System.Windows.Input
 Partial Public Class MainWindow
     Inherits Window
 
-#Region "TaskbarIconhandling"
+#Region "Tray icon"
 
     ''' <summary>
     ''' Both tray handlers restore the window: this one takes the Windows Forms mouse event, the
     ''' next one a plain event.
     ''' </summary>
-    Private Sub OnPanelMouseRefresh(ByVal sender As Object, ByVal e As Forms.MouseEventArgs)
+    Private Sub OnTrayIconDoubleClick(ByVal sender As Object, ByVal e As Forms.MouseEventArgs)
         RestoreWindow()
     End Sub
 
-    Private Sub OnPanelRefresh(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub OnTrayOpenClick(ByVal sender As Object, ByVal e As EventArgs)
         RestoreWindow()
     End Sub
 
-    Private Sub OnPanelAction(ByVal sender As Object, ByVal e As EventArgs)
-        bcc()
+    Private Sub OnTrayMinimizeClick(ByVal sender As Object, ByVal e As EventArgs)
+        MinimizeWindow()
     End Sub
 
     ''' <summary>
-    ''' Despite its name, this handler exits the application.
+    ''' The tray's "Izlaz": exits the application.
     ''' </summary>
-    Private Sub OnPanelUpdate(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub OnTrayExitClick(ByVal sender As Object, ByVal e As EventArgs)
         ShutdownApp()
     End Sub
 #End Region
@@ -104,7 +104,7 @@ Partial Public Class MainWindow
     End Function
 
     Private Sub OnPanelLoaded(ByVal sender As Object, ByVal e As RoutedEventArgs)
-        bcy()
+        FocusWindow()
     End Sub
 
 #Region "context menu/Labels"
