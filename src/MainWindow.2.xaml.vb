@@ -264,7 +264,7 @@ Partial Public Class MainWindow
 
     End Function
 
-    Private Sub OnAppExit(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub OnWindowLoaded(ByVal sender As Object, ByVal e As EventArgs)
         ' Runs first, so the Database folder exists before EnsureDatabase runs.
         ResetConfigFlags()
         Me._tweetService.EnsureDatabase()
@@ -322,7 +322,7 @@ Partial Public Class MainWindow
 #Region "Global Load"
 #Region "Load Program"
 
-    Private Sub OnDefaultButtonClick(ByVal sender As Object, ByVal e As RoutedEventArgs)
+    Private Sub OnReconnectClick(ByVal sender As Object, ByVal e As RoutedEventArgs)
 
         Me.noConnectionPopup.Visibility = Windows.Visibility.Hidden
         Me.popupCont.Visibility = Windows.Visibility.Hidden
@@ -515,7 +515,7 @@ Partial Public Class MainWindow
     ''' <remarks></remarks>
     Private Sub OnRetryClick(ByVal sender As Object, ByVal e As RoutedEventArgs)
         ' Unlike loadDefaultFromPopup, this does not set the wait cursor. The popup is hidden
-        ' as in OnDefaultButtonClick; the reload shows again whichever popup still applies.
+        ' as in OnReconnectClick; the reload shows again whichever popup still applies.
         Me.noLicenceServerConnectionPopup.Visibility = Windows.Visibility.Hidden
         Me.popupCont.Visibility = Windows.Visibility.Hidden
         Me._licence.RunInBackground("http://www.licence-server.example/")
@@ -919,7 +919,7 @@ Partial Public Class MainWindow
 
                 ' Handlers go onto fresh grids on each rebuild; the old grids were dropped by
                 ' Children.Clear.
-                AddHandler imageGrid.MouseEnter, AddressOf OnTileMouseDown ' hover mouse
+                AddHandler imageGrid.MouseEnter, AddressOf OnTileMouseEnter ' hover mouse
                 AddHandler imageGrid.MouseLeave, AddressOf OnTileMouseLeave ' izc mouse
                 AddHandler imageGrid.MouseDown, AddressOf OnTileInvoke
                 AddHandler imageGrid.MouseLeftButtonDown, AddressOf OnTileClickWhenEnabled

@@ -21,7 +21,7 @@ Partial Public Class MainWindow
     ''' Every tile handler takes the tile as a late-bound Object, so FindName and Tag resolve at run
     ''' time; Tag "S" marks a selected tile.
     ''' </summary>
-    Private Sub OnTileMouseDown(ByVal e As Object, ByVal [as] As RoutedEventArgs)
+    Private Sub OnTileMouseEnter(ByVal e As Object, ByVal [as] As RoutedEventArgs)
         ' A right-button press toggles selection. Any other press on an unselected tile only shows
         ' the faint 0.1 overlay and the detail grid.
         If Mouse.RightButton = MouseButtonState.Pressed Then

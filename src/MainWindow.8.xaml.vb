@@ -36,17 +36,17 @@ Partial Public Class MainWindow
     End Sub
 #End Region
 
-#Region "Grid mouse handling"
+#Region "Popup and tile template mouse handlers"
 
     ''' <summary>
     ''' Every grid handler casts sender to Grid, so wiring one to any other element type throws
     ''' InvalidCastException.
     ''' </summary>
-    Private Sub OnGridMouseSelectPrimary(ByVal sender As Object, ByVal e As MouseEventArgs)
-        OnDefaultButtonClick(CType(sender, Grid), e)
+    Private Sub OnNoConnectionGotMouseCapture(ByVal sender As Object, ByVal e As MouseEventArgs)
+        OnReconnectClick(CType(sender, Grid), e)
     End Sub
 
-    Private Sub OnGridMouseSelectSecondary(ByVal sender As Object, ByVal e As MouseEventArgs)
+    Private Sub OnLicenceServerGotMouseCapture(ByVal sender As Object, ByVal e As MouseEventArgs)
         OnRetryClick(CType(sender, Grid), e)
     End Sub
 
@@ -54,43 +54,43 @@ Partial Public Class MainWindow
     ''' MouseButtonEventArgs derives from MouseEventArgs, so the button handlers can forward to the
     ''' same targets as the mouse handlers.
     ''' </summary>
-    Private Sub OnGridButtonSelectPrimary(ByVal sender As Object, ByVal e As MouseButtonEventArgs)
-        OnDefaultButtonClick(CType(sender, Grid), e)
+    Private Sub OnNoConnectionLeftButtonUp(ByVal sender As Object, ByVal e As MouseButtonEventArgs)
+        OnReconnectClick(CType(sender, Grid), e)
     End Sub
 
-    Private Sub OnGridMouseSelectTertiary(ByVal sender As Object, ByVal e As MouseEventArgs)
-        OnDefaultButtonClick(CType(sender, Grid), e)
+    Private Sub OnNoConnectionLostMouseCapture(ByVal sender As Object, ByVal e As MouseEventArgs)
+        OnReconnectClick(CType(sender, Grid), e)
     End Sub
 
-    Private Sub OnGridMouseSelectQuaternary(ByVal sender As Object, ByVal e As MouseEventArgs)
+    Private Sub OnLicenceServerLostMouseCapture(ByVal sender As Object, ByVal e As MouseEventArgs)
         OnRetryClick(CType(sender, Grid), e)
     End Sub
 
-    Private Sub OnGridButtonSelectSecondary(ByVal sender As Object, ByVal e As MouseButtonEventArgs)
-        OnDefaultButtonClick(CType(sender, Grid), e)
+    Private Sub OnNoConnectionRightButtonUp(ByVal sender As Object, ByVal e As MouseButtonEventArgs)
+        OnReconnectClick(CType(sender, Grid), e)
     End Sub
 
-    Private Sub OnGridMouseActionPrimary(ByVal sender As Object, ByVal e As MouseEventArgs)
-        OnTileMouseDown(CType(sender, Grid), e)
+    Private Sub OnTileTemplateMouseEnter(ByVal sender As Object, ByVal e As MouseEventArgs)
+        OnTileMouseEnter(CType(sender, Grid), e)
     End Sub
 
-    Private Sub OnGridMouseUpdatePrimary(ByVal sender As Object, ByVal e As MouseEventArgs)
+    Private Sub OnTileTemplateMouseLeave(ByVal sender As Object, ByVal e As MouseEventArgs)
         OnTileMouseLeave(CType(sender, Grid), e)
     End Sub
 
-    Private Sub OnGridButtonSelectTertiary(ByVal sender As Object, ByVal e As MouseButtonEventArgs)
+    Private Sub OnLicenceServerLeftButtonUp(ByVal sender As Object, ByVal e As MouseButtonEventArgs)
         OnRetryClick(CType(sender, Grid), e)
     End Sub
 
-    Private Sub OnGridMouseActionSecondary(ByVal sender As Object, ByVal e As MouseEventArgs)
-        OnTileMouseDown(CType(sender, Grid), e)
+    Private Sub OnTileDetailMouseEnter(ByVal sender As Object, ByVal e As MouseEventArgs)
+        OnTileMouseEnter(CType(sender, Grid), e)
     End Sub
 
-    Private Sub OnGridMouseUpdateSecondary(ByVal sender As Object, ByVal e As MouseEventArgs)
+    Private Sub OnTileDetailMouseLeave(ByVal sender As Object, ByVal e As MouseEventArgs)
         OnTileMouseLeave(CType(sender, Grid), e)
     End Sub
 
-    Private Sub OnGridButtonSelectQuaternary(ByVal sender As Object, ByVal e As MouseButtonEventArgs)
+    Private Sub OnLicenceServerRightButtonUp(ByVal sender As Object, ByVal e As MouseButtonEventArgs)
         OnRetryClick(CType(sender, Grid), e)
     End Sub
 #End Region

@@ -1,5 +1,5 @@
 ''' <summary>
-''' The database that ships with the program, and what the window's start (OnAppExit) does to it
+''' The database that ships with the program, and what the window's start (OnWindowLoaded) does to it
 ''' through DatabaseInitializer.
 ''' </summary>
 Public Class DatabaseTests
