@@ -123,7 +123,7 @@ Partial Public Class MainWindow
                 queueCard = Me._itemFactory.BuildDetailCard(CStr(queueRow(1)), position, queueRow(0), queueRow(2).ToString)
             End If
             Me.markQueueCard(queueCard, Me.queueSelectedList, wasSelected.Contains(queueRow(0)))
-            AddHandler queueCard.MouseDown, AddressOf OnTileInvoke
+            AddHandler queueCard.MouseDown, AddressOf OnTileMouseDown
             AddHandler queueCard.MouseRightButtonDown, Sub(card As Object, args As MouseButtonEventArgs) Me.selectItemTask(card)
             Me.queuePicturesWrapPanelCont.Children.Add(queueCard)
             position += 1
@@ -315,7 +315,7 @@ Partial Public Class MainWindow
         For Each tweetRow As DataRow In Me._scheduler.dbQ_filterListItemsByRetweeterName(retweeterName).Rows
             Dim tile As Grid = Me._itemFactory.BuildRetweeterTile(CStr(tweetRow(1)), CStr(tweetRow(0)))
             AddHandler tile.MouseLeftButtonUp, AddressOf OnImageClicked
-            AddHandler tile.MouseDown, AddressOf OnTileInvoke
+            AddHandler tile.MouseDown, AddressOf OnTileMouseDown
             Me.retweeterWrapPanelCont.Children.Add(tile)
         Next
 
@@ -364,7 +364,7 @@ Partial Public Class MainWindow
     ''' <summary>
     ''' The gallery's Previous and Next buttons show only while there is a page before or after.
     ''' </summary>
-    Private Sub slideViewShowButton(ByVal prev As Boolean, ByVal nextBol As Boolean)
+    Private Sub showGalleryPagerButtons(ByVal prev As Boolean, ByVal nextBol As Boolean)
         Me.grabberGalleryPrevBtn.Visibility = If(prev, Visibility.Visible, Visibility.Hidden)
         Me.grabberGalleryNextBtn.Visibility = If(nextBol, Visibility.Visible, Visibility.Hidden)
     End Sub
@@ -372,7 +372,7 @@ Partial Public Class MainWindow
     ''' <summary>
     ''' The collection's Previous and Next buttons work only while there is a page before or after.
     ''' </summary>
-    Private Sub updateGalleryNavControl(ByVal backward As Boolean, ByVal forward As Boolean)
+    Private Sub updateCollectionNavControl(ByVal backward As Boolean, ByVal forward As Boolean)
         Me.collectionGalleryPrevBtn.IsEnabled = backward
         Me.collectionGalleryNextBtn.IsEnabled = forward
     End Sub
@@ -390,7 +390,7 @@ Partial Public Class MainWindow
     ''' One collection card at a time carries the focus mark: a card that has it but no longer the keyboard focus
     ''' goes back to the unselected mark, its overlay to opacity 0.
     ''' </summary>
-    Private Sub handlerightclickGridHandler()
+    Private Sub ResetUnfocusedCards()
         For Each collectionGriditem As Object In Me.collectionWrapPanelCont.Children
             If collectionGriditem.Tag = ResourceStrings.DecodeString(-1084482778) AndAlso Not collectionGriditem.IsFocused Then
                 collectionGriditem.Tag = ResourceStrings.DecodeString(-1084474620)

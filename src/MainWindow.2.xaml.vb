@@ -24,7 +24,7 @@ Partial Public Class MainWindow
     ' -- GALLERRY -- variables --
     Friend _pageIndex As Integer = 0
     Private _mainViewShown As Boolean
-    Private _currentPage As Integer = 0
+    Private _collectionPage As Integer = 0
     Private _totalItems As Integer = 0
     Private _resultCount As Integer = 0
 
@@ -55,9 +55,9 @@ Partial Public Class MainWindow
     Private _galleryTotal As Integer = 0
     Private _selectedCount As Integer = 0
 
-    Private _queueItems As New List(Of String)
-    Private _queueCount As Integer = 0
-    Private _queueOffset As Integer = 0
+    Private _collectionSelection As New List(Of String)
+    Private _collectionTotal As Integer = 0
+    Private _collectionSelectedCount As Integer = 0
 
     'Font color
     Private _colorConverter As New BrushConverter
@@ -480,13 +480,13 @@ Partial Public Class MainWindow
 
         Me.fillQueueList()
 
-        Me.BindQueueView()
+        Me.BindGalleryProfileList()
 
         Me.fillGallery()
 
 
-        Me.RefreshGallery()
-        Me.BindAccountCombo()
+        Me.RefreshCollection()
+        Me.BindFolderList()
 
         Me.fillCollectionComboBoxAccountsList()
         Me.fillTaskComboBoxAccountsList()
@@ -583,12 +583,12 @@ Partial Public Class MainWindow
 
         Me._appSettings.SetPageSize(kSessions)
         Me._appSettings.SetPage(kUnits)
-        ' SetCounter must run before SelectComboBoxItem, which matches against GetCounter.
+        ' SetCounter must run before SelectThumbsPerPageItem, which matches against GetCounter.
         ' fillGallery also uses GetCounter as its page size.
         Me._appSettings.SetCounter(kSpeed)
 
         ' speed
-        SelectComboBoxItem()
+        SelectThumbsPerPageItem()
 
         ' url
         Me._appSettings.SetNote(kUrl)
@@ -609,7 +609,7 @@ Partial Public Class MainWindow
     ''' Selects the stored value in combobox
     ''' </summary>
     ''' <remarks></remarks>
-    Private Sub SelectComboBoxItem()
+    Private Sub SelectThumbsPerPageItem()
         ' Starts at -1 so the first item gets index 0. Items are matched by text: the last
         ' match wins, and with no match the selection stays unchanged. Every item must be a
         ' ComboBoxItem, or the loop throws.
@@ -666,8 +666,8 @@ Partial Public Class MainWindow
                     ' The collection view is reset only when RemoveGallery returns True.
                     If CBool(Me._dataGateway.RemoveGallery(listOfImages, "Obriši kolekciju")) Then
                         Me.resetCollectionCounter()
-                        Me._currentPage = 0
-                        Me.RefreshGallery()
+                        Me._collectionPage = 0
+                        Me.RefreshCollection()
                     End If
 
                 End If
@@ -683,7 +683,7 @@ Partial Public Class MainWindow
             End If
 
             If Me.galleryWrapPanelCont.IsVisible = True Then
-                Me.ConfirmAndRebuildGallery()
+                Me.ConfirmDeleteGalleryImages()
             End If
 
             If Me.retweeterWrapPanelCont.IsVisible = True Then
@@ -706,7 +706,7 @@ Partial Public Class MainWindow
             End If
 
             If Me.galleryWrapPanelCont.IsVisible = True Then
-                Me.RebuildSelectionList()
+                Me.SelectAllTiles()
             End If
 
             If Me.queuePicturesWrapPanelCont.IsVisible = True Then
@@ -727,7 +727,7 @@ Partial Public Class MainWindow
             End If
 
             If Me.galleryWrapPanelCont.IsVisible = True Then
-                Me.ClearSelectionList()
+                Me.DeselectAllTiles()
             End If
 
             If Me.queuePicturesWrapPanelCont.IsVisible = True Then
@@ -799,7 +799,7 @@ Partial Public Class MainWindow
 #End Region
 
 #Region "Slider View"
-    Private Sub BindQueueView()
+    Private Sub BindGalleryProfileList()
         Dim dataSetGallery As DataSet = Me._dataGateway.GetCollectionList
         Dim srchDataTable As DataTable = dataSetGallery.Tables("collectionList")
         'Combo Box Define
@@ -809,10 +809,10 @@ Partial Public Class MainWindow
         End If
     End Sub
 
-    Private Sub OnSelectionChanged(ByVal sender As Object, ByVal e As SelectionChangedEventArgs)
+    Private Sub OnGalleryProfileSelectionChanged(ByVal sender As Object, ByVal e As SelectionChangedEventArgs)
         Me.galleryImagePrev.Source = Nothing
-        Dim ComboList As ListView = CType(sender, ListView)
-        If ComboList.SelectedItems.Count > 0 Then
+        Dim profileList As ListView = CType(sender, ListView)
+        If profileList.SelectedItems.Count > 0 Then
             Me._appSettings.SetTitle(sender.SelectedItem(0).ToString)
 
 
@@ -921,10 +921,10 @@ Partial Public Class MainWindow
                 ' Children.Clear.
                 AddHandler imageGrid.MouseEnter, AddressOf OnTileMouseEnter ' hover mouse
                 AddHandler imageGrid.MouseLeave, AddressOf OnTileMouseLeave ' izc mouse
-                AddHandler imageGrid.MouseDown, AddressOf OnTileInvoke
-                AddHandler imageGrid.MouseLeftButtonDown, AddressOf OnTileClickWhenEnabled
-                AddHandler imageGrid.MouseRightButtonDown, AddressOf OnTileClick
-                AddHandler imageGrid.GotFocus, AddressOf OnShowPreviewClick
+                AddHandler imageGrid.MouseDown, AddressOf OnTileMouseDown
+                AddHandler imageGrid.MouseLeftButtonDown, AddressOf OnTileCtrlClick
+                AddHandler imageGrid.MouseRightButtonDown, AddressOf OnTileRightClick
+                AddHandler imageGrid.GotFocus, AddressOf OnTileGotFocus
 
             Next
 
@@ -966,7 +966,7 @@ Partial Public Class MainWindow
 
         GC.Collect()
 
-        Me.slideViewShowButton(prev, nextBol)
+        Me.showGalleryPagerButtons(prev, nextBol)
 
     End Sub
 #End Region

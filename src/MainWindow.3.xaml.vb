@@ -61,14 +61,14 @@ Partial Public Class MainWindow
         End If
     End Sub
 
-    Private Sub OnTileClickWhenEnabled(ByVal e As Object, ByVal [as] As RoutedEventArgs)
+    Private Sub OnTileCtrlClick(ByVal e As Object, ByVal [as] As RoutedEventArgs)
         ' A plain click selects nothing. It toggles only while the Ctrl flag is set.
         If _ctrlDown Then
             ToggleTileSelection(e)
         End If
     End Sub
 
-    Private Sub OnClearPreviewClick(e As Object, [as] As RoutedEventArgs)
+    Private Sub OnDownloadToCollectionClick(e As Object, [as] As RoutedEventArgs)
 
         Dim vl As List(Of String) = New List(Of String)
         vl = GetCachedNames()
@@ -85,11 +85,11 @@ Partial Public Class MainWindow
         End If
     End Sub
 
-    Private Sub OnRebuildClick(sender As Object, e As RoutedEventArgs)
-        ConfirmAndRebuildGallery()
+    Private Sub OnGalleryDeleteClick(sender As Object, e As RoutedEventArgs)
+        ConfirmDeleteGalleryImages()
     End Sub
 
-    Private Sub ConfirmAndRebuildGallery()
+    Private Sub ConfirmDeleteGalleryImages()
 
         Dim ms As MsgBoxResult
 
@@ -153,7 +153,7 @@ Partial Public Class MainWindow
 
     End Sub
 
-    Private Sub OnShowPreviewClick(e As Object, ByVal [as] As RoutedEventArgs)
+    Private Sub OnTileGotFocus(e As Object, ByVal [as] As RoutedEventArgs)
         ' All tiles are dimmed first, so only one tile shows the preview highlight.
         DimAllTiles()
         HighlightTile(e)
@@ -165,7 +165,7 @@ Partial Public Class MainWindow
         End If
     End Sub
 
-    Private Sub OnTileClick(e As Object, ByVal [as] As RoutedEventArgs)
+    Private Sub OnTileRightClick(e As Object, ByVal [as] As RoutedEventArgs)
         ToggleTileSelection(e)
     End Sub
 #End Region
@@ -173,7 +173,7 @@ Partial Public Class MainWindow
 
 #Region "check buttons"
 
-    Private Sub OnTileInvoke(ByVal e As Object, ByVal [as] As RoutedEventArgs)
+    Private Sub OnTileMouseDown(ByVal e As Object, ByVal [as] As RoutedEventArgs)
         e.Focus()
     End Sub
 
@@ -210,7 +210,7 @@ Partial Public Class MainWindow
 
     End Sub
 
-    Private Sub RebuildSelectionList()
+    Private Sub SelectAllTiles()
 
         ' Marks every tile as selected. Names already in the list are not added again.
         For Each e In galleryWrapPanelCont.Children
@@ -246,7 +246,7 @@ Partial Public Class MainWindow
         Next
     End Sub
 
-    Private Sub ClearSelectionList()
+    Private Sub DeselectAllTiles()
 
         For Each e In galleryWrapPanelCont.Children
             Dim _t As New Object
@@ -303,15 +303,15 @@ Partial Public Class MainWindow
 #End Region
 
 #Region "Populate GridListSelectedItems"
-    Private Sub BindAccountCombo()
+    Private Sub BindFolderList()
         Dim dsTwitterAccnts As DataSet = _dataGateway.GetAllTwitterAccounts()
         myFoldersLV.DataContext = dsTwitterAccnts.Tables(0).DefaultView
 
-        PopulateNameList()
+        PopulateFoldersCombo()
 
     End Sub
 
-    Private Sub PopulateNameList()
+    Private Sub PopulateFoldersCombo()
         foldersCombo.Items.Clear()
 
         Dim dsTwitterAccnts As DataSet = _dataGateway.GetAllTwitterAccounts()
@@ -374,7 +374,7 @@ Partial Public Class MainWindow
 
 #Region "search twitter accounts"
 
-    Private Sub OnSearchCleared(sender As Object, e As RoutedEventArgs)
+    Private Sub OnAddFolderClick(sender As Object, e As RoutedEventArgs)
         ' The search box and lists are reset only when the typed name exists in the collection
         ' list.
         If _dataGateway.DoesUserScreenNameExistCollectionList(newFolderTbox.Text) Then
@@ -384,9 +384,9 @@ Partial Public Class MainWindow
             Dim ds As DataSet = _dataGateway.GetAllTwitterAccounts()
             myFoldersLV.DataContext = ds.Tables(0).DefaultView
 
-            PopulateNameList()
+            PopulateFoldersCombo()
             ' The names are the gallery's profiles too.
-            BindQueueView()
+            BindGalleryProfileList()
 
         End If
     End Sub
@@ -394,7 +394,7 @@ Partial Public Class MainWindow
 
 #Region "delete selected twitter account and media with account"
 
-    Private Sub OnDeleteClick(sender As Object, e As RoutedEventArgs)
+    Private Sub OnEmptyTrashClick(sender As Object, e As RoutedEventArgs)
         DeleteCollectionFiles()
     End Sub
 
@@ -443,14 +443,14 @@ Partial Public Class MainWindow
                 Dim _d As DataSet = _dataGateway.GetAllTwitterAccounts()
                 myFoldersLV.DataContext = _d.Tables(0).DefaultView
 
-                RefreshGallery()
-                PopulateNameList()
+                RefreshCollection()
+                PopulateFoldersCombo()
 
             End If
         End If
     End Sub
 
-    Private Sub OnDeleteCollectionClick(e As Object, [as] As RoutedEventArgs)
+    Private Sub OnDeleteFolderClick(e As Object, [as] As RoutedEventArgs)
 
         Dim _us As Object = myFoldersLV.SelectedItem
         If _us Is Nothing Then Return
@@ -481,8 +481,8 @@ Partial Public Class MainWindow
                 Dim _dset As DataSet = _dataGateway.GetAllTwitterAccounts()
                 myFoldersLV.DataContext = _dset.Tables(0).DefaultView
 
-                PopulateNameList()
-                BindQueueView()
+                PopulateFoldersCombo()
+                BindGalleryProfileList()
             End If
 
         End If

@@ -13,11 +13,11 @@ Imports System.Windows.Media.Imaging
 Partial Public Class MainWindow
     Inherits Window
 
-    Private _totalGalleryItems As Integer
+    Private _totalCollectionItems As Integer
 
-    Private Sub OnSelectionChanged2(e As Object, ByVal as1 As System.Windows.Controls.SelectionChangedEventArgs)
-        Dim galleryPageList As ListView = e
-        If galleryPageList.SelectedItems.Count > 0 Then
+    Private Sub OnFolderSelectionChanged(e As Object, ByVal as1 As System.Windows.Controls.SelectionChangedEventArgs)
+        Dim folderList As ListView = e
+        If folderList.SelectedItems.Count > 0 Then
             _appSettings.SetKeyword(e.SelectedItem(1).ToString)
             If _appSettings.GetKeyword() = ResourceStrings.DecodeString(-1084489577) Then
                 downloadSkippedLbl1.Visibility = System.Windows.Visibility.Visible
@@ -25,30 +25,30 @@ Partial Public Class MainWindow
 
                 downloadSkippedLbl1.Visibility = System.Windows.Visibility.Hidden
             End If
-            ' A new folder starts clean: the queue and counter are cleared, cards deselected, and
+            ' A new folder starts clean: the selection and counter are cleared, cards deselected, and
             ' paging reset to the first page before the reload.
             resetCollectionCounter()
             DeselectAll()
-            _currentPage = 0
+            _collectionPage = 0
 
             collectionScrollView.ScrollToHome()
 
             collectionPreviewImg.Source = Nothing
 
-            RefreshGallery()
+            RefreshCollection()
         End If
     End Sub
-    Private Sub OnDeleteClick2(e As Object, as1 As System.Windows.RoutedEventArgs)
+    Private Sub OnMoveImagesClick(e As Object, as1 As System.Windows.RoutedEventArgs)
         Dim getSelection As New List(Of String)
 
         ' The action is skipped when no page entry is selected, or it equals one fixed value.
         If foldersCombo.SelectedItem IsNot Nothing AndAlso foldersCombo.SelectedItem.ToString <> ResourceStrings.DecodeString(-1084473249) Then
             getSelection = GetSelectedNames()
             ' The selection is cleared and the page reloaded only when the gateway call returns
-            ' True; on False the cards and queue stay as they are.
+            ' True; on False the cards and selection stay as they are.
             If _dataGateway.insertCollectionToFile(getSelection, foldersCombo.SelectedItem.ToString) Then
                 DeselectAll()
-                RefreshGallery()
+                RefreshCollection()
             End If
         End If
 
@@ -56,14 +56,14 @@ Partial Public Class MainWindow
     End Sub
 
     Private Function GetSelectedNames() As Object
-        ' This is the queue instance itself, not a copy, so later changes to the queue show
+        ' This is the selection list itself, not a copy, so later changes to the list show
         ' through it.
-        Return _queueItems 'returns list of string 
+        Return _collectionSelection 'returns list of string 
     End Function
     Public ReadOnly Property collectionCounterTxt As String
         Get
             ' Format is selected/total followed directly by the keyword.
-            Return _queueOffset & "/" & _queueCount & "" & _appSettings.GetKeyword()
+            Return _collectionSelectedCount & "/" & _collectionTotal & "" & _appSettings.GetKeyword()
         End Get
 
     End Property
@@ -72,14 +72,14 @@ Partial Public Class MainWindow
     ''' </summary>
 
     Public Sub updateCollectionCounter()
-        ' The selected count always comes from the queue itself, so it cannot drift from
-        ' _queueItems.
-        _queueOffset = _queueItems.Count
+        ' The selected count always comes from the selection itself, so it cannot drift from
+        ' _collectionSelection.
+        _collectionSelectedCount = _collectionSelection.Count
         collectionCounterLbl.Content = collectionCounterTxt
 
-        ' Add-to-tweets needs at least one queued item and an entry other than the first in
+        ' Add-to-tweets needs at least one selected item and an entry other than the first in
         ' AccountsListCombo.
-        If _queueOffset > 0 And AccountsListCombo.SelectedIndex > 0 Then
+        If _collectionSelectedCount > 0 And AccountsListCombo.SelectedIndex > 0 Then
             collectionAddToTweetBtn.IsEnabled = True
         Else
             collectionAddToTweetBtn.IsEnabled = False
@@ -91,20 +91,20 @@ Partial Public Class MainWindow
     ''' Resets the collection counter. Used when user close or clear collection.
     ''' </summary>
     Public Sub resetCollectionCounter()
-        _queueItems.Clear()
-        _queueCount = 0
-        _queueOffset = 0
+        _collectionSelection.Clear()
+        _collectionTotal = 0
+        _collectionSelectedCount = 0
         collectionCounterLbl.Content = galleryCounterTxt
     End Sub
     Private Sub OnRefreshClick(e As Object, as1 As System.Windows.RoutedEventArgs)
-        RefreshGallery()
+        RefreshCollection()
     End Sub
     Private Sub OnFilterToggled(e As Object, as1 As System.Windows.RoutedEventArgs)
 
-        RefreshGallery()
+        RefreshCollection()
 
     End Sub
-    Private Sub RefreshGallery()
+    Private Sub RefreshCollection()
         ' Old cards are removed first; every card is rebuilt and its handlers attached again on
         ' each refresh.
         If collectionWrapPanelCont.Children.Count > 0 Then
@@ -116,7 +116,7 @@ Partial Public Class MainWindow
 
         ' Row offset for the query: page index times page size, e.g. page 2 with 20 per page
         ' starts at row 40.
-        Dim currentPage As Integer = _currentPage * _appSettings.GetCounter()
+        Dim currentPage As Integer = _collectionPage * _appSettings.GetCounter()
 
         If AccountsListCombo.SelectedIndex > 0 Then
             If collectionFilterChkbox.IsChecked Then
@@ -133,19 +133,19 @@ Partial Public Class MainWindow
 
         tempTable = tempDataset.Tables(ResourceStrings.DecodeString(-1084485804))
 
-        _totalGalleryItems = 0
+        _totalCollectionItems = 0
 
         ' With no keyword the total stays zero, which shows the empty-folder message instead of
         ' cards.
         If _appSettings.GetKeyword() <> Nothing Then
-            _totalGalleryItems = _dataGateway.totalImageMember(_appSettings.GetKeyword())
+            _totalCollectionItems = _dataGateway.totalImageMember(_appSettings.GetKeyword())
         End If
 
         ' The total is stored before updateCollectionCounter so the label reads selected/total for
         ' the current folder.
-        _queueCount = _totalGalleryItems
+        _collectionTotal = _totalCollectionItems
         updateCollectionCounter()
-        If _totalGalleryItems > 0 Then
+        If _totalCollectionItems > 0 Then
             Dim count As Integer = 1
             For Each dr As DataRow In tempDataset.Tables(ResourceStrings.DecodeString(-1084485804)).Rows
                 Dim imagePath As String
@@ -166,10 +166,10 @@ Partial Public Class MainWindow
                 If fileExists Then
                     Dim collectionGrid As Grid = CType(_itemFactory.BuildImageCardWithPath(dr(1), count), Grid)
 
-                    ' Names queued on other pages are marked again when this page is rebuilt, so a
+                    ' Names selected on other pages are marked again when this page is rebuilt, so a
                     ' selection survives paging. SelectThumbnail checks Contains, so it adds no
                     ' duplicate.
-                    If _queueItems.Contains(dr(1)) Then
+                    If _collectionSelection.Contains(dr(1)) Then
                         collectionGrid.Tag = ResourceStrings.DecodeString(-1084473213)
                         SelectThumbnail(collectionGrid)
                     End If
@@ -197,7 +197,7 @@ Partial Public Class MainWindow
         Dim forwardAvailable As Boolean = False
         Dim BackwardAvailable As Boolean = False
 
-        Dim temppage As Integer = _currentPage
+        Dim temppage As Integer = _collectionPage
 
         If temppage = 0 Then
             temppage = 1
@@ -205,23 +205,23 @@ Partial Public Class MainWindow
         ' Integer operands with / give a Double, so a partial last page still counts. For example,
         ' 45 items at 20 per page is 2.25, shown as 3 pages. The page size must be positive or
         ' this total is not finite.
-        Dim pageTotal As Double = _totalGalleryItems / _appSettings.GetCounter()
-        CollectionPageInfoLbl.Content = (_currentPage + 1) & "/" & Math.Ceiling(pageTotal)
+        Dim pageTotal As Double = _totalCollectionItems / _appSettings.GetCounter()
+        CollectionPageInfoLbl.Content = (_collectionPage + 1) & "/" & Math.Ceiling(pageTotal)
 
         ' Forward is offered only while a later page exists. With 3 pages it is enabled on pages 1
-        ' and 2 (_currentPage 0 and 1) and disabled on page 3.
-        If Math.Ceiling(pageTotal) > 1 And _currentPage + 1 < Math.Ceiling(pageTotal) Then
+        ' and 2 (_collectionPage 0 and 1) and disabled on page 3.
+        If Math.Ceiling(pageTotal) > 1 And _collectionPage + 1 < Math.Ceiling(pageTotal) Then
             forwardAvailable = True
         End If
 
-        If _currentPage > 0 Then
+        If _collectionPage > 0 Then
             BackwardAvailable = True
         End If
 
         tempDataset.Dispose()
         GC.Collect()
 
-        updateGalleryNavControl(BackwardAvailable, forwardAvailable)
+        updateCollectionNavControl(BackwardAvailable, forwardAvailable)
 
 
     End Sub
@@ -240,13 +240,13 @@ Partial Public Class MainWindow
         ' cards selects or deselects each one in turn.
         If Mouse.RightButton = MouseButtonState.Pressed Then
             If e.Tag = ResourceStrings.DecodeString(-1084474620) Or e.Tag = ResourceStrings.DecodeString(-1084482778) Then
-                handlerightclickGridHandler()
+                ResetUnfocusedCards()
                 SelectThumbnail(e)
                 e.Tag = ResourceStrings.DecodeString(-1084473213)
             Else
                 If e.Tag = ResourceStrings.DecodeString(-1084473213) Then
                     CallByName(e, ResourceStrings.DecodeString(-1084473230), CallType.Set, New Object() {Nothing})
-                    handlerightclickGridHandler()
+                    ResetUnfocusedCards()
                     DeselectThumbnail(e)
                     e.Tag = ResourceStrings.DecodeString(-1084474620)
                 End If
@@ -270,7 +270,7 @@ Partial Public Class MainWindow
         currentGridItem = New Object()
 
         ' The inner grid's Tag holds the file name relative to the folder from GetNote. It is used
-        ' both for the preview path and as the key in _queueItems.
+        ' both for the preview path and as the key in _collectionSelection.
         currentGridItem = e.FindName(ResourceStrings.DecodeString(-1084474689))
 
         If TypeOf currentGridItem Is Grid Then
@@ -310,7 +310,7 @@ Partial Public Class MainWindow
         If _ctrlDown Then
             ToggleThumbnail(e)
         Else
-            handlerightclickGridHandler()
+            ResetUnfocusedCards()
 
 
             If e.Tag <> ResourceStrings.DecodeString(-1084473213) Then
@@ -372,7 +372,7 @@ Partial Public Class MainWindow
         Next
     End Sub
     ''' <summary>
-    ''' Adds the card's file name to the queue only if absent, so repeated selection does not
+    ''' Adds the card's file name to the selection only if absent, so repeated selection does not
     ''' inflate the counter.
     ''' </summary>
     Private Sub SelectThumbnail(e As Object)
@@ -390,8 +390,8 @@ Partial Public Class MainWindow
         If TypeOf currentGridItem Is Grid Then
             Dim currentGrid As Grid = TryCast(currentGridItem, Grid)
 
-            If _queueItems.Contains(currentGrid.Tag) = False Then
-                _queueItems.Add(currentGrid.Tag)
+            If _collectionSelection.Contains(currentGrid.Tag) = False Then
+                _collectionSelection.Add(currentGrid.Tag)
                 updateCollectionCounter()
             End If
         End If
@@ -424,9 +424,9 @@ Partial Public Class MainWindow
 
         If TypeOf currentGridItem Is Grid Then
             Dim currentGrid As Grid = TryCast(currentGridItem, Grid)
-            ' Removing a name that is not queued leaves the list unchanged, so deselecting an
+            ' Removing a name that is not selected leaves the list unchanged, so deselecting an
             ' unselected card is harmless.
-            _queueItems.Remove(currentGrid.Tag)
+            _collectionSelection.Remove(currentGrid.Tag)
             updateCollectionCounter()
         End If
 
@@ -446,7 +446,7 @@ Partial Public Class MainWindow
         End If
     End Sub
     ''' <summary>
-    ''' Changes only the borders and the Tag; the queue and counter are not touched, unlike
+    ''' Changes only the borders and the Tag; the selection and counter are not touched, unlike
     ''' SelectThumbnail.
     ''' </summary>
     Private Sub HighlightThumbnail(e As Object)
@@ -474,7 +474,7 @@ Partial Public Class MainWindow
         End If
     End Sub
     ''' <summary>
-    ''' Mirrors HighlightThumbnail and likewise leaves the queue and counter unchanged.
+    ''' Mirrors HighlightThumbnail and likewise leaves the selection and counter unchanged.
     ''' </summary>
     Private Sub UnhighlightThumbnail(e As Object)
         Dim currentGridItem = New Object()
