@@ -5,7 +5,7 @@ Partial Public Class MainWindow
     ''' <summary>
     ''' Stops the queue timers of all accounts and the scanner's timer (PauseServices, on suspend).
     ''' </summary>
-    Private Sub stopAllActions()
+    Private Sub stopQueueAndScanTimers()
         For Each accountTimer As DispatcherTimer In Me._queueTimers.Values
             accountTimer.Stop()
         Next
@@ -16,7 +16,7 @@ Partial Public Class MainWindow
     ''' Starts the scanner's timer when its box is checked, at the minutes the settings gave (the main view's
     ''' start, the box itself, and ResumeServices after the other timers are rebuilt).
     ''' </summary>
-    Private Sub continueAllActions()
+    Private Sub startScanTimer()
         If Me.automatedTaskChBox.IsChecked AndAlso Me._appSettings.GetPage > 0 Then
             Me._searchTimer.Interval = New TimeSpan(0, Me._appSettings.GetPage, 0)
             Me._searchTimer.Start()
@@ -124,7 +124,7 @@ Partial Public Class MainWindow
             End If
             Me.markQueueCard(queueCard, Me.queueSelectedList, wasSelected.Contains(queueRow(0)))
             AddHandler queueCard.MouseDown, AddressOf OnTileMouseDown
-            AddHandler queueCard.MouseRightButtonDown, Sub(card As Object, args As MouseButtonEventArgs) Me.selectItemTask(card)
+            AddHandler queueCard.MouseRightButtonDown, Sub(card As Object, args As MouseButtonEventArgs) Me.toggleQueueCard(card)
             Me.queuePicturesWrapPanelCont.Children.Add(queueCard)
             position += 1
         Next
@@ -172,7 +172,7 @@ Partial Public Class MainWindow
     ''' <summary>
     ''' Queue panel, Ctrl+A: every card selected.
     ''' </summary>
-    Private Sub selectAllTasks()
+    Private Sub selectAllQueueCards()
         Me.markAllCards(Me.queuePicturesWrapPanelCont, Me.queueSelectedList, True)
         Me.updateQueueCounter()
     End Sub
@@ -180,7 +180,7 @@ Partial Public Class MainWindow
     ''' <summary>
     ''' Queue panel, Ctrl+D: no card selected.
     ''' </summary>
-    Private Sub deselectAllTasks()
+    Private Sub deselectAllQueueCards()
         Me.markAllCards(Me.queuePicturesWrapPanelCont, Me.queueSelectedList, False)
         Me.updateQueueCounter()
     End Sub
@@ -188,7 +188,7 @@ Partial Public Class MainWindow
     ''' <summary>
     ''' Queue panel, Space or right click: the card's selection turns over.
     ''' </summary>
-    Private Sub selectItemTask(ByVal queueCard As Grid)
+    Private Sub toggleQueueCard(ByVal queueCard As Grid)
         Me.markQueueCard(queueCard, Me.queueSelectedList, Not Me.queueSelectedList.Contains(queueCard.FindName("tooltipPlaceHolder").Tag))
         Me.updateQueueCounter()
     End Sub
@@ -196,7 +196,7 @@ Partial Public Class MainWindow
     ''' <summary>
     ''' Queue panel, Delete: the selected tweets leave the queue, after a confirmation.
     ''' </summary>
-    Private Sub deleteTasksItems()
+    Private Sub deleteSelectedQueueItems()
         If Me.queueSelectedList.Count > 0 AndAlso MsgBox("Are you sure you want to delete " & Me.queueSelectedList.Count & " tweet(s) from the queue", MsgBoxStyle.YesNo, "Delete tweets") = MsgBoxResult.Yes Then
             If Me._accounts.DeleteQueueItems(Me.queueSelectedList) Then
                 Me.queueSelectedList.Clear()
@@ -208,7 +208,7 @@ Partial Public Class MainWindow
     ''' <summary>
     ''' Queue panel, after Delete: the preview of a tweet no longer queued is cleared, as after sending.
     ''' </summary>
-    Private Sub hideSrchTimer()
+    Private Sub clearQueuePreview()
         Me.queuePreviewImg.Source = Nothing
         Me.queuePreviewTextBox.Text = String.Empty
     End Sub
@@ -244,30 +244,30 @@ Partial Public Class MainWindow
 
 #Region "Tasks"
     Private Sub updateTaskCounter()
-        Me.taskCounterLbl.Content = Me._queueSelectionIndexes.Count & "/" & Me.tweetTaskPicturesWrapPanelCont.Children.Count
+        Me.taskCounterLbl.Content = Me._taskSelectedIds.Count & "/" & Me.tweetTaskPicturesWrapPanelCont.Children.Count
     End Sub
 
     ''' <summary>
     ''' Task panel, Ctrl+A: every task card selected.
     ''' </summary>
-    Private Sub selectAllQueues()
-        Me.markAllCards(Me.tweetTaskPicturesWrapPanelCont, Me._queueSelectionIndexes, True)
+    Private Sub selectAllTaskCards()
+        Me.markAllCards(Me.tweetTaskPicturesWrapPanelCont, Me._taskSelectedIds, True)
         Me.updateTaskCounter()
     End Sub
 
     ''' <summary>
     ''' Task panel, Ctrl+D: no task card selected.
     ''' </summary>
-    Private Sub deSelectAllQueues()
-        Me.markAllCards(Me.tweetTaskPicturesWrapPanelCont, Me._queueSelectionIndexes, False)
+    Private Sub deselectAllTaskCards()
+        Me.markAllCards(Me.tweetTaskPicturesWrapPanelCont, Me._taskSelectedIds, False)
         Me.updateTaskCounter()
     End Sub
 
     ''' <summary>
     ''' Task panel, Space: the task card's selection turns over.
     ''' </summary>
-    Private Sub selectItemQueuePage(ByVal taskCard As Grid)
-        Me.markQueueCard(taskCard, Me._queueSelectionIndexes, Not Me._queueSelectionIndexes.Contains(taskCard.FindName("tooltipPlaceHolder").Tag))
+    Private Sub toggleTaskCard(ByVal taskCard As Grid)
+        Me.markQueueCard(taskCard, Me._taskSelectedIds, Not Me._taskSelectedIds.Contains(taskCard.FindName("tooltipPlaceHolder").Tag))
         Me.updateTaskCounter()
     End Sub
 
@@ -275,14 +275,14 @@ Partial Public Class MainWindow
     ''' Task panel, Delete: the selected task cards leave the panel, after a confirmation. No task is stored in
     ''' the database, so there is nothing to delete there.
     ''' </summary>
-    Private Sub deleteQueueItems()
-        If Me._queueSelectionIndexes.Count > 0 AndAlso MsgBox("Are you sure you want to delete " & Me._queueSelectionIndexes.Count & " task(s)", MsgBoxStyle.YesNo, "Delete tasks") = MsgBoxResult.Yes Then
+    Private Sub deleteSelectedTasks()
+        If Me._taskSelectedIds.Count > 0 AndAlso MsgBox("Are you sure you want to delete " & Me._taskSelectedIds.Count & " task(s)", MsgBoxStyle.YesNo, "Delete tasks") = MsgBoxResult.Yes Then
             For Each taskCard As Grid In Me.tweetTaskPicturesWrapPanelCont.Children.OfType(Of Grid)().ToList()
-                If Me._queueSelectionIndexes.Contains(taskCard.FindName("tooltipPlaceHolder").Tag) Then
+                If Me._taskSelectedIds.Contains(taskCard.FindName("tooltipPlaceHolder").Tag) Then
                     Me.tweetTaskPicturesWrapPanelCont.Children.Remove(taskCard)
                 End If
             Next
-            Me._queueSelectionIndexes.Clear()
+            Me._taskSelectedIds.Clear()
             Me.updateTaskCounter()
         End If
     End Sub
@@ -290,7 +290,7 @@ Partial Public Class MainWindow
     ''' <summary>
     ''' Task panel, after Delete: the preview of a deleted task is cleared.
     ''' </summary>
-    Private Sub hideQueueTimer()
+    Private Sub clearTaskPreview()
         Me.taskPreviewImg.Source = Nothing
         Me.taskPreviewTextBox.Text = String.Empty
     End Sub

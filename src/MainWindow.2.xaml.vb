@@ -68,7 +68,7 @@ Partial Public Class MainWindow
     Private _refreshHandler As New RefreshHandler(AddressOf PauseServices)
 
     'QUEUE variable
-    Private _queueSelectionIndexes As New List(Of Integer)
+    Private _taskSelectedIds As New List(Of Integer)
     Private _queuePageIndex As Integer = 0
     Private _queueTotal As Integer = 0
     Private _queueItemCount As Integer = 0
@@ -156,7 +156,7 @@ Partial Public Class MainWindow
     ''' it is running.
     ''' </summary>
     Private Sub PauseServices()
-        Me.stopAllActions()
+        Me.stopQueueAndScanTimers()
         Me._scheduler.StopTimers()
         If Me._queueTimer.IsEnabled Then
             Me._queueTimer.Stop()
@@ -168,11 +168,11 @@ Partial Public Class MainWindow
         'Very important
         Me._scheduler.ReloadTimers()
         ' Timers are rebuilt from the stored settings rather than restarted as they were.
-        ' continueAllActions comes last, after the retweet, queue and search timers are
+        ' startScanTimer comes last, after the retweet, queue and search timers are
         ' rebuilt.
         reloadAllQueueTimerSetings()
         reloadSrchTimerSetings()
-        Me.continueAllActions()
+        Me.startScanTimer()
     End Sub
     '***************************************************Exit aplicAtion***************************************************
     ' Exit event when Shotdown
@@ -466,7 +466,7 @@ Partial Public Class MainWindow
 
         ' Reload all timers
         reloadAllQueueTimerSetings()
-        Me.continueAllActions()
+        Me.startScanTimer()
 
         ' Keep setDefaultAccount ahead of the fill calls, because that is where the account
         ' ids reach _appSettings and _dataGateway.
@@ -673,13 +673,13 @@ Partial Public Class MainWindow
                 End If
             End If
             If Me.taskContainer.IsVisible = True Then
-                Me.deleteQueueItems()
-                Me.hideQueueTimer()
+                Me.deleteSelectedTasks()
+                Me.clearTaskPreview()
             End If
 
             If Me.queueContainer.IsVisible = True Then
-                Me.deleteTasksItems()
-                Me.hideSrchTimer()
+                Me.deleteSelectedQueueItems()
+                Me.clearQueuePreview()
             End If
 
             If Me.galleryWrapPanelCont.IsVisible = True Then
@@ -702,7 +702,7 @@ Partial Public Class MainWindow
                 Me.SelectAll()
             End If
             If Me.taskContainer.IsVisible = True Then
-                Me.selectAllQueues()
+                Me.selectAllTaskCards()
             End If
 
             If Me.galleryWrapPanelCont.IsVisible = True Then
@@ -710,7 +710,7 @@ Partial Public Class MainWindow
             End If
 
             If Me.queuePicturesWrapPanelCont.IsVisible = True Then
-                Me.selectAllTasks()
+                Me.selectAllQueueCards()
             End If
 
             If Me.retweeterWrapPanelCont.IsVisible = True Then
@@ -723,7 +723,7 @@ Partial Public Class MainWindow
                 Me.DeselectAll()
             End If
             If Me.taskContainer.IsVisible = True Then
-                Me.deSelectAllQueues()
+                Me.deselectAllTaskCards()
             End If
 
             If Me.galleryWrapPanelCont.IsVisible = True Then
@@ -731,7 +731,7 @@ Partial Public Class MainWindow
             End If
 
             If Me.queuePicturesWrapPanelCont.IsVisible = True Then
-                Me.deselectAllTasks()
+                Me.deselectAllQueueCards()
             End If
 
             If Me.retweeterWrapPanelCont.IsVisible = True Then
@@ -741,21 +741,21 @@ Partial Public Class MainWindow
 
 
         If e.Key = Key.Space Then
-            ' Skipped while the text box has focus, so typing a space does not toggle a queue
+            ' Skipped while the text box has focus, so typing a space does not toggle a task
             ' item.
             If Me.taskContainer.IsVisible = True And Me.taskPreviewTextBox.IsFocused = False Then
                 ' Only the focused child is toggled. The gallery and collection loops take their
                 ' Grid cards only, past the label an empty panel shows.
-                For Each itemQ As Grid In Me.tweetTaskPicturesWrapPanelCont.Children
-                    If itemQ.IsFocused = True Then
-                        Me.selectItemQueuePage(itemQ)
+                For Each taskCard As Grid In Me.tweetTaskPicturesWrapPanelCont.Children
+                    If taskCard.IsFocused = True Then
+                        Me.toggleTaskCard(taskCard)
                     End If
                 Next
             End If
             If Me.queueContainer.IsVisible = True And Me.queuePreviewTextBox.IsFocused = False Then
-                For Each itemTask As Grid In Me.queuePicturesWrapPanelCont.Children
-                    If itemTask.IsFocused = True Then
-                        Me.selectItemTask(itemTask)
+                For Each queueCard As Grid In Me.queuePicturesWrapPanelCont.Children
+                    If queueCard.IsFocused = True Then
+                        Me.toggleQueueCard(queueCard)
                     End If
                 Next
             End If

@@ -78,11 +78,11 @@ Partial Public Class MainWindow
 
 #Region "Scanner"
     ''' <summary>
-    ''' The scanner's automated box starts its timer (continueAllActions) or stops it.
+    ''' The scanner's automated box starts its timer (startScanTimer) or stops it.
     ''' </summary>
     Private Sub OnAutomatedTaskClick(sender As Object, e As System.Windows.RoutedEventArgs)
         If Me.automatedTaskChBox.IsChecked Then
-            Me.continueAllActions()
+            Me.startScanTimer()
         Else
             Me._searchTimer.Stop()
         End If
@@ -104,13 +104,13 @@ Partial Public Class MainWindow
     End Sub
 
     Private Sub OnDeleteQueueItemsClick(sender As Object, e As System.Windows.RoutedEventArgs)
-        Me.deleteTasksItems()
-        Me.hideSrchTimer()
+        Me.deleteSelectedQueueItems()
+        Me.clearQueuePreview()
     End Sub
 
     Private Sub OnDeleteTaskItemsClick(sender As Object, e As System.Windows.RoutedEventArgs)
-        Me.deleteQueueItems()
-        Me.hideQueueTimer()
+        Me.deleteSelectedTasks()
+        Me.clearTaskPreview()
     End Sub
 #End Region
 
