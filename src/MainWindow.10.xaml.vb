@@ -305,7 +305,7 @@ Partial Public Class MainWindow
     Public Sub fillRetweeter()
         Me.retweeterWrapPanelCont.Children.Clear()
         ' The new tiles start unselected, so no selection outlives the old ones.
-        Me._searchKeywords.Clear()
+        Me._selectedRetweets.Clear()
 
         Dim retweeterName As String = String.Empty
         If Me.RetweeterAccountsCombo.SelectedIndex > 0 Then
@@ -319,8 +319,8 @@ Partial Public Class MainWindow
             Me.retweeterWrapPanelCont.Children.Add(tile)
         Next
 
-        Me._searchIndex = Me.retweeterWrapPanelCont.Children.Count
-        Me._searchCursor = Me._searchKeywords.Count
+        Me._retweeterTotal = Me.retweeterWrapPanelCont.Children.Count
+        Me._retweeterSelectedCount = Me._selectedRetweets.Count
         Me.updateRetweeterCounter()
 
         If retweeterName <> String.Empty Then

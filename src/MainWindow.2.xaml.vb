@@ -92,9 +92,9 @@ Partial Public Class MainWindow
 
     'Search timer
     Private WithEvents _searchTimer As New DispatcherTimer
-    Private _searchKeywords As New List(Of String)
-    Private _searchIndex As Integer = 0
-    Private _searchCursor As Integer = 0
+    Private _selectedRetweets As New List(Of String)
+    Private _retweeterTotal As Integer = 0
+    Private _retweeterSelectedCount As Integer = 0
     Private _searchTotal As Integer = 0
 
 #Region "Constructor"
@@ -687,7 +687,7 @@ Partial Public Class MainWindow
             End If
 
             If Me.retweeterWrapPanelCont.IsVisible = True Then
-                Me.ConfirmReset()
+                Me.ConfirmDeleteRetweeters()
             End If
         End If
 
@@ -714,7 +714,7 @@ Partial Public Class MainWindow
             End If
 
             If Me.retweeterWrapPanelCont.IsVisible = True Then
-                Me.SyncSelectedRetweeters()
+                Me.SelectAllRetweeters()
             End If
         End If
 
@@ -735,7 +735,7 @@ Partial Public Class MainWindow
             End If
 
             If Me.retweeterWrapPanelCont.IsVisible = True Then
-                Me.RemoveDeselectedRetweeters()
+                Me.DeselectAllRetweeters()
             End If
         End If
 

@@ -42,7 +42,7 @@ Partial Public Class MainWindow
     Private Sub OnImageClicked(sender As Object, e As System.Windows.RoutedEventArgs)
         ' Shades and markers on unchecked tiles are cleared before the clicked tile is dimmed. In
         ' the other order, the reset could wipe the clicked tile's 0.5 opacity.
-        ApplyThumbnailStates()
+        ClearUncheckedRetweeters()
         ShowImageDimmed(sender)
 
         Dim imageContent As New Object
@@ -54,7 +54,7 @@ Partial Public Class MainWindow
         If TypeOf imageContent Is Image Then
             Dim ImageControl As Image = TryCast(imageContent, Image)
             retweeterImagePrev.Source = ImageControl.Source
-            ' The source is stored as text so OnAddRetweeterClicked can pass it on with
+            ' The source is stored as text so OnRetweetNowClick can pass it on with
             ' CStr(retweeterImagePrev.Tag).
             retweeterImagePrev.Tag = ImageControl.Source.ToString
             retweetNowBtn.Visibility = Windows.Visibility.Visible
@@ -75,7 +75,7 @@ Partial Public Class MainWindow
 
     End Sub
 
-    Private Sub ApplyThumbnailStates()
+    Private Sub ClearUncheckedRetweeters()
         For Each retweet As Object In retweeterWrapPanelCont.Children
             If retweet.IsChecked = False Then
                 If retweet.Content <> "" Then
@@ -113,18 +113,18 @@ Partial Public Class MainWindow
                 sender.IsChecked = "False"
                 ' The Contains check keeps each tag at most once, so the count equals the number
                 ' of distinct selected tiles.
-                If Not _searchKeywords.Contains(err_msg_g.Tag) Then
-                    _searchKeywords.Add(err_msg_g.Tag)
+                If Not _selectedRetweets.Contains(err_msg_g.Tag) Then
+                    _selectedRetweets.Add(err_msg_g.Tag)
                 End If
             ElseIf sender.Ischecked = "False" Then
                 ResetTileStyle(sender)
-                _searchKeywords.Remove(err_msg_g.Tag)
+                _selectedRetweets.Remove(err_msg_g.Tag)
                 sender.IsChecked = Nothing
                 sender.IsChecked = "True"
             End If
-            ' The cursor always mirrors the list size after a change, and the delete button
+            ' The selected count always mirrors the list size after a change, and the delete button
             ' depends on it.
-            _searchCursor = _searchKeywords.Count
+            _retweeterSelectedCount = _selectedRetweets.Count
             updateRetweeterCounter()
         End If
     End Sub
@@ -132,7 +132,7 @@ Partial Public Class MainWindow
     Public Sub updateRetweeterCounter()
         retweeterCounterLbl.Content = Me.retweeterCounterTxt
         ' The delete button is enabled only when at least one retweeter is selected.
-        If _searchCursor > 0 Then
+        If _retweeterSelectedCount > 0 Then
             retweeterTrashBtn.IsEnabled = True
         Else
             retweeterTrashBtn.IsEnabled = False
@@ -140,7 +140,7 @@ Partial Public Class MainWindow
 
     End Sub
 
-    Private Sub SyncSelectedRetweeters()
+    Private Sub SelectAllRetweeters()
         For Each retweet As Object In retweeterWrapPanelCont.Children
             Dim err_msg As New Object
             Dim err_msg_g As Grid
@@ -150,17 +150,17 @@ Partial Public Class MainWindow
                 err_msg_g = TryCast(err_msg, Grid)
                 HighlightThumbnail(retweet)
                 retweet.IsChecked = "False"
-                If _searchKeywords.Contains(err_msg_g.Tag) Then
+                If _selectedRetweets.Contains(err_msg_g.Tag) Then
                     Continue For
                 End If
-                _searchKeywords.Add(err_msg_g.Tag)
+                _selectedRetweets.Add(err_msg_g.Tag)
             End If
         Next
-        _searchCursor = _searchKeywords.Count
+        _retweeterSelectedCount = _selectedRetweets.Count
         updateRetweeterCounter()
     End Sub
 
-    Private Sub RemoveDeselectedRetweeters()
+    Private Sub DeselectAllRetweeters()
         For Each retweet As Object In retweeterWrapPanelCont.Children
             Dim err_msg As New Object
             Dim err_msg_g As Grid
@@ -171,31 +171,31 @@ Partial Public Class MainWindow
                 UnhighlightThumbnail(retweet)
                 ' Removing a tag that is not in the list does nothing, so tiles that were never
                 ' selected are safe to pass through.
-                _searchKeywords.Remove(err_msg_g.Tag)
+                _selectedRetweets.Remove(err_msg_g.Tag)
                 retweet.IsChecked = Nothing
                 retweet.IsChecked = "True"
             End If
         Next
-        _searchCursor = _searchKeywords.Count
+        _retweeterSelectedCount = _selectedRetweets.Count
         updateRetweeterCounter()
     End Sub
 
     Public ReadOnly Property retweeterCounterTxt As String
         Get
-            ' For example, a cursor of 3 and an index of 10 give "3 from 10 selected".
-            Return _searchCursor & " from " & _searchIndex & " selected"
+            ' For example, 3 selected of 10 tiles give "3 from 10 selected".
+            Return _retweeterSelectedCount & " from " & _retweeterTotal & " selected"
         End Get
     End Property
 
-    Private Sub ConfirmReset()
+    Private Sub ConfirmDeleteRetweeters()
         Dim resp As MsgBoxResult
         Dim templist As New List(Of String)
 
 
-        ' This copies the reference, not the list, so templist is _searchKeywords itself.
+        ' This copies the reference, not the list, so templist is _selectedRetweets itself.
         ' resetRetweeterCounter clears it, which is why that call waits until after
         ' deleteAllRetweeters has used it.
-        templist = _searchKeywords
+        templist = _selectedRetweets
         resp = MsgBox("Are you sure you want to delete " & templist.Count & " branch(es)", MsgBoxStyle.YesNo, "Delete retweeter")
 
 
@@ -215,19 +215,19 @@ Partial Public Class MainWindow
     End Sub
 
     Public Sub resetRetweeterCounter()
-        _searchKeywords.Clear()
+        _selectedRetweets.Clear()
         ' Both numbers are zeroed, so the label reads "0 from 0 selected" until they are set
         ' again.
-        _searchIndex = 0
-        _searchCursor = 0
+        _retweeterTotal = 0
+        _retweeterSelectedCount = 0
         updateRetweeterCounter()
     End Sub
 
-    Private Sub OnResetClicked(sender As Object, e As System.Windows.RoutedEventArgs)
-        ConfirmReset()
+    Private Sub OnRetweeterDeleteClick(sender As Object, e As System.Windows.RoutedEventArgs)
+        ConfirmDeleteRetweeters()
     End Sub
 
-    Private Sub OnSourceSelectionChanged(sender As Object, e As System.Windows.Controls.SelectionChangedEventArgs)
+    Private Sub OnRetweeterAccountChanged(sender As Object, e As System.Windows.Controls.SelectionChangedEventArgs)
 
         ' Index 0 counts as no account chosen. Only a later entry enables retweeting now and the
         ' count box, and filters by that screen name.
@@ -247,7 +247,7 @@ Partial Public Class MainWindow
 
     End Sub
 
-    Private Sub OnAddRetweeterClicked(sender As Object, e As System.Windows.RoutedEventArgs)
+    Private Sub OnRetweetNowClick(sender As Object, e As System.Windows.RoutedEventArgs)
         If RetweeterAccountsCombo.SelectedIndex > 0 Then
             Dim retu_screenName As String = RetweeterAccountsCombo.SelectedItem.Content.ToString
             _scheduler.BeginRetweetNow(CStr(retweeterImagePrev.Tag), retu_screenName)
