@@ -319,8 +319,8 @@ Partial Public Class MainWindow
     '***************************************************End Exit aplicAtion***************************************************
 #End Region
 
-#Region "Global Load"
-#Region "Load Program"
+#Region "Start-up check"
+#Region "Reconnect"
 
     Private Sub OnReconnectClick(ByVal sender As Object, ByVal e As RoutedEventArgs)
 
@@ -525,7 +525,7 @@ Partial Public Class MainWindow
 
 #End Region
 
-#Region "Fill Windgets"
+#Region "Settings, licences and default account"
 
     Public Sub fillLicenceLV()
 
@@ -646,7 +646,7 @@ Partial Public Class MainWindow
     End Sub
 #End Region
 
-#Region "Set Window States"
+#Region "Keyboard shortcuts"
     'Slider state
     Private Overloads Sub OnKeyDown(sender As Object, e As KeyEventArgs)
         ' The shortcuts act on the main view, which only the licence check (InitializeMainView) lets through.
@@ -798,7 +798,7 @@ Partial Public Class MainWindow
     End Sub
 #End Region
 
-#Region "Slider View"
+#Region "Gallery profiles and counter"
     Private Sub BindGalleryProfileList()
         Dim dataSetGallery As DataSet = Me._dataGateway.GetCollectionList
         Dim srchDataTable As DataTable = dataSetGallery.Tables("collectionList")

@@ -16,7 +16,7 @@ Imports Microsoft.Win32
 Partial Public Class MainWindow
     Inherits Window
 
-#Region "getta gallery image gridders"
+#Region "Gallery tile handlers"
     ''' <summary>
     ''' Every tile handler takes the tile as a late-bound Object, so FindName and Tag resolve at run
     ''' time; Tag "S" marks a selected tile.
@@ -171,7 +171,7 @@ Partial Public Class MainWindow
 #End Region
 
 
-#Region "check buttons"
+#Region "Gallery tile selection"
 
     Private Sub OnTileMouseDown(ByVal e As Object, ByVal [as] As RoutedEventArgs)
         e.Focus()
@@ -269,7 +269,7 @@ Partial Public Class MainWindow
 
 #End Region
 
-#Region "Populate gallery with media Files"
+#Region "Gallery tile style"
     Private Sub ResetTileStyle(ByVal e As Object)
 
         Dim _t As New Object
@@ -302,7 +302,7 @@ Partial Public Class MainWindow
 
 #End Region
 
-#Region "Populate GridListSelectedItems"
+#Region "Folder and account lists"
     Private Sub BindFolderList()
         Dim dsTwitterAccnts As DataSet = _dataGateway.GetAllTwitterAccounts()
         myFoldersLV.DataContext = dsTwitterAccnts.Tables(0).DefaultView
@@ -372,7 +372,7 @@ Partial Public Class MainWindow
     End Sub
 #End Region
 
-#Region "search twitter accounts"
+#Region "Add folder"
 
     Private Sub OnAddFolderClick(sender As Object, e As RoutedEventArgs)
         ' The search box and lists are reset only when the typed name exists in the collection
@@ -392,7 +392,7 @@ Partial Public Class MainWindow
     End Sub
 #End Region
 
-#Region "delete selected twitter account and media with account"
+#Region "Empty trash and delete folders"
 
     Private Sub OnEmptyTrashClick(sender As Object, e As RoutedEventArgs)
         DeleteCollectionFiles()

@@ -107,7 +107,7 @@ Partial Public Class MainWindow
         FocusWindow()
     End Sub
 
-#Region "context menu/Labels"
+#Region "Delegates"
     Private Delegate Sub ReloadHandler(ByVal p0 As Integer)
 
     Private Delegate Sub RefreshHandler(ByVal p0 As String, ByVal p1 As String)
