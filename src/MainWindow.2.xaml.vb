@@ -137,15 +137,15 @@ Partial Public Class MainWindow
 #End Region
 
 #Region "Power States Suspend/Resume"
-    Private Sub OnPowerModeChanged(ByVal e As Object, ByVal s As Microsoft.Win32.PowerModeChangedEventArgs)
+    Private Sub OnPowerModeChanged(ByVal sender As Object, ByVal e As Microsoft.Win32.PowerModeChangedEventArgs)
         ' Evaluate the Mode property to determine
         ' whether the system is suspending or resuming.
-        If s.Mode = Microsoft.Win32.PowerModes.Resume Then
+        If e.Mode = Microsoft.Win32.PowerModes.Resume Then
             ' Resume from suspended mode.
             Me.ResumeServices()
         End If
         ' Resume and Suspend are checked separately; every other power mode does nothing.
-        If s.Mode = Microsoft.Win32.PowerModes.Suspend Then
+        If e.Mode = Microsoft.Win32.PowerModes.Suspend Then
             ' Occurs before the application is suspended.
             Me.PauseServices()
         End If

@@ -21,19 +21,19 @@ Partial Public Class MainWindow
     ''' Every tile handler takes the tile as a late-bound Object, so FindName and Tag resolve at run
     ''' time; Tag "S" marks a selected tile.
     ''' </summary>
-    Private Sub OnTileMouseEnter(ByVal e As Object, ByVal [as] As RoutedEventArgs)
+    Private Sub OnTileMouseEnter(ByVal sender As Object, ByVal e As RoutedEventArgs)
         ' A right-button press toggles selection. Any other press on an unselected tile only shows
         ' the faint 0.1 overlay and the detail grid.
         If Mouse.RightButton = MouseButtonState.Pressed Then
-            ToggleTileSelection(e)
-        ElseIf e.Tag <> "S" Then
+            ToggleTileSelection(sender)
+        ElseIf sender.Tag <> "S" Then
             Dim _t As New Object
-            _t = e.FindName("grdGal_Item")
+            _t = sender.FindName("grdGal_Item")
             If TypeOf (_t) Is Grid Then
                 Dim _g As Grid = TryCast(_t, Grid)
                 _g.Opacity = 0.1
             End If
-            _t = e.FindName("grdGal_ItemSelectedDetail")
+            _t = sender.FindName("grdGal_ItemSelectedDetail")
             If TypeOf (_t) Is Grid Then
                 Dim _g As Grid = TryCast(_t, Grid)
                 _g.Visibility = Visibility.Visible
@@ -41,18 +41,18 @@ Partial Public Class MainWindow
         End If
     End Sub
 
-    Private Sub OnTileMouseLeave(ByVal e As Object, ByVal [as] As RoutedEventArgs)
-        If e.Tag <> "S" Then
+    Private Sub OnTileMouseLeave(ByVal sender As Object, ByVal e As RoutedEventArgs)
+        If sender.Tag <> "S" Then
             Dim _t As New Object
-            _t = e.FindName("grdGal_Item")
+            _t = sender.FindName("grdGal_Item")
             If TypeOf (_t) Is Grid Then
                 Dim _g As Grid = TryCast(_t, Grid)
                 _g.Opacity = 0
             End If
             ' The detail grid stays visible while the pointer is still over the tile, so it is not
             ' hidden on a leave event raised by a child element.
-            If e.IsMouseOver = False Then
-                _t = e.FindName("grdGal_ItemSelectedDetail")
+            If sender.IsMouseOver = False Then
+                _t = sender.FindName("grdGal_ItemSelectedDetail")
                 If TypeOf (_t) Is Grid Then
                     Dim _g As Grid = TryCast(_t, Grid)
                     _g.Visibility = Visibility.Hidden
@@ -61,14 +61,14 @@ Partial Public Class MainWindow
         End If
     End Sub
 
-    Private Sub OnTileCtrlClick(ByVal e As Object, ByVal [as] As RoutedEventArgs)
+    Private Sub OnTileCtrlClick(ByVal sender As Object, ByVal e As RoutedEventArgs)
         ' A plain click selects nothing. It toggles only while the Ctrl flag is set.
         If _ctrlDown Then
-            ToggleTileSelection(e)
+            ToggleTileSelection(sender)
         End If
     End Sub
 
-    Private Sub OnDownloadToCollectionClick(e As Object, [as] As RoutedEventArgs)
+    Private Sub OnDownloadToCollectionClick(sender As Object, e As RoutedEventArgs)
 
         Dim vl As List(Of String) = New List(Of String)
         vl = GetCachedNames()
@@ -153,28 +153,28 @@ Partial Public Class MainWindow
 
     End Sub
 
-    Private Sub OnTileGotFocus(e As Object, ByVal [as] As RoutedEventArgs)
+    Private Sub OnTileGotFocus(sender As Object, ByVal e As RoutedEventArgs)
         ' All tiles are dimmed first, so only one tile shows the preview highlight.
         DimAllTiles()
-        HighlightTile(e)
+        HighlightTile(sender)
         Dim _t As New Object
-        _t = e.FindName("aicCam_Image")
+        _t = sender.FindName("aicCam_Image")
         If TypeOf (_t) Is Image Then
             Dim _i As Image = TryCast(_t, Image)
             galleryImagePrev.Source = _i.Source
         End If
     End Sub
 
-    Private Sub OnTileRightClick(e As Object, ByVal [as] As RoutedEventArgs)
-        ToggleTileSelection(e)
+    Private Sub OnTileRightClick(sender As Object, ByVal e As RoutedEventArgs)
+        ToggleTileSelection(sender)
     End Sub
 #End Region
 
 
 #Region "Gallery tile selection"
 
-    Private Sub OnTileMouseDown(ByVal e As Object, ByVal [as] As RoutedEventArgs)
-        e.Focus()
+    Private Sub OnTileMouseDown(ByVal sender As Object, ByVal e As RoutedEventArgs)
+        sender.Focus()
     End Sub
 
     ''' <summary>
@@ -450,7 +450,7 @@ Partial Public Class MainWindow
         End If
     End Sub
 
-    Private Sub OnDeleteFolderClick(e As Object, [as] As RoutedEventArgs)
+    Private Sub OnDeleteFolderClick(sender As Object, e As RoutedEventArgs)
 
         Dim _us As Object = myFoldersLV.SelectedItem
         If _us Is Nothing Then Return

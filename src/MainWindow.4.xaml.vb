@@ -15,10 +15,10 @@ Partial Public Class MainWindow
 
     Private _totalCollectionItems As Integer
 
-    Private Sub OnFolderSelectionChanged(e As Object, ByVal as1 As System.Windows.Controls.SelectionChangedEventArgs)
-        Dim folderList As ListView = e
+    Private Sub OnFolderSelectionChanged(sender As Object, ByVal e As System.Windows.Controls.SelectionChangedEventArgs)
+        Dim folderList As ListView = sender
         If folderList.SelectedItems.Count > 0 Then
-            _appSettings.SetKeyword(e.SelectedItem(1).ToString)
+            _appSettings.SetKeyword(sender.SelectedItem(1).ToString)
             If _appSettings.GetKeyword() = ResourceStrings.DecodeString(-1084489577) Then
                 downloadSkippedLbl1.Visibility = System.Windows.Visibility.Visible
             Else
@@ -38,7 +38,7 @@ Partial Public Class MainWindow
             RefreshCollection()
         End If
     End Sub
-    Private Sub OnMoveImagesClick(e As Object, as1 As System.Windows.RoutedEventArgs)
+    Private Sub OnMoveImagesClick(sender As Object, e As System.Windows.RoutedEventArgs)
         Dim getSelection As New List(Of String)
 
         ' The action is skipped when no page entry is selected, or it equals one fixed value.
@@ -96,10 +96,10 @@ Partial Public Class MainWindow
         _collectionSelectedCount = 0
         collectionCounterLbl.Content = galleryCounterTxt
     End Sub
-    Private Sub OnRefreshClick(e As Object, as1 As System.Windows.RoutedEventArgs)
+    Private Sub OnRefreshClick(sender As Object, e As System.Windows.RoutedEventArgs)
         RefreshCollection()
     End Sub
-    Private Sub OnFilterToggled(e As Object, as1 As System.Windows.RoutedEventArgs)
+    Private Sub OnFilterToggled(sender As Object, e As System.Windows.RoutedEventArgs)
 
         RefreshCollection()
 
@@ -225,12 +225,12 @@ Partial Public Class MainWindow
 
 
     End Sub
-    Private Sub OnThumbnailMouseEnter(e As Object, as1 As System.Windows.RoutedEventArgs)
+    Private Sub OnThumbnailMouseEnter(sender As Object, e As System.Windows.RoutedEventArgs)
         ' The hover overlay is dimmed only when the named property differs from the given value.
         ' MouseLeave applies the same test, so enter and leave stay paired.
-        If CallByName(e, ResourceStrings.DecodeString(-1084487204), CallType.Get) <> ResourceStrings.DecodeString(-1084482778) Then
+        If CallByName(sender, ResourceStrings.DecodeString(-1084487204), CallType.Get) <> ResourceStrings.DecodeString(-1084482778) Then
             Dim currentGridItem = New Object()
-            currentGridItem = e.FindName(ResourceStrings.DecodeString(-1084474686))
+            currentGridItem = sender.FindName(ResourceStrings.DecodeString(-1084474686))
             If TypeOf currentGridItem Is Grid Then
                 Dim hoverGrid As Grid = TryCast(currentGridItem, Grid)
                 hoverGrid.Opacity = 0.1
@@ -239,31 +239,31 @@ Partial Public Class MainWindow
         ' Holding the right button while the pointer enters a card toggles it, so dragging across
         ' cards selects or deselects each one in turn.
         If Mouse.RightButton = MouseButtonState.Pressed Then
-            If e.Tag = ResourceStrings.DecodeString(-1084474620) Or e.Tag = ResourceStrings.DecodeString(-1084482778) Then
+            If sender.Tag = ResourceStrings.DecodeString(-1084474620) Or sender.Tag = ResourceStrings.DecodeString(-1084482778) Then
                 ResetUnfocusedCards()
-                SelectThumbnail(e)
-                e.Tag = ResourceStrings.DecodeString(-1084473213)
+                SelectThumbnail(sender)
+                sender.Tag = ResourceStrings.DecodeString(-1084473213)
             Else
-                If e.Tag = ResourceStrings.DecodeString(-1084473213) Then
-                    CallByName(e, ResourceStrings.DecodeString(-1084473230), CallType.Set, New Object() {Nothing})
+                If sender.Tag = ResourceStrings.DecodeString(-1084473213) Then
+                    CallByName(sender, ResourceStrings.DecodeString(-1084473230), CallType.Set, New Object() {Nothing})
                     ResetUnfocusedCards()
-                    DeselectThumbnail(e)
-                    e.Tag = ResourceStrings.DecodeString(-1084474620)
+                    DeselectThumbnail(sender)
+                    sender.Tag = ResourceStrings.DecodeString(-1084474620)
                 End If
             End If
         End If
     End Sub
-    Private Sub OnThumbnailMouseLeave(e As Object, as1 As System.Windows.RoutedEventArgs)
+    Private Sub OnThumbnailMouseLeave(sender As Object, e As System.Windows.RoutedEventArgs)
         Dim currentGridItem = New Object()
-        If CallByName(e, ResourceStrings.DecodeString(-1084487204), CallType.Get) <> ResourceStrings.DecodeString(-1084482778) Then
-            currentGridItem = e.FindName(ResourceStrings.DecodeString(-1084474686))
+        If CallByName(sender, ResourceStrings.DecodeString(-1084487204), CallType.Get) <> ResourceStrings.DecodeString(-1084482778) Then
+            currentGridItem = sender.FindName(ResourceStrings.DecodeString(-1084474686))
             If TypeOf currentGridItem Is Grid Then
                 Dim hoverGrid As Grid = TryCast(currentGridItem, Grid)
                 hoverGrid.Opacity = 0
             End If
         End If
     End Sub
-    Private Sub OnThumbnailGotFocus(e As Object, as1 As System.Windows.RoutedEventArgs)
+    Private Sub OnThumbnailGotFocus(sender As Object, e As System.Windows.RoutedEventArgs)
 
 
         Dim currentGridItem = New Object()
@@ -271,7 +271,7 @@ Partial Public Class MainWindow
 
         ' The inner grid's Tag holds the file name relative to the folder from GetNote. It is used
         ' both for the preview path and as the key in _collectionSelection.
-        currentGridItem = e.FindName(ResourceStrings.DecodeString(-1084474689))
+        currentGridItem = sender.FindName(ResourceStrings.DecodeString(-1084474689))
 
         If TypeOf currentGridItem Is Grid Then
             Dim currentGrid As Grid = TryCast(currentGridItem, Grid)
@@ -284,7 +284,7 @@ Partial Public Class MainWindow
         End If
 
         currentGridItem = New Object()
-        currentGridItem = e.FindName(ResourceStrings.DecodeString(-1084474686))
+        currentGridItem = sender.FindName(ResourceStrings.DecodeString(-1084474686))
 
 
         If TypeOf currentGridItem Is Grid Then
@@ -295,7 +295,7 @@ Partial Public Class MainWindow
 
 
         currentGridItem = New Object()
-        currentGridItem = e.FindName(ResourceStrings.DecodeString(-1084474717))
+        currentGridItem = sender.FindName(ResourceStrings.DecodeString(-1084474717))
 
         If TypeOf currentGridItem Is Grid Then
             Dim currentGrid As Grid = TryCast(currentGridItem, Grid)
@@ -308,13 +308,13 @@ Partial Public Class MainWindow
         ' but only when it does not already hold the value written after SelectThumbnail, so a
         ' selected card stays selected.
         If _ctrlDown Then
-            ToggleThumbnail(e)
+            ToggleThumbnail(sender)
         Else
             ResetUnfocusedCards()
 
 
-            If e.Tag <> ResourceStrings.DecodeString(-1084473213) Then
-                e.Tag = ResourceStrings.DecodeString(-1084482778)
+            If sender.Tag <> ResourceStrings.DecodeString(-1084473213) Then
+                sender.Tag = ResourceStrings.DecodeString(-1084482778)
             End If
         End If
 
@@ -322,14 +322,14 @@ Partial Public Class MainWindow
     ''' <summary>
     ''' Taking focus raises GotFocus, which loads the preview and applies the Ctrl toggle.
     ''' </summary>
-    Private Sub OnThumbnailMouseDown(e As Object, as1 As System.Windows.RoutedEventArgs)
-        e.Focus()
+    Private Sub OnThumbnailMouseDown(sender As Object, e As System.Windows.RoutedEventArgs)
+        sender.Focus()
     End Sub
-    Private Sub OnThumbnailLeftButtonDown(e As Object, as1 As System.Windows.RoutedEventArgs)
+    Private Sub OnThumbnailLeftButtonDown(sender As Object, e As System.Windows.RoutedEventArgs)
     End Sub
 
-    Private Sub OnThumbnailRightButtonDown(e As Object, as1 As System.Windows.RoutedEventArgs)
-        ToggleThumbnail(e)
+    Private Sub OnThumbnailRightButtonDown(sender As Object, e As System.Windows.RoutedEventArgs)
+        ToggleThumbnail(sender)
     End Sub
     ''' <summary>
     ''' The outer Tag records the card state. The value written after SelectThumbnail flips back to
