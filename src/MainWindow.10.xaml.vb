@@ -56,7 +56,7 @@ Partial Public Class MainWindow
         Dim accountRow As DataRow = sender.Tag
         Dim queuedId As Object = Me._accounts.PickQueuedTweet(CStr(accountRow(1)), accountRow(11) = 1)
         If queuedId IsNot Nothing Then
-            Me._binder.StartSendTweet(CStr(queuedId))
+            Me._tweetSender.StartSendTweet(CStr(queuedId))
         End If
     End Sub
 #End Region

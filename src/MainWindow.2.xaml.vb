@@ -15,7 +15,7 @@ Partial Public Class MainWindow
 
     Private _appSettings As New RecordViewModel
     Private _accounts As New TwitterAccount
-    Private _binder As New TweetSender
+    Private _tweetSender As New TweetSender
     Private _layoutHelper As New ResultPanelController
     Private _licence As New LicenceChecker
     Private _dataGateway As New PinAuthFlow
@@ -44,7 +44,7 @@ Partial Public Class MainWindow
 
     Private _licenceStatus As Integer = 0
     Private _scheduler As New RetweetScheduler
-    Private _tweetService As New DatabaseInitializer
+    Private _databaseInitializer As New DatabaseInitializer
 
     Private _updatePrompted As Boolean = False
 
@@ -112,19 +112,19 @@ Partial Public Class MainWindow
         ' Startup
         Me.WindowStartupLocation = 1
         ' Each helper receives the window before anything uses it. The licence checker is also
-        ' handed to _accounts, and the connection string for _tweetService comes from
+        ' handed to _accounts, and the connection string for _databaseInitializer comes from
         ' _appSettings.GetDescription.
         Me._accounts.SetMainWindow(Me)
         Me._accounts.SetLicences(Me._licence)
         Me._itemFactory.SetMainWindow(Me)
-        Me._binder.SetMainWindow(Me)
-        Me._binder.SetKeys(Me._appSettings)
+        Me._tweetSender.SetMainWindow(Me)
+        Me._tweetSender.SetKeys(Me._appSettings)
         Me._dataGateway.SetMainWindow(Me)
         Me._layoutHelper.MainWindow = Me
         Me._licence.SetMainWindow(Me)
         Me._itemFactory.SetPathProvider(Me._appSettings)
         Me._scheduler.SetMainWindow(Me)
-        Me._tweetService.SetConnectionString(Me._appSettings.GetDescription())
+        Me._databaseInitializer.SetConnectionString(Me._appSettings.GetDescription())
 
         AddHandler Me.KeyDown, New KeyEventHandler(AddressOf Me.OnKeyDown)
         AddHandler Me.KeyUp, New KeyEventHandler(AddressOf Me.OnKeyUp)
@@ -219,7 +219,7 @@ Partial Public Class MainWindow
         Me._trayIcon.Visible = True
     End Sub
 
-    Private Function ResetConfigFlags()
+    Private Function UpdateDatabaseConnectionString()
         Dim doc As New XmlDocument
 
         doc.Load("App.config")
@@ -237,9 +237,9 @@ Partial Public Class MainWindow
             If elem.Attributes("name").Value = "appDb2" AndAlso _
                 elem.Attributes("connectionString").Value = "System.Data.SqlServerCe.4.0" Then
 
-                Dim dataBaseSteam As String = System.AppDomain.CurrentDomain.BaseDirectory & "Database"
+                Dim databaseFolder As String = System.AppDomain.CurrentDomain.BaseDirectory & "Database"
 
-                If CBool(Me._dataGateway.DirectoryMissing(dataBaseSteam)) Then
+                If Me._dataGateway.DirectoryMissing(databaseFolder) Then
                     Directory.CreateDirectory(System.AppDomain.CurrentDomain.BaseDirectory & "Database")
                     For Each elemNew As XmlNode In elemList
                         If elemNew.Attributes("name").Value = "appDb2" Then
@@ -266,8 +266,8 @@ Partial Public Class MainWindow
 
     Private Sub OnWindowLoaded(ByVal sender As Object, ByVal e As EventArgs)
         ' Runs first, so the Database folder exists before EnsureDatabase runs.
-        ResetConfigFlags()
-        Me._tweetService.EnsureDatabase()
+        UpdateDatabaseConnectionString()
+        Me._databaseInitializer.EnsureDatabase()
 
         Console.WriteLine("Aplikacija Loaded")
         ' The tray icon must exist before the window can be closed, because OnClosing uses
@@ -592,9 +592,9 @@ Partial Public Class MainWindow
 
         ' url
         Me._appSettings.SetNote(kUrl)
-        ' The column 6 text goes to four places: the _appSettings note, the _binder media
+        ' The column 6 text goes to four places: the _appSettings note, the _tweetSender media
         ' folder, the _dataGateway query and settingsDownloadFolderTbox.
-        Me._binder.SetMediaFolder(kUrl)
+        Me._tweetSender.SetMediaFolder(kUrl)
 
         Me._dataGateway.SetQuery(kUrl)
         Me.settingsDownloadFolderTbox.Text = kUrl
@@ -664,7 +664,7 @@ Partial Public Class MainWindow
                     listOfImages = Me.GetSelectedNames
 
                     ' The collection view is reset only when RemoveGallery returns True.
-                    If CBool(Me._dataGateway.RemoveGallery(listOfImages, "Obriši kolekciju")) Then
+                    If Me._dataGateway.RemoveGallery(listOfImages, "Obriši kolekciju") Then
                         Me.resetCollectionCounter()
                         Me._collectionPage = 0
                         Me.RefreshCollection()
@@ -887,10 +887,10 @@ Partial Public Class MainWindow
             ' With galleryFilterChkBox checked, the filtered overloads supply both the page and
             ' the total.
             pohranaPodatakaListview = Me._dataGateway.GetGalleryImages(Me._appSettings.GetTitle, reload_search, galeryLimitOffset, Me._appSettings.GetCounter)
-            Me._totalItems = CInt(Me._dataGateway.GetGalleryTotalItems(Me._appSettings.GetTitle, reload_search))
+            Me._totalItems = Me._dataGateway.GetGalleryTotalItems(Me._appSettings.GetTitle, reload_search)
         Else
             pohranaPodatakaListview = Me._dataGateway.GetGalleryImages(Me._appSettings.GetTitle, galeryLimitOffset, Me._appSettings.GetCounter)
-            Me._totalItems = CInt(Me._dataGateway.GetGalleryTotalItems(Me._appSettings.GetTitle))
+            Me._totalItems = Me._dataGateway.GetGalleryTotalItems(Me._appSettings.GetTitle)
         End If
 
         Me._galleryTotal = Me._totalItems

@@ -120,7 +120,7 @@ Partial Public Class MainWindow
     ''' </summary>
     Private Sub OnSendNowClick(sender As Object, e As System.Windows.RoutedEventArgs)
         If Me.queueSelectedList.Count > 0 Then
-            Me._binder.StartSendNow(CStr(Me.queueSelectedList(Me.queueSelectedList.Count - 1)))
+            Me._tweetSender.StartSendNow(CStr(Me.queueSelectedList(Me.queueSelectedList.Count - 1)))
         End If
     End Sub
 #End Region
