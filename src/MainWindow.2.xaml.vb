@@ -542,17 +542,17 @@ Partial Public Class MainWindow
         ' in column 1 or 2 fails in CInt.
         Dim srchRow As DataRow = xSrchData.Tables("settings").Rows(0)
 
-        Dim srchValue As Integer = CInt(srchRow(1))
-        Dim srchUnits As Integer = CInt(srchRow(2))
+        Dim scanTimerFlag As Integer = CInt(srchRow(1))
+        Dim scanMinutes As Integer = CInt(srchRow(2))
 
-        Me._appSettings.SetPageSize(srchValue)
-        Me._appSettings.SetPage(srchUnits)
+        Me._appSettings.SetPageSize(scanTimerFlag)
+        Me._appSettings.SetPage(scanMinutes)
 
         Me.automatedTaskMinutesTbox.Text = CStr(Me._appSettings.GetPage)
 
         ' A value of 1 checks the box; any other value leaves it as it was, since it is never
         ' unchecked here.
-        If srchValue = 1 Then
+        If scanTimerFlag = 1 Then
             Me.automatedTaskChBox.IsChecked = True
         End If
     End Sub
@@ -576,32 +576,32 @@ Partial Public Class MainWindow
         ' column 6 as text.
         Dim oneRow As DataRow = setings.Tables("settings").Rows(0)
 
-        Dim kSessions As Integer = CInt(oneRow(1))
-        Dim kUnits As Integer = CInt(oneRow(2))
-        Dim kSpeed As Integer = CInt(oneRow(5))
-        Dim kUrl As String = CStr(oneRow(6))
+        Dim scanTimerFlag As Integer = CInt(oneRow(1))
+        Dim scanMinutes As Integer = CInt(oneRow(2))
+        Dim thumbsPerPage As Integer = CInt(oneRow(5))
+        Dim downloadFolder As String = CStr(oneRow(6))
 
-        Me._appSettings.SetPageSize(kSessions)
-        Me._appSettings.SetPage(kUnits)
+        Me._appSettings.SetPageSize(scanTimerFlag)
+        Me._appSettings.SetPage(scanMinutes)
         ' SetCounter must run before SelectThumbsPerPageItem, which matches against GetCounter.
         ' fillGallery also uses GetCounter as its page size.
-        Me._appSettings.SetCounter(kSpeed)
+        Me._appSettings.SetCounter(thumbsPerPage)
 
-        ' speed
+        ' thumbs per page
         SelectThumbsPerPageItem()
 
-        ' url
-        Me._appSettings.SetNote(kUrl)
+        ' download folder
+        Me._appSettings.SetNote(downloadFolder)
         ' The column 6 text goes to four places: the _appSettings note, the _tweetSender media
         ' folder, the _dataGateway query and settingsDownloadFolderTbox.
-        Me._tweetSender.SetMediaFolder(kUrl)
+        Me._tweetSender.SetMediaFolder(downloadFolder)
 
-        Me._dataGateway.SetQuery(kUrl)
-        Me.settingsDownloadFolderTbox.Text = kUrl
+        Me._dataGateway.SetQuery(downloadFolder)
+        Me.settingsDownloadFolderTbox.Text = downloadFolder
 
         Me.automatedTaskMinutesTbox.Text = CStr(Me._appSettings.GetPage)
 
-        If kSessions = 1 Then
+        If scanTimerFlag = 1 Then
             Me.automatedTaskChBox.IsChecked = True
         End If
     End Sub
@@ -634,14 +634,14 @@ Partial Public Class MainWindow
 
             ' Column 3 goes to SetCategory and column 4 to SetSearch, and both reach
             ' _dataGateway in that order.
-            Dim loggedLicence As DataRow = returnAcount.Tables("collections").Rows(0)
+            Dim accountRow As DataRow = returnAcount.Tables("collections").Rows(0)
 
-            Me._appSettings.SetCurrentRow(loggedLicence)
+            Me._appSettings.SetCurrentRow(accountRow)
 
             ' # add user ID
-            Me._appSettings.SetCategory(CStr(loggedLicence(3)))
-            Me._appSettings.SetSearch(CStr(loggedLicence(4)))
-            Me._dataGateway.SetDefaultAccount(CStr(loggedLicence(3)), CStr(loggedLicence(4)))
+            Me._appSettings.SetCategory(CStr(accountRow(3)))
+            Me._appSettings.SetSearch(CStr(accountRow(4)))
+            Me._dataGateway.SetDefaultAccount(CStr(accountRow(3)), CStr(accountRow(4)))
         End If
     End Sub
 #End Region
@@ -868,28 +868,28 @@ Partial Public Class MainWindow
         ' skips 24 rows.
         Dim galeryLimitOffset As Integer = Me._pageIndex * Me._appSettings.GetCounter()
 
-        Dim pohranaPodatakaListview As DataSet
+        Dim galleryData As DataSet
 
         If Me.galleryFilterChkBox.IsChecked = True Then
 
-            Dim reload_search As String = String.Empty
+            Dim searchTerm As String = String.Empty
 
             ' Index 0 and -1 both mean no search term, and the filtered query then gets an
             ' empty string.
             If Me.GalleryAccountsCombo.SelectedIndex <> 0 Then
 
                 If Me.GalleryAccountsCombo.SelectedIndex > 0 Then
-                    reload_search = Me.GalleryAccountsCombo.SelectedItem.Content.ToString
+                    searchTerm = Me.GalleryAccountsCombo.SelectedItem.Content.ToString
                 End If
 
             End If
 
             ' With galleryFilterChkBox checked, the filtered overloads supply both the page and
             ' the total.
-            pohranaPodatakaListview = Me._dataGateway.GetGalleryImages(Me._appSettings.GetTitle, reload_search, galeryLimitOffset, Me._appSettings.GetCounter)
-            Me._totalItems = Me._dataGateway.GetGalleryTotalItems(Me._appSettings.GetTitle, reload_search)
+            galleryData = Me._dataGateway.GetGalleryImages(Me._appSettings.GetTitle, searchTerm, galeryLimitOffset, Me._appSettings.GetCounter)
+            Me._totalItems = Me._dataGateway.GetGalleryTotalItems(Me._appSettings.GetTitle, searchTerm)
         Else
-            pohranaPodatakaListview = Me._dataGateway.GetGalleryImages(Me._appSettings.GetTitle, galeryLimitOffset, Me._appSettings.GetCounter)
+            galleryData = Me._dataGateway.GetGalleryImages(Me._appSettings.GetTitle, galeryLimitOffset, Me._appSettings.GetCounter)
             Me._totalItems = Me._dataGateway.GetGalleryTotalItems(Me._appSettings.GetTitle)
         End If
 
@@ -897,12 +897,12 @@ Partial Public Class MainWindow
 
         Me.updateGalleryCounter()
 
-        Dim srchDataTable As DataTable = pohranaPodatakaListview.Tables("gallery")
+        Dim srchDataTable As DataTable = galleryData.Tables("gallery")
 
         If Me._totalItems > 0 Then
 
 
-            For Each row As DataRow In pohranaPodatakaListview.Tables("gallery").Rows
+            For Each row As DataRow In galleryData.Tables("gallery").Rows
 
                 Dim imageGrid As Grid = Me._itemFactory.BuildImageCard(CStr(row.Item(1)), _
                                                             CStr(row.Item(2)), _
@@ -962,7 +962,7 @@ Partial Public Class MainWindow
 
 
         srchDataTable.Dispose()
-        pohranaPodatakaListview.Dispose()
+        galleryData.Dispose()
 
         GC.Collect()
 
