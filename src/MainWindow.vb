@@ -46,11 +46,11 @@ Partial Public Class MainWindow
         ShowImageDimmed(sender)
 
         Dim imageContent As New Object
-        Dim btn_addRetweeter As Object = sender
+        Dim tile As Object = sender
 
         ' The parts are looked up on the late-bound content. The TypeOf checks skip any tile whose
         ' part is missing or of another type.
-        imageContent = btn_addRetweeter.Content("retweeterImage")
+        imageContent = tile.Content("retweeterImage")
         If TypeOf imageContent Is Image Then
             Dim ImageControl As Image = TryCast(imageContent, Image)
             retweeterImagePrev.Source = ImageControl.Source
@@ -64,13 +64,13 @@ Partial Public Class MainWindow
 
 
     Private Sub ShowImageDimmed(sender As Object)
-        Dim err_msg As Object = New Object
-        Dim btn_addRetweeter As Object = sender
+        Dim shadePart As Object = New Object
+        Dim tile As Object = sender
 
-        err_msg = btn_addRetweeter.Content("retweeterShade")
-        If TypeOf err_msg Is Grid Then
-            Dim errMsgLocal As Grid = TryCast(err_msg, Grid)
-            errMsgLocal.Opacity = 0.5
+        shadePart = tile.Content("retweeterShade")
+        If TypeOf shadePart Is Grid Then
+            Dim partGrid As Grid = TryCast(shadePart, Grid)
+            partGrid.Opacity = 0.5
         End If
 
     End Sub
@@ -81,17 +81,17 @@ Partial Public Class MainWindow
                 If retweet.Content <> "" Then
                     retweet.Content = ""
                 End If
-                Dim err_msg As Object = New Object
-                err_msg = retweet.content("retweeterShade")
-                If TypeOf err_msg Is Grid Then
-                    Dim errMsgLocal As Grid = TryCast(err_msg, Grid)
-                    errMsgLocal.Opacity = 0
+                Dim shadePart As Object = New Object
+                shadePart = retweet.content("retweeterShade")
+                If TypeOf shadePart Is Grid Then
+                    Dim partGrid As Grid = TryCast(shadePart, Grid)
+                    partGrid.Opacity = 0
                 End If
-                Dim err_msg1 As New Object
-                err_msg1 = retweet.content("retweeterMarker")
-                If TypeOf err_msg1 Is Grid Then
-                    Dim errMsgLocal As Grid = TryCast(err_msg1, Grid)
-                    errMsgLocal.Visibility = Windows.Visibility.Hidden
+                Dim markerPart As New Object
+                markerPart = retweet.content("retweeterMarker")
+                If TypeOf markerPart Is Grid Then
+                    Dim partGrid As Grid = TryCast(markerPart, Grid)
+                    partGrid.Visibility = Windows.Visibility.Hidden
                 End If
             End If
         Next
@@ -100,12 +100,12 @@ Partial Public Class MainWindow
 
     Private Sub ToggleRetweeter(sender As Object)
 
-        Dim err_msg As Object = New Object
-        Dim err_msg_g As Grid
-        err_msg = sender.Content("retweeterMarker")
+        Dim markerPart As Object = New Object
+        Dim marker As Grid
+        markerPart = sender.Content("retweeterMarker")
 
-        If TypeOf err_msg Is Grid Then
-            err_msg_g = TryCast(err_msg, Grid)
+        If TypeOf markerPart Is Grid Then
+            marker = TryCast(markerPart, Grid)
             ' A tile whose IsChecked is True becomes selected: it is highlighted, set to False,
             ' and its marker tag is added. A tile at False reverses all three.
             If sender.IsChecked = "True" Or sender.isChecked = "True" Then
@@ -113,12 +113,12 @@ Partial Public Class MainWindow
                 sender.IsChecked = "False"
                 ' The Contains check keeps each tag at most once, so the count equals the number
                 ' of distinct selected tiles.
-                If Not _selectedRetweets.Contains(err_msg_g.Tag) Then
-                    _selectedRetweets.Add(err_msg_g.Tag)
+                If Not _selectedRetweets.Contains(marker.Tag) Then
+                    _selectedRetweets.Add(marker.Tag)
                 End If
             ElseIf sender.Ischecked = "False" Then
                 ResetTileStyle(sender)
-                _selectedRetweets.Remove(err_msg_g.Tag)
+                _selectedRetweets.Remove(marker.Tag)
                 sender.IsChecked = Nothing
                 sender.IsChecked = "True"
             End If
@@ -142,18 +142,18 @@ Partial Public Class MainWindow
 
     Private Sub SelectAllRetweeters()
         For Each retweet As Object In retweeterWrapPanelCont.Children
-            Dim err_msg As New Object
-            Dim err_msg_g As Grid
-            err_msg = retweet.content("retweeterMarker")
+            Dim markerPart As New Object
+            Dim marker As Grid
+            markerPart = retweet.content("retweeterMarker")
 
-            If TypeOf err_msg Is Grid Then
-                err_msg_g = TryCast(err_msg, Grid)
+            If TypeOf markerPart Is Grid Then
+                marker = TryCast(markerPart, Grid)
                 HighlightThumbnail(retweet)
                 retweet.IsChecked = "False"
-                If _selectedRetweets.Contains(err_msg_g.Tag) Then
+                If _selectedRetweets.Contains(marker.Tag) Then
                     Continue For
                 End If
-                _selectedRetweets.Add(err_msg_g.Tag)
+                _selectedRetweets.Add(marker.Tag)
             End If
         Next
         _retweeterSelectedCount = _selectedRetweets.Count
@@ -162,16 +162,16 @@ Partial Public Class MainWindow
 
     Private Sub DeselectAllRetweeters()
         For Each retweet As Object In retweeterWrapPanelCont.Children
-            Dim err_msg As New Object
-            Dim err_msg_g As Grid
-            err_msg = retweet.content("retweeterMarker")
+            Dim markerPart As New Object
+            Dim marker As Grid
+            markerPart = retweet.content("retweeterMarker")
 
-            If TypeOf err_msg Is Grid Then
-                err_msg_g = TryCast(err_msg, Grid)
+            If TypeOf markerPart Is Grid Then
+                marker = TryCast(markerPart, Grid)
                 UnhighlightThumbnail(retweet)
                 ' Removing a tag that is not in the list does nothing, so tiles that were never
                 ' selected are safe to pass through.
-                _selectedRetweets.Remove(err_msg_g.Tag)
+                _selectedRetweets.Remove(marker.Tag)
                 retweet.IsChecked = Nothing
                 retweet.IsChecked = "True"
             End If
@@ -234,8 +234,8 @@ Partial Public Class MainWindow
         If RetweeterAccountsCombo.SelectedIndex > 0 Then
             retweetNowBtn.IsEnabled = True
             nbr_rtwToSearch.IsEnabled = True
-            Dim retu_screenName As String = RetweeterAccountsCombo.SelectedItem.Content.ToString
-            _scheduler.dbQ_filterListItemsByRetweeterName(retu_screenName)
+            Dim screenName As String = RetweeterAccountsCombo.SelectedItem.Content.ToString
+            _scheduler.dbQ_filterListItemsByRetweeterName(screenName)
         Else
             retweetNowBtn.IsEnabled = False
             nbr_rtwToSearch.Text = String.Empty
@@ -249,30 +249,30 @@ Partial Public Class MainWindow
 
     Private Sub OnRetweetNowClick(sender As Object, e As System.Windows.RoutedEventArgs)
         If RetweeterAccountsCombo.SelectedIndex > 0 Then
-            Dim retu_screenName As String = RetweeterAccountsCombo.SelectedItem.Content.ToString
-            _scheduler.BeginRetweetNow(CStr(retweeterImagePrev.Tag), retu_screenName)
+            Dim screenName As String = RetweeterAccountsCombo.SelectedItem.Content.ToString
+            _scheduler.BeginRetweetNow(CStr(retweeterImagePrev.Tag), screenName)
         End If
     End Sub
 
     Private Sub OnIncrementClicked(sender As Object, e As System.Windows.RoutedEventArgs)
-        Dim retu_screenName As String = RetweeterAccountsCombo.SelectedItem.Content.ToString
-        _scheduler.setRetweeterSelection(1, retu_screenName)
+        Dim screenName As String = RetweeterAccountsCombo.SelectedItem.Content.ToString
+        _scheduler.setRetweeterSelection(1, screenName)
         _scheduler.moveSearchedListIntoListTemp()
     End Sub
 
     Private Sub OnDecrementClicked(sender As Object, e As System.Windows.RoutedEventArgs)
-        Dim retu_screenName As String = RetweeterAccountsCombo.SelectedItem.Content.ToString
-        _scheduler.setRetweeterSelection(0, retu_screenName)
+        Dim screenName As String = RetweeterAccountsCombo.SelectedItem.Content.ToString
+        _scheduler.setRetweeterSelection(0, screenName)
         _scheduler.moveSearchedListIntoListTemp()
     End Sub
 
     Private Sub OnCountKeyDown(sender As Object, e As System.Windows.Input.KeyEventArgs)
         If e.Key = Key.Enter Then
-            Dim retu_screenName As String = RetweeterAccountsCombo.SelectedItem.Content.ToString
+            Dim screenName As String = RetweeterAccountsCombo.SelectedItem.Content.ToString
             Dim tweetCount As Integer
             ' Text that is not a number skips the call because of AndAlso. The parameterless move
             ' and the focus change happen only when the counted move returns True.
-            If Integer.TryParse(nbr_rtwToSearch.Text, tweetCount) AndAlso _scheduler.moveSearchedListIntoListTemp(tweetCount, retu_screenName) Then
+            If Integer.TryParse(nbr_rtwToSearch.Text, tweetCount) AndAlso _scheduler.moveSearchedListIntoListTemp(tweetCount, screenName) Then
                 _scheduler.moveSearchedListIntoListTemp()
                 retweetNowBtn.Focus()
             End If
