@@ -652,14 +652,14 @@ Partial Public Class MainWindow
         ' The shortcuts act on the main view, which only the licence check (InitializeMainView) lets through.
         If Not Me._mainViewShown Then Return
 
-        Dim gallDelChk As MsgBoxResult
+        Dim collectionDeleteAnswer As MsgBoxResult
 
         ' Delete acts on every visible panel in turn, not only the focused one.
         If e.Key = Key.Delete Then
             If Me.collectionWrapPanelCont.IsVisible = True Then
-                gallDelChk = MsgBox("Jeste li sigurni da želite obrisati kolekciju?", MsgBoxStyle.YesNo, "Obriši kolekciju")
+                collectionDeleteAnswer = MsgBox("Jeste li sigurni da želite obrisati kolekciju?", MsgBoxStyle.YesNo, "Obriši kolekciju")
 
-                If gallDelChk = MsgBoxResult.Yes Then
+                If collectionDeleteAnswer = MsgBoxResult.Yes Then
                     Dim listOfImages As New List(Of String)
                     listOfImages = Me.GetSelectedNames
 
@@ -801,9 +801,9 @@ Partial Public Class MainWindow
 #Region "Gallery profiles and counter"
     Private Sub BindGalleryProfileList()
         Dim dataSetGallery As DataSet = Me._dataGateway.GetCollectionList
-        Dim srchDataTable As DataTable = dataSetGallery.Tables("collectionList")
+        Dim profileTable As DataTable = dataSetGallery.Tables("collectionList")
         'Combo Box Define
-        If srchDataTable.Rows.Count > 0 Then
+        If profileTable.Rows.Count > 0 Then
             ' With no rows, the previous DataContext stays bound.
             Me.galleryTagList.DataContext = dataSetGallery.Tables("collectionList").DefaultView
         End If
@@ -897,7 +897,7 @@ Partial Public Class MainWindow
 
         Me.updateGalleryCounter()
 
-        Dim srchDataTable As DataTable = galleryData.Tables("gallery")
+        Dim galleryTable As DataTable = galleryData.Tables("gallery")
 
         If Me._totalItems > 0 Then
 
@@ -961,7 +961,7 @@ Partial Public Class MainWindow
         End If
 
 
-        srchDataTable.Dispose()
+        galleryTable.Dispose()
         galleryData.Dispose()
 
         GC.Collect()

@@ -116,17 +116,17 @@ Partial Public Class MainWindow
 
         ' Row offset for the query: page index times page size, e.g. page 2 with 20 per page
         ' starts at row 40.
-        Dim currentPage As Integer = _collectionPage * _appSettings.GetCounter()
+        Dim rowOffset As Integer = _collectionPage * _appSettings.GetCounter()
 
         If AccountsListCombo.SelectedIndex > 0 Then
             If collectionFilterChkbox.IsChecked Then
-                tempDataset = _dataGateway.getSearchData(_appSettings.GetKeyword(), _searchFilter, _appSettings.GetCounter(), currentPage)
+                tempDataset = _dataGateway.getSearchData(_appSettings.GetKeyword(), _searchFilter, _appSettings.GetCounter(), rowOffset)
 
             Else
-                tempDataset = _dataGateway.getSearchData(_appSettings.GetKeyword(), _appSettings.GetCounter(), currentPage)
+                tempDataset = _dataGateway.getSearchData(_appSettings.GetKeyword(), _appSettings.GetCounter(), rowOffset)
             End If
         Else
-            tempDataset = _dataGateway.getSearchData(_appSettings.GetKeyword(), _appSettings.GetCounter(), currentPage)
+            tempDataset = _dataGateway.getSearchData(_appSettings.GetKeyword(), _appSettings.GetCounter(), rowOffset)
         End If
 
         tempTable = New DataTable
