@@ -5,7 +5,7 @@ Partial Public Class MainWindow
     ''' <summary>
     ''' Stops the queue timers of all accounts and the scanner's timer (PauseServices, on suspend).
     ''' </summary>
-    Private Sub stopAllActions()
+    Private Sub stopQueueAndScanTimers()
         For Each accountTimer As DispatcherTimer In Me._queueTimers.Values
             accountTimer.Stop()
         Next
@@ -16,7 +16,7 @@ Partial Public Class MainWindow
     ''' Starts the scanner's timer when its box is checked, at the minutes the settings gave (the main view's
     ''' start, the box itself, and ResumeServices after the other timers are rebuilt).
     ''' </summary>
-    Private Sub continueAllActions()
+    Private Sub startScanTimer()
         If Me.automatedTaskChBox.IsChecked AndAlso Me._appSettings.GetSearchTimerMinutes > 0 Then
             Me._searchTimer.Interval = New TimeSpan(0, Me._appSettings.GetSearchTimerMinutes, 0)
             Me._searchTimer.Start()
@@ -56,7 +56,7 @@ Partial Public Class MainWindow
         Dim accountRow As DataRow = sender.Tag
         Dim queuedId As Object = Me._accounts.PickQueuedTweet(CStr(accountRow(1)), accountRow(11) = 1)
         If queuedId IsNot Nothing Then
-            Me._binder.StartSendTweet(CStr(queuedId))
+            Me._tweetSender.StartSendTweet(CStr(queuedId))
         End If
     End Sub
 #End Region
@@ -123,8 +123,8 @@ Partial Public Class MainWindow
                 queueCard = Me._itemFactory.BuildDetailCard(CStr(queueRow(1)), position, queueRow(0), queueRow(2).ToString)
             End If
             Me.markQueueCard(queueCard, Me.queueSelectedList, wasSelected.Contains(queueRow(0)))
-            AddHandler queueCard.MouseDown, AddressOf OnTileInvoke
-            AddHandler queueCard.MouseRightButtonDown, Sub(card As Object, args As MouseButtonEventArgs) Me.selectItemTask(card)
+            AddHandler queueCard.MouseDown, AddressOf OnTileMouseDown
+            AddHandler queueCard.MouseRightButtonDown, Sub(card As Object, args As MouseButtonEventArgs) Me.toggleQueueCard(card)
             Me.queuePicturesWrapPanelCont.Children.Add(queueCard)
             position += 1
         Next
@@ -172,7 +172,7 @@ Partial Public Class MainWindow
     ''' <summary>
     ''' Queue panel, Ctrl+A: every card selected.
     ''' </summary>
-    Private Sub selectAllTasks()
+    Private Sub selectAllQueueCards()
         Me.markAllCards(Me.queuePicturesWrapPanelCont, Me.queueSelectedList, True)
         Me.updateQueueCounter()
     End Sub
@@ -180,7 +180,7 @@ Partial Public Class MainWindow
     ''' <summary>
     ''' Queue panel, Ctrl+D: no card selected.
     ''' </summary>
-    Private Sub deselectAllTasks()
+    Private Sub deselectAllQueueCards()
         Me.markAllCards(Me.queuePicturesWrapPanelCont, Me.queueSelectedList, False)
         Me.updateQueueCounter()
     End Sub
@@ -188,7 +188,7 @@ Partial Public Class MainWindow
     ''' <summary>
     ''' Queue panel, Space or right click: the card's selection turns over.
     ''' </summary>
-    Private Sub selectItemTask(ByVal queueCard As Grid)
+    Private Sub toggleQueueCard(ByVal queueCard As Grid)
         Me.markQueueCard(queueCard, Me.queueSelectedList, Not Me.queueSelectedList.Contains(queueCard.FindName("tooltipPlaceHolder").Tag))
         Me.updateQueueCounter()
     End Sub
@@ -196,7 +196,7 @@ Partial Public Class MainWindow
     ''' <summary>
     ''' Queue panel, Delete: the selected tweets leave the queue, after a confirmation.
     ''' </summary>
-    Private Sub deleteTasksItems()
+    Private Sub deleteSelectedQueueItems()
         If Me.queueSelectedList.Count > 0 AndAlso MsgBox("Are you sure you want to delete " & Me.queueSelectedList.Count & " tweet(s) from the queue", MsgBoxStyle.YesNo, "Delete tweets") = MsgBoxResult.Yes Then
             If Me._accounts.DeleteQueueItems(Me.queueSelectedList) Then
                 Me.queueSelectedList.Clear()
@@ -208,7 +208,7 @@ Partial Public Class MainWindow
     ''' <summary>
     ''' Queue panel, after Delete: the preview of a tweet no longer queued is cleared, as after sending.
     ''' </summary>
-    Private Sub hideSrchTimer()
+    Private Sub clearQueuePreview()
         Me.queuePreviewImg.Source = Nothing
         Me.queuePreviewTextBox.Text = String.Empty
     End Sub
@@ -244,30 +244,30 @@ Partial Public Class MainWindow
 
 #Region "Tasks"
     Private Sub updateTaskCounter()
-        Me.taskCounterLbl.Content = Me._queueSelectionIndexes.Count & "/" & Me.tweetTaskPicturesWrapPanelCont.Children.Count
+        Me.taskCounterLbl.Content = Me._taskSelectedIds.Count & "/" & Me.tweetTaskPicturesWrapPanelCont.Children.Count
     End Sub
 
     ''' <summary>
     ''' Task panel, Ctrl+A: every task card selected.
     ''' </summary>
-    Private Sub selectAllQueues()
-        Me.markAllCards(Me.tweetTaskPicturesWrapPanelCont, Me._queueSelectionIndexes, True)
+    Private Sub selectAllTaskCards()
+        Me.markAllCards(Me.tweetTaskPicturesWrapPanelCont, Me._taskSelectedIds, True)
         Me.updateTaskCounter()
     End Sub
 
     ''' <summary>
     ''' Task panel, Ctrl+D: no task card selected.
     ''' </summary>
-    Private Sub deSelectAllQueues()
-        Me.markAllCards(Me.tweetTaskPicturesWrapPanelCont, Me._queueSelectionIndexes, False)
+    Private Sub deselectAllTaskCards()
+        Me.markAllCards(Me.tweetTaskPicturesWrapPanelCont, Me._taskSelectedIds, False)
         Me.updateTaskCounter()
     End Sub
 
     ''' <summary>
     ''' Task panel, Space: the task card's selection turns over.
     ''' </summary>
-    Private Sub selectItemQueuePage(ByVal taskCard As Grid)
-        Me.markQueueCard(taskCard, Me._queueSelectionIndexes, Not Me._queueSelectionIndexes.Contains(taskCard.FindName("tooltipPlaceHolder").Tag))
+    Private Sub toggleTaskCard(ByVal taskCard As Grid)
+        Me.markQueueCard(taskCard, Me._taskSelectedIds, Not Me._taskSelectedIds.Contains(taskCard.FindName("tooltipPlaceHolder").Tag))
         Me.updateTaskCounter()
     End Sub
 
@@ -275,14 +275,14 @@ Partial Public Class MainWindow
     ''' Task panel, Delete: the selected task cards leave the panel, after a confirmation. No task is stored in
     ''' the database, so there is nothing to delete there.
     ''' </summary>
-    Private Sub deleteQueueItems()
-        If Me._queueSelectionIndexes.Count > 0 AndAlso MsgBox("Are you sure you want to delete " & Me._queueSelectionIndexes.Count & " task(s)", MsgBoxStyle.YesNo, "Delete tasks") = MsgBoxResult.Yes Then
+    Private Sub deleteSelectedTasks()
+        If Me._taskSelectedIds.Count > 0 AndAlso MsgBox("Are you sure you want to delete " & Me._taskSelectedIds.Count & " task(s)", MsgBoxStyle.YesNo, "Delete tasks") = MsgBoxResult.Yes Then
             For Each taskCard As Grid In Me.tweetTaskPicturesWrapPanelCont.Children.OfType(Of Grid)().ToList()
-                If Me._queueSelectionIndexes.Contains(taskCard.FindName("tooltipPlaceHolder").Tag) Then
+                If Me._taskSelectedIds.Contains(taskCard.FindName("tooltipPlaceHolder").Tag) Then
                     Me.tweetTaskPicturesWrapPanelCont.Children.Remove(taskCard)
                 End If
             Next
-            Me._queueSelectionIndexes.Clear()
+            Me._taskSelectedIds.Clear()
             Me.updateTaskCounter()
         End If
     End Sub
@@ -290,7 +290,7 @@ Partial Public Class MainWindow
     ''' <summary>
     ''' Task panel, after Delete: the preview of a deleted task is cleared.
     ''' </summary>
-    Private Sub hideQueueTimer()
+    Private Sub clearTaskPreview()
         Me.taskPreviewImg.Source = Nothing
         Me.taskPreviewTextBox.Text = String.Empty
     End Sub
@@ -305,7 +305,7 @@ Partial Public Class MainWindow
     Public Sub fillRetweeter()
         Me.retweeterWrapPanelCont.Children.Clear()
         ' The new tiles start unselected, so no selection outlives the old ones.
-        Me._searchKeywords.Clear()
+        Me._selectedRetweets.Clear()
 
         Dim retweeterName As String = String.Empty
         If Me.RetweeterAccountsCombo.SelectedIndex > 0 Then
@@ -315,12 +315,12 @@ Partial Public Class MainWindow
         For Each tweetRow As DataRow In Me._scheduler.GetRetweeterTweets(retweeterName).Rows
             Dim tile As Grid = Me._itemFactory.BuildRetweeterTile(CStr(tweetRow(1)), CStr(tweetRow(0)))
             AddHandler tile.MouseLeftButtonUp, AddressOf OnImageClicked
-            AddHandler tile.MouseDown, AddressOf OnTileInvoke
+            AddHandler tile.MouseDown, AddressOf OnTileMouseDown
             Me.retweeterWrapPanelCont.Children.Add(tile)
         Next
 
-        Me._searchIndex = Me.retweeterWrapPanelCont.Children.Count
-        Me._searchCursor = Me._searchKeywords.Count
+        Me._retweeterTotal = Me.retweeterWrapPanelCont.Children.Count
+        Me._retweeterSelectedCount = Me._selectedRetweets.Count
         Me.updateRetweeterCounter()
 
         If retweeterName <> String.Empty Then
@@ -364,7 +364,7 @@ Partial Public Class MainWindow
     ''' <summary>
     ''' The gallery's Previous and Next buttons show only while there is a page before or after.
     ''' </summary>
-    Private Sub slideViewShowButton(ByVal prev As Boolean, ByVal nextBol As Boolean)
+    Private Sub showGalleryPagerButtons(ByVal prev As Boolean, ByVal nextBol As Boolean)
         Me.grabberGalleryPrevBtn.Visibility = If(prev, Visibility.Visible, Visibility.Hidden)
         Me.grabberGalleryNextBtn.Visibility = If(nextBol, Visibility.Visible, Visibility.Hidden)
     End Sub
@@ -372,7 +372,7 @@ Partial Public Class MainWindow
     ''' <summary>
     ''' The collection's Previous and Next buttons work only while there is a page before or after.
     ''' </summary>
-    Private Sub updateGalleryNavControl(ByVal backward As Boolean, ByVal forward As Boolean)
+    Private Sub updateCollectionNavControl(ByVal backward As Boolean, ByVal forward As Boolean)
         Me.collectionGalleryPrevBtn.IsEnabled = backward
         Me.collectionGalleryNextBtn.IsEnabled = forward
     End Sub
@@ -390,7 +390,7 @@ Partial Public Class MainWindow
     ''' One collection card at a time carries the focus mark: a card that has it but no longer the keyboard focus
     ''' goes back to the unselected mark, its overlay to opacity 0.
     ''' </summary>
-    Private Sub handlerightclickGridHandler()
+    Private Sub ResetUnfocusedCards()
         For Each collectionGriditem As Object In Me.collectionWrapPanelCont.Children
             If collectionGriditem.Tag = ResourceStrings.DecodeString(-1084482778) AndAlso Not collectionGriditem.IsFocused Then
                 collectionGriditem.Tag = ResourceStrings.DecodeString(-1084474620)
@@ -407,14 +407,14 @@ Partial Public Class MainWindow
     ''' <summary>
     ''' The tray's "Minimiziraj".
     ''' </summary>
-    Private Sub bcc()
+    Private Sub MinimizeWindow()
         Me.WindowState = WindowState.Minimized
     End Sub
 
     ''' <summary>
     ''' Once loaded, the window takes the keyboard focus, so its key shortcuts (OnKeyDown) work from the start.
     ''' </summary>
-    Private Sub bcy()
+    Private Sub FocusWindow()
         Me.Focus()
     End Sub
 

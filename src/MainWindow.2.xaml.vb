@@ -15,7 +15,7 @@ Partial Public Class MainWindow
 
     Private _appSettings As New RecordViewModel
     Private _accounts As New AccountStore
-    Private _binder As New TweetSender
+    Private _tweetSender As New TweetSender
     Private _layoutHelper As New CommPopupController
     Private _licence As New LicenceChecker
     Private _dataGateway As New DataGateway
@@ -24,7 +24,7 @@ Partial Public Class MainWindow
     ' -- GALLERRY -- variables --
     Friend _pageIndex As Integer = 0
     Private _mainViewShown As Boolean
-    Private _currentPage As Integer = 0
+    Private _collectionPage As Integer = 0
     Private _totalItems As Integer = 0
     Private _resultCount As Integer = 0
 
@@ -44,7 +44,7 @@ Partial Public Class MainWindow
 
     Private _licenceStatus As Integer = 0
     Private _scheduler As New RetweetScheduler
-    Private _tweetService As New DatabaseInitializer
+    Private _databaseInitializer As New DatabaseInitializer
 
     Private _updatePrompted As Boolean = False
 
@@ -55,9 +55,9 @@ Partial Public Class MainWindow
     Private _galleryTotal As Integer = 0
     Private _selectedCount As Integer = 0
 
-    Private _queueItems As New List(Of String)
-    Private _queueCount As Integer = 0
-    Private _queueOffset As Integer = 0
+    Private _collectionSelection As New List(Of String)
+    Private _collectionTotal As Integer = 0
+    Private _collectionSelectedCount As Integer = 0
 
     'Font color
     Private _colorConverter As New BrushConverter
@@ -68,7 +68,7 @@ Partial Public Class MainWindow
     Private _refreshHandler As New RefreshHandler(AddressOf PauseServices)
 
     'QUEUE variable
-    Private _queueSelectionIndexes As New List(Of Integer)
+    Private _taskSelectedIds As New List(Of Integer)
     Private _queuePageIndex As Integer = 0
     Private _queueTotal As Integer = 0
     Private _queueItemCount As Integer = 0
@@ -92,9 +92,9 @@ Partial Public Class MainWindow
 
     'Search timer
     Private WithEvents _searchTimer As New DispatcherTimer
-    Private _searchKeywords As New List(Of String)
-    Private _searchIndex As Integer = 0
-    Private _searchCursor As Integer = 0
+    Private _selectedRetweets As New List(Of String)
+    Private _retweeterTotal As Integer = 0
+    Private _retweeterSelectedCount As Integer = 0
     Private _searchTotal As Integer = 0
 
 #Region "Constructor"
@@ -112,19 +112,19 @@ Partial Public Class MainWindow
         ' Startup
         Me.WindowStartupLocation = 1
         ' Each helper receives the window before anything uses it. The licence checker is also
-        ' handed to _accounts, and the connection string for _tweetService comes from
+        ' handed to _accounts, and the connection string for _databaseInitializer comes from
         ' _appSettings.GetDescription.
         Me._accounts.SetMainWindow(Me)
         Me._accounts.SetLicences(Me._licence)
         Me._itemFactory.SetMainWindow(Me)
-        Me._binder.SetMainWindow(Me)
-        Me._binder.SetAppSettings(Me._appSettings)
+        Me._tweetSender.SetMainWindow(Me)
+        Me._tweetSender.SetAppSettings(Me._appSettings)
         Me._dataGateway.SetMainWindow(Me)
         Me._layoutHelper.MainWindow = Me
         Me._licence.SetMainWindow(Me)
         Me._itemFactory.SetPathProvider(Me._appSettings)
         Me._scheduler.SetMainWindow(Me)
-        Me._tweetService.SetConnectionString(Me._appSettings.GetDescription())
+        Me._databaseInitializer.SetConnectionString(Me._appSettings.GetDescription())
 
         AddHandler Me.KeyDown, New KeyEventHandler(AddressOf Me.OnKeyDown)
         AddHandler Me.KeyUp, New KeyEventHandler(AddressOf Me.OnKeyUp)
@@ -137,15 +137,15 @@ Partial Public Class MainWindow
 #End Region
 
 #Region "Power States Suspend/Resume"
-    Private Sub OnPowerModeChanged(ByVal e As Object, ByVal s As Microsoft.Win32.PowerModeChangedEventArgs)
+    Private Sub OnPowerModeChanged(ByVal sender As Object, ByVal e As Microsoft.Win32.PowerModeChangedEventArgs)
         ' Evaluate the Mode property to determine
         ' whether the system is suspending or resuming.
-        If s.Mode = Microsoft.Win32.PowerModes.Resume Then
+        If e.Mode = Microsoft.Win32.PowerModes.Resume Then
             ' Resume from suspended mode.
             Me.ResumeServices()
         End If
         ' Resume and Suspend are checked separately; every other power mode does nothing.
-        If s.Mode = Microsoft.Win32.PowerModes.Suspend Then
+        If e.Mode = Microsoft.Win32.PowerModes.Suspend Then
             ' Occurs before the application is suspended.
             Me.PauseServices()
         End If
@@ -156,7 +156,7 @@ Partial Public Class MainWindow
     ''' it is running.
     ''' </summary>
     Private Sub PauseServices()
-        Me.stopAllActions()
+        Me.stopQueueAndScanTimers()
         Me._scheduler.StopTimers()
         If Me._queueTimer.IsEnabled Then
             Me._queueTimer.Stop()
@@ -168,11 +168,11 @@ Partial Public Class MainWindow
         'Very important
         Me._scheduler.ReloadTimers()
         ' Timers are rebuilt from the stored settings rather than restarted as they were.
-        ' continueAllActions comes last, after the retweet, queue and search timers are
+        ' startScanTimer comes last, after the retweet, queue and search timers are
         ' rebuilt.
         reloadAllQueueTimerSetings()
         reloadSrchTimerSetings()
-        Me.continueAllActions()
+        Me.startScanTimer()
     End Sub
     '***************************************************Exit aplicAtion***************************************************
     ' Exit event when Shotdown
@@ -194,32 +194,32 @@ Partial Public Class MainWindow
         ' The path is relative and resolves against the current working directory; a missing
         ' file throws here and no tray icon is created.
         Me._trayIcon.Icon = New System.Drawing.Icon("logo\mini.ico")
-        AddHandler Me._trayIcon.MouseDoubleClick, AddressOf OnPanelMouseRefresh
+        AddHandler Me._trayIcon.MouseDoubleClick, AddressOf OnTrayIconDoubleClick
 
         Me._trayMenu = New System.Windows.Forms.ContextMenuStrip()
-        Dim ToolStripMenuItem_Exit, ToolStripMenuItem_Show As System.Windows.Forms.ToolStripMenuItem
+        Dim ToolStripMenuItem_Exit, ToolStripMenuItem_Minimize As System.Windows.Forms.ToolStripMenuItem
         ' First item
-        Dim Item1 As New System.Windows.Forms.ToolStripMenuItem()
-        Item1.Text = "Otvori Twitter Asistent"
-        AddHandler Item1.Click, AddressOf OnPanelRefresh
-        Me._trayMenu.Items.Add(Item1)
+        Dim ToolStripMenuItem_Open As New System.Windows.Forms.ToolStripMenuItem()
+        ToolStripMenuItem_Open.Text = "Otvori Twitter Asistent"
+        AddHandler ToolStripMenuItem_Open.Click, AddressOf OnTrayOpenClick
+        Me._trayMenu.Items.Add(ToolStripMenuItem_Open)
         ' Second Item
-        ToolStripMenuItem_Show = New System.Windows.Forms.ToolStripMenuItem()
-        ToolStripMenuItem_Show.Name = "ToolStripMenuItem_Show"
-        ToolStripMenuItem_Show.Text = "Minimiziraj"
-        AddHandler ToolStripMenuItem_Show.Click, AddressOf OnPanelAction
-        Me._trayMenu.Items.Add(ToolStripMenuItem_Show)
+        ToolStripMenuItem_Minimize = New System.Windows.Forms.ToolStripMenuItem()
+        ToolStripMenuItem_Minimize.Name = "ToolStripMenuItem_Show"
+        ToolStripMenuItem_Minimize.Text = "Minimiziraj"
+        AddHandler ToolStripMenuItem_Minimize.Click, AddressOf OnTrayMinimizeClick
+        Me._trayMenu.Items.Add(ToolStripMenuItem_Minimize)
         ' Third Item
         ToolStripMenuItem_Exit = New System.Windows.Forms.ToolStripMenuItem()
         ToolStripMenuItem_Exit.Text = "Izlaz"
-        AddHandler ToolStripMenuItem_Exit.Click, AddressOf OnPanelUpdate
+        AddHandler ToolStripMenuItem_Exit.Click, AddressOf OnTrayExitClick
         Me._trayMenu.Items.Add(ToolStripMenuItem_Exit)
 
         Me._trayIcon.ContextMenuStrip = Me._trayMenu
         Me._trayIcon.Visible = True
     End Sub
 
-    Private Function ResetConfigFlags()
+    Private Function UpdateDatabaseConnectionString()
         Dim doc As New XmlDocument
 
         doc.Load("App.config")
@@ -237,9 +237,9 @@ Partial Public Class MainWindow
             If elem.Attributes("name").Value = "appDb2" AndAlso _
                 elem.Attributes("connectionString").Value = "System.Data.SqlServerCe.4.0" Then
 
-                Dim dataBaseSteam As String = System.AppDomain.CurrentDomain.BaseDirectory & "Database"
+                Dim databaseFolder As String = System.AppDomain.CurrentDomain.BaseDirectory & "Database"
 
-                If Me._dataGateway.DirectoryMissing(dataBaseSteam) Then
+                If Me._dataGateway.DirectoryMissing(databaseFolder) Then
                     Directory.CreateDirectory(System.AppDomain.CurrentDomain.BaseDirectory & "Database")
                     For Each elemNew As XmlNode In elemList
                         If elemNew.Attributes("name").Value = "appDb2" Then
@@ -264,10 +264,10 @@ Partial Public Class MainWindow
 
     End Function
 
-    Private Sub OnAppExit(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub OnWindowLoaded(ByVal sender As Object, ByVal e As EventArgs)
         ' Runs first, so the Database folder exists before EnsureDatabase runs.
-        ResetConfigFlags()
-        Me._tweetService.EnsureDatabase()
+        UpdateDatabaseConnectionString()
+        Me._databaseInitializer.EnsureDatabase()
 
         Console.WriteLine("Aplikacija Loaded")
         ' The tray icon must exist before the window can be closed, because OnClosing uses
@@ -319,10 +319,10 @@ Partial Public Class MainWindow
     '***************************************************End Exit aplicAtion***************************************************
 #End Region
 
-#Region "Global Load"
-#Region "Load Program"
+#Region "Start-up check"
+#Region "Reconnect"
 
-    Private Sub OnDefaultButtonClick(ByVal sender As Object, ByVal e As RoutedEventArgs)
+    Private Sub OnReconnectClick(ByVal sender As Object, ByVal e As RoutedEventArgs)
 
         Me.noConnectionPopup.Visibility = Windows.Visibility.Hidden
         Me.popupCont.Visibility = Windows.Visibility.Hidden
@@ -466,7 +466,7 @@ Partial Public Class MainWindow
 
         ' Reload all timers
         reloadAllQueueTimerSetings()
-        Me.continueAllActions()
+        Me.startScanTimer()
 
         ' Keep setDefaultAccount ahead of the fill calls, because that is where the account
         ' ids reach _appSettings and _dataGateway.
@@ -480,13 +480,13 @@ Partial Public Class MainWindow
 
         Me.fillQueueList()
 
-        Me.BindQueueView()
+        Me.BindGalleryProfileList()
 
         Me.fillGallery()
 
 
-        Me.RefreshGallery()
-        Me.BindAccountCombo()
+        Me.RefreshCollection()
+        Me.BindFolderList()
 
         Me.fillCollectionComboBoxAccountsList()
         Me.fillTaskComboBoxAccountsList()
@@ -515,7 +515,7 @@ Partial Public Class MainWindow
     ''' <remarks></remarks>
     Private Sub OnRetryClick(ByVal sender As Object, ByVal e As RoutedEventArgs)
         ' Unlike loadDefaultFromPopup, this does not set the wait cursor. The popup is hidden
-        ' as in OnDefaultButtonClick; the reload shows again whichever popup still applies.
+        ' as in OnReconnectClick; the reload shows again whichever popup still applies.
         Me.noLicenceServerConnectionPopup.Visibility = Windows.Visibility.Hidden
         Me.popupCont.Visibility = Windows.Visibility.Hidden
         Me._licence.RunInBackground("http://www.licence-server.example/")
@@ -525,7 +525,7 @@ Partial Public Class MainWindow
 
 #End Region
 
-#Region "Fill Windgets"
+#Region "Settings, licences and default account"
 
     Public Sub fillLicenceLV()
 
@@ -542,17 +542,17 @@ Partial Public Class MainWindow
         ' in column 1 or 2 fails in CInt.
         Dim srchRow As DataRow = xSrchData.Tables("settings").Rows(0)
 
-        Dim srchValue As Integer = CInt(srchRow(1))
-        Dim srchUnits As Integer = CInt(srchRow(2))
+        Dim scanTimerFlag As Integer = CInt(srchRow(1))
+        Dim scanMinutes As Integer = CInt(srchRow(2))
 
-        Me._appSettings.SetSearchTimerEnable(srchValue)
-        Me._appSettings.SetSearchTimerMinutes(srchUnits)
+        Me._appSettings.SetSearchTimerEnable(scanTimerFlag)
+        Me._appSettings.SetSearchTimerMinutes(scanMinutes)
 
         Me.automatedTaskMinutesTbox.Text = CStr(Me._appSettings.GetSearchTimerMinutes)
 
         ' A value of 1 checks the box; any other value leaves it as it was, since it is never
         ' unchecked here.
-        If srchValue = 1 Then
+        If scanTimerFlag = 1 Then
             Me.automatedTaskChBox.IsChecked = True
         End If
     End Sub
@@ -576,32 +576,32 @@ Partial Public Class MainWindow
         ' column 6 as text.
         Dim oneRow As DataRow = setings.Tables("settings").Rows(0)
 
-        Dim kSessions As Integer = CInt(oneRow(1))
-        Dim kUnits As Integer = CInt(oneRow(2))
-        Dim kSpeed As Integer = CInt(oneRow(5))
-        Dim kUrl As String = CStr(oneRow(6))
+        Dim scanTimerFlag As Integer = CInt(oneRow(1))
+        Dim scanMinutes As Integer = CInt(oneRow(2))
+        Dim thumbsPerPage As Integer = CInt(oneRow(5))
+        Dim downloadFolder As String = CStr(oneRow(6))
 
-        Me._appSettings.SetSearchTimerEnable(kSessions)
-        Me._appSettings.SetSearchTimerMinutes(kUnits)
-        ' SetThumbsPerPage must run before SelectComboBoxItem, which matches against GetThumbsPerPage.
+        Me._appSettings.SetSearchTimerEnable(scanTimerFlag)
+        Me._appSettings.SetSearchTimerMinutes(scanMinutes)
+        ' SetThumbsPerPage must run before SelectThumbsPerPageItem, which matches against GetThumbsPerPage.
         ' fillGallery also uses GetThumbsPerPage as its page size.
-        Me._appSettings.SetThumbsPerPage(kSpeed)
+        Me._appSettings.SetThumbsPerPage(thumbsPerPage)
 
-        ' speed
-        SelectComboBoxItem()
+        ' thumbs per page
+        SelectThumbsPerPageItem()
 
-        ' url
-        Me._appSettings.SetDownloadFolder(kUrl)
-        ' The column 6 text goes to four places: the _appSettings note, the _binder media
+        ' download folder
+        Me._appSettings.SetDownloadFolder(downloadFolder)
+        ' The column 6 text goes to four places: the _appSettings note, the _tweetSender media
         ' folder, the _dataGateway query and settingsDownloadFolderTbox.
-        Me._binder.SetMediaFolder(kUrl)
+        Me._tweetSender.SetMediaFolder(downloadFolder)
 
-        Me._dataGateway.SetDownloadFolder(kUrl)
-        Me.settingsDownloadFolderTbox.Text = kUrl
+        Me._dataGateway.SetDownloadFolder(downloadFolder)
+        Me.settingsDownloadFolderTbox.Text = downloadFolder
 
         Me.automatedTaskMinutesTbox.Text = CStr(Me._appSettings.GetSearchTimerMinutes)
 
-        If kSessions = 1 Then
+        If scanTimerFlag = 1 Then
             Me.automatedTaskChBox.IsChecked = True
         End If
     End Sub
@@ -609,7 +609,7 @@ Partial Public Class MainWindow
     ''' Selects the stored value in combobox
     ''' </summary>
     ''' <remarks></remarks>
-    Private Sub SelectComboBoxItem()
+    Private Sub SelectThumbsPerPageItem()
         ' Starts at -1 so the first item gets index 0. Items are matched by text: the last
         ' match wins, and with no match the selection stays unchanged. Every item must be a
         ' ComboBoxItem, or the loop throws.
@@ -634,60 +634,60 @@ Partial Public Class MainWindow
 
             ' Column 3 goes to SetAccessToken and column 4 to SetAccessTokenSecret, and both reach
             ' _dataGateway in that order.
-            Dim loggedLicence As DataRow = returnAcount.Tables("collections").Rows(0)
+            Dim accountRow As DataRow = returnAcount.Tables("collections").Rows(0)
 
-            Me._appSettings.SetCurrentRow(loggedLicence)
+            Me._appSettings.SetCurrentRow(accountRow)
 
             ' # add user ID
-            Me._appSettings.SetAccessToken(CStr(loggedLicence(3)))
-            Me._appSettings.SetAccessTokenSecret(CStr(loggedLicence(4)))
-            Me._dataGateway.SetDefaultAccount(CStr(loggedLicence(3)), CStr(loggedLicence(4)))
+            Me._appSettings.SetAccessToken(CStr(accountRow(3)))
+            Me._appSettings.SetAccessTokenSecret(CStr(accountRow(4)))
+            Me._dataGateway.SetDefaultAccount(CStr(accountRow(3)), CStr(accountRow(4)))
         End If
     End Sub
 #End Region
 
-#Region "Set Window States"
+#Region "Keyboard shortcuts"
     'Slider state
     Private Overloads Sub OnKeyDown(sender As Object, e As KeyEventArgs)
         ' The shortcuts act on the main view, which only the licence check (InitializeMainView) lets through.
         If Not Me._mainViewShown Then Return
 
-        Dim gallDelChk As MsgBoxResult
+        Dim collectionDeleteAnswer As MsgBoxResult
 
         ' Delete acts on every visible panel in turn, not only the focused one.
         If e.Key = Key.Delete Then
             If Me.collectionWrapPanelCont.IsVisible = True Then
-                gallDelChk = MsgBox("Jeste li sigurni da želite obrisati kolekciju?", MsgBoxStyle.YesNo, "Obriši kolekciju")
+                collectionDeleteAnswer = MsgBox("Jeste li sigurni da želite obrisati kolekciju?", MsgBoxStyle.YesNo, "Obriši kolekciju")
 
-                If gallDelChk = MsgBoxResult.Yes Then
+                If collectionDeleteAnswer = MsgBoxResult.Yes Then
                     Dim listOfImages As New List(Of String)
                     listOfImages = Me.GetSelectedNames
 
                     ' The collection view is reset only when DeleteCollectionImages returns True.
                     If Me._dataGateway.DeleteCollectionImages(listOfImages, "Obriši kolekciju") Then
                         Me.resetCollectionCounter()
-                        Me._currentPage = 0
-                        Me.RefreshGallery()
+                        Me._collectionPage = 0
+                        Me.RefreshCollection()
                     End If
 
                 End If
             End If
             If Me.taskContainer.IsVisible = True Then
-                Me.deleteQueueItems()
-                Me.hideQueueTimer()
+                Me.deleteSelectedTasks()
+                Me.clearTaskPreview()
             End If
 
             If Me.queueContainer.IsVisible = True Then
-                Me.deleteTasksItems()
-                Me.hideSrchTimer()
+                Me.deleteSelectedQueueItems()
+                Me.clearQueuePreview()
             End If
 
             If Me.galleryWrapPanelCont.IsVisible = True Then
-                Me.ConfirmAndRebuildGallery()
+                Me.ConfirmDeleteGalleryImages()
             End If
 
             If Me.retweeterWrapPanelCont.IsVisible = True Then
-                Me.ConfirmReset()
+                Me.ConfirmDeleteRetweeters()
             End If
         End If
 
@@ -702,19 +702,19 @@ Partial Public Class MainWindow
                 Me.SelectAll()
             End If
             If Me.taskContainer.IsVisible = True Then
-                Me.selectAllQueues()
+                Me.selectAllTaskCards()
             End If
 
             If Me.galleryWrapPanelCont.IsVisible = True Then
-                Me.RebuildSelectionList()
+                Me.SelectAllTiles()
             End If
 
             If Me.queuePicturesWrapPanelCont.IsVisible = True Then
-                Me.selectAllTasks()
+                Me.selectAllQueueCards()
             End If
 
             If Me.retweeterWrapPanelCont.IsVisible = True Then
-                Me.SyncSelectedRetweeters()
+                Me.SelectAllRetweeters()
             End If
         End If
 
@@ -723,39 +723,39 @@ Partial Public Class MainWindow
                 Me.DeselectAll()
             End If
             If Me.taskContainer.IsVisible = True Then
-                Me.deSelectAllQueues()
+                Me.deselectAllTaskCards()
             End If
 
             If Me.galleryWrapPanelCont.IsVisible = True Then
-                Me.ClearSelectionList()
+                Me.DeselectAllTiles()
             End If
 
             If Me.queuePicturesWrapPanelCont.IsVisible = True Then
-                Me.deselectAllTasks()
+                Me.deselectAllQueueCards()
             End If
 
             If Me.retweeterWrapPanelCont.IsVisible = True Then
-                Me.RemoveDeselectedRetweeters()
+                Me.DeselectAllRetweeters()
             End If
         End If
 
 
         If e.Key = Key.Space Then
-            ' Skipped while the text box has focus, so typing a space does not toggle a queue
+            ' Skipped while the text box has focus, so typing a space does not toggle a task
             ' item.
             If Me.taskContainer.IsVisible = True And Me.taskPreviewTextBox.IsFocused = False Then
                 ' Only the focused child is toggled. The gallery and collection loops take their
                 ' Grid cards only, past the label an empty panel shows.
-                For Each itemQ As Grid In Me.tweetTaskPicturesWrapPanelCont.Children
-                    If itemQ.IsFocused = True Then
-                        Me.selectItemQueuePage(itemQ)
+                For Each taskCard As Grid In Me.tweetTaskPicturesWrapPanelCont.Children
+                    If taskCard.IsFocused = True Then
+                        Me.toggleTaskCard(taskCard)
                     End If
                 Next
             End If
             If Me.queueContainer.IsVisible = True And Me.queuePreviewTextBox.IsFocused = False Then
-                For Each itemTask As Grid In Me.queuePicturesWrapPanelCont.Children
-                    If itemTask.IsFocused = True Then
-                        Me.selectItemTask(itemTask)
+                For Each queueCard As Grid In Me.queuePicturesWrapPanelCont.Children
+                    If queueCard.IsFocused = True Then
+                        Me.toggleQueueCard(queueCard)
                     End If
                 Next
             End If
@@ -798,21 +798,21 @@ Partial Public Class MainWindow
     End Sub
 #End Region
 
-#Region "Slider View"
-    Private Sub BindQueueView()
+#Region "Gallery profiles and counter"
+    Private Sub BindGalleryProfileList()
         Dim dataSetGallery As DataSet = Me._dataGateway.GetCollectionList
-        Dim srchDataTable As DataTable = dataSetGallery.Tables("collectionList")
+        Dim profileTable As DataTable = dataSetGallery.Tables("collectionList")
         'Combo Box Define
-        If srchDataTable.Rows.Count > 0 Then
+        If profileTable.Rows.Count > 0 Then
             ' With no rows, the previous DataContext stays bound.
             Me.galleryTagList.DataContext = dataSetGallery.Tables("collectionList").DefaultView
         End If
     End Sub
 
-    Private Sub OnSelectionChanged(ByVal sender As Object, ByVal e As SelectionChangedEventArgs)
+    Private Sub OnGalleryProfileSelectionChanged(ByVal sender As Object, ByVal e As SelectionChangedEventArgs)
         Me.galleryImagePrev.Source = Nothing
-        Dim ComboList As ListView = CType(sender, ListView)
-        If ComboList.SelectedItems.Count > 0 Then
+        Dim profileList As ListView = CType(sender, ListView)
+        If profileList.SelectedItems.Count > 0 Then
             Me._appSettings.SetGalleryProfile(sender.SelectedItem(0).ToString)
 
 
@@ -868,28 +868,28 @@ Partial Public Class MainWindow
         ' skips 24 rows.
         Dim galeryLimitOffset As Integer = Me._pageIndex * Me._appSettings.GetThumbsPerPage()
 
-        Dim pohranaPodatakaListview As DataSet
+        Dim galleryData As DataSet
 
         If Me.galleryFilterChkBox.IsChecked = True Then
 
-            Dim reload_search As String = String.Empty
+            Dim searchTerm As String = String.Empty
 
             ' Index 0 and -1 both mean no search term, and the filtered query then gets an
             ' empty string.
             If Me.GalleryAccountsCombo.SelectedIndex <> 0 Then
 
                 If Me.GalleryAccountsCombo.SelectedIndex > 0 Then
-                    reload_search = Me.GalleryAccountsCombo.SelectedItem.Content.ToString
+                    searchTerm = Me.GalleryAccountsCombo.SelectedItem.Content.ToString
                 End If
 
             End If
 
             ' With galleryFilterChkBox checked, the filtered overloads supply both the page and
             ' the total.
-            pohranaPodatakaListview = Me._dataGateway.GetGalleryImages(Me._appSettings.GetGalleryProfile, reload_search, galeryLimitOffset, Me._appSettings.GetThumbsPerPage)
-            Me._totalItems = Me._dataGateway.GetGalleryTotalItems(Me._appSettings.GetGalleryProfile, reload_search)
+            galleryData = Me._dataGateway.GetGalleryImages(Me._appSettings.GetGalleryProfile, searchTerm, galeryLimitOffset, Me._appSettings.GetThumbsPerPage)
+            Me._totalItems = Me._dataGateway.GetGalleryTotalItems(Me._appSettings.GetGalleryProfile, searchTerm)
         Else
-            pohranaPodatakaListview = Me._dataGateway.GetGalleryImages(Me._appSettings.GetGalleryProfile, galeryLimitOffset, Me._appSettings.GetThumbsPerPage)
+            galleryData = Me._dataGateway.GetGalleryImages(Me._appSettings.GetGalleryProfile, galeryLimitOffset, Me._appSettings.GetThumbsPerPage)
             Me._totalItems = Me._dataGateway.GetGalleryTotalItems(Me._appSettings.GetGalleryProfile)
         End If
 
@@ -897,12 +897,12 @@ Partial Public Class MainWindow
 
         Me.updateGalleryCounter()
 
-        Dim srchDataTable As DataTable = pohranaPodatakaListview.Tables("gallery")
+        Dim galleryTable As DataTable = galleryData.Tables("gallery")
 
         If Me._totalItems > 0 Then
 
 
-            For Each row As DataRow In pohranaPodatakaListview.Tables("gallery").Rows
+            For Each row As DataRow In galleryData.Tables("gallery").Rows
 
                 Dim imageGrid As Grid = Me._itemFactory.BuildImageCard(CStr(row.Item(1)), _
                                                             CStr(row.Item(2)), _
@@ -919,12 +919,12 @@ Partial Public Class MainWindow
 
                 ' Handlers go onto fresh grids on each rebuild; the old grids were dropped by
                 ' Children.Clear.
-                AddHandler imageGrid.MouseEnter, AddressOf OnTileMouseDown ' hover mouse
+                AddHandler imageGrid.MouseEnter, AddressOf OnTileMouseEnter ' hover mouse
                 AddHandler imageGrid.MouseLeave, AddressOf OnTileMouseLeave ' izc mouse
-                AddHandler imageGrid.MouseDown, AddressOf OnTileInvoke
-                AddHandler imageGrid.MouseLeftButtonDown, AddressOf OnTileClickWhenEnabled
-                AddHandler imageGrid.MouseRightButtonDown, AddressOf OnTileClick
-                AddHandler imageGrid.GotFocus, AddressOf OnShowPreviewClick
+                AddHandler imageGrid.MouseDown, AddressOf OnTileMouseDown
+                AddHandler imageGrid.MouseLeftButtonDown, AddressOf OnTileCtrlClick
+                AddHandler imageGrid.MouseRightButtonDown, AddressOf OnTileRightClick
+                AddHandler imageGrid.GotFocus, AddressOf OnTileGotFocus
 
             Next
 
@@ -961,12 +961,12 @@ Partial Public Class MainWindow
         End If
 
 
-        srchDataTable.Dispose()
-        pohranaPodatakaListview.Dispose()
+        galleryTable.Dispose()
+        galleryData.Dispose()
 
         GC.Collect()
 
-        Me.slideViewShowButton(prev, nextBol)
+        Me.showGalleryPagerButtons(prev, nextBol)
 
     End Sub
 #End Region

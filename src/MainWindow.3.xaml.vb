@@ -16,24 +16,24 @@ Imports Microsoft.Win32
 Partial Public Class MainWindow
     Inherits Window
 
-#Region "getta gallery image gridders"
+#Region "Gallery tile handlers"
     ''' <summary>
     ''' Every tile handler takes the tile as a late-bound Object, so FindName and Tag resolve at run
     ''' time; Tag "S" marks a selected tile.
     ''' </summary>
-    Private Sub OnTileMouseDown(ByVal e As Object, ByVal [as] As RoutedEventArgs)
+    Private Sub OnTileMouseEnter(ByVal sender As Object, ByVal e As RoutedEventArgs)
         ' A right-button press toggles selection. Any other press on an unselected tile only shows
         ' the faint 0.1 overlay and the detail grid.
         If Mouse.RightButton = MouseButtonState.Pressed Then
-            ToggleTileSelection(e)
-        ElseIf e.Tag <> "S" Then
+            ToggleTileSelection(sender)
+        ElseIf sender.Tag <> "S" Then
             Dim _t As New Object
-            _t = e.FindName("grdGal_Item")
+            _t = sender.FindName("grdGal_Item")
             If TypeOf (_t) Is Grid Then
                 Dim _g As Grid = TryCast(_t, Grid)
                 _g.Opacity = 0.1
             End If
-            _t = e.FindName("grdGal_ItemSelectedDetail")
+            _t = sender.FindName("grdGal_ItemSelectedDetail")
             If TypeOf (_t) Is Grid Then
                 Dim _g As Grid = TryCast(_t, Grid)
                 _g.Visibility = Visibility.Visible
@@ -41,18 +41,18 @@ Partial Public Class MainWindow
         End If
     End Sub
 
-    Private Sub OnTileMouseLeave(ByVal e As Object, ByVal [as] As RoutedEventArgs)
-        If e.Tag <> "S" Then
+    Private Sub OnTileMouseLeave(ByVal sender As Object, ByVal e As RoutedEventArgs)
+        If sender.Tag <> "S" Then
             Dim _t As New Object
-            _t = e.FindName("grdGal_Item")
+            _t = sender.FindName("grdGal_Item")
             If TypeOf (_t) Is Grid Then
                 Dim _g As Grid = TryCast(_t, Grid)
                 _g.Opacity = 0
             End If
             ' The detail grid stays visible while the pointer is still over the tile, so it is not
             ' hidden on a leave event raised by a child element.
-            If e.IsMouseOver = False Then
-                _t = e.FindName("grdGal_ItemSelectedDetail")
+            If sender.IsMouseOver = False Then
+                _t = sender.FindName("grdGal_ItemSelectedDetail")
                 If TypeOf (_t) Is Grid Then
                     Dim _g As Grid = TryCast(_t, Grid)
                     _g.Visibility = Visibility.Hidden
@@ -61,14 +61,14 @@ Partial Public Class MainWindow
         End If
     End Sub
 
-    Private Sub OnTileClickWhenEnabled(ByVal e As Object, ByVal [as] As RoutedEventArgs)
+    Private Sub OnTileCtrlClick(ByVal sender As Object, ByVal e As RoutedEventArgs)
         ' A plain click selects nothing. It toggles only while the Ctrl flag is set.
         If _ctrlDown Then
-            ToggleTileSelection(e)
+            ToggleTileSelection(sender)
         End If
     End Sub
 
-    Private Sub OnClearPreviewClick(e As Object, [as] As RoutedEventArgs)
+    Private Sub OnDownloadToCollectionClick(sender As Object, e As RoutedEventArgs)
 
         Dim vl As List(Of String) = New List(Of String)
         vl = GetCachedNames()
@@ -85,11 +85,11 @@ Partial Public Class MainWindow
         End If
     End Sub
 
-    Private Sub OnRebuildClick(sender As Object, e As RoutedEventArgs)
-        ConfirmAndRebuildGallery()
+    Private Sub OnGalleryDeleteClick(sender As Object, e As RoutedEventArgs)
+        ConfirmDeleteGalleryImages()
     End Sub
 
-    Private Sub ConfirmAndRebuildGallery()
+    Private Sub ConfirmDeleteGalleryImages()
 
         Dim ms As MsgBoxResult
 
@@ -153,28 +153,28 @@ Partial Public Class MainWindow
 
     End Sub
 
-    Private Sub OnShowPreviewClick(e As Object, ByVal [as] As RoutedEventArgs)
+    Private Sub OnTileGotFocus(sender As Object, ByVal e As RoutedEventArgs)
         ' All tiles are dimmed first, so only one tile shows the preview highlight.
         DimAllTiles()
-        HighlightTile(e)
+        HighlightTile(sender)
         Dim _t As New Object
-        _t = e.FindName("aicCam_Image")
+        _t = sender.FindName("aicCam_Image")
         If TypeOf (_t) Is Image Then
             Dim _i As Image = TryCast(_t, Image)
             galleryImagePrev.Source = _i.Source
         End If
     End Sub
 
-    Private Sub OnTileClick(e As Object, ByVal [as] As RoutedEventArgs)
-        ToggleTileSelection(e)
+    Private Sub OnTileRightClick(sender As Object, ByVal e As RoutedEventArgs)
+        ToggleTileSelection(sender)
     End Sub
 #End Region
 
 
-#Region "check buttons"
+#Region "Gallery tile selection"
 
-    Private Sub OnTileInvoke(ByVal e As Object, ByVal [as] As RoutedEventArgs)
-        e.Focus()
+    Private Sub OnTileMouseDown(ByVal sender As Object, ByVal e As RoutedEventArgs)
+        sender.Focus()
     End Sub
 
     ''' <summary>
@@ -210,7 +210,7 @@ Partial Public Class MainWindow
 
     End Sub
 
-    Private Sub RebuildSelectionList()
+    Private Sub SelectAllTiles()
 
         ' Marks every tile as selected. Names already in the list are not added again.
         For Each e In galleryWrapPanelCont.Children
@@ -246,7 +246,7 @@ Partial Public Class MainWindow
         Next
     End Sub
 
-    Private Sub ClearSelectionList()
+    Private Sub DeselectAllTiles()
 
         For Each e In galleryWrapPanelCont.Children
             Dim _t As New Object
@@ -269,7 +269,7 @@ Partial Public Class MainWindow
 
 #End Region
 
-#Region "Populate gallery with media Files"
+#Region "Gallery tile style"
     Private Sub ResetTileStyle(ByVal e As Object)
 
         Dim _t As New Object
@@ -302,16 +302,16 @@ Partial Public Class MainWindow
 
 #End Region
 
-#Region "Populate GridListSelectedItems"
-    Private Sub BindAccountCombo()
+#Region "Folder and account lists"
+    Private Sub BindFolderList()
         Dim dsTwitterAccnts As DataSet = _dataGateway.GetCollectionFolders()
         myFoldersLV.DataContext = dsTwitterAccnts.Tables(0).DefaultView
 
-        PopulateNameList()
+        PopulateFoldersCombo()
 
     End Sub
 
-    Private Sub PopulateNameList()
+    Private Sub PopulateFoldersCombo()
         foldersCombo.Items.Clear()
 
         Dim dsTwitterAccnts As DataSet = _dataGateway.GetCollectionFolders()
@@ -372,9 +372,9 @@ Partial Public Class MainWindow
     End Sub
 #End Region
 
-#Region "search twitter accounts"
+#Region "Add folder"
 
-    Private Sub OnSearchCleared(sender As Object, e As RoutedEventArgs)
+    Private Sub OnAddFolderClick(sender As Object, e As RoutedEventArgs)
         ' The search box and lists are reset only when the typed name exists in the collection
         ' list.
         If _dataGateway.AddToCollectionList(newFolderTbox.Text) Then
@@ -384,17 +384,17 @@ Partial Public Class MainWindow
             Dim ds As DataSet = _dataGateway.GetCollectionFolders()
             myFoldersLV.DataContext = ds.Tables(0).DefaultView
 
-            PopulateNameList()
+            PopulateFoldersCombo()
             ' The names are the gallery's profiles too.
-            BindQueueView()
+            BindGalleryProfileList()
 
         End If
     End Sub
 #End Region
 
-#Region "delete selected twitter account and media with account"
+#Region "Empty trash and delete folders"
 
-    Private Sub OnDeleteClick(sender As Object, e As RoutedEventArgs)
+    Private Sub OnEmptyTrashClick(sender As Object, e As RoutedEventArgs)
         DeleteCollectionFiles()
     End Sub
 
@@ -443,14 +443,14 @@ Partial Public Class MainWindow
                 Dim _d As DataSet = _dataGateway.GetCollectionFolders()
                 myFoldersLV.DataContext = _d.Tables(0).DefaultView
 
-                RefreshGallery()
-                PopulateNameList()
+                RefreshCollection()
+                PopulateFoldersCombo()
 
             End If
         End If
     End Sub
 
-    Private Sub OnDeleteCollectionClick(e As Object, [as] As RoutedEventArgs)
+    Private Sub OnDeleteFolderClick(sender As Object, e As RoutedEventArgs)
 
         Dim _us As Object = myFoldersLV.SelectedItem
         If _us Is Nothing Then Return
@@ -481,8 +481,8 @@ Partial Public Class MainWindow
                 Dim _dset As DataSet = _dataGateway.GetCollectionFolders()
                 myFoldersLV.DataContext = _dset.Tables(0).DefaultView
 
-                PopulateNameList()
-                BindQueueView()
+                PopulateFoldersCombo()
+                BindGalleryProfileList()
             End If
 
         End If

@@ -13,42 +13,42 @@ Imports System.Windows.Media.Imaging
 Partial Public Class MainWindow
     Inherits Window
 
-    Private _totalGalleryItems As Integer
+    Private _totalCollectionItems As Integer
 
-    Private Sub OnSelectionChanged2(e As Object, ByVal as1 As System.Windows.Controls.SelectionChangedEventArgs)
-        Dim galleryPageList As ListView = e
-        If galleryPageList.SelectedItems.Count > 0 Then
-            _appSettings.SetCollectionFolder(e.SelectedItem(1).ToString)
+    Private Sub OnFolderSelectionChanged(sender As Object, ByVal e As System.Windows.Controls.SelectionChangedEventArgs)
+        Dim folderList As ListView = sender
+        If folderList.SelectedItems.Count > 0 Then
+            _appSettings.SetCollectionFolder(sender.SelectedItem(1).ToString)
             If _appSettings.GetCollectionFolder() = ResourceStrings.DecodeString(-1084489577) Then
                 downloadSkippedLbl1.Visibility = System.Windows.Visibility.Visible
             Else
 
                 downloadSkippedLbl1.Visibility = System.Windows.Visibility.Hidden
             End If
-            ' A new folder starts clean: the queue and counter are cleared, cards deselected, and
+            ' A new folder starts clean: the selection and counter are cleared, cards deselected, and
             ' paging reset to the first page before the reload.
             resetCollectionCounter()
             DeselectAll()
-            _currentPage = 0
+            _collectionPage = 0
 
             collectionScrollView.ScrollToHome()
 
             collectionPreviewImg.Source = Nothing
 
-            RefreshGallery()
+            RefreshCollection()
         End If
     End Sub
-    Private Sub OnDeleteClick2(e As Object, as1 As System.Windows.RoutedEventArgs)
+    Private Sub OnMoveImagesClick(sender As Object, e As System.Windows.RoutedEventArgs)
         Dim getSelection As New List(Of String)
 
         ' The action is skipped when no page entry is selected, or it equals one fixed value.
         If foldersCombo.SelectedItem IsNot Nothing AndAlso foldersCombo.SelectedItem.ToString <> ResourceStrings.DecodeString(-1084473249) Then
             getSelection = GetSelectedNames()
             ' The selection is cleared and the page reloaded only when the gateway call returns
-            ' True; on False the cards and queue stay as they are.
+            ' True; on False the cards and selection stay as they are.
             If _dataGateway.MoveCollectionImages(getSelection, foldersCombo.SelectedItem.ToString) Then
                 DeselectAll()
-                RefreshGallery()
+                RefreshCollection()
             End If
         End If
 
@@ -56,14 +56,14 @@ Partial Public Class MainWindow
     End Sub
 
     Private Function GetSelectedNames() As Object
-        ' This is the queue instance itself, not a copy, so later changes to the queue show
+        ' This is the selection list itself, not a copy, so later changes to the list show
         ' through it.
-        Return _queueItems 'returns list of string 
+        Return _collectionSelection 'returns list of string 
     End Function
     Public ReadOnly Property collectionCounterTxt As String
         Get
             ' Format is selected/total followed directly by the keyword.
-            Return _queueOffset & "/" & _queueCount & "" & _appSettings.GetCollectionFolder()
+            Return _collectionSelectedCount & "/" & _collectionTotal & "" & _appSettings.GetCollectionFolder()
         End Get
 
     End Property
@@ -72,14 +72,14 @@ Partial Public Class MainWindow
     ''' </summary>
 
     Public Sub updateCollectionCounter()
-        ' The selected count always comes from the queue itself, so it cannot drift from
-        ' _queueItems.
-        _queueOffset = _queueItems.Count
+        ' The selected count always comes from the selection itself, so it cannot drift from
+        ' _collectionSelection.
+        _collectionSelectedCount = _collectionSelection.Count
         collectionCounterLbl.Content = collectionCounterTxt
 
-        ' Add-to-tweets needs at least one queued item and an entry other than the first in
+        ' Add-to-tweets needs at least one selected item and an entry other than the first in
         ' AccountsListCombo.
-        If _queueOffset > 0 And AccountsListCombo.SelectedIndex > 0 Then
+        If _collectionSelectedCount > 0 And AccountsListCombo.SelectedIndex > 0 Then
             collectionAddToTweetBtn.IsEnabled = True
         Else
             collectionAddToTweetBtn.IsEnabled = False
@@ -91,20 +91,20 @@ Partial Public Class MainWindow
     ''' Resets the collection counter. Used when user close or clear collection.
     ''' </summary>
     Public Sub resetCollectionCounter()
-        _queueItems.Clear()
-        _queueCount = 0
-        _queueOffset = 0
+        _collectionSelection.Clear()
+        _collectionTotal = 0
+        _collectionSelectedCount = 0
         collectionCounterLbl.Content = galleryCounterTxt
     End Sub
-    Private Sub OnRefreshClick(e As Object, as1 As System.Windows.RoutedEventArgs)
-        RefreshGallery()
+    Private Sub OnRefreshClick(sender As Object, e As System.Windows.RoutedEventArgs)
+        RefreshCollection()
     End Sub
-    Private Sub OnFilterToggled(e As Object, as1 As System.Windows.RoutedEventArgs)
+    Private Sub OnFilterToggled(sender As Object, e As System.Windows.RoutedEventArgs)
 
-        RefreshGallery()
+        RefreshCollection()
 
     End Sub
-    Private Sub RefreshGallery()
+    Private Sub RefreshCollection()
         ' Old cards are removed first; every card is rebuilt and its handlers attached again on
         ' each refresh.
         If collectionWrapPanelCont.Children.Count > 0 Then
@@ -116,36 +116,36 @@ Partial Public Class MainWindow
 
         ' Row offset for the query: page index times page size, e.g. page 2 with 20 per page
         ' starts at row 40.
-        Dim currentPage As Integer = _currentPage * _appSettings.GetThumbsPerPage()
+        Dim rowOffset As Integer = _collectionPage * _appSettings.GetThumbsPerPage()
 
         If AccountsListCombo.SelectedIndex > 0 Then
             If collectionFilterChkbox.IsChecked Then
-                tempDataset = _dataGateway.GetCollectionImages(_appSettings.GetCollectionFolder(), _searchFilter, _appSettings.GetThumbsPerPage(), currentPage)
+                tempDataset = _dataGateway.GetCollectionImages(_appSettings.GetCollectionFolder(), _searchFilter, _appSettings.GetThumbsPerPage(), rowOffset)
 
             Else
-                tempDataset = _dataGateway.GetCollectionImages(_appSettings.GetCollectionFolder(), _appSettings.GetThumbsPerPage(), currentPage)
+                tempDataset = _dataGateway.GetCollectionImages(_appSettings.GetCollectionFolder(), _appSettings.GetThumbsPerPage(), rowOffset)
             End If
         Else
-            tempDataset = _dataGateway.GetCollectionImages(_appSettings.GetCollectionFolder(), _appSettings.GetThumbsPerPage(), currentPage)
+            tempDataset = _dataGateway.GetCollectionImages(_appSettings.GetCollectionFolder(), _appSettings.GetThumbsPerPage(), rowOffset)
         End If
 
         tempTable = New DataTable
 
         tempTable = tempDataset.Tables(ResourceStrings.DecodeString(-1084485804))
 
-        _totalGalleryItems = 0
+        _totalCollectionItems = 0
 
         ' With no keyword the total stays zero, which shows the empty-folder message instead of
         ' cards.
         If _appSettings.GetCollectionFolder() <> Nothing Then
-            _totalGalleryItems = _dataGateway.GetCollectionTotalItems(_appSettings.GetCollectionFolder())
+            _totalCollectionItems = _dataGateway.GetCollectionTotalItems(_appSettings.GetCollectionFolder())
         End If
 
         ' The total is stored before updateCollectionCounter so the label reads selected/total for
         ' the current folder.
-        _queueCount = _totalGalleryItems
+        _collectionTotal = _totalCollectionItems
         updateCollectionCounter()
-        If _totalGalleryItems > 0 Then
+        If _totalCollectionItems > 0 Then
             Dim count As Integer = 1
             For Each dr As DataRow In tempDataset.Tables(ResourceStrings.DecodeString(-1084485804)).Rows
                 Dim imagePath As String
@@ -166,10 +166,10 @@ Partial Public Class MainWindow
                 If fileExists Then
                     Dim collectionGrid As Grid = CType(_itemFactory.BuildImageCardWithPath(dr(1), count), Grid)
 
-                    ' Names queued on other pages are marked again when this page is rebuilt, so a
+                    ' Names selected on other pages are marked again when this page is rebuilt, so a
                     ' selection survives paging. SelectThumbnail checks Contains, so it adds no
                     ' duplicate.
-                    If _queueItems.Contains(dr(1)) Then
+                    If _collectionSelection.Contains(dr(1)) Then
                         collectionGrid.Tag = ResourceStrings.DecodeString(-1084473213)
                         SelectThumbnail(collectionGrid)
                     End If
@@ -197,7 +197,7 @@ Partial Public Class MainWindow
         Dim forwardAvailable As Boolean = False
         Dim BackwardAvailable As Boolean = False
 
-        Dim temppage As Integer = _currentPage
+        Dim temppage As Integer = _collectionPage
 
         If temppage = 0 Then
             temppage = 1
@@ -205,32 +205,32 @@ Partial Public Class MainWindow
         ' Integer operands with / give a Double, so a partial last page still counts. For example,
         ' 45 items at 20 per page is 2.25, shown as 3 pages. The page size must be positive or
         ' this total is not finite.
-        Dim pageTotal As Double = _totalGalleryItems / _appSettings.GetThumbsPerPage()
-        CollectionPageInfoLbl.Content = (_currentPage + 1) & "/" & Math.Ceiling(pageTotal)
+        Dim pageTotal As Double = _totalCollectionItems / _appSettings.GetThumbsPerPage()
+        CollectionPageInfoLbl.Content = (_collectionPage + 1) & "/" & Math.Ceiling(pageTotal)
 
         ' Forward is offered only while a later page exists. With 3 pages it is enabled on pages 1
-        ' and 2 (_currentPage 0 and 1) and disabled on page 3.
-        If Math.Ceiling(pageTotal) > 1 And _currentPage + 1 < Math.Ceiling(pageTotal) Then
+        ' and 2 (_collectionPage 0 and 1) and disabled on page 3.
+        If Math.Ceiling(pageTotal) > 1 And _collectionPage + 1 < Math.Ceiling(pageTotal) Then
             forwardAvailable = True
         End If
 
-        If _currentPage > 0 Then
+        If _collectionPage > 0 Then
             BackwardAvailable = True
         End If
 
         tempDataset.Dispose()
         GC.Collect()
 
-        updateGalleryNavControl(BackwardAvailable, forwardAvailable)
+        updateCollectionNavControl(BackwardAvailable, forwardAvailable)
 
 
     End Sub
-    Private Sub OnThumbnailMouseEnter(e As Object, as1 As System.Windows.RoutedEventArgs)
+    Private Sub OnThumbnailMouseEnter(sender As Object, e As System.Windows.RoutedEventArgs)
         ' The hover overlay is dimmed only when the named property differs from the given value.
         ' MouseLeave applies the same test, so enter and leave stay paired.
-        If CallByName(e, ResourceStrings.DecodeString(-1084487204), CallType.Get) <> ResourceStrings.DecodeString(-1084482778) Then
+        If CallByName(sender, ResourceStrings.DecodeString(-1084487204), CallType.Get) <> ResourceStrings.DecodeString(-1084482778) Then
             Dim currentGridItem = New Object()
-            currentGridItem = e.FindName(ResourceStrings.DecodeString(-1084474686))
+            currentGridItem = sender.FindName(ResourceStrings.DecodeString(-1084474686))
             If TypeOf currentGridItem Is Grid Then
                 Dim hoverGrid As Grid = TryCast(currentGridItem, Grid)
                 hoverGrid.Opacity = 0.1
@@ -239,39 +239,39 @@ Partial Public Class MainWindow
         ' Holding the right button while the pointer enters a card toggles it, so dragging across
         ' cards selects or deselects each one in turn.
         If Mouse.RightButton = MouseButtonState.Pressed Then
-            If e.Tag = ResourceStrings.DecodeString(-1084474620) Or e.Tag = ResourceStrings.DecodeString(-1084482778) Then
-                handlerightclickGridHandler()
-                SelectThumbnail(e)
-                e.Tag = ResourceStrings.DecodeString(-1084473213)
+            If sender.Tag = ResourceStrings.DecodeString(-1084474620) Or sender.Tag = ResourceStrings.DecodeString(-1084482778) Then
+                ResetUnfocusedCards()
+                SelectThumbnail(sender)
+                sender.Tag = ResourceStrings.DecodeString(-1084473213)
             Else
-                If e.Tag = ResourceStrings.DecodeString(-1084473213) Then
-                    CallByName(e, ResourceStrings.DecodeString(-1084473230), CallType.Set, New Object() {Nothing})
-                    handlerightclickGridHandler()
-                    DeselectThumbnail(e)
-                    e.Tag = ResourceStrings.DecodeString(-1084474620)
+                If sender.Tag = ResourceStrings.DecodeString(-1084473213) Then
+                    CallByName(sender, ResourceStrings.DecodeString(-1084473230), CallType.Set, New Object() {Nothing})
+                    ResetUnfocusedCards()
+                    DeselectThumbnail(sender)
+                    sender.Tag = ResourceStrings.DecodeString(-1084474620)
                 End If
             End If
         End If
     End Sub
-    Private Sub OnThumbnailMouseLeave(e As Object, as1 As System.Windows.RoutedEventArgs)
+    Private Sub OnThumbnailMouseLeave(sender As Object, e As System.Windows.RoutedEventArgs)
         Dim currentGridItem = New Object()
-        If CallByName(e, ResourceStrings.DecodeString(-1084487204), CallType.Get) <> ResourceStrings.DecodeString(-1084482778) Then
-            currentGridItem = e.FindName(ResourceStrings.DecodeString(-1084474686))
+        If CallByName(sender, ResourceStrings.DecodeString(-1084487204), CallType.Get) <> ResourceStrings.DecodeString(-1084482778) Then
+            currentGridItem = sender.FindName(ResourceStrings.DecodeString(-1084474686))
             If TypeOf currentGridItem Is Grid Then
                 Dim hoverGrid As Grid = TryCast(currentGridItem, Grid)
                 hoverGrid.Opacity = 0
             End If
         End If
     End Sub
-    Private Sub OnThumbnailGotFocus(e As Object, as1 As System.Windows.RoutedEventArgs)
+    Private Sub OnThumbnailGotFocus(sender As Object, e As System.Windows.RoutedEventArgs)
 
 
         Dim currentGridItem = New Object()
         currentGridItem = New Object()
 
         ' The inner grid's Tag holds the file name relative to the folder from GetDownloadFolder. It is used
-        ' both for the preview path and as the key in _queueItems.
-        currentGridItem = e.FindName(ResourceStrings.DecodeString(-1084474689))
+        ' both for the preview path and as the key in _collectionSelection.
+        currentGridItem = sender.FindName(ResourceStrings.DecodeString(-1084474689))
 
         If TypeOf currentGridItem Is Grid Then
             Dim currentGrid As Grid = TryCast(currentGridItem, Grid)
@@ -284,7 +284,7 @@ Partial Public Class MainWindow
         End If
 
         currentGridItem = New Object()
-        currentGridItem = e.FindName(ResourceStrings.DecodeString(-1084474686))
+        currentGridItem = sender.FindName(ResourceStrings.DecodeString(-1084474686))
 
 
         If TypeOf currentGridItem Is Grid Then
@@ -295,7 +295,7 @@ Partial Public Class MainWindow
 
 
         currentGridItem = New Object()
-        currentGridItem = e.FindName(ResourceStrings.DecodeString(-1084474717))
+        currentGridItem = sender.FindName(ResourceStrings.DecodeString(-1084474717))
 
         If TypeOf currentGridItem Is Grid Then
             Dim currentGrid As Grid = TryCast(currentGridItem, Grid)
@@ -308,13 +308,13 @@ Partial Public Class MainWindow
         ' but only when it does not already hold the value written after SelectThumbnail, so a
         ' selected card stays selected.
         If _ctrlDown Then
-            ToggleThumbnail(e)
+            ToggleThumbnail(sender)
         Else
-            handlerightclickGridHandler()
+            ResetUnfocusedCards()
 
 
-            If e.Tag <> ResourceStrings.DecodeString(-1084473213) Then
-                e.Tag = ResourceStrings.DecodeString(-1084482778)
+            If sender.Tag <> ResourceStrings.DecodeString(-1084473213) Then
+                sender.Tag = ResourceStrings.DecodeString(-1084482778)
             End If
         End If
 
@@ -322,14 +322,14 @@ Partial Public Class MainWindow
     ''' <summary>
     ''' Taking focus raises GotFocus, which loads the preview and applies the Ctrl toggle.
     ''' </summary>
-    Private Sub OnThumbnailMouseDown(e As Object, as1 As System.Windows.RoutedEventArgs)
-        e.Focus()
+    Private Sub OnThumbnailMouseDown(sender As Object, e As System.Windows.RoutedEventArgs)
+        sender.Focus()
     End Sub
-    Private Sub OnThumbnailLeftButtonDown(e As Object, as1 As System.Windows.RoutedEventArgs)
+    Private Sub OnThumbnailLeftButtonDown(sender As Object, e As System.Windows.RoutedEventArgs)
     End Sub
 
-    Private Sub OnThumbnailRightButtonDown(e As Object, as1 As System.Windows.RoutedEventArgs)
-        ToggleThumbnail(e)
+    Private Sub OnThumbnailRightButtonDown(sender As Object, e As System.Windows.RoutedEventArgs)
+        ToggleThumbnail(sender)
     End Sub
     ''' <summary>
     ''' The outer Tag records the card state. The value written after SelectThumbnail flips back to
@@ -372,7 +372,7 @@ Partial Public Class MainWindow
         Next
     End Sub
     ''' <summary>
-    ''' Adds the card's file name to the queue only if absent, so repeated selection does not
+    ''' Adds the card's file name to the selection only if absent, so repeated selection does not
     ''' inflate the counter.
     ''' </summary>
     Private Sub SelectThumbnail(e As Object)
@@ -390,8 +390,8 @@ Partial Public Class MainWindow
         If TypeOf currentGridItem Is Grid Then
             Dim currentGrid As Grid = TryCast(currentGridItem, Grid)
 
-            If _queueItems.Contains(currentGrid.Tag) = False Then
-                _queueItems.Add(currentGrid.Tag)
+            If _collectionSelection.Contains(currentGrid.Tag) = False Then
+                _collectionSelection.Add(currentGrid.Tag)
                 updateCollectionCounter()
             End If
         End If
@@ -424,9 +424,9 @@ Partial Public Class MainWindow
 
         If TypeOf currentGridItem Is Grid Then
             Dim currentGrid As Grid = TryCast(currentGridItem, Grid)
-            ' Removing a name that is not queued leaves the list unchanged, so deselecting an
+            ' Removing a name that is not selected leaves the list unchanged, so deselecting an
             ' unselected card is harmless.
-            _queueItems.Remove(currentGrid.Tag)
+            _collectionSelection.Remove(currentGrid.Tag)
             updateCollectionCounter()
         End If
 
@@ -446,7 +446,7 @@ Partial Public Class MainWindow
         End If
     End Sub
     ''' <summary>
-    ''' Changes only the borders and the Tag; the queue and counter are not touched, unlike
+    ''' Changes only the borders and the Tag; the selection and counter are not touched, unlike
     ''' SelectThumbnail.
     ''' </summary>
     Private Sub HighlightThumbnail(e As Object)
@@ -474,7 +474,7 @@ Partial Public Class MainWindow
         End If
     End Sub
     ''' <summary>
-    ''' Mirrors HighlightThumbnail and likewise leaves the queue and counter unchanged.
+    ''' Mirrors HighlightThumbnail and likewise leaves the selection and counter unchanged.
     ''' </summary>
     Private Sub UnhighlightThumbnail(e As Object)
         Dim currentGridItem = New Object()

@@ -10,43 +10,43 @@ Imports System.Windows.Input
 Partial Public Class MainWindow
     Inherits Window
 
-#Region "TaskbarIconhandling"
+#Region "Tray icon"
 
     ''' <summary>
     ''' Both tray handlers restore the window: this one takes the Windows Forms mouse event, the
     ''' next one a plain event.
     ''' </summary>
-    Private Sub OnPanelMouseRefresh(ByVal sender As Object, ByVal e As Forms.MouseEventArgs)
+    Private Sub OnTrayIconDoubleClick(ByVal sender As Object, ByVal e As Forms.MouseEventArgs)
         RestoreWindow()
     End Sub
 
-    Private Sub OnPanelRefresh(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub OnTrayOpenClick(ByVal sender As Object, ByVal e As EventArgs)
         RestoreWindow()
     End Sub
 
-    Private Sub OnPanelAction(ByVal sender As Object, ByVal e As EventArgs)
-        bcc()
+    Private Sub OnTrayMinimizeClick(ByVal sender As Object, ByVal e As EventArgs)
+        MinimizeWindow()
     End Sub
 
     ''' <summary>
-    ''' Despite its name, this handler exits the application.
+    ''' The tray's "Izlaz": exits the application.
     ''' </summary>
-    Private Sub OnPanelUpdate(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub OnTrayExitClick(ByVal sender As Object, ByVal e As EventArgs)
         ShutdownApp()
     End Sub
 #End Region
 
-#Region "Grid mouse handling"
+#Region "Popup and tile template mouse handlers"
 
     ''' <summary>
     ''' Every grid handler casts sender to Grid, so wiring one to any other element type throws
     ''' InvalidCastException.
     ''' </summary>
-    Private Sub OnGridMouseSelectPrimary(ByVal sender As Object, ByVal e As MouseEventArgs)
-        OnDefaultButtonClick(CType(sender, Grid), e)
+    Private Sub OnNoConnectionGotMouseCapture(ByVal sender As Object, ByVal e As MouseEventArgs)
+        OnReconnectClick(CType(sender, Grid), e)
     End Sub
 
-    Private Sub OnGridMouseSelectSecondary(ByVal sender As Object, ByVal e As MouseEventArgs)
+    Private Sub OnLicenceServerGotMouseCapture(ByVal sender As Object, ByVal e As MouseEventArgs)
         OnRetryClick(CType(sender, Grid), e)
     End Sub
 
@@ -54,43 +54,43 @@ Partial Public Class MainWindow
     ''' MouseButtonEventArgs derives from MouseEventArgs, so the button handlers can forward to the
     ''' same targets as the mouse handlers.
     ''' </summary>
-    Private Sub OnGridButtonSelectPrimary(ByVal sender As Object, ByVal e As MouseButtonEventArgs)
-        OnDefaultButtonClick(CType(sender, Grid), e)
+    Private Sub OnNoConnectionLeftButtonUp(ByVal sender As Object, ByVal e As MouseButtonEventArgs)
+        OnReconnectClick(CType(sender, Grid), e)
     End Sub
 
-    Private Sub OnGridMouseSelectTertiary(ByVal sender As Object, ByVal e As MouseEventArgs)
-        OnDefaultButtonClick(CType(sender, Grid), e)
+    Private Sub OnNoConnectionLostMouseCapture(ByVal sender As Object, ByVal e As MouseEventArgs)
+        OnReconnectClick(CType(sender, Grid), e)
     End Sub
 
-    Private Sub OnGridMouseSelectQuaternary(ByVal sender As Object, ByVal e As MouseEventArgs)
+    Private Sub OnLicenceServerLostMouseCapture(ByVal sender As Object, ByVal e As MouseEventArgs)
         OnRetryClick(CType(sender, Grid), e)
     End Sub
 
-    Private Sub OnGridButtonSelectSecondary(ByVal sender As Object, ByVal e As MouseButtonEventArgs)
-        OnDefaultButtonClick(CType(sender, Grid), e)
+    Private Sub OnNoConnectionRightButtonUp(ByVal sender As Object, ByVal e As MouseButtonEventArgs)
+        OnReconnectClick(CType(sender, Grid), e)
     End Sub
 
-    Private Sub OnGridMouseActionPrimary(ByVal sender As Object, ByVal e As MouseEventArgs)
-        OnTileMouseDown(CType(sender, Grid), e)
+    Private Sub OnTileTemplateMouseEnter(ByVal sender As Object, ByVal e As MouseEventArgs)
+        OnTileMouseEnter(CType(sender, Grid), e)
     End Sub
 
-    Private Sub OnGridMouseUpdatePrimary(ByVal sender As Object, ByVal e As MouseEventArgs)
+    Private Sub OnTileTemplateMouseLeave(ByVal sender As Object, ByVal e As MouseEventArgs)
         OnTileMouseLeave(CType(sender, Grid), e)
     End Sub
 
-    Private Sub OnGridButtonSelectTertiary(ByVal sender As Object, ByVal e As MouseButtonEventArgs)
+    Private Sub OnLicenceServerLeftButtonUp(ByVal sender As Object, ByVal e As MouseButtonEventArgs)
         OnRetryClick(CType(sender, Grid), e)
     End Sub
 
-    Private Sub OnGridMouseActionSecondary(ByVal sender As Object, ByVal e As MouseEventArgs)
-        OnTileMouseDown(CType(sender, Grid), e)
+    Private Sub OnTileDetailMouseEnter(ByVal sender As Object, ByVal e As MouseEventArgs)
+        OnTileMouseEnter(CType(sender, Grid), e)
     End Sub
 
-    Private Sub OnGridMouseUpdateSecondary(ByVal sender As Object, ByVal e As MouseEventArgs)
+    Private Sub OnTileDetailMouseLeave(ByVal sender As Object, ByVal e As MouseEventArgs)
         OnTileMouseLeave(CType(sender, Grid), e)
     End Sub
 
-    Private Sub OnGridButtonSelectQuaternary(ByVal sender As Object, ByVal e As MouseButtonEventArgs)
+    Private Sub OnLicenceServerRightButtonUp(ByVal sender As Object, ByVal e As MouseButtonEventArgs)
         OnRetryClick(CType(sender, Grid), e)
     End Sub
 #End Region
@@ -104,10 +104,10 @@ Partial Public Class MainWindow
     End Function
 
     Private Sub OnPanelLoaded(ByVal sender As Object, ByVal e As RoutedEventArgs)
-        bcy()
+        FocusWindow()
     End Sub
 
-#Region "context menu/Labels"
+#Region "Delegates"
     Private Delegate Sub ReloadHandler(ByVal p0 As Integer)
 
     Private Delegate Sub RefreshHandler(ByVal p0 As String, ByVal p1 As String)

@@ -42,19 +42,19 @@ Partial Public Class MainWindow
     Private Sub OnImageClicked(sender As Object, e As System.Windows.RoutedEventArgs)
         ' Shades and markers on unchecked tiles are cleared before the clicked tile is dimmed. In
         ' the other order, the reset could wipe the clicked tile's 0.5 opacity.
-        ApplyThumbnailStates()
+        ClearUncheckedRetweeters()
         ShowImageDimmed(sender)
 
         Dim imageContent As New Object
-        Dim btn_addRetweeter As Object = sender
+        Dim tile As Object = sender
 
         ' The parts are looked up on the late-bound content. The TypeOf checks skip any tile whose
         ' part is missing or of another type.
-        imageContent = btn_addRetweeter.Content("retweeterImage")
+        imageContent = tile.Content("retweeterImage")
         If TypeOf imageContent Is Image Then
             Dim ImageControl As Image = TryCast(imageContent, Image)
             retweeterImagePrev.Source = ImageControl.Source
-            ' The source is stored as text so OnAddRetweeterClicked can pass it on with
+            ' The source is stored as text so OnRetweetNowClick can pass it on with
             ' CStr(retweeterImagePrev.Tag).
             retweeterImagePrev.Tag = ImageControl.Source.ToString
             retweetNowBtn.Visibility = Windows.Visibility.Visible
@@ -64,34 +64,34 @@ Partial Public Class MainWindow
 
 
     Private Sub ShowImageDimmed(sender As Object)
-        Dim err_msg As Object = New Object
-        Dim btn_addRetweeter As Object = sender
+        Dim shadePart As Object = New Object
+        Dim tile As Object = sender
 
-        err_msg = btn_addRetweeter.Content("retweeterShade")
-        If TypeOf err_msg Is Grid Then
-            Dim errMsgLocal As Grid = TryCast(err_msg, Grid)
-            errMsgLocal.Opacity = 0.5
+        shadePart = tile.Content("retweeterShade")
+        If TypeOf shadePart Is Grid Then
+            Dim partGrid As Grid = TryCast(shadePart, Grid)
+            partGrid.Opacity = 0.5
         End If
 
     End Sub
 
-    Private Sub ApplyThumbnailStates()
+    Private Sub ClearUncheckedRetweeters()
         For Each retweet As Object In retweeterWrapPanelCont.Children
             If retweet.IsChecked = False Then
                 If retweet.Content <> "" Then
                     retweet.Content = ""
                 End If
-                Dim err_msg As Object = New Object
-                err_msg = retweet.content("retweeterShade")
-                If TypeOf err_msg Is Grid Then
-                    Dim errMsgLocal As Grid = TryCast(err_msg, Grid)
-                    errMsgLocal.Opacity = 0
+                Dim shadePart As Object = New Object
+                shadePart = retweet.content("retweeterShade")
+                If TypeOf shadePart Is Grid Then
+                    Dim partGrid As Grid = TryCast(shadePart, Grid)
+                    partGrid.Opacity = 0
                 End If
-                Dim err_msg1 As New Object
-                err_msg1 = retweet.content("retweeterMarker")
-                If TypeOf err_msg1 Is Grid Then
-                    Dim errMsgLocal As Grid = TryCast(err_msg1, Grid)
-                    errMsgLocal.Visibility = Windows.Visibility.Hidden
+                Dim markerPart As New Object
+                markerPart = retweet.content("retweeterMarker")
+                If TypeOf markerPart Is Grid Then
+                    Dim partGrid As Grid = TryCast(markerPart, Grid)
+                    partGrid.Visibility = Windows.Visibility.Hidden
                 End If
             End If
         Next
@@ -100,12 +100,12 @@ Partial Public Class MainWindow
 
     Private Sub ToggleRetweeter(sender As Object)
 
-        Dim err_msg As Object = New Object
-        Dim err_msg_g As Grid
-        err_msg = sender.Content("retweeterMarker")
+        Dim markerPart As Object = New Object
+        Dim marker As Grid
+        markerPart = sender.Content("retweeterMarker")
 
-        If TypeOf err_msg Is Grid Then
-            err_msg_g = TryCast(err_msg, Grid)
+        If TypeOf markerPart Is Grid Then
+            marker = TryCast(markerPart, Grid)
             ' A tile whose IsChecked is True becomes selected: it is highlighted, set to False,
             ' and its marker tag is added. A tile at False reverses all three.
             If sender.IsChecked = "True" Or sender.isChecked = "True" Then
@@ -113,18 +113,18 @@ Partial Public Class MainWindow
                 sender.IsChecked = "False"
                 ' The Contains check keeps each tag at most once, so the count equals the number
                 ' of distinct selected tiles.
-                If Not _searchKeywords.Contains(err_msg_g.Tag) Then
-                    _searchKeywords.Add(err_msg_g.Tag)
+                If Not _selectedRetweets.Contains(marker.Tag) Then
+                    _selectedRetweets.Add(marker.Tag)
                 End If
             ElseIf sender.Ischecked = "False" Then
                 ResetTileStyle(sender)
-                _searchKeywords.Remove(err_msg_g.Tag)
+                _selectedRetweets.Remove(marker.Tag)
                 sender.IsChecked = Nothing
                 sender.IsChecked = "True"
             End If
-            ' The cursor always mirrors the list size after a change, and the delete button
+            ' The selected count always mirrors the list size after a change, and the delete button
             ' depends on it.
-            _searchCursor = _searchKeywords.Count
+            _retweeterSelectedCount = _selectedRetweets.Count
             updateRetweeterCounter()
         End If
     End Sub
@@ -132,7 +132,7 @@ Partial Public Class MainWindow
     Public Sub updateRetweeterCounter()
         retweeterCounterLbl.Content = Me.retweeterCounterTxt
         ' The delete button is enabled only when at least one retweeter is selected.
-        If _searchCursor > 0 Then
+        If _retweeterSelectedCount > 0 Then
             retweeterTrashBtn.IsEnabled = True
         Else
             retweeterTrashBtn.IsEnabled = False
@@ -140,62 +140,62 @@ Partial Public Class MainWindow
 
     End Sub
 
-    Private Sub SyncSelectedRetweeters()
+    Private Sub SelectAllRetweeters()
         For Each retweet As Object In retweeterWrapPanelCont.Children
-            Dim err_msg As New Object
-            Dim err_msg_g As Grid
-            err_msg = retweet.content("retweeterMarker")
+            Dim markerPart As New Object
+            Dim marker As Grid
+            markerPart = retweet.content("retweeterMarker")
 
-            If TypeOf err_msg Is Grid Then
-                err_msg_g = TryCast(err_msg, Grid)
+            If TypeOf markerPart Is Grid Then
+                marker = TryCast(markerPart, Grid)
                 HighlightThumbnail(retweet)
                 retweet.IsChecked = "False"
-                If _searchKeywords.Contains(err_msg_g.Tag) Then
+                If _selectedRetweets.Contains(marker.Tag) Then
                     Continue For
                 End If
-                _searchKeywords.Add(err_msg_g.Tag)
+                _selectedRetweets.Add(marker.Tag)
             End If
         Next
-        _searchCursor = _searchKeywords.Count
+        _retweeterSelectedCount = _selectedRetweets.Count
         updateRetweeterCounter()
     End Sub
 
-    Private Sub RemoveDeselectedRetweeters()
+    Private Sub DeselectAllRetweeters()
         For Each retweet As Object In retweeterWrapPanelCont.Children
-            Dim err_msg As New Object
-            Dim err_msg_g As Grid
-            err_msg = retweet.content("retweeterMarker")
+            Dim markerPart As New Object
+            Dim marker As Grid
+            markerPart = retweet.content("retweeterMarker")
 
-            If TypeOf err_msg Is Grid Then
-                err_msg_g = TryCast(err_msg, Grid)
+            If TypeOf markerPart Is Grid Then
+                marker = TryCast(markerPart, Grid)
                 UnhighlightThumbnail(retweet)
                 ' Removing a tag that is not in the list does nothing, so tiles that were never
                 ' selected are safe to pass through.
-                _searchKeywords.Remove(err_msg_g.Tag)
+                _selectedRetweets.Remove(marker.Tag)
                 retweet.IsChecked = Nothing
                 retweet.IsChecked = "True"
             End If
         Next
-        _searchCursor = _searchKeywords.Count
+        _retweeterSelectedCount = _selectedRetweets.Count
         updateRetweeterCounter()
     End Sub
 
     Public ReadOnly Property retweeterCounterTxt As String
         Get
-            ' For example, a cursor of 3 and an index of 10 give "3 from 10 selected".
-            Return _searchCursor & " from " & _searchIndex & " selected"
+            ' For example, 3 selected of 10 tiles give "3 from 10 selected".
+            Return _retweeterSelectedCount & " from " & _retweeterTotal & " selected"
         End Get
     End Property
 
-    Private Sub ConfirmReset()
+    Private Sub ConfirmDeleteRetweeters()
         Dim resp As MsgBoxResult
         Dim templist As New List(Of String)
 
 
-        ' This copies the reference, not the list, so templist is _searchKeywords itself.
+        ' This copies the reference, not the list, so templist is _selectedRetweets itself.
         ' resetRetweeterCounter clears it, which is why that call waits until after
         ' DeleteRetweeterTweets has used it.
-        templist = _searchKeywords
+        templist = _selectedRetweets
         resp = MsgBox("Are you sure you want to delete " & templist.Count & " branch(es)", MsgBoxStyle.YesNo, "Delete retweeter")
 
 
@@ -215,27 +215,27 @@ Partial Public Class MainWindow
     End Sub
 
     Public Sub resetRetweeterCounter()
-        _searchKeywords.Clear()
+        _selectedRetweets.Clear()
         ' Both numbers are zeroed, so the label reads "0 from 0 selected" until they are set
         ' again.
-        _searchIndex = 0
-        _searchCursor = 0
+        _retweeterTotal = 0
+        _retweeterSelectedCount = 0
         updateRetweeterCounter()
     End Sub
 
-    Private Sub OnResetClicked(sender As Object, e As System.Windows.RoutedEventArgs)
-        ConfirmReset()
+    Private Sub OnRetweeterDeleteClick(sender As Object, e As System.Windows.RoutedEventArgs)
+        ConfirmDeleteRetweeters()
     End Sub
 
-    Private Sub OnSourceSelectionChanged(sender As Object, e As System.Windows.Controls.SelectionChangedEventArgs)
+    Private Sub OnRetweeterAccountChanged(sender As Object, e As System.Windows.Controls.SelectionChangedEventArgs)
 
         ' Index 0 counts as no account chosen. Only a later entry enables retweeting now and the
         ' count box, and filters by that screen name.
         If RetweeterAccountsCombo.SelectedIndex > 0 Then
             retweetNowBtn.IsEnabled = True
             nbr_rtwToSearch.IsEnabled = True
-            Dim retu_screenName As String = RetweeterAccountsCombo.SelectedItem.Content.ToString
-            _scheduler.GetRetweeterTweets(retu_screenName)
+            Dim screenName As String = RetweeterAccountsCombo.SelectedItem.Content.ToString
+            _scheduler.GetRetweeterTweets(screenName)
         Else
             retweetNowBtn.IsEnabled = False
             nbr_rtwToSearch.Text = String.Empty
@@ -247,32 +247,32 @@ Partial Public Class MainWindow
 
     End Sub
 
-    Private Sub OnAddRetweeterClicked(sender As Object, e As System.Windows.RoutedEventArgs)
+    Private Sub OnRetweetNowClick(sender As Object, e As System.Windows.RoutedEventArgs)
         If RetweeterAccountsCombo.SelectedIndex > 0 Then
-            Dim retu_screenName As String = RetweeterAccountsCombo.SelectedItem.Content.ToString
-            _scheduler.BeginRetweetNow(CStr(retweeterImagePrev.Tag), retu_screenName)
+            Dim screenName As String = RetweeterAccountsCombo.SelectedItem.Content.ToString
+            _scheduler.BeginRetweetNow(CStr(retweeterImagePrev.Tag), screenName)
         End If
     End Sub
 
     Private Sub OnIncrementClicked(sender As Object, e As System.Windows.RoutedEventArgs)
-        Dim retu_screenName As String = RetweeterAccountsCombo.SelectedItem.Content.ToString
-        _scheduler.StepRetweeterCount(1, retu_screenName)
+        Dim screenName As String = RetweeterAccountsCombo.SelectedItem.Content.ToString
+        _scheduler.StepRetweeterCount(1, screenName)
         _scheduler.ShowRetweeterCount()
     End Sub
 
     Private Sub OnDecrementClicked(sender As Object, e As System.Windows.RoutedEventArgs)
-        Dim retu_screenName As String = RetweeterAccountsCombo.SelectedItem.Content.ToString
-        _scheduler.StepRetweeterCount(0, retu_screenName)
+        Dim screenName As String = RetweeterAccountsCombo.SelectedItem.Content.ToString
+        _scheduler.StepRetweeterCount(0, screenName)
         _scheduler.ShowRetweeterCount()
     End Sub
 
     Private Sub OnCountKeyDown(sender As Object, e As System.Windows.Input.KeyEventArgs)
         If e.Key = Key.Enter Then
-            Dim retu_screenName As String = RetweeterAccountsCombo.SelectedItem.Content.ToString
+            Dim screenName As String = RetweeterAccountsCombo.SelectedItem.Content.ToString
             Dim tweetCount As Integer
             ' Text that is not a number skips the call because of AndAlso. The parameterless move
             ' and the focus change happen only when the counted move returns True.
-            If Integer.TryParse(nbr_rtwToSearch.Text, tweetCount) AndAlso _scheduler.SetRetweeterCount(tweetCount, retu_screenName) Then
+            If Integer.TryParse(nbr_rtwToSearch.Text, tweetCount) AndAlso _scheduler.SetRetweeterCount(tweetCount, screenName) Then
                 _scheduler.ShowRetweeterCount()
                 retweetNowBtn.Focus()
             End If
