@@ -16,21 +16,21 @@ Partial Public NotInheritable Class DbDataSet
     
     Private _downloadList As DownloadListTable
     
-    Private _settings As FoldersDataTable
+    Private _folders As FoldersDataTable
     
-    Private _history As LicencesDataTable
+    Private _licences As LicencesDataTable
     
-    Private _proxies As MyCollectionDataTable
+    Private _myCollection As MyCollectionDataTable
     
-    Private _schedules As NewPicsDataTable
+    Private _newPics As NewPicsDataTable
     
-    Private _logs As SystemSettingsDataTable
+    Private _systemSettings As SystemSettingsDataTable
     
-    Private _files As TagsDataTable
+    Private _tags As TagsDataTable
     
-    Private _sessions As TextsDataTable
+    Private _texts As TextsDataTable
     
-    Private _statuses As TweetsToSendListDataTable
+    Private _tweetsToSendList As TweetsToSendListDataTable
     
     Private _schemaMode As Global.System.Data.SchemaSerializationMode = Global.System.Data.SchemaSerializationMode.IncludeSchema
     
@@ -117,35 +117,35 @@ Partial Public NotInheritable Class DbDataSet
     End Function
     
     Public Function GetFolders() As FoldersDataTable
-        Return Me._settings
+        Return Me._folders
     End Function
     
     Public Function GetLicences() As LicencesDataTable
-        Return Me._history
+        Return Me._licences
     End Function
     
     Public Function GetMyCollection() As MyCollectionDataTable
-        Return Me._proxies
+        Return Me._myCollection
     End Function
     
     Public Function GetNewPics() As NewPicsDataTable
-        Return Me._schedules
+        Return Me._newPics
     End Function
     
     Public Function GetSystemSettings() As SystemSettingsDataTable
-        Return Me._logs
+        Return Me._systemSettings
     End Function
     
     Public Function GetTags() As TagsDataTable
-        Return Me._files
+        Return Me._tags
     End Function
     
     Public Function GetTexts() As TextsDataTable
-        Return Me._sessions
+        Return Me._texts
     End Function
     
     Public Function GetTweetsToSendList() As TweetsToSendListDataTable
-        Return Me._statuses
+        Return Me._tweetsToSendList
     End Function
     
     <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
@@ -279,52 +279,52 @@ Partial Public NotInheritable Class DbDataSet
                 Me._downloadList.InitVars
             End If
         End If
-        Me._settings = CType(MyBase.Tables("reviewsText"),FoldersDataTable)
+        Me._folders = CType(MyBase.Tables("reviewsText"),FoldersDataTable)
         If (initTable = true) Then
-            If (Not (Me._settings) Is Nothing) Then
-                Me._settings.InitVars
+            If (Not (Me._folders) Is Nothing) Then
+                Me._folders.InitVars
             End If
         End If
-        Me._history = CType(MyBase.Tables("twitterAccounts"),LicencesDataTable)
+        Me._licences = CType(MyBase.Tables("twitterAccounts"),LicencesDataTable)
         If (initTable = true) Then
-            If (Not (Me._history) Is Nothing) Then
-                Me._history.InitColumns
+            If (Not (Me._licences) Is Nothing) Then
+                Me._licences.InitColumns
             End If
         End If
-        Me._proxies = CType(MyBase.Tables("usersList"),MyCollectionDataTable)
+        Me._myCollection = CType(MyBase.Tables("usersList"),MyCollectionDataTable)
         If (initTable = true) Then
-            If (Not (Me._proxies) Is Nothing) Then
-                Me._proxies.InitVars
+            If (Not (Me._myCollection) Is Nothing) Then
+                Me._myCollection.InitVars
             End If
         End If
-        Me._schedules = CType(MyBase.Tables("pagesList"),NewPicsDataTable)
+        Me._newPics = CType(MyBase.Tables("pagesList"),NewPicsDataTable)
         If (initTable = true) Then
-            If (Not (Me._schedules) Is Nothing) Then
-                Me._schedules.InitVars
+            If (Not (Me._newPics) Is Nothing) Then
+                Me._newPics.InitVars
             End If
         End If
-        Me._logs = CType(MyBase.Tables("profilesList"),SystemSettingsDataTable)
+        Me._systemSettings = CType(MyBase.Tables("profilesList"),SystemSettingsDataTable)
         If (initTable = true) Then
-            If (Not (Me._logs) Is Nothing) Then
-                Me._logs.BindColumns
+            If (Not (Me._systemSettings) Is Nothing) Then
+                Me._systemSettings.BindColumns
             End If
         End If
-        Me._files = CType(MyBase.Tables("userpicAdjust"),TagsDataTable)
+        Me._tags = CType(MyBase.Tables("userpicAdjust"),TagsDataTable)
         If (initTable = true) Then
-            If (Not (Me._files) Is Nothing) Then
-                Me._files.InitColumns
+            If (Not (Me._tags) Is Nothing) Then
+                Me._tags.InitColumns
             End If
         End If
-        Me._sessions = CType(MyBase.Tables("reviewsDownloaded"),TextsDataTable)
+        Me._texts = CType(MyBase.Tables("reviewsDownloaded"),TextsDataTable)
         If (initTable = true) Then
-            If (Not (Me._sessions) Is Nothing) Then
-                Me._sessions.InitVars
+            If (Not (Me._texts) Is Nothing) Then
+                Me._texts.InitVars
             End If
         End If
-        Me._statuses = CType(MyBase.Tables("reviewsOn"),TweetsToSendListDataTable)
+        Me._tweetsToSendList = CType(MyBase.Tables("reviewsOn"),TweetsToSendListDataTable)
         If (initTable = true) Then
-            If (Not (Me._statuses) Is Nothing) Then
-                Me._statuses.InitVars
+            If (Not (Me._tweetsToSendList) Is Nothing) Then
+                Me._tweetsToSendList.InitVars
             End If
         End If
     End Sub
@@ -341,81 +341,81 @@ Partial Public NotInheritable Class DbDataSet
         MyBase.Tables.Add(Me._accounts)
         Me._downloadList = New DownloadListTable()
         MyBase.Tables.Add(Me._downloadList)
-        Me._settings = New FoldersDataTable()
-        MyBase.Tables.Add(Me._settings)
-        Me._history = New LicencesDataTable()
-        MyBase.Tables.Add(Me._history)
-        Me._proxies = New MyCollectionDataTable()
-        MyBase.Tables.Add(Me._proxies)
-        Me._schedules = New NewPicsDataTable()
-        MyBase.Tables.Add(Me._schedules)
-        Me._logs = New SystemSettingsDataTable()
-        MyBase.Tables.Add(Me._logs)
-        Me._files = New TagsDataTable()
-        MyBase.Tables.Add(Me._files)
-        Me._sessions = New TextsDataTable()
-        MyBase.Tables.Add(Me._sessions)
-        Me._statuses = New TweetsToSendListDataTable()
-        MyBase.Tables.Add(Me._statuses)
+        Me._folders = New FoldersDataTable()
+        MyBase.Tables.Add(Me._folders)
+        Me._licences = New LicencesDataTable()
+        MyBase.Tables.Add(Me._licences)
+        Me._myCollection = New MyCollectionDataTable()
+        MyBase.Tables.Add(Me._myCollection)
+        Me._newPics = New NewPicsDataTable()
+        MyBase.Tables.Add(Me._newPics)
+        Me._systemSettings = New SystemSettingsDataTable()
+        MyBase.Tables.Add(Me._systemSettings)
+        Me._tags = New TagsDataTable()
+        MyBase.Tables.Add(Me._tags)
+        Me._texts = New TextsDataTable()
+        MyBase.Tables.Add(Me._texts)
+        Me._tweetsToSendList = New TweetsToSendListDataTable()
+        MyBase.Tables.Add(Me._tweetsToSendList)
     End Sub
     
     <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
      Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-    Private Function IsAccountsLocked() As Boolean
+    Private Function ShouldSerializeAccounts() As Boolean
         Return false
     End Function
     
     <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
      Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-    Private Function IsDownloadListLocked() As Boolean
+    Private Function ShouldSerializeDownloadList() As Boolean
         Return false
     End Function
     
     <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
      Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-    Private Function IsSettingsLocked() As Boolean
+    Private Function ShouldSerializeFolders() As Boolean
         Return false
     End Function
     
     <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
      Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-    Private Function IsHistoryLocked() As Boolean
+    Private Function ShouldSerializeLicences() As Boolean
         Return false
     End Function
     
     <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
      Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-    Private Function IsProxiesLocked() As Boolean
+    Private Function ShouldSerializeMyCollection() As Boolean
         Return false
     End Function
     
     <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
      Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-    Private Function IsSchedulesLocked() As Boolean
+    Private Function ShouldSerializeNewPics() As Boolean
         Return false
     End Function
     
     <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
      Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-    Private Function IsLogsLocked() As Boolean
+    Private Function ShouldSerializeSystemSettings() As Boolean
         Return false
     End Function
     
     <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
      Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-    Private Function IsFilesLocked() As Boolean
+    Private Function ShouldSerializeTags() As Boolean
         Return false
     End Function
     
     <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
      Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-    Private Function IsSessionsLocked() As Boolean
+    Private Function ShouldSerializeTexts() As Boolean
         Return false
     End Function
     
     <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
      Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-    Private Function IsStatusesLocked() As Boolean
+    Private Function ShouldSerializeTweetsToSendList() As Boolean
         Return false
     End Function
     

@@ -17,23 +17,23 @@ Partial Public NotInheritable Class DbDataSet1
     
     Private _downloadListTable As DownloadListDataTable
     
-    Private _itemTable1 As FoldersTable
+    Private _foldersTable As FoldersTable
     
-    Private _itemTable3 As LicencesTable
+    Private _licencesTable As LicencesTable
     
-    Private _itemTable4 As MyCollectionTable
+    Private _myCollectionTable As MyCollectionTable
     
-    Private _itemTable5 As NewPicsDataTable
+    Private _newPicsTable As NewPicsDataTable
     
-    Private _itemTable6 As RetweeterDataTable
+    Private _retweeterTable As RetweeterDataTable
     
-    Private _itemTable2 As SystemSettingsDataTable
+    Private _systemSettingsTable As SystemSettingsDataTable
     
-    Private _itemTable7 As TagsDataTable
+    Private _tagsTable As TagsDataTable
     
-    Private _itemTable8 As TextsDataTable
+    Private _textsTable As TextsDataTable
     
-    Private _itemTable9 As TweetsToSendListDataTable
+    Private _tweetsToSendListTable As TweetsToSendListDataTable
     
     Private _schemaSerializationMode As Global.System.Data.SchemaSerializationMode = Global.System.Data.SchemaSerializationMode.IncludeSchema
     
@@ -123,39 +123,39 @@ Partial Public NotInheritable Class DbDataSet1
     End Function
     
     Public Function GetFoldersTable() As FoldersTable
-        Return Me._itemTable1
+        Return Me._foldersTable
     End Function
     
     Public Function GetLicencesTable() As LicencesTable
-        Return Me._itemTable3
+        Return Me._licencesTable
     End Function
     
     Public Function GetMyCollectionTable() As MyCollectionTable
-        Return Me._itemTable4
+        Return Me._myCollectionTable
     End Function
     
     Public Function GetNewPicsTable() As NewPicsDataTable
-        Return Me._itemTable5
+        Return Me._newPicsTable
     End Function
     
     Public Function GetRetweeterTable() As RetweeterDataTable
-        Return Me._itemTable6
+        Return Me._retweeterTable
     End Function
     
     Public Function GetSystemSettingsTable() As SystemSettingsDataTable
-        Return Me._itemTable2
+        Return Me._systemSettingsTable
     End Function
     
     Public Function GetTagsTable() As TagsDataTable
-        Return Me._itemTable7
+        Return Me._tagsTable
     End Function
     
     Public Function GetTextsTable() As TextsDataTable
-        Return Me._itemTable8
+        Return Me._textsTable
     End Function
     
     Public Function GetTweetsToSendListTable() As TweetsToSendListDataTable
-        Return Me._itemTable9
+        Return Me._tweetsToSendListTable
     End Function
     
     <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
@@ -292,58 +292,58 @@ Partial Public NotInheritable Class DbDataSet1
                 Me._downloadListTable.InitVars
             End If
         End If
-        Me._itemTable1 = CType(MyBase.Tables(ResourceStrings.DecodeString(-1084489355)),FoldersTable)
+        Me._foldersTable = CType(MyBase.Tables(ResourceStrings.DecodeString(-1084489355)),FoldersTable)
         If (initTable = true) Then
-            If (Not (Me._itemTable1) Is Nothing) Then
-                Me._itemTable1.InitVars
+            If (Not (Me._foldersTable) Is Nothing) Then
+                Me._foldersTable.InitVars
             End If
         End If
-        Me._itemTable3 = CType(MyBase.Tables(ResourceStrings.DecodeString(-1084485623)),LicencesTable)
+        Me._licencesTable = CType(MyBase.Tables(ResourceStrings.DecodeString(-1084485623)),LicencesTable)
         If (initTable = true) Then
-            If (Not (Me._itemTable3) Is Nothing) Then
-                Me._itemTable3.InitVars
+            If (Not (Me._licencesTable) Is Nothing) Then
+                Me._licencesTable.InitVars
             End If
         End If
-        Me._itemTable4 = CType(MyBase.Tables(ResourceStrings.DecodeString(-1084481637)),MyCollectionTable)
+        Me._myCollectionTable = CType(MyBase.Tables(ResourceStrings.DecodeString(-1084481637)),MyCollectionTable)
         If (initTable = true) Then
-            If (Not (Me._itemTable4) Is Nothing) Then
-                Me._itemTable4.InitColumns
+            If (Not (Me._myCollectionTable) Is Nothing) Then
+                Me._myCollectionTable.InitColumns
             End If
         End If
-        Me._itemTable5 = CType(MyBase.Tables(ResourceStrings.DecodeString(-1084481761)),NewPicsDataTable)
+        Me._newPicsTable = CType(MyBase.Tables(ResourceStrings.DecodeString(-1084481761)),NewPicsDataTable)
         If (initTable = true) Then
-            If (Not (Me._itemTable5) Is Nothing) Then
-                Me._itemTable5.BindColumns
+            If (Not (Me._newPicsTable) Is Nothing) Then
+                Me._newPicsTable.BindColumns
             End If
         End If
-        Me._itemTable6 = CType(MyBase.Tables(ResourceStrings.DecodeString(-1084479591)),RetweeterDataTable)
+        Me._retweeterTable = CType(MyBase.Tables(ResourceStrings.DecodeString(-1084479591)),RetweeterDataTable)
         If (initTable = true) Then
-            If (Not (Me._itemTable6) Is Nothing) Then
-                Me._itemTable6.InitVars
+            If (Not (Me._retweeterTable) Is Nothing) Then
+                Me._retweeterTable.InitVars
             End If
         End If
-        Me._itemTable2 = CType(MyBase.Tables(ResourceStrings.DecodeString(-1084482231)),SystemSettingsDataTable)
+        Me._systemSettingsTable = CType(MyBase.Tables(ResourceStrings.DecodeString(-1084482231)),SystemSettingsDataTable)
         If (initTable = true) Then
-            If (Not (Me._itemTable2) Is Nothing) Then
-                Me._itemTable2.InitVars
+            If (Not (Me._systemSettingsTable) Is Nothing) Then
+                Me._systemSettingsTable.InitVars
             End If
         End If
-        Me._itemTable7 = CType(MyBase.Tables(ResourceStrings.DecodeString(-1084488674)),TagsDataTable)
+        Me._tagsTable = CType(MyBase.Tables(ResourceStrings.DecodeString(-1084488674)),TagsDataTable)
         If (initTable = true) Then
-            If (Not (Me._itemTable7) Is Nothing) Then
-                Me._itemTable7.InitVars
+            If (Not (Me._tagsTable) Is Nothing) Then
+                Me._tagsTable.InitVars
             End If
         End If
-        Me._itemTable8 = CType(MyBase.Tables(ResourceStrings.DecodeString(-1084483717)),TextsDataTable)
+        Me._textsTable = CType(MyBase.Tables(ResourceStrings.DecodeString(-1084483717)),TextsDataTable)
         If (initTable = true) Then
-            If (Not (Me._itemTable8) Is Nothing) Then
-                Me._itemTable8.InitColumns
+            If (Not (Me._textsTable) Is Nothing) Then
+                Me._textsTable.InitColumns
             End If
         End If
-        Me._itemTable9 = CType(MyBase.Tables(ResourceStrings.DecodeString(-1084482934)),TweetsToSendListDataTable)
+        Me._tweetsToSendListTable = CType(MyBase.Tables(ResourceStrings.DecodeString(-1084482934)),TweetsToSendListDataTable)
         If (initTable = true) Then
-            If (Not (Me._itemTable9) Is Nothing) Then
-                Me._itemTable9.BindColumns
+            If (Not (Me._tweetsToSendListTable) Is Nothing) Then
+                Me._tweetsToSendListTable.BindColumns
             End If
         End If
     End Sub
@@ -360,89 +360,89 @@ Partial Public NotInheritable Class DbDataSet1
         MyBase.Tables.Add(Me._accountsTable)
         Me._downloadListTable = New DownloadListDataTable()
         MyBase.Tables.Add(Me._downloadListTable)
-        Me._itemTable1 = New FoldersTable()
-        MyBase.Tables.Add(Me._itemTable1)
-        Me._itemTable3 = New LicencesTable()
-        MyBase.Tables.Add(Me._itemTable3)
-        Me._itemTable4 = New MyCollectionTable()
-        MyBase.Tables.Add(Me._itemTable4)
-        Me._itemTable5 = New NewPicsDataTable()
-        MyBase.Tables.Add(Me._itemTable5)
-        Me._itemTable6 = New RetweeterDataTable()
-        MyBase.Tables.Add(Me._itemTable6)
-        Me._itemTable2 = New SystemSettingsDataTable()
-        MyBase.Tables.Add(Me._itemTable2)
-        Me._itemTable7 = New TagsDataTable()
-        MyBase.Tables.Add(Me._itemTable7)
-        Me._itemTable8 = New TextsDataTable()
-        MyBase.Tables.Add(Me._itemTable8)
-        Me._itemTable9 = New TweetsToSendListDataTable()
-        MyBase.Tables.Add(Me._itemTable9)
+        Me._foldersTable = New FoldersTable()
+        MyBase.Tables.Add(Me._foldersTable)
+        Me._licencesTable = New LicencesTable()
+        MyBase.Tables.Add(Me._licencesTable)
+        Me._myCollectionTable = New MyCollectionTable()
+        MyBase.Tables.Add(Me._myCollectionTable)
+        Me._newPicsTable = New NewPicsDataTable()
+        MyBase.Tables.Add(Me._newPicsTable)
+        Me._retweeterTable = New RetweeterDataTable()
+        MyBase.Tables.Add(Me._retweeterTable)
+        Me._systemSettingsTable = New SystemSettingsDataTable()
+        MyBase.Tables.Add(Me._systemSettingsTable)
+        Me._tagsTable = New TagsDataTable()
+        MyBase.Tables.Add(Me._tagsTable)
+        Me._textsTable = New TextsDataTable()
+        MyBase.Tables.Add(Me._textsTable)
+        Me._tweetsToSendListTable = New TweetsToSendListDataTable()
+        MyBase.Tables.Add(Me._tweetsToSendListTable)
     End Sub
     
     <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
      Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-    Private Function IsUnusedFlag1() As Boolean
+    Private Function ShouldSerializeAccounts() As Boolean
         Return false
     End Function
     
     <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
      Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-    Private Function IsUnusedFlag2() As Boolean
+    Private Function ShouldSerializeDownloadList() As Boolean
         Return false
     End Function
     
     <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
      Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-    Private Function IsUnusedFlag3() As Boolean
+    Private Function ShouldSerializeFolders() As Boolean
         Return false
     End Function
     
     <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
      Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-    Private Function IsUnusedFlag4() As Boolean
+    Private Function ShouldSerializeLicences() As Boolean
         Return false
     End Function
     
     <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
      Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-    Private Function IsUnusedFlag5() As Boolean
+    Private Function ShouldSerializeMyCollection() As Boolean
         Return false
     End Function
     
     <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
      Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-    Private Function IsUnusedFlag6() As Boolean
+    Private Function ShouldSerializeNewPics() As Boolean
         Return false
     End Function
     
     <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
      Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-    Private Function IsUnusedFlag7() As Boolean
+    Private Function ShouldSerializeRetweeter() As Boolean
         Return false
     End Function
     
     <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
      Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-    Private Function IsUnusedFlag8() As Boolean
+    Private Function ShouldSerializeSystemSettings() As Boolean
         Return false
     End Function
     
     <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
      Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-    Private Function IsUnusedFlag9() As Boolean
+    Private Function ShouldSerializeTags() As Boolean
         Return false
     End Function
     
     <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
      Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-    Private Function IsUnusedFlag10() As Boolean
+    Private Function ShouldSerializeTexts() As Boolean
         Return false
     End Function
     
     <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
      Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-    Private Function IsUnusedFlag11() As Boolean
+    Private Function ShouldSerializeTweetsToSendList() As Boolean
         Return false
     End Function
     
