@@ -2,11 +2,11 @@
 '''Represents the connection and commands used to retrieve and save data.
 '''</summary>
 <Global.System.ComponentModel.ToolboxItem(true),  _
- Global.System.ComponentModel.Design.HelpKeywordAttribute("vs.data.TableAdapter"),  _
  Global.System.ComponentModel.DataObjectAttribute(true),  _
  Global.System.ComponentModel.DesignerAttribute("Microsoft.VSDesigner.DataSource.Design.TableAdapterDesigner, Microsoft.VSDesigner"& _ 
-    ", Version=10.0.0.0, Culture=neutral, PublicKeyToken=b03f5f7f11d50a3a")>  _
-Public NotInheritable Class NewPicsTableAdapter
+    ", Version=10.0.0.0, Culture=neutral, PublicKeyToken=b03f5f7f11d50a3a"),  _
+ Global.System.ComponentModel.Design.HelpKeywordAttribute("vs.data.TableAdapter")>  _
+Public NotInheritable Class TextsTableAdapter
     Inherits Global.System.ComponentModel.Component
     
     Private WithEvents _adapter As Global.System.Data.SqlServerCe.SqlCeDataAdapter
@@ -23,127 +23,146 @@ Public NotInheritable Class NewPicsTableAdapter
      Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
     Public Sub New()
         MyBase.New
-        Me.SetClearBeforeFill(true)
+        Me.ClearBeforeFill = true
     End Sub
     
-    Protected Friend Function EnsureAdapter() As Global.System.Data.SqlServerCe.SqlCeDataAdapter
+    <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+     Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+    Protected Friend Function GetDataAdapter() As Global.System.Data.SqlServerCe.SqlCeDataAdapter
         If (Me._adapter Is Nothing) Then
             Me.InitAdapter
         End If
         Return Me._adapter
     End Function
     
+    Protected Friend Function GetAdapter() As Global.System.Data.SqlServerCe.SqlCeDataAdapter
+        Return Me.GetDataAdapter
+    End Function
+    
+    <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+     Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+    Friend Property Connection() As Global.System.Data.SqlServerCe.SqlCeConnection
+        Get
+            If (Me._connection Is Nothing) Then
+                Me.InitConnection
+            End If
+            Return Me._connection
+        End Get
+        Set
+            Me._connection = value
+            If (Not (Me.GetDataAdapter().InsertCommand) Is Nothing) Then
+                Me.GetDataAdapter().InsertCommand.Connection = value
+            End If
+            If (Not (Me.GetDataAdapter().DeleteCommand) Is Nothing) Then
+                Me.GetDataAdapter().DeleteCommand.Connection = value
+            End If
+            If (Not (Me.GetDataAdapter().UpdateCommand) Is Nothing) Then
+                Me.GetDataAdapter().UpdateCommand.Connection = value
+            End If
+            Dim i As Integer = 0
+            Do While (i < Me.Commands.Length)
+                If (Not (Me.Commands(i)) Is Nothing) Then
+                    CType(Me.Commands(i),Global.System.Data.SqlServerCe.SqlCeCommand).Connection = value
+                End If
+                i = (i + 1)
+            Loop
+        End Set
+    End Property
+    
     Friend Function GetConnection() As Global.System.Data.SqlServerCe.SqlCeConnection
-        If (Me._connection Is Nothing) Then
-            Me.InitConnection
-        End If
-        Return Me._connection
+        Return Me.Connection
     End Function
     
     Friend Sub SetConnection(ByVal value As Global.System.Data.SqlServerCe.SqlCeConnection)
-        Me._connection = value
-        If (Not (Me.EnsureAdapter().InsertCommand) Is Nothing) Then
-            Me.EnsureAdapter().InsertCommand.Connection = value
-        End If
-        If (Not (Me.EnsureAdapter().DeleteCommand) Is Nothing) Then
-            Me.EnsureAdapter().DeleteCommand.Connection = value
-        End If
-        If (Not (Me.EnsureAdapter().UpdateCommand) Is Nothing) Then
-            Me.EnsureAdapter().UpdateCommand.Connection = value
-        End If
-        Dim i As Integer = 0
-        Do While (i < Me.GetCommands().Length)
-            If (Not (Me.GetCommands()(i)) Is Nothing) Then
-                CType(Me.GetCommands()(i),Global.System.Data.SqlServerCe.SqlCeCommand).Connection = value
-            End If
-            i = (i + 1)
-        Loop
+        Me.Connection = value
     End Sub
     
+    <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+     Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
     Friend Function GetTransaction() As Global.System.Data.SqlServerCe.SqlCeTransaction
         Return Me._transaction
     End Function
     
+    <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+     Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+    Friend WriteOnly Property Transaction() As Global.System.Data.SqlServerCe.SqlCeTransaction
+        Set
+            Me._transaction = value
+            Dim i As Integer = 0
+            Do While (i < Me.Commands.Length)
+                Me.Commands(i).Transaction = Me._transaction
+                i = (i + 1)
+            Loop
+            If ((Not (Me.GetDataAdapter()) Is Nothing)  _
+                        AndAlso (Not (Me.GetDataAdapter().DeleteCommand) Is Nothing)) Then
+                Me.GetDataAdapter().DeleteCommand.Transaction = Me._transaction
+            End If
+            If ((Not (Me.GetDataAdapter()) Is Nothing)  _
+                        AndAlso (Not (Me.GetDataAdapter().InsertCommand) Is Nothing)) Then
+                Me.GetDataAdapter().InsertCommand.Transaction = Me._transaction
+            End If
+            If ((Not (Me.GetDataAdapter()) Is Nothing)  _
+                        AndAlso (Not (Me.GetDataAdapter().UpdateCommand) Is Nothing)) Then
+                Me.GetDataAdapter().UpdateCommand.Transaction = Me._transaction
+            End If
+        End Set
+    End Property
+    
     Friend Sub SetTransaction(ByVal value As Global.System.Data.SqlServerCe.SqlCeTransaction)
-        Me._transaction = value
-        Dim i As Integer = 0
-        Do While (i < Me.GetCommands().Length)
-            Me.GetCommands()(i).Transaction = Me._transaction
-            i = (i + 1)
-        Loop
-        If ((Not (Me.EnsureAdapter()) Is Nothing)  _
-                    AndAlso (Not (Me.EnsureAdapter().DeleteCommand) Is Nothing)) Then
-            Me.EnsureAdapter().DeleteCommand.Transaction = Me._transaction
-        End If
-        If ((Not (Me.EnsureAdapter()) Is Nothing)  _
-                    AndAlso (Not (Me.EnsureAdapter().InsertCommand) Is Nothing)) Then
-            Me.EnsureAdapter().InsertCommand.Transaction = Me._transaction
-        End If
-        If ((Not (Me.EnsureAdapter()) Is Nothing)  _
-                    AndAlso (Not (Me.EnsureAdapter().UpdateCommand) Is Nothing)) Then
-            Me.EnsureAdapter().UpdateCommand.Transaction = Me._transaction
-        End If
+        Me.Transaction = value
     End Sub
     
-    Protected Function GetCommands() As Global.System.Data.SqlServerCe.SqlCeCommand()
-        If (Me._commandCollection Is Nothing) Then
-            Me.InitCommandCollection
-        End If
-        Return Me._commandCollection
-    End Function
+    <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+     Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+    Protected ReadOnly Property Commands() As Global.System.Data.SqlServerCe.SqlCeCommand()
+        Get
+            If (Me._commandCollection Is Nothing) Then
+                Me.InitCommandCollection
+            End If
+            Return Me._commandCollection
+        End Get
+    End Property
     
-    Public Function GetClearBeforeFill() As Boolean
-        Return Me._clearBeforeFill
-    End Function
-    
-    Public Sub SetClearBeforeFill(ByVal value As Boolean)
-        Me._clearBeforeFill = value
-    End Sub
+    <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+     Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+    Public Property ClearBeforeFill() As Boolean
+        Get
+            Return Me._clearBeforeFill
+        End Get
+        Set
+            Me._clearBeforeFill = value
+        End Set
+    End Property
     
     <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
      Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
     Private Sub InitAdapter()
         Me._adapter = New Global.System.Data.SqlServerCe.SqlCeDataAdapter()
         Dim tableMapping As Global.System.Data.Common.DataTableMapping = New Global.System.Data.Common.DataTableMapping()
-        tableMapping.SourceTable = "texts"
-        tableMapping.DataSetTable = "texts"
-        tableMapping.ColumnMappings.Add("Id", "Id")
-        tableMapping.ColumnMappings.Add("account", "account")
-        tableMapping.ColumnMappings.Add("text", "text")
-        tableMapping.ColumnMappings.Add("photoLoc", "photoLoc")
-        tableMapping.ColumnMappings.Add("path", "path")
-        tableMapping.ColumnMappings.Add("loaded", "loaded")
-        tableMapping.ColumnMappings.Add("classi", "classi")
+        tableMapping.SourceTable = "cd"
+        tableMapping.DataSetTable = "cd"
+        tableMapping.ColumnMappings.Add("id", "id")
+        tableMapping.ColumnMappings.Add("cd", "cd")
+        tableMapping.ColumnMappings.Add("artist", "artist")
         Me._adapter.TableMappings.Add(tableMapping)
         Me._adapter.DeleteCommand = New Global.System.Data.SqlServerCe.SqlCeCommand()
-        Me._adapter.DeleteCommand.Connection = Me.GetConnection()
-        Me._adapter.DeleteCommand.CommandText = "DELETE FROM [texts] WHERE (([Id] = @Original_Id))"
+        Me._adapter.DeleteCommand.Connection = Me.Connection
+        Me._adapter.DeleteCommand.CommandText = "DELETE FROM [cd] WHERE (([id] = @Original_id))"
         Me._adapter.DeleteCommand.CommandType = Global.System.Data.CommandType.Text
-        Me._adapter.DeleteCommand.Parameters.Add(New Global.System.Data.SqlServerCe.SqlCeParameter("@Original_Id", Global.System.Data.SqlDbType.BigInt, 0, Global.System.Data.ParameterDirection.Input, true, CType(0,Byte), CType(0,Byte), "Id", Global.System.Data.DataRowVersion.Original, Nothing))
+        Me._adapter.DeleteCommand.Parameters.Add(New Global.System.Data.SqlServerCe.SqlCeParameter("@Original_id", Global.System.Data.SqlDbType.BigInt, 0, Global.System.Data.ParameterDirection.Input, true, CType(0,Byte), CType(0,Byte), "id", Global.System.Data.DataRowVersion.Original, Nothing))
         Me._adapter.InsertCommand = New Global.System.Data.SqlServerCe.SqlCeCommand()
-        Me._adapter.InsertCommand.Connection = Me.GetConnection()
-        Me._adapter.InsertCommand.CommandText = "INSERT INTO [texts] ([account], [text], [photoLoc], [path], [loaded], [classi]) V"& _ 
-            "ALUES (@account, @text, @photoLoc, @path, @loaded, @classi)"
+        Me._adapter.InsertCommand.Connection = Me.Connection
+        Me._adapter.InsertCommand.CommandText = "INSERT INTO [cd] ([cd], [artist]) VALUES (@cd, @artist)"
         Me._adapter.InsertCommand.CommandType = Global.System.Data.CommandType.Text
-        Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlServerCe.SqlCeParameter("@account", Global.System.Data.SqlDbType.NVarChar, 0, Global.System.Data.ParameterDirection.Input, true, CType(0,Byte), CType(0,Byte), "account", Global.System.Data.DataRowVersion.Current, Nothing))
-        Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlServerCe.SqlCeParameter("@text", Global.System.Data.SqlDbType.NVarChar, 0, Global.System.Data.ParameterDirection.Input, true, CType(0,Byte), CType(0,Byte), "text", Global.System.Data.DataRowVersion.Current, Nothing))
-        Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlServerCe.SqlCeParameter("@photoLoc", Global.System.Data.SqlDbType.NVarChar, 0, Global.System.Data.ParameterDirection.Input, true, CType(0,Byte), CType(0,Byte), "photoLoc", Global.System.Data.DataRowVersion.Current, Nothing))
-        Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlServerCe.SqlCeParameter("@path", Global.System.Data.SqlDbType.NVarChar, 0, Global.System.Data.ParameterDirection.Input, true, CType(0,Byte), CType(0,Byte), "path", Global.System.Data.DataRowVersion.Current, Nothing))
-        Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlServerCe.SqlCeParameter("@loaded", Global.System.Data.SqlDbType.DateTime, 0, Global.System.Data.ParameterDirection.Input, true, CType(0,Byte), CType(0,Byte), "loaded", Global.System.Data.DataRowVersion.Current, Nothing))
-        Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlServerCe.SqlCeParameter("@classi", Global.System.Data.SqlDbType.Int, 0, Global.System.Data.ParameterDirection.Input, true, CType(0,Byte), CType(0,Byte), "classi", Global.System.Data.DataRowVersion.Current, Nothing))
+        Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlServerCe.SqlCeParameter("@cd", Global.System.Data.SqlDbType.NVarChar, 0, Global.System.Data.ParameterDirection.Input, true, CType(0,Byte), CType(0,Byte), "cd", Global.System.Data.DataRowVersion.Current, Nothing))
+        Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlServerCe.SqlCeParameter("@artist", Global.System.Data.SqlDbType.NVarChar, 0, Global.System.Data.ParameterDirection.Input, true, CType(0,Byte), CType(0,Byte), "artist", Global.System.Data.DataRowVersion.Current, Nothing))
         Me._adapter.UpdateCommand = New Global.System.Data.SqlServerCe.SqlCeCommand()
-        Me._adapter.UpdateCommand.Connection = Me.GetConnection()
-        Me._adapter.UpdateCommand.CommandText = "UPDATE [texts] SET [account] = @account, [text] = @text, [photoLoc] = @photoLoc, ["& _ 
-            "path] = @path, [loaded] = @loaded, [classi] = @classi WHERE (([Id] = @Original_Id"& _ 
-            "))"
+        Me._adapter.UpdateCommand.Connection = Me.Connection
+        Me._adapter.UpdateCommand.CommandText = "UPDATE [cd] SET [cd] = @cd, [artist] = @artist WHERE (([id] = @Original_id))"
         Me._adapter.UpdateCommand.CommandType = Global.System.Data.CommandType.Text
-        Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlServerCe.SqlCeParameter("@account", Global.System.Data.SqlDbType.NVarChar, 0, Global.System.Data.ParameterDirection.Input, true, CType(0,Byte), CType(0,Byte), "account", Global.System.Data.DataRowVersion.Current, Nothing))
-        Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlServerCe.SqlCeParameter("@text", Global.System.Data.SqlDbType.NVarChar, 0, Global.System.Data.ParameterDirection.Input, true, CType(0,Byte), CType(0,Byte), "text", Global.System.Data.DataRowVersion.Current, Nothing))
-        Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlServerCe.SqlCeParameter("@photoLoc", Global.System.Data.SqlDbType.NVarChar, 0, Global.System.Data.ParameterDirection.Input, true, CType(0,Byte), CType(0,Byte), "photoLoc", Global.System.Data.DataRowVersion.Current, Nothing))
-        Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlServerCe.SqlCeParameter("@path", Global.System.Data.SqlDbType.NVarChar, 0, Global.System.Data.ParameterDirection.Input, true, CType(0,Byte), CType(0,Byte), "path", Global.System.Data.DataRowVersion.Current, Nothing))
-        Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlServerCe.SqlCeParameter("@loaded", Global.System.Data.SqlDbType.DateTime, 0, Global.System.Data.ParameterDirection.Input, true, CType(0,Byte), CType(0,Byte), "loaded", Global.System.Data.DataRowVersion.Current, Nothing))
-        Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlServerCe.SqlCeParameter("@classi", Global.System.Data.SqlDbType.Int, 0, Global.System.Data.ParameterDirection.Input, true, CType(0,Byte), CType(0,Byte), "classi", Global.System.Data.DataRowVersion.Current, Nothing))
-        Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlServerCe.SqlCeParameter("@Original_Id", Global.System.Data.SqlDbType.BigInt, 0, Global.System.Data.ParameterDirection.Input, true, CType(0,Byte), CType(0,Byte), "Id", Global.System.Data.DataRowVersion.Original, Nothing))
+        Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlServerCe.SqlCeParameter("@cd", Global.System.Data.SqlDbType.NVarChar, 0, Global.System.Data.ParameterDirection.Input, true, CType(0,Byte), CType(0,Byte), "cd", Global.System.Data.DataRowVersion.Current, Nothing))
+        Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlServerCe.SqlCeParameter("@artist", Global.System.Data.SqlDbType.NVarChar, 0, Global.System.Data.ParameterDirection.Input, true, CType(0,Byte), CType(0,Byte), "artist", Global.System.Data.DataRowVersion.Current, Nothing))
+        Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlServerCe.SqlCeParameter("@Original_id", Global.System.Data.SqlDbType.BigInt, 0, Global.System.Data.ParameterDirection.Input, true, CType(0,Byte), CType(0,Byte), "id", Global.System.Data.DataRowVersion.Original, Nothing))
     End Sub
     
     <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
@@ -158,8 +177,8 @@ Public NotInheritable Class NewPicsTableAdapter
     Private Sub InitCommandCollection()
         Me._commandCollection = New Global.System.Data.SqlServerCe.SqlCeCommand(0) {}
         Me._commandCollection(0) = New Global.System.Data.SqlServerCe.SqlCeCommand()
-        Me._commandCollection(0).Connection = Me.GetConnection()
-        Me._commandCollection(0).CommandText = "SELECT Id, account, text, photoLoc, path, loaded, classi FROM texts"
+        Me._commandCollection(0).Connection = Me.Connection
+        Me._commandCollection(0).CommandText = "SELECT id, cd, artist FROM cd"
         Me._commandCollection(0).CommandType = Global.System.Data.CommandType.Text
     End Sub
     
@@ -167,12 +186,12 @@ Public NotInheritable Class NewPicsTableAdapter
      Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0"),  _
      Global.System.ComponentModel.Design.HelpKeywordAttribute("vs.data.TableAdapter"),  _
      Global.System.ComponentModel.DataObjectMethodAttribute(Global.System.ComponentModel.DataObjectMethodType.Fill, true)>  _
-    Public Function Fill(ByVal dataTable As Global.WpfApplication1.DbDataSet.NewPicsDataTable) As Integer
-        Me.EnsureAdapter().SelectCommand = Me.GetCommands()(0)
-        If (Me.GetClearBeforeFill() = true) Then
+    Public Function Fill(ByVal dataTable As Global.WpfApplication1.DbDataSet.TextsDataTable) As Integer
+        Me.GetDataAdapter().SelectCommand = Me.Commands(0)
+        If (Me.ClearBeforeFill = true) Then
             dataTable.Clear
         End If
-        Dim returnValue As Integer = Me.EnsureAdapter().Fill(dataTable)
+        Dim returnValue As Integer = Me.GetDataAdapter().Fill(dataTable)
         Return returnValue
     End Function
     
@@ -180,58 +199,62 @@ Public NotInheritable Class NewPicsTableAdapter
      Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0"),  _
      Global.System.ComponentModel.Design.HelpKeywordAttribute("vs.data.TableAdapter"),  _
      Global.System.ComponentModel.DataObjectMethodAttribute(Global.System.ComponentModel.DataObjectMethodType.[Select], true)>  _
-    Public Function GetData() As Global.WpfApplication1.DbDataSet.NewPicsDataTable
-        Me.EnsureAdapter().SelectCommand = Me.GetCommands()(0)
-        Dim dataTable As Global.WpfApplication1.DbDataSet.NewPicsDataTable = New Global.WpfApplication1.DbDataSet.NewPicsDataTable()
-        Me.EnsureAdapter().Fill(dataTable)
+    Public Function GetData() As Global.WpfApplication1.DbDataSet.TextsDataTable
+        Me.GetDataAdapter().SelectCommand = Me.Commands(0)
+        Dim dataTable As Global.WpfApplication1.DbDataSet.TextsDataTable = New Global.WpfApplication1.DbDataSet.TextsDataTable()
+        Me.GetDataAdapter().Fill(dataTable)
         Return dataTable
     End Function
     
     <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
      Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0"),  _
      Global.System.ComponentModel.Design.HelpKeywordAttribute("vs.data.TableAdapter")>  _
-    Public Function UpdateTable(ByVal dataTable As Global.WpfApplication1.DbDataSet.NewPicsDataTable) As Integer
-        Return Me.EnsureAdapter().Update(dataTable)
+    Public Function Update(ByVal dataTable As Global.WpfApplication1.DbDataSet.TextsDataTable) As Integer
+        Return Me.GetDataAdapter().Update(dataTable)
     End Function
     
     <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
      Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0"),  _
      Global.System.ComponentModel.Design.HelpKeywordAttribute("vs.data.TableAdapter")>  _
-    Public Function UpdateDataSet(ByVal dataSet As Global.WpfApplication1.DbDataSet) As Integer
-        Return Me.EnsureAdapter().Update(dataSet, "texts")
+    Public Function Update(ByVal dataSet As Global.WpfApplication1.DbDataSet) As Integer
+        Return Me.GetDataAdapter().Update(dataSet, "cd")
     End Function
     
     <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
      Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0"),  _
      Global.System.ComponentModel.Design.HelpKeywordAttribute("vs.data.TableAdapter")>  _
-    Public Function UpdateRow(ByVal dataRow As Global.System.Data.DataRow) As Integer
-        Return Me.EnsureAdapter().Update(New Global.System.Data.DataRow() {dataRow})
+    Public Function Update(ByVal dataRow As Global.System.Data.DataRow) As Integer
+        Return Me.GetDataAdapter().Update(New Global.System.Data.DataRow() {dataRow})
     End Function
     
     <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
      Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0"),  _
      Global.System.ComponentModel.Design.HelpKeywordAttribute("vs.data.TableAdapter")>  _
+    Public Function Update(ByVal dataRows() As Global.System.Data.DataRow) As Integer
+        Return Me.GetDataAdapter().Update(dataRows)
+    End Function
+    
     Public Function UpdateRows(ByVal dataRows() As Global.System.Data.DataRow) As Integer
-        Return Me.EnsureAdapter().Update(dataRows)
+        Return Me.Update(dataRows)
     End Function
     
     <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
      Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0"),  _
      Global.System.ComponentModel.Design.HelpKeywordAttribute("vs.data.TableAdapter"),  _
      Global.System.ComponentModel.DataObjectMethodAttribute(Global.System.ComponentModel.DataObjectMethodType.Delete, true)>  _
-    Public Function DeleteById(ByVal Original_Id As Long) As Integer
-        Me.EnsureAdapter().DeleteCommand.Parameters(0).Value = CType(Original_Id,Long)
-        Dim previousConnectionState As Global.System.Data.ConnectionState = Me.EnsureAdapter().DeleteCommand.Connection.State
-        If ((Me.EnsureAdapter().DeleteCommand.Connection.State And Global.System.Data.ConnectionState.Open)  _
+    Public Function Delete(ByVal Original_id As Long) As Integer
+        Me.GetDataAdapter().DeleteCommand.Parameters(0).Value = CType(Original_id,Long)
+        Dim previousConnectionState As Global.System.Data.ConnectionState = Me.GetDataAdapter().DeleteCommand.Connection.State
+        If ((Me.GetDataAdapter().DeleteCommand.Connection.State And Global.System.Data.ConnectionState.Open)  _
                     <> Global.System.Data.ConnectionState.Open) Then
-            Me.EnsureAdapter().DeleteCommand.Connection.Open
+            Me.GetDataAdapter().DeleteCommand.Connection.Open
         End If
         Try 
-            Dim returnValue As Integer = Me.EnsureAdapter().DeleteCommand.ExecuteNonQuery
+            Dim returnValue As Integer = Me.GetDataAdapter().DeleteCommand.ExecuteNonQuery
             Return returnValue
         Finally
             If (previousConnectionState = Global.System.Data.ConnectionState.Closed) Then
-                Me.EnsureAdapter().DeleteCommand.Connection.Close
+                Me.GetDataAdapter().DeleteCommand.Connection.Close
             End If
         End Try
     End Function
@@ -240,48 +263,28 @@ Public NotInheritable Class NewPicsTableAdapter
      Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0"),  _
      Global.System.ComponentModel.Design.HelpKeywordAttribute("vs.data.TableAdapter"),  _
      Global.System.ComponentModel.DataObjectMethodAttribute(Global.System.ComponentModel.DataObjectMethodType.Insert, true)>  _
-    Public Function Insert(ByVal account As String, ByVal text As String, ByVal photoLoc As String, ByVal path As String, ByVal loaded As Global.System.Nullable(Of Date), ByVal classi As Global.System.Nullable(Of Integer)) As Integer
-        If (account Is Nothing) Then
-            Me.EnsureAdapter().InsertCommand.Parameters(0).Value = Global.System.DBNull.Value
+    Public Function Insert(ByVal cd As String, ByVal artist As String) As Integer
+        If (cd Is Nothing) Then
+            Throw New Global.System.ArgumentNullException("cd")
         Else
-            Me.EnsureAdapter().InsertCommand.Parameters(0).Value = CType(account,String)
+            Me.GetDataAdapter().InsertCommand.Parameters(0).Value = CType(cd,String)
         End If
-        If (text Is Nothing) Then
-            Me.EnsureAdapter().InsertCommand.Parameters(1).Value = Global.System.DBNull.Value
+        If (artist Is Nothing) Then
+            Me.GetDataAdapter().InsertCommand.Parameters(1).Value = Global.System.DBNull.Value
         Else
-            Me.EnsureAdapter().InsertCommand.Parameters(1).Value = CType(text,String)
+            Me.GetDataAdapter().InsertCommand.Parameters(1).Value = CType(artist,String)
         End If
-        If (photoLoc Is Nothing) Then
-            Me.EnsureAdapter().InsertCommand.Parameters(2).Value = Global.System.DBNull.Value
-        Else
-            Me.EnsureAdapter().InsertCommand.Parameters(2).Value = CType(photoLoc,String)
-        End If
-        If (path Is Nothing) Then
-            Me.EnsureAdapter().InsertCommand.Parameters(3).Value = Global.System.DBNull.Value
-        Else
-            Me.EnsureAdapter().InsertCommand.Parameters(3).Value = CType(path,String)
-        End If
-        If (loaded.HasValue = true) Then
-            Me.EnsureAdapter().InsertCommand.Parameters(4).Value = CType(loaded.Value,Date)
-        Else
-            Me.EnsureAdapter().InsertCommand.Parameters(4).Value = Global.System.DBNull.Value
-        End If
-        If (classi.HasValue = true) Then
-            Me.EnsureAdapter().InsertCommand.Parameters(5).Value = CType(classi.Value,Integer)
-        Else
-            Me.EnsureAdapter().InsertCommand.Parameters(5).Value = Global.System.DBNull.Value
-        End If
-        Dim previousConnectionState As Global.System.Data.ConnectionState = Me.EnsureAdapter().InsertCommand.Connection.State
-        If ((Me.EnsureAdapter().InsertCommand.Connection.State And Global.System.Data.ConnectionState.Open)  _
+        Dim previousConnectionState As Global.System.Data.ConnectionState = Me.GetDataAdapter().InsertCommand.Connection.State
+        If ((Me.GetDataAdapter().InsertCommand.Connection.State And Global.System.Data.ConnectionState.Open)  _
                     <> Global.System.Data.ConnectionState.Open) Then
-            Me.EnsureAdapter().InsertCommand.Connection.Open
+            Me.GetDataAdapter().InsertCommand.Connection.Open
         End If
         Try 
-            Dim returnValue As Integer = Me.EnsureAdapter().InsertCommand.ExecuteNonQuery
+            Dim returnValue As Integer = Me.GetDataAdapter().InsertCommand.ExecuteNonQuery
             Return returnValue
         Finally
             If (previousConnectionState = Global.System.Data.ConnectionState.Closed) Then
-                Me.EnsureAdapter().InsertCommand.Connection.Close
+                Me.GetDataAdapter().InsertCommand.Connection.Close
             End If
         End Try
     End Function
@@ -290,49 +293,29 @@ Public NotInheritable Class NewPicsTableAdapter
      Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0"),  _
      Global.System.ComponentModel.Design.HelpKeywordAttribute("vs.data.TableAdapter"),  _
      Global.System.ComponentModel.DataObjectMethodAttribute(Global.System.ComponentModel.DataObjectMethodType.Update, true)>  _
-    Public Function UpdateRecord(ByVal account As String, ByVal text As String, ByVal photoLoc As String, ByVal path As String, ByVal loaded As Global.System.Nullable(Of Date), ByVal classi As Global.System.Nullable(Of Integer), ByVal Original_Id As Long) As Integer
-        If (account Is Nothing) Then
-            Me.EnsureAdapter().UpdateCommand.Parameters(0).Value = Global.System.DBNull.Value
+    Public Function Update(ByVal cd As String, ByVal artist As String, ByVal Original_id As Long) As Integer
+        If (cd Is Nothing) Then
+            Throw New Global.System.ArgumentNullException("cd")
         Else
-            Me.EnsureAdapter().UpdateCommand.Parameters(0).Value = CType(account,String)
+            Me.GetDataAdapter().UpdateCommand.Parameters(0).Value = CType(cd,String)
         End If
-        If (text Is Nothing) Then
-            Me.EnsureAdapter().UpdateCommand.Parameters(1).Value = Global.System.DBNull.Value
+        If (artist Is Nothing) Then
+            Me.GetDataAdapter().UpdateCommand.Parameters(1).Value = Global.System.DBNull.Value
         Else
-            Me.EnsureAdapter().UpdateCommand.Parameters(1).Value = CType(text,String)
+            Me.GetDataAdapter().UpdateCommand.Parameters(1).Value = CType(artist,String)
         End If
-        If (photoLoc Is Nothing) Then
-            Me.EnsureAdapter().UpdateCommand.Parameters(2).Value = Global.System.DBNull.Value
-        Else
-            Me.EnsureAdapter().UpdateCommand.Parameters(2).Value = CType(photoLoc,String)
-        End If
-        If (path Is Nothing) Then
-            Me.EnsureAdapter().UpdateCommand.Parameters(3).Value = Global.System.DBNull.Value
-        Else
-            Me.EnsureAdapter().UpdateCommand.Parameters(3).Value = CType(path,String)
-        End If
-        If (loaded.HasValue = true) Then
-            Me.EnsureAdapter().UpdateCommand.Parameters(4).Value = CType(loaded.Value,Date)
-        Else
-            Me.EnsureAdapter().UpdateCommand.Parameters(4).Value = Global.System.DBNull.Value
-        End If
-        If (classi.HasValue = true) Then
-            Me.EnsureAdapter().UpdateCommand.Parameters(5).Value = CType(classi.Value,Integer)
-        Else
-            Me.EnsureAdapter().UpdateCommand.Parameters(5).Value = Global.System.DBNull.Value
-        End If
-        Me.EnsureAdapter().UpdateCommand.Parameters(6).Value = CType(Original_Id,Long)
-        Dim previousConnectionState As Global.System.Data.ConnectionState = Me.EnsureAdapter().UpdateCommand.Connection.State
-        If ((Me.EnsureAdapter().UpdateCommand.Connection.State And Global.System.Data.ConnectionState.Open)  _
+        Me.GetDataAdapter().UpdateCommand.Parameters(2).Value = CType(Original_id,Long)
+        Dim previousConnectionState As Global.System.Data.ConnectionState = Me.GetDataAdapter().UpdateCommand.Connection.State
+        If ((Me.GetDataAdapter().UpdateCommand.Connection.State And Global.System.Data.ConnectionState.Open)  _
                     <> Global.System.Data.ConnectionState.Open) Then
-            Me.EnsureAdapter().UpdateCommand.Connection.Open
+            Me.GetDataAdapter().UpdateCommand.Connection.Open
         End If
         Try 
-            Dim returnValue As Integer = Me.EnsureAdapter().UpdateCommand.ExecuteNonQuery
+            Dim returnValue As Integer = Me.GetDataAdapter().UpdateCommand.ExecuteNonQuery
             Return returnValue
         Finally
             If (previousConnectionState = Global.System.Data.ConnectionState.Closed) Then
-                Me.EnsureAdapter().UpdateCommand.Connection.Close
+                Me.GetDataAdapter().UpdateCommand.Connection.Close
             End If
         End Try
     End Function

@@ -3,7 +3,7 @@
 -- Text columns compare without regard to case, as SQL Server Compact's default collation does.
 -- One statement per block, each ending with ";" at the end of a line.
 
--- Twitter accounts (TwitterAccount.vb): CollectionType is "@" & screen name, CollectionId the user id,
+-- Twitter accounts (AccountStore.vb): CollectionType is "@" & screen name, CollectionId the user id,
 -- mapId the licence key. SELECT * readers use ordinals 0-11 in this order (the accounts row's order).
 CREATE TABLE Collections (
     id INTEGER PRIMARY KEY,
