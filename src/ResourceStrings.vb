@@ -1,7 +1,7 @@
 ''' <summary>
 ''' Placeholder for the program's hidden-string store. The strings that the code reads through
 ''' DecodeString are not part of this repository, and this module decodes none of them: every call
-''' raises NotSupportedException, so a job that needs a hidden string stops there.
+''' raises NotSupportedException, so code that needs a hidden string stops there.
 ''' </summary>
 Friend Module ResourceStrings
 
